@@ -1,0 +1,567 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class BrirobexDataset
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class DOCFINAL_CBRow
+        Inherits Global.System.Data.DataRow
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property CodOP() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.CodOPColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CodOP' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.CodOPColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Export_OPNC() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Export_OPNCColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Export_OPNC' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Export_OPNCColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property CodOPNC() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.CodOPNCColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CodOPNC' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.CodOPNCColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Export_OPM() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Export_OPMColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Export_OPM' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Export_OPMColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property CodOPM() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.CodOPMColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CodOPM' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.CodOPMColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Total_VD() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Total_VDColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Total_VD' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Total_VDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Cod_Obra() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Cod_ObraColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Cod_Obra' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Cod_ObraColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Viatura() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.ViaturaColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Viatura' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.ViaturaColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Local_Carga() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Local_CargaColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Local_Carga' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Local_CargaColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Local_Descarga() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Local_DescargaColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Local_Descarga' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Local_DescargaColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Data_Carga() As Date
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Data_CargaColumn),Date)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Data_Carga' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Data_CargaColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Hora_Carga() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Hora_CargaColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Hora_Carga' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Hora_CargaColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Nome() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.NomeColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Nome' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.NomeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Morada() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.MoradaColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Morada' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.MoradaColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Localidade() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.LocalidadeColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Localidade' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.LocalidadeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Cod_Postal() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Cod_PostalColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Cod_Postal' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Cod_PostalColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Cidade() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.CidadeColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Cidade' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.CidadeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Pais() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.PaisColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Pais' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.PaisColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Mesmo_Destino() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Mesmo_DestinoColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Mesmo_Destino' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Mesmo_DestinoColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Tipo_Doc() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Tipo_DocColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Tipo_Doc' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Tipo_DocColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Criado() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.CriadoColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Criado' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.CriadoColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property CodOrc() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.CodOrcColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CodOrc' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.CodOrcColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Export_ORC() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Export_ORCColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Export_ORC' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Export_ORCColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property CodOPMT() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.CodOPMTColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CodOPMT' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.CodOPMTColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Export_OPMT() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Export_OPMTColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Export_OPMT' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Export_OPMTColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property CodNTD() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.CodNTDColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CodNTD' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.CodNTDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Export_NTD() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Export_NTDColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Export_NTD' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Export_NTDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property CodNTC() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.CodNTCColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CodNTC' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.CodNTCColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Export_NTC() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Export_NTCColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Export_NTC' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Export_NTCColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property CodVND() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.CodVNDColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CodVND' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.CodVNDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Export_VND() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Export_VNDColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Export_VND' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Export_VNDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Pronto() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.ProntoColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Pronto' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.ProntoColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Executing() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.ExecutingColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Executing' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.ExecutingColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Optimizado() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.OptimizadoColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Optimizado' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.OptimizadoColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property AreaOptz() As Decimal
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.AreaOptzColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'AreaOptz' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.AreaOptzColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property CodDEV() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.CodDEVColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CodDEV' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.CodDEVColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
+        Public Property Export_DEV() As Boolean
+            Get
+                Try 
+                    Return CType(Me(Me.tableDOCFINAL_CB.Export_DEVColumn),Boolean)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Export_DEV' in table 'DOCFINAL_CB' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableDOCFINAL_CB.Export_DEVColumn) = value
+            End Set
+        End Property
+        
+    End Class
+    
+End Class

@@ -1,0 +1,55 @@
+Partial Class Documentos
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents AdvTree1 As DevComponents.AdvTree.AdvTree
+    Friend WithEvents ColumnHeader1 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ColumnHeader2 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ColumnHeader3 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ColumnHeader4 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ColumnHeader5 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ColumnHeader6 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ColumnHeader7 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ColumnHeader8 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ColumnHeader9 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ColumnHeader10 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ColumnHeader11 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents NodeConnector1 As DevComponents.AdvTree.NodeConnector
+    Friend WithEvents ElementStyle1 As DevComponents.DotNetBar.ElementStyle
+    Friend WithEvents ElementStyle2 As DevComponents.DotNetBar.ElementStyle
+    Friend WithEvents ElementStyle3 As DevComponents.DotNetBar.ElementStyle
+    Friend WithEvents ColumnHeader12 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ColumnHeader13 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents btnAdicionaDesconto As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DesbloquearDocumentoAbertoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Quant_SegurancaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Cod_LoteTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents btnVZeroLinhas As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Cod_LoteLabel As System.Windows.Forms.Label
+    Friend WithEvents Quant_SegurancaLabel As System.Windows.Forms.Label
+    Friend WithEvents NIFTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ISENCOES_IVABindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ISENCOES_IVATableAdapter As Global.Brirobex.BrirobexDatasetTableAdapters.ISENCOES_IVATableAdapter
+    Friend WithEvents AlterarMatriculaDataDeCargaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VerificarPagamentosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TipoDespesaComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents TIPOS_DESPESASBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TIPOS_DESPESASTableAdapter As Global.Brirobex.BrirobexDatasetTableAdapters.TIPOS_DESPESASTableAdapter
+    Friend WithEvents TipoDespesaLabel As System.Windows.Forms.Label
+    Friend WithEvents AlterarVendedorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SERIES_DOCBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SERIES_DOCTableAdapter As Global.Brirobex.BrirobexDatasetTableAdapters.SERIES_DOCTableAdapter
+    Friend WithEvents IncAbrvComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents IncAbrvLabel As System.Windows.Forms.Label
+    Friend WithEvents btnGuiasATCode As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ReenviarGuiaÀATToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopiarDocumentoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlterarDadosDeEnvioToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RIsencaoComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents btnIsencaoIva As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cboCondPagamento As System.Windows.Forms.ComboBox
+    Friend WithEvents COND_PAGAMENTOBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents COND_PAGAMENTOTableAdapter As Global.Brirobex.BrirobexDatasetTableAdapters.COND_PAGAMENTOTableAdapter
+    Friend WithEvents Percent_RetencaoTextbox As TextBox
+    Friend WithEvents Valor_RetencaoTextbox As TextBox
+    Friend WithEvents Total_Sem_RetencaoTextbox As TextBox
+End Class

@@ -1,0 +1,63 @@
+Partial Class Documentos
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnSendEmail As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnDxf As System.Windows.Forms.Button
+    Friend WithEvents ColumnHeader15 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents BtnEntityForm As System.Windows.Forms.Button
+    Friend WithEvents TxtContactsCliente As System.Windows.Forms.TextBox
+    Friend WithEvents RastrearV2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TmrInEditLock As System.Windows.Forms.Timer
+    Friend WithEvents ColumnHeader18 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AlterarPosicaoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnRIsencaoUnlock As System.Windows.Forms.Button
+    Friend WithEvents AdicionarTrabalhoCompostoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CmbDownPaymentProcess As System.Windows.Forms.ComboBox
+    Friend WithEvents LblDownPaymentProcess As System.Windows.Forms.Label
+    Friend WithEvents PicDownPaymentProcess As System.Windows.Forms.PictureBox
+    Friend WithEvents btnGroupedExternalCode As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ColumnHeader16 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ColumnHeader17 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CExAAlterarQuantidadeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Emitir As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents IMG As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CodigoAutoDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CodDoc As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CodDocFor As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Serie As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cod_Cliente As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Nome_Cliente As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataDocFor As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataEmissao As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Data_Pedido As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Data_Entrega As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents RequisicaoDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EstOrcamento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AreaTotalDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents NLinhasDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TotalPCDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ModificadoDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ObservacoesDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CBarrasDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PesoTotalDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents OPrintedDataGridViewCheckBoxColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents ValorBaseDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DescontosDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CstTranspDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ValorTotalDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ValorIvaDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AgrvEnergeticoDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GrandTotal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DescontoPPDataGridViewCheckBoxColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents PercentDescontoPPDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ValorDescPPDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PercentDescontoGlobalDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DescontosGlobaisDataGridViewCheckBoxColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents CodReciboDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Export_OP As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents Export_GRM As System.Windows.Forms.DataGridViewCheckBoxColumn
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class Documentos
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PRODUTOSTableAdapter As Brirobex.BrirobexDatasetTableAdapters.PRODUTOSTableAdapter
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents NArestasAltLabel As System.Windows.Forms.Label
+    Friend WithEvents CLIENTESBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents MODO_CALCULOTableAdapter As Brirobex.BrirobexDatasetTableAdapters.MODO_CALCULOTableAdapter
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents ModificadoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents OPrintedCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents DescontosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ValorDescPPTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Desconto_PPCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents PercentDescontoPPTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PercentDescontoGlobalTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DescontosGlobaisCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents GrandTotalTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AgrvEnergeticoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ValorIvaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ValorTotalTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CstTranspTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Valor_BaseTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CodReciboTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Total_VDTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DataEmissaoDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Peso_TotalTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Area_TotalTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents N_LinhasTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Total_PCTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ObservacoesTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtDescrObra As System.Windows.Forms.TextBox
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Cod_ObraTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents RequisicaoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CodigoTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtNomeCliente As System.Windows.Forms.TextBox
+    Friend WithEvents Nome_ClienteTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Codigo_AutoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Cod_ClienteTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Data_PedidoDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Data_EntregaDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents PRODUTOSBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents Desconto_3TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Desconto_2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Desconto_1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Preco_UnitTextBox As System.Windows.Forms.TextBox
+End Class

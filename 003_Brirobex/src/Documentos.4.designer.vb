@@ -1,0 +1,56 @@
+Partial Class Documentos
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OrçamentoBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PerfilDecorativoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents FacturaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrdemPrToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrdemDeProduçãoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrdemDeProduçãoNãoConformeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrdemDeProduçãoMontagemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GuiasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GuiaDeRemessaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GuiaDeTransporteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GuiaDeTransporteObraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotasDeCréditoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DOCUMENTO_CBBindingNavigator As System.Windows.Forms.BindingNavigator
+    Friend WithEvents PERFIL_VD_DOCUMENTOBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents PERFIL_VD_DOCUMENTOTableAdapter As Brirobex.BrirobexDatasetTableAdapters.PERFIL_VD_DOCUMENTOTableAdapter
+    Friend WithEvents DOCUMENTO_WORK_CBBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents DOCUMENTO_WORK_CBTableAdapter As Brirobex.BrirobexDatasetTableAdapters.DOCUMENTO_WORK_CBTableAdapter
+    Friend WithEvents DOCUMENTO_WORK_LNBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents DOCUMENTO_WORK_LNTableAdapter As Brirobex.BrirobexDatasetTableAdapters.DOCUMENTO_WORK_LNTableAdapter
+    Friend WithEvents Tipo_DocTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents lblTipoDoc As System.Windows.Forms.Label
+    Friend WithEvents DOCUMENTO_LNDataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ProntoCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents ExecutingCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents CBarrasLabel1 As System.Windows.Forms.Label
+    Friend WithEvents CBarrasLabel2 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents FormaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CidadeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Cod_PostalTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents LocalidadeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MoradaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NomeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents grpViatura As System.Windows.Forms.GroupBox
+    Friend WithEvents Hora_CargaMaskedTextBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Data_CargaDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Local_DescargaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Local_CargaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Mesmo_DestinoCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents AreaOptzTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AreaOptzTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Optimizado3CheckBox As System.Windows.Forms.CheckBox
+End Class

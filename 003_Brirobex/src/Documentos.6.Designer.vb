@@ -1,0 +1,66 @@
+Partial Class Documentos
+    Inherits System.Windows.Forms.Form
+
+
+    Friend WithEvents GuiaDeDevoluçãoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Label30 As Label
+    Friend WithEvents CodFTTextBox As TextBox
+    Friend WithEvents CodOPMTextBox As TextBox
+    Friend WithEvents CodOPNCTextBox As TextBox
+    Friend WithEvents CodOPTextBox As TextBox
+    Friend WithEvents CodGTOTextBox As TextBox
+    Friend WithEvents CodGTTextBox As TextBox
+    Friend WithEvents CodGRMTextBox As TextBox
+    Friend WithEvents TableAdapterManager As BrirobexDatasetTableAdapters.TableAdapterManager
+    Friend WithEvents CodENCTextBox As TextBox
+    Friend WithEvents CodEMPTextBox As TextBox
+    Friend WithEvents CodDEVTextBox As TextBox
+    Friend WithEvents CodVNDTextBox As TextBox
+    Friend WithEvents CodNTCTextBox As TextBox
+    Friend WithEvents CodNTDTextBox As TextBox
+    Friend WithEvents CodOPMTTextBox As TextBox
+    Friend WithEvents CodOrcTextBox As TextBox
+    Friend WithEvents Export_OPNCCheckBox As CheckBox
+    Friend WithEvents Export_OPCheckBox As CheckBox
+    Friend WithEvents Export_GTOCheckBox As CheckBox
+    Friend WithEvents Export_GTCheckBox As CheckBox
+    Friend WithEvents Export_GRMCheckBox As CheckBox
+    Friend WithEvents Export_ENCCheckBox As CheckBox
+    Friend WithEvents Export_EMPCheckBox As CheckBox
+    Friend WithEvents Export_DEVCheckBox As CheckBox
+    Friend WithEvents Export_VNDCheckBox As CheckBox
+    Friend WithEvents Export_NTCCheckBox As CheckBox
+    Friend WithEvents Export_NTDCheckBox As CheckBox
+    Friend WithEvents Export_OPMTCheckBox As CheckBox
+    Friend WithEvents Export_ORCCheckBox As CheckBox
+    Friend WithEvents Export_FTCheckBox As CheckBox
+    Friend WithEvents Export_OPMCheckBox As CheckBox
+    Friend WithEvents CodDocForTextBox As TextBox
+    Friend WithEvents DataDocForDateTimePicker As DateTimePicker
+    Friend WithEvents Data_PedidoLabel As Label
+    Friend WithEvents Data_EntregaLabel As Label
+    Friend WithEvents QuantProduzirTextBox As TextBox
+    Friend WithEvents Label38 As Label
+    Friend WithEvents Label37 As Label
+    Friend WithEvents ArestaMM_3NumericUpDown As NumericUpDown
+    Friend WithEvents ArestaMM_2NumericUpDown As NumericUpDown
+    Friend WithEvents XPanderPanelList1 As BSE.Windows.Forms.XPanderPanelList
+    Friend WithEvents XPanderPanel1 As BSE.Windows.Forms.XPanderPanel
+    Friend WithEvents XPanderPanel2 As BSE.Windows.Forms.XPanderPanel
+    Friend WithEvents XPanderPanel3 As BSE.Windows.Forms.XPanderPanel
+    Friend WithEvents Panel6 As BSE.Windows.Forms.Panel
+    Friend WithEvents ToolStripMenuItem8 As ToolStripSeparator
+    Friend WithEvents PermitirOptimizarToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ApagarDocumentoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents UMedidaTextBox As TextBox
+    Friend WithEvents ReoptimizarLinhaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As ToolStripSeparator
+    Friend WithEvents ToolStripButton6 As ToolStripButton
+    Friend WithEvents ImprimirEtiquetasToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EtiquetaAToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EtiquetaBToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As ToolStripSeparator
+    Friend WithEvents ComLogotipoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SemLogotipoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ComLogotipoToolStripMenuItem1 As ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class Documentos
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SemLogotipoToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ComLogotipoToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SemLogotipoToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Valor3TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Valor2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Valor1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PrecoBaseTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ValorCXTPTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ValorCXDPTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PrecoManualCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Taxa_IvaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Valor_IvaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents InstalacaoComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents InstalacaoComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Vd1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cx1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Vd2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cx2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Vd3 As System.Windows.Forms.ComboBox
+    Friend WithEvents VendasADinheiroToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DGridAgravamentos As System.Windows.Forms.DataGridView
+    Friend WithEvents btnPerfilDec As System.Windows.Forms.Button
+    Friend WithEvents AGDescricao As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AGValor As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AGMetodo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents ReferenciaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AgravamentosCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents EmitirCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents GridDocLN As System.Windows.Forms.DataGridView
+    Friend WithEvents GridDocCB As System.Windows.Forms.DataGridView
+    Friend WithEvents SinalDataGridViewImageColumn As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents cboMeses As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents cboAnos As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents DGAnosMeses As System.Windows.Forms.DataGridView
+    Friend WithEvents AltOpti_2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents LargOpti_2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AltOpti_1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents LargOpti_1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AltOpti_3TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents LargOpti_3TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents XPanderPanel4 As BSE.Windows.Forms.XPanderPanel
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents DecaladoCheckBox As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,59 @@
+Partial Class Documentos
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents DescricaoTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents BrirobexDataSet As Brirobex.BrirobexDataset
+
+    Friend WithEvents BindingNavigator2 As System.Windows.Forms.BindingNavigator
+    Friend WithEvents btnNovoOrc_B As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnApagaOrc_B As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnGravaOrc_B As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Codigo_AutoTextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents CodigoTextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents QuantidadeTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents LarguraTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents AlturaTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents DGWorks As System.Windows.Forms.DataGridView
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CódigoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NomeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContribuinteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TelefoneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtSearch As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents AlturaLabel As System.Windows.Forms.Label
+    Friend WithEvents AlturaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents QuantidadeLabel As System.Windows.Forms.Label
+    Friend WithEvents LarguraLabel As System.Windows.Forms.Label
+    Friend WithEvents btnDeleteLinha As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripButton9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ArestaMMNumericUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents BindingNavigator1 As System.Windows.Forms.BindingNavigator
+    Friend WithEvents btnNovo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorAddNewItem2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents NArestasAltNumericUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents QuantidadeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Cod_ProdLabel As System.Windows.Forms.Label
+    Friend WithEvents CodigoTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Codigo_AutoTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Codigo_AutoTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TpProdTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DGPrecoWorks As System.Windows.Forms.DataGridView
+    Friend WithEvents ToolStripTextBox2 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OBRASTableAdapter As Brirobex.BrirobexDatasetTableAdapters.OBRASTableAdapter
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PERFIL_VD_FACTURABindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OBRASBindingSource As System.Windows.Forms.BindingSource
+End Class

@@ -1,0 +1,66 @@
+Partial Class Fornecedores
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents BrirobexDataSet As Brirobex.BrirobexDataset
+    Friend WithEvents FORNECEDORESBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents FORNECEDORESTableAdapter As Brirobex.BrirobexDatasetTableAdapters.FORNECEDORESTableAdapter
+    Friend WithEvents FORNECEDORESBindingNavigator As System.Windows.Forms.BindingNavigator
+    Friend WithEvents BindingNavigatorAddNewItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FORNECEDORESBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FORNECEDORESDataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents MoradaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NomeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CodigoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DistritoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CidadeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents LocalidadeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Cod_PostalMaskedTextBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents NIFTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents EmailTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TelemovelTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FaxTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Telefone_2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Telefone_1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Data_CriacaoDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Criado_porTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ActivoCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Dia_PagamentoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Distrito_BancoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Localidade_BancoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Cod_Postal_BancoMaskedTextBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Morada_BancoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NIBMaskedTextBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Nome_BancoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents NomeTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents CodigoTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Percent_IRS_Serie_ATextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NCopiasTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Serie_FacturasTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Desconto_PPTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PAISESBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents PAISESTableAdapter As Brirobex.BrirobexDatasetTableAdapters.PAISESTableAdapter
+    Friend WithEvents TIPO_MOEDABindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TIPO_MOEDATableAdapter As Brirobex.BrirobexDatasetTableAdapters.TIPO_MOEDATableAdapter
+    Friend WithEvents COND_PAGAMENTOBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents COND_PAGAMENTOTableAdapter As Brirobex.BrirobexDatasetTableAdapters.COND_PAGAMENTOTableAdapter
+    Friend WithEvents TIPOS_IVABindingSource As System.Windows.Forms.BindingSource
+
+End Class

@@ -1,0 +1,62 @@
+Partial Class FrmGroupedProduct
+    Inherits Brirobex.View.FrmSimpleMasterDetail
+
+    Friend WithEvents PnlDetailDesign As System.Windows.Forms.Panel
+    Friend WithEvents DgvMasterDesign As System.Windows.Forms.DataGridView
+    Friend WithEvents GrpHeader As System.Windows.Forms.GroupBox
+    Friend WithEvents ChkHeaderIsActive As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtHeaderComments As System.Windows.Forms.TextBox
+    Friend WithEvents LblHeaderComments As System.Windows.Forms.Label
+    Friend WithEvents LblHeaderDescription As System.Windows.Forms.Label
+    Friend WithEvents TxtHeaderDescription As System.Windows.Forms.TextBox
+    Friend WithEvents LblHeaderCode As System.Windows.Forms.Label
+    Friend WithEvents TxtHeaderCode As System.Windows.Forms.TextBox
+    Friend WithEvents GrpBody As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpBodyDetails As System.Windows.Forms.GroupBox
+    Friend WithEvents LblBodyQuantity As System.Windows.Forms.Label
+    Friend WithEvents NumBodyQuantity As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LblBodyEdgesNumberHeight As System.Windows.Forms.Label
+    Friend WithEvents NumBodyEdgesNumberHeight As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LblBodyEdgesNumberWidth As System.Windows.Forms.Label
+    Friend WithEvents LblBodyEdgesNumber As System.Windows.Forms.Label
+    Friend WithEvents NumBodyEdgesNumberWidth As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LblBodyHeight As System.Windows.Forms.Label
+    Friend WithEvents NumBodyHeight As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LblBodyWidth As System.Windows.Forms.Label
+    Friend WithEvents NumBodyWidth As System.Windows.Forms.NumericUpDown
+    Friend WithEvents CmbBodyProductType As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtBodyNotes As System.Windows.Forms.TextBox
+    Friend WithEvents LblBodyNotes As System.Windows.Forms.Label
+    Friend WithEvents GrpBodyMaster As System.Windows.Forms.GroupBox
+    Friend WithEvents DgvBodyMaster As System.Windows.Forms.DataGridView
+    Friend WithEvents TstBodyMaster As System.Windows.Forms.ToolStrip
+    Friend WithEvents GrpDetail As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpDetailMaster As System.Windows.Forms.GroupBox
+    Friend WithEvents TstDetailMaster As System.Windows.Forms.ToolStrip
+    Friend WithEvents DgvDetailMaster As System.Windows.Forms.DataGridView
+    Friend WithEvents GrpDetailDetails As System.Windows.Forms.GroupBox
+    Friend WithEvents LblDetailProduct As System.Windows.Forms.Label
+    Friend WithEvents CmbDetailProductType As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbDetailProductCode As System.Windows.Forms.ComboBox
+    Friend WithEvents GrpWork As System.Windows.Forms.GroupBox
+    Friend WithEvents GrpWorkMaster As System.Windows.Forms.GroupBox
+    Friend WithEvents TstWorkMaster As System.Windows.Forms.ToolStrip
+    Friend WithEvents DgvWorkMaster As System.Windows.Forms.DataGridView
+    Friend WithEvents GrpWorkDetails As System.Windows.Forms.GroupBox
+    Friend WithEvents LblWorkCode As System.Windows.Forms.Label
+    Friend WithEvents CmbWorkCode As System.Windows.Forms.ComboBox
+    Friend WithEvents LblWorkQuantity As System.Windows.Forms.Label
+    Friend WithEvents NumWorkQuantity As System.Windows.Forms.NumericUpDown
+    Friend WithEvents BtnBodyCreate As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnBodyRemove As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnBodySave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnBodyCancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnWorkCreate As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnWorkRemove As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnWorkSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnWorkCancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnDetailCreate As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnDetailRemove As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BtnDetailSave As System.Windows.Forms.ToolStripButton
+
+End Class

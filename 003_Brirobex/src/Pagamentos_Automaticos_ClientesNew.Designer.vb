@@ -1,0 +1,839 @@
+Partial Class Pagamentos_Automaticos_ClientesNew
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim LblPagamentoCodigo As System.Windows.Forms.Label
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Pagamentos_Automaticos_ClientesNew))
+        Dim LblPagamentoDataEmissao As System.Windows.Forms.Label
+        Dim LblPagamentoEntidade As System.Windows.Forms.Label
+        Dim LblPagamentoDocumentoBanco As System.Windows.Forms.Label
+        Dim LblPagamentoTransferenciaNib As System.Windows.Forms.Label
+        Dim LblPagamentoValor As System.Windows.Forms.Label
+        Dim LblPagamentoDescontos As System.Windows.Forms.Label
+        Dim LblPagamentoValorAtribuido As System.Windows.Forms.Label
+        Dim LblPagamentoValorNaoAtribuido As System.Windows.Forms.Label
+        Dim LblPagamentoCreditoAnterior As System.Windows.Forms.Label
+        Dim LblPagamentoCriado As System.Windows.Forms.Label
+        Dim LblPagamentoModificado As System.Windows.Forms.Label
+        Dim LblPagamentoDescricao As System.Windows.Forms.Label
+        Dim LblPagamentoDocumentoData As System.Windows.Forms.Label
+        Dim DgvClientes_Alternating As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DgvClientes_Default As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DgvClienteDocumentos_Alternating As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DgvPagamentos_Alternating As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DgvPagamentoDocumentos_Alternating As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.LblPagamentoDocumentoCodigo = New System.Windows.Forms.Label()
+        Me.GrpClientes = New System.Windows.Forms.GroupBox()
+        Me.DgvClientes = New System.Windows.Forms.DataGridView()
+        Me.MnuClientes = New System.Windows.Forms.MenuStrip()
+        Me.LblClientesFind = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TxtClientesFind = New System.Windows.Forms.ToolStripTextBox()
+        Me.GrpDocumentos = New System.Windows.Forms.GroupBox()
+        Me.DgvClienteDocumentos = New System.Windows.Forms.DataGridView()
+        Me.DgvPagamentos = New System.Windows.Forms.DataGridView()
+        Me.MnuPagamentosContext = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.BtnPagamentosAnexoCreate = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BtnPagamentosAnexoView = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TstPagamentos = New System.Windows.Forms.ToolStrip()
+        Me.BtnToolbarCreate = New System.Windows.Forms.ToolStripButton()
+        Me.BtnToolbarSave = New System.Windows.Forms.ToolStripButton()
+        Me.BtnToolbarRemove = New System.Windows.Forms.ToolStripButton()
+        Me.BtnToolbarCompute = New System.Windows.Forms.ToolStripButton()
+        Me.BtnToolbarPrint = New System.Windows.Forms.ToolStripDropDownButton()
+        Me.BtnToolbarPrintLogo1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BtnToolbarPrintLogo0 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BtnToolbarPrintList = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BtnToolbarEmail = New System.Windows.Forms.ToolStripButton()
+        Me.BtnToolbarReport = New System.Windows.Forms.ToolStripButton()
+        Me.BtnToolbarReturn = New System.Windows.Forms.ToolStripButton()
+        Me.BtnToolbarReturns = New System.Windows.Forms.ToolStripButton()
+        Me.BtnToolbarCancel = New System.Windows.Forms.ToolStripButton()
+        Me.PnlList = New System.Windows.Forms.Panel()
+        Me.MnuPagamentos = New System.Windows.Forms.MenuStrip()
+        Me.LblPagamentosFind = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TxtPagamentosFilter = New System.Windows.Forms.ToolStripTextBox()
+        Me.CmbPagamentosMesesFilter = New System.Windows.Forms.ToolStripComboBox()
+        Me.CmbPagamentosAnosFilter = New System.Windows.Forms.ToolStripComboBox()
+        Me.PnlDetail = New System.Windows.Forms.Panel()
+        Me.LblPagamentoPaymentStatus = New System.Windows.Forms.Label()
+        Me.TxtPagamentoDescricao = New System.Windows.Forms.TextBox()
+        Me.BtnPagamentoValorUnlock = New System.Windows.Forms.Button()
+        Me.TxtPagamentoModificado = New System.Windows.Forms.TextBox()
+        Me.TxtPagamentoCriado = New System.Windows.Forms.TextBox()
+        Me.TxtPagamentoCredito = New System.Windows.Forms.TextBox()
+        Me.TxtPagamentoValorNaoAtribuido = New System.Windows.Forms.TextBox()
+        Me.TxtPagamentoValorAtribuido = New System.Windows.Forms.TextBox()
+        Me.TxtPagamentoDescontos = New System.Windows.Forms.TextBox()
+        Me.TxtPagamentoEntidadeNome = New System.Windows.Forms.TextBox()
+        Me.DgvPagamentoDocumentos = New System.Windows.Forms.DataGridView()
+        Me.GrpPagamentoTipo = New System.Windows.Forms.GroupBox()
+        Me.RadPagamentoTipoMultibanco = New System.Windows.Forms.RadioButton()
+        Me.RadPagamentoTipoConta = New System.Windows.Forms.RadioButton()
+        Me.RadPagamentoTipoTransferencia = New System.Windows.Forms.RadioButton()
+        Me.RadPagamentoTipoEncontroContas = New System.Windows.Forms.RadioButton()
+        Me.RadPagamentoTipoCheque = New System.Windows.Forms.RadioButton()
+        Me.RadPagamentoTipoNumerario = New System.Windows.Forms.RadioButton()
+        Me.RadPagamentoTipoDebitoConta = New System.Windows.Forms.RadioButton()
+        Me.RadPagamentoTipoLetra = New System.Windows.Forms.RadioButton()
+        Me.GrpPagamentoTransferencia = New System.Windows.Forms.GroupBox()
+        Me.TxtPagamentoTransferenciaNib = New System.Windows.Forms.TextBox()
+        Me.GrpPagamentoDocumento = New System.Windows.Forms.GroupBox()
+        Me.BtnPagamentoDocumento = New DevComponents.DotNetBar.ButtonX()
+        Me.DtpPagamentoDocumentoData = New System.Windows.Forms.DateTimePicker()
+        Me.CmbPagamentoDocumentoBanco = New System.Windows.Forms.ComboBox()
+        Me.TxtPagamentoDocumentoCodigo = New System.Windows.Forms.TextBox()
+        Me.TxtPagamentoCodigo = New System.Windows.Forms.TextBox()
+        Me.TxtPagamentoEntidadeCodigo = New System.Windows.Forms.TextBox()
+        Me.DtpPagamentoDataEmissao = New System.Windows.Forms.DateTimePicker()
+        Me.TxtPagamentoValor = New System.Windows.Forms.TextBox()
+        Me.PnlTransition = New System.Windows.Forms.Panel()
+        Me.LblClienteDividaValue = New System.Windows.Forms.Label()
+        Me.LblDocumentoDividaValue = New System.Windows.Forms.Label()
+        Me.LblDocumentoDividaCurrency = New System.Windows.Forms.Label()
+        Me.LblDocumentoDividaPercentValue = New System.Windows.Forms.Label()
+        Me.LblClienteDividaCurrency = New System.Windows.Forms.Label()
+        Me.LblClienteDivida = New System.Windows.Forms.Label()
+        Me.LblDocumentoDividaPercent = New System.Windows.Forms.Label()
+        Me.LblDocumentoDivida = New System.Windows.Forms.Label()
+        LblPagamentoCodigo = New System.Windows.Forms.Label()
+        LblPagamentoDataEmissao = New System.Windows.Forms.Label()
+        LblPagamentoEntidade = New System.Windows.Forms.Label()
+        LblPagamentoDocumentoBanco = New System.Windows.Forms.Label()
+        LblPagamentoTransferenciaNib = New System.Windows.Forms.Label()
+        LblPagamentoValor = New System.Windows.Forms.Label()
+        LblPagamentoDescontos = New System.Windows.Forms.Label()
+        LblPagamentoValorAtribuido = New System.Windows.Forms.Label()
+        LblPagamentoValorNaoAtribuido = New System.Windows.Forms.Label()
+        LblPagamentoCreditoAnterior = New System.Windows.Forms.Label()
+        LblPagamentoCriado = New System.Windows.Forms.Label()
+        LblPagamentoModificado = New System.Windows.Forms.Label()
+        LblPagamentoDescricao = New System.Windows.Forms.Label()
+        LblPagamentoDocumentoData = New System.Windows.Forms.Label()
+        Me.GrpClientes.SuspendLayout()
+        CType(Me.DgvClientes, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MnuClientes.SuspendLayout()
+        Me.GrpDocumentos.SuspendLayout()
+        CType(Me.DgvClienteDocumentos, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DgvPagamentos, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MnuPagamentosContext.SuspendLayout()
+        Me.TstPagamentos.SuspendLayout()
+        Me.PnlList.SuspendLayout()
+        Me.MnuPagamentos.SuspendLayout()
+        Me.PnlDetail.SuspendLayout()
+        CType(Me.DgvPagamentoDocumentos, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GrpPagamentoTipo.SuspendLayout()
+        Me.GrpPagamentoTransferencia.SuspendLayout()
+        Me.GrpPagamentoDocumento.SuspendLayout()
+        Me.PnlTransition.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'LblPagamentoCodigo
+        '
+        resources.ApplyResources(LblPagamentoCodigo, "LblPagamentoCodigo")
+        LblPagamentoCodigo.ForeColor = System.Drawing.Color.Black
+        LblPagamentoCodigo.Name = "LblPagamentoCodigo"
+        '
+        'LblPagamentoDataEmissao
+        '
+        resources.ApplyResources(LblPagamentoDataEmissao, "LblPagamentoDataEmissao")
+        LblPagamentoDataEmissao.ForeColor = System.Drawing.Color.Black
+        LblPagamentoDataEmissao.Name = "LblPagamentoDataEmissao"
+        '
+        'LblPagamentoEntidade
+        '
+        resources.ApplyResources(LblPagamentoEntidade, "LblPagamentoEntidade")
+        LblPagamentoEntidade.ForeColor = System.Drawing.Color.Black
+        LblPagamentoEntidade.Name = "LblPagamentoEntidade"
+        '
+        'LblPagamentoDocumentoBanco
+        '
+        resources.ApplyResources(LblPagamentoDocumentoBanco, "LblPagamentoDocumentoBanco")
+        LblPagamentoDocumentoBanco.ForeColor = System.Drawing.Color.Black
+        LblPagamentoDocumentoBanco.Name = "LblPagamentoDocumentoBanco"
+        '
+        'LblPagamentoTransferenciaNib
+        '
+        resources.ApplyResources(LblPagamentoTransferenciaNib, "LblPagamentoTransferenciaNib")
+        LblPagamentoTransferenciaNib.ForeColor = System.Drawing.Color.Black
+        LblPagamentoTransferenciaNib.Name = "LblPagamentoTransferenciaNib"
+        '
+        'LblPagamentoValor
+        '
+        resources.ApplyResources(LblPagamentoValor, "LblPagamentoValor")
+        LblPagamentoValor.ForeColor = System.Drawing.Color.Black
+        LblPagamentoValor.Name = "LblPagamentoValor"
+        '
+        'LblPagamentoDescontos
+        '
+        resources.ApplyResources(LblPagamentoDescontos, "LblPagamentoDescontos")
+        LblPagamentoDescontos.Name = "LblPagamentoDescontos"
+        '
+        'LblPagamentoValorAtribuido
+        '
+        resources.ApplyResources(LblPagamentoValorAtribuido, "LblPagamentoValorAtribuido")
+        LblPagamentoValorAtribuido.ForeColor = System.Drawing.Color.Black
+        LblPagamentoValorAtribuido.Name = "LblPagamentoValorAtribuido"
+        '
+        'LblPagamentoValorNaoAtribuido
+        '
+        resources.ApplyResources(LblPagamentoValorNaoAtribuido, "LblPagamentoValorNaoAtribuido")
+        LblPagamentoValorNaoAtribuido.ForeColor = System.Drawing.Color.Black
+        LblPagamentoValorNaoAtribuido.Name = "LblPagamentoValorNaoAtribuido"
+        '
+        'LblPagamentoCreditoAnterior
+        '
+        resources.ApplyResources(LblPagamentoCreditoAnterior, "LblPagamentoCreditoAnterior")
+        LblPagamentoCreditoAnterior.ForeColor = System.Drawing.Color.Black
+        LblPagamentoCreditoAnterior.Name = "LblPagamentoCreditoAnterior"
+        '
+        'LblPagamentoCriado
+        '
+        resources.ApplyResources(LblPagamentoCriado, "LblPagamentoCriado")
+        LblPagamentoCriado.Name = "LblPagamentoCriado"
+        '
+        'LblPagamentoModificado
+        '
+        resources.ApplyResources(LblPagamentoModificado, "LblPagamentoModificado")
+        LblPagamentoModificado.Name = "LblPagamentoModificado"
+        '
+        'LblPagamentoDescricao
+        '
+        resources.ApplyResources(LblPagamentoDescricao, "LblPagamentoDescricao")
+        LblPagamentoDescricao.ForeColor = System.Drawing.Color.Black
+        LblPagamentoDescricao.Name = "LblPagamentoDescricao"
+        '
+        'LblPagamentoDocumentoData
+        '
+        resources.ApplyResources(LblPagamentoDocumentoData, "LblPagamentoDocumentoData")
+        LblPagamentoDocumentoData.Name = "LblPagamentoDocumentoData"
+        '
+        'LblPagamentoDocumentoCodigo
+        '
+        resources.ApplyResources(Me.LblPagamentoDocumentoCodigo, "LblPagamentoDocumentoCodigo")
+        Me.LblPagamentoDocumentoCodigo.ForeColor = System.Drawing.Color.Black
+        Me.LblPagamentoDocumentoCodigo.Name = "LblPagamentoDocumentoCodigo"
+        '
+        'GrpClientes
+        '
+        Me.GrpClientes.BackColor = System.Drawing.Color.Transparent
+        Me.GrpClientes.Controls.Add(Me.DgvClientes)
+        Me.GrpClientes.Controls.Add(Me.MnuClientes)
+        Me.GrpClientes.ForeColor = System.Drawing.Color.Black
+        resources.ApplyResources(Me.GrpClientes, "GrpClientes")
+        Me.GrpClientes.Name = "GrpClientes"
+        Me.GrpClientes.TabStop = False
+        '
+        'DgvClientes
+        '
+        Me.DgvClientes.AllowUserToAddRows = False
+        Me.DgvClientes.AllowUserToDeleteRows = False
+        Me.DgvClientes.AllowUserToResizeRows = False
+        DgvClientes_Alternating.BackColor = System.Drawing.Color.Beige
+        Me.DgvClientes.AlternatingRowsDefaultCellStyle = DgvClientes_Alternating
+        Me.DgvClientes.BackgroundColor = System.Drawing.SystemColors.Control
+        Me.DgvClientes.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        DgvClientes_Default.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DgvClientes_Default.BackColor = System.Drawing.SystemColors.Window
+        DgvClientes_Default.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DgvClientes_Default.ForeColor = System.Drawing.Color.Black
+        DgvClientes_Default.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DgvClientes_Default.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DgvClientes_Default.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DgvClientes.DefaultCellStyle = DgvClientes_Default
+        resources.ApplyResources(Me.DgvClientes, "DgvClientes")
+        Me.DgvClientes.MultiSelect = False
+        Me.DgvClientes.Name = "DgvClientes"
+        Me.DgvClientes.ReadOnly = True
+        Me.DgvClientes.RowHeadersVisible = False
+        Me.DgvClientes.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.DgvClientes.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        '
+        'MnuClientes
+        '
+        Me.MnuClientes.AllowMerge = False
+        resources.ApplyResources(Me.MnuClientes, "MnuClientes")
+        Me.MnuClientes.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LblClientesFind, Me.TxtClientesFind})
+        Me.MnuClientes.Name = "MnuClientes"
+        Me.MnuClientes.RenderMode = System.Windows.Forms.ToolStripRenderMode.[System]
+        '
+        'LblClientesFind
+        '
+        Me.LblClientesFind.Image = My.Resources.Resources.find1
+        Me.LblClientesFind.Name = "LblClientesFind"
+        resources.ApplyResources(Me.LblClientesFind, "LblClientesFind")
+        '
+        'TxtClientesFind
+        '
+        resources.ApplyResources(Me.TxtClientesFind, "TxtClientesFind")
+        Me.TxtClientesFind.Name = "TxtClientesFind"
+        '
+        'GrpDocumentos
+        '
+        resources.ApplyResources(Me.GrpDocumentos, "GrpDocumentos")
+        Me.GrpDocumentos.BackColor = System.Drawing.Color.Transparent
+        Me.GrpDocumentos.Controls.Add(Me.DgvClienteDocumentos)
+        Me.GrpDocumentos.ForeColor = System.Drawing.Color.Black
+        Me.GrpDocumentos.Name = "GrpDocumentos"
+        Me.GrpDocumentos.TabStop = False
+        '
+        'DgvClienteDocumentos
+        '
+        Me.DgvClienteDocumentos.AllowUserToAddRows = False
+        Me.DgvClienteDocumentos.AllowUserToDeleteRows = False
+        Me.DgvClienteDocumentos.AllowUserToResizeRows = False
+        DgvClienteDocumentos_Alternating.BackColor = System.Drawing.Color.Beige
+        Me.DgvClienteDocumentos.AlternatingRowsDefaultCellStyle = DgvClienteDocumentos_Alternating
+        Me.DgvClienteDocumentos.BackgroundColor = System.Drawing.SystemColors.Control
+        Me.DgvClienteDocumentos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        resources.ApplyResources(Me.DgvClienteDocumentos, "DgvClienteDocumentos")
+        Me.DgvClienteDocumentos.Name = "DgvClienteDocumentos"
+        Me.DgvClienteDocumentos.ReadOnly = True
+        Me.DgvClienteDocumentos.RowHeadersVisible = False
+        Me.DgvClienteDocumentos.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        '
+        'DgvPagamentos
+        '
+        Me.DgvPagamentos.AllowUserToAddRows = False
+        Me.DgvPagamentos.AllowUserToDeleteRows = False
+        Me.DgvPagamentos.AllowUserToResizeRows = False
+        DgvPagamentos_Alternating.BackColor = System.Drawing.Color.Beige
+        Me.DgvPagamentos.AlternatingRowsDefaultCellStyle = DgvPagamentos_Alternating
+        Me.DgvPagamentos.BackgroundColor = System.Drawing.SystemColors.Control
+        Me.DgvPagamentos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.DgvPagamentos.ContextMenuStrip = Me.MnuPagamentosContext
+        resources.ApplyResources(Me.DgvPagamentos, "DgvPagamentos")
+        Me.DgvPagamentos.MultiSelect = False
+        Me.DgvPagamentos.Name = "DgvPagamentos"
+        Me.DgvPagamentos.ReadOnly = True
+        Me.DgvPagamentos.RowHeadersVisible = False
+        Me.DgvPagamentos.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.DgvPagamentos.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        '
+        'MnuPagamentosContext
+        '
+        Me.MnuPagamentosContext.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BtnPagamentosAnexoCreate, Me.BtnPagamentosAnexoView})
+        Me.MnuPagamentosContext.Name = "ContextMenuStrip2"
+        resources.ApplyResources(Me.MnuPagamentosContext, "MnuPagamentosContext")
+        '
+        'BtnPagamentosAnexoCreate
+        '
+        Me.BtnPagamentosAnexoCreate.Name = "BtnPagamentosAnexoCreate"
+        resources.ApplyResources(Me.BtnPagamentosAnexoCreate, "BtnPagamentosAnexoCreate")
+        '
+        'BtnPagamentosAnexoView
+        '
+        Me.BtnPagamentosAnexoView.Name = "BtnPagamentosAnexoView"
+        resources.ApplyResources(Me.BtnPagamentosAnexoView, "BtnPagamentosAnexoView")
+        '
+        'TstPagamentos
+        '
+        Me.TstPagamentos.AllowMerge = False
+        Me.TstPagamentos.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.TstPagamentos, "TstPagamentos")
+        Me.TstPagamentos.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
+        Me.TstPagamentos.ImageScalingSize = New System.Drawing.Size(32, 32)
+        Me.TstPagamentos.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BtnToolbarCreate, Me.BtnToolbarSave, Me.BtnToolbarRemove, Me.BtnToolbarCompute, Me.BtnToolbarPrint, Me.BtnToolbarEmail, Me.BtnToolbarReport, Me.BtnToolbarReturn, Me.BtnToolbarReturns, Me.BtnToolbarCancel})
+        Me.TstPagamentos.Name = "TstPagamentos"
+        Me.TstPagamentos.RenderMode = System.Windows.Forms.ToolStripRenderMode.[System]
+        '
+        'BtnToolbarCreate
+        '
+        Me.BtnToolbarCreate.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BtnToolbarCreate.Image = My.Resources.Resources.add
+        resources.ApplyResources(Me.BtnToolbarCreate, "BtnToolbarCreate")
+        Me.BtnToolbarCreate.Name = "BtnToolbarCreate"
+        '
+        'BtnToolbarSave
+        '
+        Me.BtnToolbarSave.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BtnToolbarSave.Image = My.Resources.Resources.save
+        resources.ApplyResources(Me.BtnToolbarSave, "BtnToolbarSave")
+        Me.BtnToolbarSave.Name = "BtnToolbarSave"
+        '
+        'BtnToolbarRemove
+        '
+        Me.BtnToolbarRemove.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BtnToolbarRemove.Image = My.Resources.Resources.delete
+        resources.ApplyResources(Me.BtnToolbarRemove, "BtnToolbarRemove")
+        Me.BtnToolbarRemove.Name = "BtnToolbarRemove"
+        '
+        'BtnToolbarCompute
+        '
+        Me.BtnToolbarCompute.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BtnToolbarCompute.Image = My.Resources.Resources.xcalc1
+        resources.ApplyResources(Me.BtnToolbarCompute, "BtnToolbarCompute")
+        Me.BtnToolbarCompute.Name = "BtnToolbarCompute"
+        '
+        'BtnToolbarPrint
+        '
+        Me.BtnToolbarPrint.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BtnToolbarPrint.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BtnToolbarPrintLogo1, Me.BtnToolbarPrintLogo0, Me.BtnToolbarPrintList})
+        Me.BtnToolbarPrint.Image = My.Resources.Resources.printer1
+        resources.ApplyResources(Me.BtnToolbarPrint, "BtnToolbarPrint")
+        Me.BtnToolbarPrint.Name = "BtnToolbarPrint"
+        '
+        'BtnToolbarPrintLogo1
+        '
+        Me.BtnToolbarPrintLogo1.Name = "BtnToolbarPrintLogo1"
+        resources.ApplyResources(Me.BtnToolbarPrintLogo1, "BtnToolbarPrintLogo1")
+        '
+        'BtnToolbarPrintLogo0
+        '
+        Me.BtnToolbarPrintLogo0.Name = "BtnToolbarPrintLogo0"
+        resources.ApplyResources(Me.BtnToolbarPrintLogo0, "BtnToolbarPrintLogo0")
+        '
+        'BtnToolbarPrintList
+        '
+        Me.BtnToolbarPrintList.Name = "BtnToolbarPrintList"
+        resources.ApplyResources(Me.BtnToolbarPrintList, "BtnToolbarPrintList")
+        '
+        'BtnToolbarEmail
+        '
+        Me.BtnToolbarEmail.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BtnToolbarEmail.Image = My.Resources.Resources.mail_forward1
+        resources.ApplyResources(Me.BtnToolbarEmail, "BtnToolbarEmail")
+        Me.BtnToolbarEmail.Name = "BtnToolbarEmail"
+        '
+        'BtnToolbarReport
+        '
+        Me.BtnToolbarReport.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BtnToolbarReport.Image = My.Resources.Resources.chtDoc
+        resources.ApplyResources(Me.BtnToolbarReport, "BtnToolbarReport")
+        Me.BtnToolbarReport.Name = "BtnToolbarReport"
+        '
+        'BtnToolbarReturn
+        '
+        Me.BtnToolbarReturn.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        resources.ApplyResources(Me.BtnToolbarReturn, "BtnToolbarReturn")
+        Me.BtnToolbarReturn.Image = My.Resources.Resources.file_broken2
+        Me.BtnToolbarReturn.Name = "BtnToolbarReturn"
+        '
+        'BtnToolbarReturns
+        '
+        Me.BtnToolbarReturns.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BtnToolbarReturns.Image = My.Resources.Resources.pricelist
+        resources.ApplyResources(Me.BtnToolbarReturns, "BtnToolbarReturns")
+        Me.BtnToolbarReturns.Name = "BtnToolbarReturns"
+        '
+        'BtnToolbarCancel
+        '
+        Me.BtnToolbarCancel.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BtnToolbarCancel.Image = My.Resources.Resources.cancel
+        resources.ApplyResources(Me.BtnToolbarCancel, "BtnToolbarCancel")
+        Me.BtnToolbarCancel.Name = "BtnToolbarCancel"
+        '
+        'PnlList
+        '
+        Me.PnlList.Controls.Add(Me.DgvPagamentos)
+        Me.PnlList.Controls.Add(Me.MnuPagamentos)
+        resources.ApplyResources(Me.PnlList, "PnlList")
+        Me.PnlList.Name = "PnlList"
+        '
+        'MnuPagamentos
+        '
+        Me.MnuPagamentos.AllowMerge = False
+        resources.ApplyResources(Me.MnuPagamentos, "MnuPagamentos")
+        Me.MnuPagamentos.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LblPagamentosFind, Me.TxtPagamentosFilter, Me.CmbPagamentosMesesFilter, Me.CmbPagamentosAnosFilter})
+        Me.MnuPagamentos.Name = "MnuPagamentos"
+        Me.MnuPagamentos.RenderMode = System.Windows.Forms.ToolStripRenderMode.[System]
+        '
+        'LblPagamentosFind
+        '
+        Me.LblPagamentosFind.Image = My.Resources.Resources.find1
+        Me.LblPagamentosFind.Name = "LblPagamentosFind"
+        resources.ApplyResources(Me.LblPagamentosFind, "LblPagamentosFind")
+        '
+        'TxtPagamentosFilter
+        '
+        Me.TxtPagamentosFilter.BackColor = System.Drawing.Color.Beige
+        resources.ApplyResources(Me.TxtPagamentosFilter, "TxtPagamentosFilter")
+        Me.TxtPagamentosFilter.Name = "TxtPagamentosFilter"
+        '
+        'CmbPagamentosMesesFilter
+        '
+        Me.CmbPagamentosMesesFilter.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbPagamentosMesesFilter.Margin = New System.Windows.Forms.Padding(5, 0, 5, 0)
+        Me.CmbPagamentosMesesFilter.Name = "CmbPagamentosMesesFilter"
+        resources.ApplyResources(Me.CmbPagamentosMesesFilter, "CmbPagamentosMesesFilter")
+        '
+        'CmbPagamentosAnosFilter
+        '
+        Me.CmbPagamentosAnosFilter.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbPagamentosAnosFilter.Name = "CmbPagamentosAnosFilter"
+        resources.ApplyResources(Me.CmbPagamentosAnosFilter, "CmbPagamentosAnosFilter")
+        '
+        'PnlDetail
+        '
+        Me.PnlDetail.BackColor = System.Drawing.Color.Transparent
+        Me.PnlDetail.Controls.Add(Me.LblPagamentoPaymentStatus)
+        Me.PnlDetail.Controls.Add(Me.TxtPagamentoDescricao)
+        Me.PnlDetail.Controls.Add(LblPagamentoDescricao)
+        Me.PnlDetail.Controls.Add(Me.BtnPagamentoValorUnlock)
+        Me.PnlDetail.Controls.Add(LblPagamentoModificado)
+        Me.PnlDetail.Controls.Add(Me.TxtPagamentoModificado)
+        Me.PnlDetail.Controls.Add(LblPagamentoCriado)
+        Me.PnlDetail.Controls.Add(Me.TxtPagamentoCriado)
+        Me.PnlDetail.Controls.Add(LblPagamentoCreditoAnterior)
+        Me.PnlDetail.Controls.Add(Me.TxtPagamentoCredito)
+        Me.PnlDetail.Controls.Add(LblPagamentoValorNaoAtribuido)
+        Me.PnlDetail.Controls.Add(Me.TxtPagamentoValorNaoAtribuido)
+        Me.PnlDetail.Controls.Add(LblPagamentoValorAtribuido)
+        Me.PnlDetail.Controls.Add(Me.TxtPagamentoValorAtribuido)
+        Me.PnlDetail.Controls.Add(LblPagamentoDescontos)
+        Me.PnlDetail.Controls.Add(Me.TxtPagamentoDescontos)
+        Me.PnlDetail.Controls.Add(Me.TxtPagamentoEntidadeNome)
+        Me.PnlDetail.Controls.Add(Me.DgvPagamentoDocumentos)
+        Me.PnlDetail.Controls.Add(Me.GrpPagamentoTipo)
+        Me.PnlDetail.Controls.Add(Me.GrpPagamentoTransferencia)
+        Me.PnlDetail.Controls.Add(Me.GrpPagamentoDocumento)
+        Me.PnlDetail.Controls.Add(LblPagamentoCodigo)
+        Me.PnlDetail.Controls.Add(Me.TxtPagamentoCodigo)
+        Me.PnlDetail.Controls.Add(Me.TxtPagamentoEntidadeCodigo)
+        Me.PnlDetail.Controls.Add(LblPagamentoDataEmissao)
+        Me.PnlDetail.Controls.Add(Me.DtpPagamentoDataEmissao)
+        Me.PnlDetail.Controls.Add(LblPagamentoEntidade)
+        Me.PnlDetail.Controls.Add(LblPagamentoValor)
+        Me.PnlDetail.Controls.Add(Me.TxtPagamentoValor)
+        resources.ApplyResources(Me.PnlDetail, "PnlDetail")
+        Me.PnlDetail.Name = "PnlDetail"
+        '
+        'LblPagamentoPaymentStatus
+        '
+        resources.ApplyResources(Me.LblPagamentoPaymentStatus, "LblPagamentoPaymentStatus")
+        Me.LblPagamentoPaymentStatus.BackColor = System.Drawing.Color.Red
+        Me.LblPagamentoPaymentStatus.ForeColor = System.Drawing.Color.White
+        Me.LblPagamentoPaymentStatus.Name = "LblPagamentoPaymentStatus"
+        '
+        'TxtPagamentoDescricao
+        '
+        resources.ApplyResources(Me.TxtPagamentoDescricao, "TxtPagamentoDescricao")
+        Me.TxtPagamentoDescricao.Name = "TxtPagamentoDescricao"
+        '
+        'BtnPagamentoValorUnlock
+        '
+        Me.BtnPagamentoValorUnlock.BackgroundImage = My.Resources.Resources.lock
+        resources.ApplyResources(Me.BtnPagamentoValorUnlock, "BtnPagamentoValorUnlock")
+        Me.BtnPagamentoValorUnlock.FlatAppearance.BorderSize = 0
+        Me.BtnPagamentoValorUnlock.ForeColor = System.Drawing.Color.White
+        Me.BtnPagamentoValorUnlock.Name = "BtnPagamentoValorUnlock"
+        Me.BtnPagamentoValorUnlock.UseVisualStyleBackColor = True
+        '
+        'TxtPagamentoModificado
+        '
+        resources.ApplyResources(Me.TxtPagamentoModificado, "TxtPagamentoModificado")
+        Me.TxtPagamentoModificado.Name = "TxtPagamentoModificado"
+        Me.TxtPagamentoModificado.ReadOnly = True
+        '
+        'TxtPagamentoCriado
+        '
+        resources.ApplyResources(Me.TxtPagamentoCriado, "TxtPagamentoCriado")
+        Me.TxtPagamentoCriado.Name = "TxtPagamentoCriado"
+        Me.TxtPagamentoCriado.ReadOnly = True
+        '
+        'TxtPagamentoCredito
+        '
+        resources.ApplyResources(Me.TxtPagamentoCredito, "TxtPagamentoCredito")
+        Me.TxtPagamentoCredito.Name = "TxtPagamentoCredito"
+        Me.TxtPagamentoCredito.ReadOnly = True
+        '
+        'TxtPagamentoValorNaoAtribuido
+        '
+        resources.ApplyResources(Me.TxtPagamentoValorNaoAtribuido, "TxtPagamentoValorNaoAtribuido")
+        Me.TxtPagamentoValorNaoAtribuido.Name = "TxtPagamentoValorNaoAtribuido"
+        Me.TxtPagamentoValorNaoAtribuido.ReadOnly = True
+        '
+        'TxtPagamentoValorAtribuido
+        '
+        resources.ApplyResources(Me.TxtPagamentoValorAtribuido, "TxtPagamentoValorAtribuido")
+        Me.TxtPagamentoValorAtribuido.Name = "TxtPagamentoValorAtribuido"
+        Me.TxtPagamentoValorAtribuido.ReadOnly = True
+        '
+        'TxtPagamentoDescontos
+        '
+        resources.ApplyResources(Me.TxtPagamentoDescontos, "TxtPagamentoDescontos")
+        Me.TxtPagamentoDescontos.Name = "TxtPagamentoDescontos"
+        Me.TxtPagamentoDescontos.ReadOnly = True
+        '
+        'TxtPagamentoEntidadeNome
+        '
+        resources.ApplyResources(Me.TxtPagamentoEntidadeNome, "TxtPagamentoEntidadeNome")
+        Me.TxtPagamentoEntidadeNome.Name = "TxtPagamentoEntidadeNome"
+        Me.TxtPagamentoEntidadeNome.ReadOnly = True
+        '
+        'DgvPagamentoDocumentos
+        '
+        Me.DgvPagamentoDocumentos.AllowUserToAddRows = False
+        Me.DgvPagamentoDocumentos.AllowUserToDeleteRows = False
+        Me.DgvPagamentoDocumentos.AllowUserToResizeRows = False
+        DgvPagamentoDocumentos_Alternating.BackColor = System.Drawing.Color.Beige
+        Me.DgvPagamentoDocumentos.AlternatingRowsDefaultCellStyle = DgvPagamentoDocumentos_Alternating
+        resources.ApplyResources(Me.DgvPagamentoDocumentos, "DgvPagamentoDocumentos")
+        Me.DgvPagamentoDocumentos.BackgroundColor = System.Drawing.SystemColors.Control
+        Me.DgvPagamentoDocumentos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.DgvPagamentoDocumentos.MultiSelect = False
+        Me.DgvPagamentoDocumentos.Name = "DgvPagamentoDocumentos"
+        Me.DgvPagamentoDocumentos.RowHeadersVisible = False
+        Me.DgvPagamentoDocumentos.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.DgvPagamentoDocumentos.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        '
+        'GrpPagamentoTipo
+        '
+        Me.GrpPagamentoTipo.Controls.Add(Me.RadPagamentoTipoMultibanco)
+        Me.GrpPagamentoTipo.Controls.Add(Me.RadPagamentoTipoConta)
+        Me.GrpPagamentoTipo.Controls.Add(Me.RadPagamentoTipoTransferencia)
+        Me.GrpPagamentoTipo.Controls.Add(Me.RadPagamentoTipoEncontroContas)
+        Me.GrpPagamentoTipo.Controls.Add(Me.RadPagamentoTipoCheque)
+        Me.GrpPagamentoTipo.Controls.Add(Me.RadPagamentoTipoNumerario)
+        Me.GrpPagamentoTipo.Controls.Add(Me.RadPagamentoTipoDebitoConta)
+        Me.GrpPagamentoTipo.Controls.Add(Me.RadPagamentoTipoLetra)
+        Me.GrpPagamentoTipo.ForeColor = System.Drawing.Color.Black
+        resources.ApplyResources(Me.GrpPagamentoTipo, "GrpPagamentoTipo")
+        Me.GrpPagamentoTipo.Name = "GrpPagamentoTipo"
+        Me.GrpPagamentoTipo.TabStop = False
+        '
+        'RadPagamentoTipoMultibanco
+        '
+        resources.ApplyResources(Me.RadPagamentoTipoMultibanco, "RadPagamentoTipoMultibanco")
+        Me.RadPagamentoTipoMultibanco.Name = "RadPagamentoTipoMultibanco"
+        Me.RadPagamentoTipoMultibanco.UseVisualStyleBackColor = True
+        '
+        'RadPagamentoTipoConta
+        '
+        resources.ApplyResources(Me.RadPagamentoTipoConta, "RadPagamentoTipoConta")
+        Me.RadPagamentoTipoConta.Name = "RadPagamentoTipoConta"
+        Me.RadPagamentoTipoConta.UseVisualStyleBackColor = True
+        '
+        'RadPagamentoTipoTransferencia
+        '
+        Me.RadPagamentoTipoTransferencia.ForeColor = System.Drawing.Color.Black
+        resources.ApplyResources(Me.RadPagamentoTipoTransferencia, "RadPagamentoTipoTransferencia")
+        Me.RadPagamentoTipoTransferencia.Name = "RadPagamentoTipoTransferencia"
+        '
+        'RadPagamentoTipoEncontroContas
+        '
+        resources.ApplyResources(Me.RadPagamentoTipoEncontroContas, "RadPagamentoTipoEncontroContas")
+        Me.RadPagamentoTipoEncontroContas.Name = "RadPagamentoTipoEncontroContas"
+        Me.RadPagamentoTipoEncontroContas.UseVisualStyleBackColor = True
+        '
+        'RadPagamentoTipoCheque
+        '
+        Me.RadPagamentoTipoCheque.ForeColor = System.Drawing.Color.Black
+        resources.ApplyResources(Me.RadPagamentoTipoCheque, "RadPagamentoTipoCheque")
+        Me.RadPagamentoTipoCheque.Name = "RadPagamentoTipoCheque"
+        '
+        'RadPagamentoTipoNumerario
+        '
+        Me.RadPagamentoTipoNumerario.ForeColor = System.Drawing.Color.Black
+        resources.ApplyResources(Me.RadPagamentoTipoNumerario, "RadPagamentoTipoNumerario")
+        Me.RadPagamentoTipoNumerario.Name = "RadPagamentoTipoNumerario"
+        '
+        'RadPagamentoTipoDebitoConta
+        '
+        resources.ApplyResources(Me.RadPagamentoTipoDebitoConta, "RadPagamentoTipoDebitoConta")
+        Me.RadPagamentoTipoDebitoConta.Name = "RadPagamentoTipoDebitoConta"
+        Me.RadPagamentoTipoDebitoConta.UseVisualStyleBackColor = True
+        '
+        'RadPagamentoTipoLetra
+        '
+        Me.RadPagamentoTipoLetra.ForeColor = System.Drawing.Color.Black
+        resources.ApplyResources(Me.RadPagamentoTipoLetra, "RadPagamentoTipoLetra")
+        Me.RadPagamentoTipoLetra.Name = "RadPagamentoTipoLetra"
+        '
+        'GrpPagamentoTransferencia
+        '
+        Me.GrpPagamentoTransferencia.Controls.Add(Me.TxtPagamentoTransferenciaNib)
+        Me.GrpPagamentoTransferencia.Controls.Add(LblPagamentoTransferenciaNib)
+        Me.GrpPagamentoTransferencia.ForeColor = System.Drawing.Color.Black
+        resources.ApplyResources(Me.GrpPagamentoTransferencia, "GrpPagamentoTransferencia")
+        Me.GrpPagamentoTransferencia.Name = "GrpPagamentoTransferencia"
+        Me.GrpPagamentoTransferencia.TabStop = False
+        '
+        'TxtPagamentoTransferenciaNib
+        '
+        resources.ApplyResources(Me.TxtPagamentoTransferenciaNib, "TxtPagamentoTransferenciaNib")
+        Me.TxtPagamentoTransferenciaNib.Name = "TxtPagamentoTransferenciaNib"
+        '
+        'GrpPagamentoDocumento
+        '
+        Me.GrpPagamentoDocumento.Controls.Add(LblPagamentoDocumentoData)
+        Me.GrpPagamentoDocumento.Controls.Add(Me.BtnPagamentoDocumento)
+        Me.GrpPagamentoDocumento.Controls.Add(Me.DtpPagamentoDocumentoData)
+        Me.GrpPagamentoDocumento.Controls.Add(Me.CmbPagamentoDocumentoBanco)
+        Me.GrpPagamentoDocumento.Controls.Add(Me.TxtPagamentoDocumentoCodigo)
+        Me.GrpPagamentoDocumento.Controls.Add(LblPagamentoDocumentoBanco)
+        Me.GrpPagamentoDocumento.Controls.Add(Me.LblPagamentoDocumentoCodigo)
+        Me.GrpPagamentoDocumento.ForeColor = System.Drawing.Color.Black
+        resources.ApplyResources(Me.GrpPagamentoDocumento, "GrpPagamentoDocumento")
+        Me.GrpPagamentoDocumento.Name = "GrpPagamentoDocumento"
+        Me.GrpPagamentoDocumento.TabStop = False
+        '
+        'BtnPagamentoDocumento
+        '
+        Me.BtnPagamentoDocumento.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.BtnPagamentoDocumento.ColorTable = CType(3, DevComponents.DotNetBar.eButtonColor)
+        resources.ApplyResources(Me.BtnPagamentoDocumento, "BtnPagamentoDocumento")
+        Me.BtnPagamentoDocumento.Name = "BtnPagamentoDocumento"
+        Me.BtnPagamentoDocumento.Style = CType(9, DevComponents.DotNetBar.eDotNetBarStyle)
+        '
+        'DtpPagamentoDocumentoData
+        '
+        Me.DtpPagamentoDocumentoData.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        resources.ApplyResources(Me.DtpPagamentoDocumentoData, "DtpPagamentoDocumentoData")
+        Me.DtpPagamentoDocumentoData.Name = "DtpPagamentoDocumentoData"
+        '
+        'CmbPagamentoDocumentoBanco
+        '
+        Me.CmbPagamentoDocumentoBanco.DisplayMember = "Nome"
+        Me.CmbPagamentoDocumentoBanco.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbPagamentoDocumentoBanco.FormattingEnabled = True
+        resources.ApplyResources(Me.CmbPagamentoDocumentoBanco, "CmbPagamentoDocumentoBanco")
+        Me.CmbPagamentoDocumentoBanco.Name = "CmbPagamentoDocumentoBanco"
+        Me.CmbPagamentoDocumentoBanco.ValueMember = "Nome"
+        '
+        'TxtPagamentoDocumentoCodigo
+        '
+        resources.ApplyResources(Me.TxtPagamentoDocumentoCodigo, "TxtPagamentoDocumentoCodigo")
+        Me.TxtPagamentoDocumentoCodigo.Name = "TxtPagamentoDocumentoCodigo"
+        '
+        'TxtPagamentoCodigo
+        '
+        resources.ApplyResources(Me.TxtPagamentoCodigo, "TxtPagamentoCodigo")
+        Me.TxtPagamentoCodigo.Name = "TxtPagamentoCodigo"
+        Me.TxtPagamentoCodigo.ReadOnly = True
+        '
+        'TxtPagamentoEntidadeCodigo
+        '
+        resources.ApplyResources(Me.TxtPagamentoEntidadeCodigo, "TxtPagamentoEntidadeCodigo")
+        Me.TxtPagamentoEntidadeCodigo.Name = "TxtPagamentoEntidadeCodigo"
+        Me.TxtPagamentoEntidadeCodigo.ReadOnly = True
+        '
+        'DtpPagamentoDataEmissao
+        '
+        resources.ApplyResources(Me.DtpPagamentoDataEmissao, "DtpPagamentoDataEmissao")
+        Me.DtpPagamentoDataEmissao.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DtpPagamentoDataEmissao.Name = "DtpPagamentoDataEmissao"
+        '
+        'TxtPagamentoValor
+        '
+        resources.ApplyResources(Me.TxtPagamentoValor, "TxtPagamentoValor")
+        Me.TxtPagamentoValor.Name = "TxtPagamentoValor"
+        '
+        'PnlTransition
+        '
+        Me.PnlTransition.BackColor = System.Drawing.Color.Transparent
+        Me.PnlTransition.Controls.Add(Me.LblClienteDividaValue)
+        Me.PnlTransition.Controls.Add(Me.LblDocumentoDividaValue)
+        Me.PnlTransition.Controls.Add(Me.LblDocumentoDividaCurrency)
+        Me.PnlTransition.Controls.Add(Me.LblDocumentoDividaPercentValue)
+        Me.PnlTransition.Controls.Add(Me.LblClienteDividaCurrency)
+        Me.PnlTransition.Controls.Add(Me.LblClienteDivida)
+        Me.PnlTransition.Controls.Add(Me.LblDocumentoDividaPercent)
+        Me.PnlTransition.Controls.Add(Me.LblDocumentoDivida)
+        Me.PnlTransition.Controls.Add(Me.GrpClientes)
+        Me.PnlTransition.Controls.Add(Me.GrpDocumentos)
+        resources.ApplyResources(Me.PnlTransition, "PnlTransition")
+        Me.PnlTransition.Name = "PnlTransition"
+        '
+        'LblClienteDividaValue
+        '
+        resources.ApplyResources(Me.LblClienteDividaValue, "LblClienteDividaValue")
+        Me.LblClienteDividaValue.BackColor = System.Drawing.Color.Transparent
+        Me.LblClienteDividaValue.ForeColor = System.Drawing.Color.Black
+        Me.LblClienteDividaValue.Name = "LblClienteDividaValue"
+        '
+        'LblDocumentoDividaValue
+        '
+        resources.ApplyResources(Me.LblDocumentoDividaValue, "LblDocumentoDividaValue")
+        Me.LblDocumentoDividaValue.BackColor = System.Drawing.Color.Transparent
+        Me.LblDocumentoDividaValue.ForeColor = System.Drawing.Color.Black
+        Me.LblDocumentoDividaValue.Name = "LblDocumentoDividaValue"
+        '
+        'LblDocumentoDividaCurrency
+        '
+        resources.ApplyResources(Me.LblDocumentoDividaCurrency, "LblDocumentoDividaCurrency")
+        Me.LblDocumentoDividaCurrency.BackColor = System.Drawing.Color.Transparent
+        Me.LblDocumentoDividaCurrency.ForeColor = System.Drawing.Color.Black
+        Me.LblDocumentoDividaCurrency.Name = "LblDocumentoDividaCurrency"
+        '
+        'LblDocumentoDividaPercentValue
+        '
+        resources.ApplyResources(Me.LblDocumentoDividaPercentValue, "LblDocumentoDividaPercentValue")
+        Me.LblDocumentoDividaPercentValue.BackColor = System.Drawing.Color.Transparent
+        Me.LblDocumentoDividaPercentValue.ForeColor = System.Drawing.Color.Black
+        Me.LblDocumentoDividaPercentValue.Name = "LblDocumentoDividaPercentValue"
+        '
+        'LblClienteDividaCurrency
+        '
+        resources.ApplyResources(Me.LblClienteDividaCurrency, "LblClienteDividaCurrency")
+        Me.LblClienteDividaCurrency.BackColor = System.Drawing.Color.Transparent
+        Me.LblClienteDividaCurrency.ForeColor = System.Drawing.Color.Black
+        Me.LblClienteDividaCurrency.Name = "LblClienteDividaCurrency"
+        '
+        'LblClienteDivida
+        '
+        resources.ApplyResources(Me.LblClienteDivida, "LblClienteDivida")
+        Me.LblClienteDivida.BackColor = System.Drawing.Color.Transparent
+        Me.LblClienteDivida.ForeColor = System.Drawing.Color.Black
+        Me.LblClienteDivida.Name = "LblClienteDivida"
+        '
+        'LblDocumentoDividaPercent
+        '
+        resources.ApplyResources(Me.LblDocumentoDividaPercent, "LblDocumentoDividaPercent")
+        Me.LblDocumentoDividaPercent.BackColor = System.Drawing.Color.Transparent
+        Me.LblDocumentoDividaPercent.ForeColor = System.Drawing.Color.Black
+        Me.LblDocumentoDividaPercent.Name = "LblDocumentoDividaPercent"
+        '
+        'LblDocumentoDivida
+        '
+        resources.ApplyResources(Me.LblDocumentoDivida, "LblDocumentoDivida")
+        Me.LblDocumentoDivida.BackColor = System.Drawing.Color.Transparent
+        Me.LblDocumentoDivida.ForeColor = System.Drawing.Color.Black
+        Me.LblDocumentoDivida.Name = "LblDocumentoDivida"
+        '
+        'Pagamentos_Automaticos_ClientesNew
+        '
+        resources.ApplyResources(Me, "$this")
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.PnlList)
+        Me.Controls.Add(Me.PnlTransition)
+        Me.Controls.Add(Me.PnlDetail)
+        Me.Controls.Add(Me.TstPagamentos)
+        Me.DoubleBuffered = True
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MainMenuStrip = Me.MnuClientes
+        Me.Name = "Pagamentos_Automaticos_ClientesNew"
+        Me.GrpClientes.ResumeLayout(False)
+        Me.GrpClientes.PerformLayout()
+        CType(Me.DgvClientes, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MnuClientes.ResumeLayout(False)
+        Me.MnuClientes.PerformLayout()
+        Me.GrpDocumentos.ResumeLayout(False)
+        CType(Me.DgvClienteDocumentos, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DgvPagamentos, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MnuPagamentosContext.ResumeLayout(False)
+        Me.TstPagamentos.ResumeLayout(False)
+        Me.TstPagamentos.PerformLayout()
+        Me.PnlList.ResumeLayout(False)
+        Me.PnlList.PerformLayout()
+        Me.MnuPagamentos.ResumeLayout(False)
+        Me.MnuPagamentos.PerformLayout()
+        Me.PnlDetail.ResumeLayout(False)
+        Me.PnlDetail.PerformLayout()
+        CType(Me.DgvPagamentoDocumentos, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GrpPagamentoTipo.ResumeLayout(False)
+        Me.GrpPagamentoTransferencia.ResumeLayout(False)
+        Me.GrpPagamentoTransferencia.PerformLayout()
+        Me.GrpPagamentoDocumento.ResumeLayout(False)
+        Me.GrpPagamentoDocumento.PerformLayout()
+        Me.PnlTransition.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+End Class

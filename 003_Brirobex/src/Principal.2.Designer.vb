@@ -1,0 +1,56 @@
+Partial Class Principal
+    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+
+    Friend WithEvents ButtonItem11 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Office2007StartButton2 As DevComponents.DotNetBar.Office2007StartButton
+    Friend WithEvents RibbonTabItem1 As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents RibbonTabItem2 As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents RibbonTabItemGroup1 As DevComponents.DotNetBar.RibbonTabItemGroup
+    Friend WithEvents RibbonTabItem3 As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents RibbonTabItem4 As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents RibbonTabItem5 As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents RibbonTabItem6 As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents ButtonItem14 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem15 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem16 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem17 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem18 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem1 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem2 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem3 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem4 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem22 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem7 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem9 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem5 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem10 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem12 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents RibbonPanel7 As DevComponents.DotNetBar.RibbonPanel
+    Friend WithEvents RibbonBar17 As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents ButtonItem25 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem38 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents RibbonTabItem7 As DevComponents.DotNetBar.RibbonTabItem
+    Private WithEvents bar1 As DevComponents.DotNetBar.Bar
+    Friend WithEvents ToolStripStatusLabel4 As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents PBarRestart As DevComponents.DotNetBar.ProgressBarItem
+    Friend WithEvents LabelItem2 As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents lblUser As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents LabelItem4 As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents lbluserLevel As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents LabelItem6 As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents stsBDados As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents lblBuild As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents SuperTabControl1 As DevComponents.DotNetBar.SuperTabControl
+    Friend WithEvents SuperTabControlPanel4 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents SuperTabItem4 As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents SuperTabControlPanel3 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents SuperTabItem3 As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents SuperTabControlPanel2 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents SuperTabItem2 As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents SuperTabControlPanel1 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents SuperTabControlPanel6 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents SuperTabItem5 As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents SuperTabControlPanel5 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents SuperTabItem1 As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents ButtonItem41 As DevComponents.DotNetBar.ButtonItem
+End Class

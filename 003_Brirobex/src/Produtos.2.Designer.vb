@@ -1,0 +1,56 @@
+Partial Class Produtos
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents BrirobexDataSet As Brirobex.BrirobexDataset
+    Friend WithEvents PRODUTOSBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents PRODUTOSTableAdapter As Brirobex.BrirobexDatasetTableAdapters.PRODUTOSTableAdapter
+    Friend WithEvents PRODUTOSBindingNavigator As System.Windows.Forms.BindingNavigator
+    Friend WithEvents BindingNavigatorAddNewItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PRODUTOSBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Cod_AutoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CodigoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DescricaoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PesoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents EspessuraTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents CATEGORIASBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents CATEGORIASTableAdapter As Brirobex.BrirobexDatasetTableAdapters.CATEGORIASTableAdapter
+    Friend WithEvents CORESBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents CORESTableAdapter As Brirobex.BrirobexDatasetTableAdapters.CORESTableAdapter
+    Friend WithEvents ARMAZENSBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ARMAZENSTableAdapter As Brirobex.BrirobexDatasetTableAdapters.ARMAZENSTableAdapter
+    Friend WithEvents CAVALETESBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents CAVALETESTableAdapter As Brirobex.BrirobexDatasetTableAdapters.CAVALETESTableAdapter
+    Friend WithEvents UMEDIDABindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents UMEDIDATableAdapter As Brirobex.BrirobexDatasetTableAdapters.UMEDIDATableAdapter
+    Friend WithEvents TIPOS_IVABindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TIPOS_IVATableAdapter As Brirobex.BrirobexDatasetTableAdapters.TIPOS_IVATableAdapter
+    Friend WithEvents Tipo_Prod_6CheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Tipo_Prod_5CheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Tipo_Prod_4CheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Tipo_Prod_3CheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Tipo_Prod_2CheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Tipo_Prod_1CheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Espessura2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PeliculaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents PopupArvore As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FORNECEDORESBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents FORNECEDORESTableAdapter As Brirobex.BrirobexDatasetTableAdapters.FORNECEDORESTableAdapter
+    Friend WithEvents ExistenciasTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Med_XTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Med_YTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Recorte_X1TextBox As System.Windows.Forms.TextBox
+End Class

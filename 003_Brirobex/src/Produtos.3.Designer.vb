@@ -1,0 +1,54 @@
+Partial Class Produtos
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents Recorte_Y1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Recorte_X2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Recorte_Y2TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Distancia_MinTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Transv_XTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Transv_YTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Desperdicio_XTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Desperdicio_YTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NotasTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+    Friend WithEvents txtTotal As System.Windows.Forms.TextBox
+    Friend WithEvents CodigoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NomeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NIFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PRODUTOSDataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Cod_AutoLabel As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Transv_XYTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DesperdicioCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents PRODUTOS_FORNECEDORESBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents PRODUTOS_FORNECEDORESTableAdapter As Brirobex.BrirobexDatasetTableAdapters.PRODUTOS_FORNECEDORESTableAdapter
+    Friend WithEvents PRODUTOS_FORNECEDORESDataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CodAutoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CodProdutoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CodFornecedorTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PrecoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Data_InicialDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Data_FinalDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents FixoCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnApagarArtigo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents PRODUTOS_CLIENTESTableAdapter As Brirobex.BrirobexDatasetTableAdapters.PRODUTOS_CLIENTESTableAdapter
+    Friend WithEvents CodClienteTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PrecoTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Data_InicialDateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Data_FinalDateTimePicker1 As System.Windows.Forms.DateTimePicker
+End Class

@@ -1,0 +1,57 @@
+Partial Class Produtos
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents FixoCheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents PRODUTOS_CLIENTESDataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents CodAutoTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents CodProdutoTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton12 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CLIENTESBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents CLIENTESTableAdapter As Brirobex.BrirobexDatasetTableAdapters.CLIENTESTableAdapter
+    Friend WithEvents PRODUTOS_CLIENTESBindingSource1 As System.Windows.Forms.BindingSource
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents PesquisaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DescriçãoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CódigoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripTextBox1 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents TpPecaCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Existen_EncomTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Existen_MinTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CBarrasLabel1 As System.Windows.Forms.Label
+    Friend WithEvents GrupoContabTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TableAdapterManager As Brirobex.BrirobexDatasetTableAdapters.TableAdapterManager
+    Friend WithEvents Move_StockCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents PrioritarioTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents NomeFornecedorTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NomeClienteTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ListagemGeralPorCategoriasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListagemGeralDePreçosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListagemVendaDeArtigosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListagemGeralDePreçosDeCompraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Existen_DisponTextbox As System.Windows.Forms.TextBox
+    Friend WithEvents Ref_FornTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents DGPrecos_CB As System.Windows.Forms.DataGridView
+    Friend WithEvents IVAComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents UM_VendaComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents UM_CompraComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CorComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents ArmazemComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CavaleteComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CategoriaComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents StockTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents StockLabel As System.Windows.Forms.Label
+    Friend WithEvents chkTemperado As System.Windows.Forms.CheckBox
+    Friend WithEvents NomeFornecedor As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Stock As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewCheckBoxColumn1 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents TIPOS_PRODUTOSBindingSource As System.Windows.Forms.BindingSource
+End Class

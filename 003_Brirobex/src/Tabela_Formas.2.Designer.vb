@@ -1,0 +1,50 @@
+Partial Class Tabela_Formas
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents DataRepeater1 As Microsoft.VisualBasic.PowerPacks.DataRepeater
+    Friend WithEvents BrirobexDataSet As BrirobexDataset
+    Friend WithEvents MOLDES_CBBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents MOLDES_CBTableAdapter As Brirobex.BrirobexDatasetTableAdapters.MOLDES_CBTableAdapter
+    Friend WithEvents DescricaoLabel1 As System.Windows.Forms.Label
+    Friend WithEvents ImagemPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents DataRepeater2 As Microsoft.VisualBasic.PowerPacks.DataRepeater
+    Friend WithEvents MOLDES_LNBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents MOLDES_LNTableAdapter As Brirobex.BrirobexDatasetTableAdapters.MOLDES_LNTableAdapter
+    Friend WithEvents CamposLabel1 As System.Windows.Forms.Label
+    Friend WithEvents DescricaoLabel2 As System.Windows.Forms.Label
+    Friend WithEvents ImagemPictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents Btnok As System.Windows.Forms.Button
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents MrgTopTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MrgDirTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MrgEsqTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MrgBotTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DiametroTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents RaioTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AltEsqTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AltDirTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AnguloEntTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AnguloSaiTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Codigo_AutoTextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents CodigoTextBox5 As System.Windows.Forms.TextBox
+    Public WithEvents Picture1 As System.Windows.Forms.PictureBox
+    Friend WithEvents LblLargura As System.Windows.Forms.Label
+    Friend WithEvents LblAltura As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Codigo_AutoLabel1 As System.Windows.Forms.Label
+    Friend WithEvents AlturaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents BaseTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AltEsqLabel As System.Windows.Forms.Label
+    Friend WithEvents AltDirLabel As System.Windows.Forms.Label
+    Friend WithEvents FlechaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DGSMoldes As System.Windows.Forms.DataGridView
+    Friend WithEvents CodForma As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Descricao As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CrdX As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CrdY As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Diametro As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataRepeater3 As Microsoft.VisualBasic.PowerPacks.DataRepeater
+    Friend WithEvents SUB_MOLDESBindingSource As System.Windows.Forms.BindingSource
+End Class

@@ -1,0 +1,54 @@
+Partial Class Tabelas_Precos
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents BrirobexDataset As Brirobex.BrirobexDataset
+    Friend WithEvents TBPRECOS_CBBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TBPRECOS_CBTableAdapter As Brirobex.BrirobexDatasetTableAdapters.TBPRECOS_CBTableAdapter
+    Friend WithEvents TableAdapterManager As Brirobex.BrirobexDatasetTableAdapters.TableAdapterManager
+    Friend WithEvents TBPRECOS_CBBindingNavigator As System.Windows.Forms.BindingNavigator
+    Friend WithEvents BindingNavigatorAddNewItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TBPRECOS_CBBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TBPRECOS_CBDataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents TBPRECOS_LNTableAdapter As Brirobex.BrirobexDatasetTableAdapters.TBPRECOS_LNTableAdapter
+    Friend WithEvents TBPRECOS_LNBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TBPRECOS_LNDataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+    Friend WithEvents IDTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DescricaoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Data_CriacaoDateTimePicker As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ModificadoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ActivaCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents IDTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Id_CBTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CodProdutoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PrecoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Preco_DuploTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Preco_TriploTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ModificadoTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ctxMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DuplicarTabelaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ApagarTabelaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ComLogotipoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SemLogotipoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MODO_CALCULOTableAdapter As Brirobex.BrirobexDatasetTableAdapters.MODO_CALCULOTableAdapter
+    Friend WithEvents MODO_CALCULOBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents MdCalculoComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents ToolStripDropDownButton2 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents AumentarNoPreçoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents Vd_Duplo_BaseComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Caixa_baseComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Vd_Duplo_Preco_BaseTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,53 @@
+Partial Class Tabelas_Precos
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Vd_Triplo_BaseComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Caixa_Trp_BaseComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Vd_Trp_Preco_BaseTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents PRODUTOSBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents PRODUTOSTableAdapter As Brirobex.BrirobexDatasetTableAdapters.PRODUTOSTableAdapter
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtArtigo As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents DescontoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SuperTabControl1 As DevComponents.DotNetBar.SuperTabControl
+    Friend WithEvents SuperTabControlPanel1 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents SuperTabItem1 As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents SuperTabControlPanel2 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents SuperTabItem2 As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripTextBox1 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents TreeView2 As System.Windows.Forms.TreeView
+    Friend WithEvents NEW_TRANSFORM_CBBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents NEW_TRANSFORM_CBTableAdapter As Brirobex.BrirobexDatasetTableAdapters.NEW_TRANSFORM_CBTableAdapter
+    Friend WithEvents IDTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents CodigoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DescricaoTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents ModificadoTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents AutomaticoCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents PAgravarCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Automatico_DPCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents ID_TB_PrecosTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NEW_TRANSFORM_LNBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents NEW_TRANSFORM_LNTableAdapter As Brirobex.BrirobexDatasetTableAdapters.NEW_TRANSFORM_LNTableAdapter
+    Friend WithEvents IDTextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents CodigoCBTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Espessura_MinTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Espessura_MaxTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ValorTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DescricaoTextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents CodProdutoTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents ID_TB_PrecosTextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupPanel2 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents GroupPanel1 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents New_Transform_LNDataGridView As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents New_Transform_CBDataGridView As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents Bar1 As DevComponents.DotNetBar.Bar
+    Friend WithEvents ButtonItem1 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem2 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Bar2 As DevComponents.DotNetBar.Bar
+End Class
