@@ -29,6 +29,15 @@ Public Class DatabaseUpdater
         BuildEnvironment()
     End Sub
     Public Sub Update()
+        Dim dbConn As New SqlConnection(My.Settings.ConnectionString)
+        Dim dbTrans As SqlTransaction
+
+        dbConn.Open()
+        dbTrans = dbConn.BeginTransaction("DatabaseUpdate")
+        BuildUpdateBatches("20161015", Update20161015(), dbConn, dbTrans)
+        _dicBatchVersions.Add("20161015", {"INO", "IND"})
+        _dicBatchChecks.Add("20161015", {"EntityId", "DOCUMENTO_CB"})
+        DoUpdates(dbConn, dbTrans)
     End Sub
     ''' <summary>
     ''' Returns the statements of this batch; each element runs as its own command, in index order.

@@ -22,14 +22,14 @@ Public Class FrmPelvaLix
     Private updataFileName As String
 
     ' backup server variables
-    Private updateServerBak As String = "updates.example"
+    Private updateServerBak As String = My.Settings.UpdateServerBak
     Private updateUserNameBak As String = "<FTP_USERNAME>"
     Private updatePasswordBak As String = "<FTP_PASSWORD>"
-    Private updateFileNameBak As String = "ftp://updates.example/public_html/UPDATES/v2/INO/update.txt"
-    Private changesFileNameBak As String = "ftp://updates.example/public_html/UPDATES/v2/INO/Changes.log"
-    Private strFileSizeNameBak As String = "ftp://updates.example/public_html/UPDATES/v2/INO/updata.fsz"
-    Private checksumFileNameBak As String = "ftp://updates.example/public_html/UPDATES/v2/INO/updata.csm"
-    Private updataFileNameBak As String = "ftp://updates.example/public_html/UPDATES/v2/INO/updata.zip"
+    Private updateFileNameBak As String = "ftp://" & My.Settings.UpdateServerBak & "/public_html/UPDATES/v2/INO/update.txt"
+    Private changesFileNameBak As String = "ftp://" & My.Settings.UpdateServerBak & "/public_html/UPDATES/v2/INO/Changes.log"
+    Private strFileSizeNameBak As String = "ftp://" & My.Settings.UpdateServerBak & "/public_html/UPDATES/v2/INO/updata.fsz"
+    Private checksumFileNameBak As String = "ftp://" & My.Settings.UpdateServerBak & "/public_html/UPDATES/v2/INO/updata.csm"
+    Private updataFileNameBak As String = "ftp://" & My.Settings.UpdateServerBak & "/public_html/UPDATES/v2/INO/updata.zip"
 
     ' database related variables
     Private databaseParams As Dictionary(Of String, String)
@@ -800,40 +800,7 @@ Public Class FrmPelvaLix
     ''' </summary>
     ''' <param name="processname">process name</param>
     Private Function Killprocess(ByVal processname As String)
-        Dim Ser() As Process, tmp As String
-        Ser = Process.GetProcesses
-        tmp = ""
-
-        For P = 0 To Ser.GetUpperBound(0)
-            tmp = tmp & Ser(P).ProcessName & vbLf & vbCr
-
-            If Ser(P).ProcessName = processname Then
-                Ser(P).Kill()
-            End If
-        Next
-        Return 0
-    End Function
-
-    ''' <summary>
-    ''' decrypt password
-    ''' </summary>
-    ''' <param name="Text">encrypted password</param>
-    ''' <returns></returns>
-
-    Private Function SimpleCrypt(ByVal Text As String) As String
-        Dim Chiper As String = ""
-
-        For T As Integer = 1 To Len(Text)
-            If Asc(Mid(Text, T, 1)) < 128 Then
-                Chiper = Asc(Mid(Text, T, 1)) + 128
-            ElseIf Asc(Mid(Text, T, 1)) > 128 Then
-                Chiper = Asc(Mid(Text, T, 1)) - 128
-            End If
-
-            Mid(Text, T, 1) = Chr(Chiper)
-        Next
-
-        Return Text
+        Return Funcoes_Partilhadas.Killprocess(processname)
     End Function
 
     ''' <summary>
@@ -1055,105 +1022,18 @@ Public Class FrmPelvaLix
     End Function
 
     ''' <summary>
-    ''' get value from connection string
-    ''' </summary>
-    ''' <param name="connectionString">connection string</param>
-    ''' <param name="key">value</param>
-    ''' <returns>string (ex: Server ...>data source=<servername\database name>\ )</returns>
-    Private Function GetValueFromConectionString(ByVal connectionString As String, ByVal key As String) As String
-        If connectionString.Trim().Length = 0 Or key.Trim().Length = 0 Then Return ""
-
-        ' correct some diferent possibilities of strings: Password=Myceipass;  or |DataDirectory|\Test.mdf; Password = Myceipass; 
-        connectionString = connectionString.Replace(" = ", "=").Replace(" =", "=").Replace("= ", "=").Trim()
-        key = key.Trim() & "="
-
-        ' if the key dont exists we have no password (db with no password)
-        Dim startPosition As Integer = connectionString.IndexOf(key, StringComparison.OrdinalIgnoreCase)
-        If startPosition = -1 Then Return ""
-
-        ' get next ';' after startPosition ("data source=<servername\database name>\")
-        Dim endPosition As Integer = connectionString.IndexOf(Chr(59), startPosition)
-
-        ' if ';' not found. get all string
-        If endPosition = -1 Then endPosition = connectionString.Length
-
-        ' if we have no more lenght to the connection string this database has no password on connectionstring
-        If endPosition <= startPosition Then Return ""
-
-        ' restore the value
-        Return connectionString.Substring(startPosition + key.Length, endPosition - startPosition - key.Length)
-    End Function
-
-    ''' <summary>
     ''' validate expired
     ''' </summary>
     ''' <returns>dias de diferença para o prazo da licença (se valor negativo então ainda tem dias de utilização)</returns>
     Private Function Verifica_Validade_Licensa() As Long
+        Dim licenceException As Exception = Nothing
+        Dim daysPast As Long = Funcoes_Partilhadas.Verifica_Validade_Licensa(My.Settings.ConnectionString, licenceException)
 
-        ' variables to connect to server
-        Dim dbConnection As SqlClient.SqlConnection = Nothing
-        Dim dbCommand As SqlClient.SqlCommand = Nothing
-        Dim dbResult As String = String.Empty
-
-        ' variables to count days
-        Dim currentDay As String
-        Dim currentMonth As String
-        Dim currentYear As String
-        Dim currentDate As String
-        Dim databaseDate As String = String.Empty
-
-        ' variables to set server data
-        Dim serverDataBase As String = My.Settings.ConnectionString
-
-
-        ' set current DATE
-        currentDay = Date.Today.Date.Day.ToString()
-        If currentDay.Length = 1 Then currentDay = "0" & currentDay
-
-        currentMonth = Date.Today.Date.Month.ToString()
-        If currentMonth.Length = 1 Then currentMonth = "0" & currentMonth
-
-        currentYear = Date.Today.Date.Year.ToString()
-
-        currentDate = currentDay & "-" & currentMonth & "-" & currentYear
-
-        ' get expire date from server
-        Try
-            ' connect to server
-            dbConnection = New SqlClient.SqlConnection(serverDataBase)
-
-            ' get expire date information from server
-            dbCommand = New SqlClient.SqlCommand
-            dbCommand.CommandType = Data.CommandType.Text
-            dbCommand.CommandText = "SELECT DTV FROM CONFIGURACOES"
-            dbCommand.Connection = dbConnection
-
-            ' execute command
-            dbConnection.Open()
-
-            databaseDate = dbCommand.ExecuteScalar()
-
-            ' get information from server
-            databaseDate = SimpleCrypt(databaseDate)
-
-            ' count the number os days beetwen current date and program expire date
-            With dbCommand
-                .CommandType = Data.CommandType.Text
-                .CommandText = "SELECT DATEDIFF(day,convert(smalldatetime,@databaseDate,103),convert(smalldatetime,@currentDate,103)) AS DiffDate"
-                .Parameters.AddWithValue("@databaseDate", databaseDate)
-                .Parameters.AddWithValue("@currentDate", currentDate)
-                .Connection = dbConnection
-            End With
-
-            ' get the result of the count
-            dbResult = dbCommand.ExecuteScalar()
-        Catch ex As System.Exception
-            Call ShowMessage("Erro ao verificar validade da licença!", New Exception("Erro ao verificar validade da licença!"), True, True, False)
+        If licenceException IsNot Nothing Then
+            Call ShowMessage("Erro ao verificar validade da licença!", licenceException, True, True, False)
             Return 1
-        Finally
-            dbConnection.Close()
-        End Try
+        End If
 
-        Return CLng(dbResult)
+        Return daysPast
     End Function
 End Class

@@ -461,7 +461,7 @@ Partial Public Class BrirobexDataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
-        Public Sub AddRECIBOS_FOR_LNRow(ByVal row As RECIBOS_FOR_LNRow)
+        Public Overloads Sub AddRECIBOS_FOR_LNRow(ByVal row As RECIBOS_FOR_LNRow)
             Me.Rows.Add(row)
         End Sub
         

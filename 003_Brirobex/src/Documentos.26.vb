@@ -1,6 +1,5 @@
 Imports Microsoft.VisualBasic.Compatibility
 Imports Microsoft.VisualBasic.Compatibility.Data
-Imports BrirobexComponents = BrirobexComponents
 Imports Brirobex.ClassCommon
 Imports Brirobex.ClassAT
 Imports Brirobex.BrirobexControls

@@ -88,5 +88,9 @@ Partial Public Class CentrosCustosTable
     End Sub
 
 #End Region
+    Public Overrides Function Clone() As Object
+        Return Me.MemberwiseClone()
+    End Function
+
 End Class
 End Namespace

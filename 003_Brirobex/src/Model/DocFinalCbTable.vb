@@ -1051,5 +1051,9 @@ Partial Public Class DocFinalCbTable
 
 #End Region
 
+    Public Overrides Function Clone() As Object
+        Return Me.MemberwiseClone()
+    End Function
+
 End Class
 End Namespace

@@ -7,6 +7,19 @@ Namespace Model
 ''' </summary>
 Public Class ModelContext
 
+#Region "Enums"
+
+  ''' <summary>
+  ''' The values that ConnectionState returns.
+  ''' </summary>
+  Public Enum EnumModelContextState As Integer
+    Closed = -1
+    Connecting = 0
+    Open = 1
+  End Enum
+
+#End Region
+
 #Region "Fields"
 
   Private _sqlConnection As SqlConnection

@@ -1,12 +1,11 @@
 Imports System.Data.SqlClient
-Imports Brirobex.Framework.Model
 Imports System.Windows.Forms
 Imports Brirobex.Tools
 
 Namespace Model
 
     Partial Public Class StockHeaderTable
-        Inherits Framework.Model.AbstractEntity
+        Inherits AbstractEntity
 
         ''' <summary>
         ''' The ID can only be set inside the entity hierarchy; callers read it.
@@ -35,7 +34,7 @@ Namespace Model
         Public Property CreatedAt As Date = Date.Now
         Public Property CreatedBy As String
 
-        Sub New(modelContext As Framework.Model.ModelContext, Optional id As Object = Nothing, Optional id2 As Object = Nothing)
+        Sub New(modelContext As ModelContext, Optional id As Object = Nothing, Optional id2 As Object = Nothing)
             MyBase.New(modelContext, id, id2)
         End Sub
 
@@ -324,11 +323,15 @@ Namespace Model
             Return Nothing
 
         End Function
+        Public Overrides Function Clone() As Object
+            Return Me.MemberwiseClone()
+        End Function
+
     End Class
 
 
     Partial Public Class TiposDocumentosTable
-        Inherits Framework.Model.AbstractEntity
+        Inherits AbstractEntity
 
         Private _Codigo_Auto As Integer
         Public Property Codigo_Auto As Integer
@@ -346,7 +349,7 @@ Namespace Model
         Public Property NCopias As Byte?
         Public Property TmpAbrv As String
 
-        Sub New(modelContext As Framework.Model.ModelContext, Optional id As Object = Nothing, Optional id2 As Object = Nothing)
+        Sub New(modelContext As ModelContext, Optional id As Object = Nothing, Optional id2 As Object = Nothing)
             MyBase.New(modelContext, id, id2)
         End Sub
 
@@ -363,11 +366,15 @@ Namespace Model
             Me.TableFieldTextSizes.Add("Abreviatura", 4)
             Me.TableFieldTextSizes.Add("TmpAbrv", 4)
         End Sub
+        Public Overrides Function Clone() As Object
+            Return Me.MemberwiseClone()
+        End Function
+
     End Class
 
 
     Partial Public Class LetrasCbTable
-        Inherits Framework.Model.AbstractEntity
+        Inherits AbstractEntity
 
         Private _ID As Int64
         Public Property ID As Int64
@@ -388,7 +395,7 @@ Namespace Model
         Public Property Modificado As String
 
 
-        Sub New(modelContext As Framework.Model.ModelContext, Optional id As Object = Nothing, Optional id2 As Object = Nothing)
+        Sub New(modelContext As ModelContext, Optional id As Object = Nothing, Optional id2 As Object = Nothing)
             MyBase.New(modelContext, id, id2)
         End Sub
 
@@ -408,10 +415,14 @@ Namespace Model
             ' This Decimal constructor builds the value 18.2, from 182 with a scale of 1.
             Me.TableFieldDecimalSizes.Add("Valor", New Decimal(182, 0, 0, False, 1))
         End Sub
+        Public Overrides Function Clone() As Object
+            Return Me.MemberwiseClone()
+        End Function
+
     End Class
 
     Partial Public Class ModoCalculoTable
-        Inherits Framework.Model.AbstractEntity
+        Inherits AbstractEntity
 
         Private _Cod_Modo As Integer
         Public Property Cod_Modo As Integer
@@ -426,7 +437,7 @@ Namespace Model
         Public Property Unid As String
 
 
-        Sub New(modelContext As Framework.Model.ModelContext, Optional id As Object = Nothing, Optional id2 As Object = Nothing)
+        Sub New(modelContext As ModelContext, Optional id As Object = Nothing, Optional id2 As Object = Nothing)
             MyBase.New(modelContext, id, id2)
         End Sub
 
@@ -442,6 +453,10 @@ Namespace Model
             Me.TableFieldTextSizes.Add("Descricao", 50)
             Me.TableFieldTextSizes.Add("Unid", 5)
         End Sub
+
+        Public Overrides Function Clone() As Object
+            Return Me.MemberwiseClone()
+        End Function
 
     End Class
 End Namespace

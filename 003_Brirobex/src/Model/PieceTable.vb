@@ -179,5 +179,9 @@ Partial Public Class PieceTable
 
 #End Region
 
+    Public Overrides Function Clone() As Object
+        Return Me.MemberwiseClone()
+    End Function
+
 End Class
 End Namespace

@@ -250,5 +250,9 @@ Partial Public Class StockComBodyDetailTable
     End Function
 #End Region
     
+    Public Overrides Function Clone() As Object
+        Return Me.MemberwiseClone()
+    End Function
+
 End Class
 End Namespace

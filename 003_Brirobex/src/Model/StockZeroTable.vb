@@ -140,5 +140,9 @@ Partial Public Class StockZeroTable
 #End Region
 
 
+    Public Overrides Function Clone() As Object
+        Return Me.MemberwiseClone()
+    End Function
+
 End Class
 End Namespace

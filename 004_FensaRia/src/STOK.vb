@@ -15,6 +15,8 @@ Public Class SheetInfo
     Private intNoWastes As Integer
     Private Wastes(2000) As Waste
     Private cnc As String
+    Private intEsbX As Integer
+    Private intEsbY As Integer
 
     ''' <summary>
     ''' Leaves all counts at zero, every array slot Nothing and cnc Nothing.
@@ -45,6 +47,21 @@ Public Class SheetInfo
 
     End Sub
 
+    ''' <summary>
+    ''' As above, plus the sheet's trims on X and Y (EsbX, EsbY) that the exports add to every
+    ''' coordinate.
+    ''' </summary>
+    Public Sub New(ByVal SheetIndex As Long, ByVal len As Integer, ByVal wid As Integer, _
+                   ByVal surf_covered As Double, ByVal NoCuttings As Integer, ByVal Cuts() As Cut, _
+                   ByVal NoPieces As Integer, ByVal Used() As Piece, ByVal NoWastes As Integer, _
+                   ByVal Waste() As Waste, ByVal s_cnc As String, ByVal EsbX As Integer, ByVal EsbY As Integer)
+
+        Me.New(SheetIndex, len, wid, surf_covered, NoCuttings, Cuts, NoPieces, Used, NoWastes, Waste, s_cnc)
+        Me.intEsbX = EsbX
+        Me.intEsbY = EsbY
+
+    End Sub
+
     Function getLength() As Integer
         Return length
     End Function
@@ -63,6 +80,14 @@ Public Class SheetInfo
 
     Function getCoveredSurface() As Double
         Return dblCoveredSurface
+    End Function
+
+    Function getEsbX() As Integer
+        Return intEsbX
+    End Function
+
+    Function getEsbY() As Integer
+        Return intEsbY
     End Function
 
     Function getNoCuttings() As Integer
