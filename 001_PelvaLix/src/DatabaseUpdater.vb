@@ -489,7 +489,7 @@ Public Class DatabaseUpdater
         ' Same drop, alter and rebuild sequence as for TIPO_MOEDA.
         strSQLs(237) = "ALTER TABLE [ZONAS] DROP Constraint [PK__ZONAS__0BC6C43E]"
 
-        strSQLs(238) = "ALTER TABLE [dbo].[Clientes] ALTER COLUMN [Moeda] [smallint] NULL"
+        strSQLs(238) = "ALTER TABLE [dbo].[Clientes] ALTER COLUMN [Zona_Cliente] [smallint] NULL"
         ' A code that does not fit smallint, -32768 to 32767, makes this fail.
         strSQLs(239) = "ALTER TABLE [dbo].[ZONAS] ALTER COLUMN [Codigo] [smallint] Not NULL"
 

@@ -7,7 +7,10 @@
 -- are absent, the key types are the ones the program reads (varchar codes for TIPO_MOEDA and
 -- COND_PAGAMENTO, int/tinyint/bigint keys), and the primary keys carry the names the batch drops.
 -- Multibanco on the payment headers is present: the program reads it and the batch adds it only
--- when it is missing.
+-- when it is missing. The foreign keys the batch drops and re-adds, and the Entity table it
+-- refers to, are not created here: nothing else in the program reads them.
+-- Bit flags default to 0, and PaymentStatus/InvoiceStatus to 'N', because the code tests them
+-- without inserting them (PaymentStatus <> 'A').
 
 CREATE TABLE [dbo].[ABRVDOCS] (
     [Chave] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
@@ -318,7 +321,7 @@ CREATE TABLE [dbo].[CodExtCliDxfDraw] (
     [ShapePolylinesLinesCount] smallint NULL,
     [ShapeCirclesCount] smallint NULL,
     [ShapeArcsCount] smallint NULL,
-    [FileData] varchar(255) NULL,
+    [FileData] varchar(max) NULL,
     [IsActive] bit NULL DEFAULT 0,
     [IsDeleted] bit NULL DEFAULT 0,
     [CreatedAt] datetime NULL,
@@ -984,9 +987,9 @@ CREATE TABLE [dbo].[DOCFINAL_LN] (
     [QuantProduzido_2] int NULL,
     [QuantProduzir_3] int NULL,
     [QuantProduzido_3] int NULL,
-    [OFM_StockOut_IDs] varchar(255) NULL,
-    [OFM_StockIn] varchar(255) NULL,
-    [OFM_Garbage] varchar(255) NULL,
+    [OFM_StockOut_IDs] varchar(1024) NULL,
+    [OFM_StockIn] varchar(1024) NULL,
+    [OFM_Garbage] varchar(1024) NULL,
     [UniqueProductID] bigint NULL,
     [UniqueProductCode] varchar(30) NULL,
     [RIsencaoCode] varchar(4) NULL,
@@ -1346,9 +1349,9 @@ CREATE TABLE [dbo].[DOCUMENTO_LN] (
     [QuantProduzido_2] int NULL,
     [QuantProduzir_3] int NULL,
     [QuantProduzido_3] int NULL,
-    [OFM_StockOut_IDs] varchar(255) NULL,
-    [OFM_StockIn] varchar(255) NULL,
-    [OFM_Garbage] varchar(255) NULL,
+    [OFM_StockOut_IDs] varchar(1024) NULL,
+    [OFM_StockIn] varchar(1024) NULL,
+    [OFM_Garbage] varchar(1024) NULL,
     [UniqueProductID] bigint NULL,
     [UniqueProductCode] varchar(30) NULL,
     [RIsencaoCode] varchar(4) NULL,
@@ -1546,7 +1549,7 @@ CREATE TABLE [dbo].[DxfDraw] (
     [ShapePolylinesLinesCount] smallint NULL,
     [ShapeCirclesCount] smallint NULL,
     [ShapeArcsCount] smallint NULL,
-    [FileData] varchar(255) NULL,
+    [FileData] varchar(max) NULL,
     [IsActive] bit NULL DEFAULT 0,
     [IsDeleted] bit NULL DEFAULT 0,
     [CreatedAt] datetime NULL,
@@ -2157,7 +2160,7 @@ CREATE TABLE [dbo].[Modulos] (
     [Id] int NOT NULL PRIMARY KEY,
     [Modulo1E] bit NULL DEFAULT 0,
     [Descricao1E] varchar(300) NULL,
-    [Hash] varchar(255) NULL
+    [Hash] varchar(1024) NULL
 );
 GO
 
@@ -2916,7 +2919,7 @@ CREATE TABLE [dbo].[StockComBodyDetail] (
     [UnitOfMeasure] varchar(20) NULL,
     [ClosingStockQuantity] decimal(18,3) NULL,
     [ClosingStockValue] decimal(18,3) NULL,
-    [ClosingStockData] varchar(255) NULL,
+    [ClosingStockData] varchar(1024) NULL,
     [ClosingStockDataOperation] varchar(1024) NULL,
     [IsActive] bit NULL DEFAULT 0,
     [CreatedAt] datetime NULL,

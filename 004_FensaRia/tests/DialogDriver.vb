@@ -1,3 +1,7 @@
+' The exports' modal windows are found through Application.OpenForms, which every thread
+' shares, so tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Plays the user at the export's modal windows: a WinForms timer, running inside their message
 ''' loop, presses Save on the save dialog (accepting the folder and name the export proposes) and

@@ -68,21 +68,17 @@ public sealed partial class Engine
             case CreateViewStatement cv:
             {
                 string name = cv.SchemaObjectName.BaseIdentifier.Value;
-                if (cv is CreateOrAlterViewStatement) Exec1("DROP VIEW IF EXISTS " + Translator.Q(name));
                 Exec1("CREATE VIEW " + Translator.Q(name) + ViewColumns(cv.Columns) + " AS " + tr.Select(cv.SelectStatement));
-                _schema.Remove(name);
-                break;
-            }
-            case AlterViewStatement av:
-            {
-                string name = av.SchemaObjectName.BaseIdentifier.Value;
-                Exec1("DROP VIEW IF EXISTS " + Translator.Q(name));
-                Exec1("CREATE VIEW " + Translator.Q(name) + ViewColumns(av.Columns) + " AS " + tr.Select(av.SelectStatement));
-                _schema.Remove(name);
+                SaveViewCols(name, cv.Columns, tr.Elements);
                 break;
             }
             case DropViewStatement dv:
-                foreach (var o in dv.Objects) { Exec1($"DROP VIEW {(dv.IsIfExists ? "IF EXISTS " : "")}{Translator.Q(o.BaseIdentifier.Value)}"); _schema.Remove(o.BaseIdentifier.Value); }
+                foreach (var o in dv.Objects)
+                {
+                    Exec1($"DROP VIEW {(dv.IsIfExists ? "IF EXISTS " : "")}{Translator.Q(o.BaseIdentifier.Value)}");
+                    Params("DELETE FROM __columns WHERE tbl = $a", o.BaseIdentifier.Value);
+                    _schema.Remove(o.BaseIdentifier.Value);
+                }
                 break;
             case CreateTriggerStatement ctr:
             {
@@ -104,6 +100,13 @@ public sealed partial class Engine
     }
 
     static string Text(TSqlFragment f) => Translator.Text(f);
+
+    // The SQL Server types of a view's columns, as far as they are known.
+    void SaveViewCols(string name, IList<Identifier> names, List<(string name, SqlType type)> elems)
+    {
+        if (elems == null || elems.Any(e => e.type == null) || names.Count > 0 && names.Count != elems.Count) { Params("DELETE FROM __columns WHERE tbl = $a", name); _schema.Remove(name); return; }
+        SaveCols(name, elems.Select((e, i) => new Col { Name = names.Count > 0 ? names[i].Value : e.name, Type = e.type }).ToList());
+    }
 
     static string ViewColumns(IList<Identifier> cols) => cols.Count == 0 ? "" : " (" + string.Join(", ", cols.Select(c => Translator.Q(c.Value))) + ")";
 

@@ -84,9 +84,9 @@ public sealed partial class Engine : IDisposable
 
     // ---------- transactions ----------
 
-    public void BeginTran(string name)
+    public void BeginTran()
     {
-        if (InTran) { if (name != "") Run("SAVEPOINT " + Translator.Q(name)); return; }
+        if (InTran) throw new SqlError("The stand-in does not nest transactions.", 3902);
         Run("BEGIN IMMEDIATE");
         TranId = Interlocked.Increment(ref _tranCounter);
     }
@@ -99,22 +99,12 @@ public sealed partial class Engine : IDisposable
         return true;
     }
 
-    public bool Rollback(string name)
+    public bool Rollback()
     {
         if (!InTran) throw new SqlError("The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.", 3903);
-        if (name != "" && _savepoints.Contains(name)) { Run("ROLLBACK TO " + Translator.Q(name)); return false; }
         Run("ROLLBACK");
         TranId = 0;
-        _savepoints.Clear();
         return true;
-    }
-
-    readonly HashSet<string> _savepoints = new(StringComparer.OrdinalIgnoreCase);
-    public void Save(string name)
-    {
-        if (!InTran) BeginTran("");
-        Run("SAVEPOINT " + Translator.Q(name));
-        _savepoints.Add(name);
     }
 
     // ---------- schema ----------
@@ -311,15 +301,16 @@ public sealed partial class Engine : IDisposable
 
     static SqlError Map(SqliteException ex)
     {
-        string m = ex.Message;
+        string m = System.Text.RegularExpressions.Regex.Replace(ex.Message, @"^SQLite Error \d+: '(.*)'\.$", "$1", System.Text.RegularExpressions.RegexOptions.Singleline);
         if (m.Contains("UNIQUE constraint failed")) return new SqlError("Violation of PRIMARY KEY or UNIQUE KEY constraint. Cannot insert duplicate key. " + m, 2627, 14);
         if (m.Contains("NOT NULL constraint failed")) return new SqlError("Cannot insert the value NULL into column. " + m, 515);
         var name = System.Text.RegularExpressions.Regex.Match(m, @"no such (table|column): ""?([^""' ]+)");
         if (name.Success && name.Groups[1].Value == "table") return new SqlError($"Invalid object name '{name.Groups[2].Value.Replace("temp.tv_", "@")}'.", 208);
         if (name.Success) return new SqlError($"Invalid column name '{name.Groups[2].Value}'.", 207);
+        if (m.Contains("no such view")) return new SqlError("Cannot drop the view because it does not exist or you do not have permission. " + m, 3701, 11);
         if (m.Contains("already exists")) return new SqlError("There is already an object with that name in the database. " + m, 2714);
         if (m.Contains("duplicate column")) return new SqlError("Column names in each table must be unique. " + m, 2705);
-        return new SqlError(m, 50000);
+        return new SqlError(m, m.StartsWith("Divide by zero") ? 8134 : m.StartsWith("Conversion failed") ? 245 : 50000);
     }
 
     object Scalar(string sql, Translator tr)
@@ -391,32 +382,14 @@ public sealed partial class Engine : IDisposable
                 var branch = System.Convert.ToInt64(v) == 1 ? ifs.ThenStatement : ifs.ElseStatement;
                 return branch == null || Exec(branch);
             }
-            case WhileStatement ws:
-                for (int guard = 0; guard < 1_000_000; guard++)
-                {
-                    var t = new Translator(this);
-                    if (System.Convert.ToInt64(Scalar("SELECT CASE WHEN " + t.Bool(ws.Predicate) + " THEN 1 ELSE 0 END", t)) != 1) break;
-                    if (!Exec(ws.Statement)) return false;
-                }
-                return true;
             case BeginEndBlockStatement be:
                 foreach (var s in be.StatementList.Statements) if (!Exec(s)) return false;
                 return true;
             case PredicateSetStatement ps:
                 if ((ps.Options & SetOptions.NoCount) != 0) _noCount = ps.IsOn;
                 return true;
-            case SetCommandStatement or PrintStatement: return true;
+            case SetCommandStatement: return true;
             case ReturnStatement: return false;
-            case BeginTransactionStatement bt: BeginTran(bt.Name?.Identifier?.Value ?? ""); return true;
-            case CommitTransactionStatement: Commit(); return true;
-            case RollbackTransactionStatement rt: Rollback(rt.Name?.Identifier?.Value ?? ""); return true;
-            case ExecuteStatement ex when ex.ExecuteSpecification.ExecutableEntity is ExecutableProcedureReference pr:
-            {
-                var args = pr.Parameters.Select(p => new Var { Name = p.Variable?.Name ?? "", Value = Scalar("SELECT " + tr.Expr(p.ParameterValue), tr) }).ToList();
-                Rpc(0, pr.ProcedureReference.ProcedureReference.Name.BaseIdentifier.Value, args, new List<Var>(), _out);
-                return true;
-            }
-            case TruncateTableStatement tt: NonQuery("DELETE FROM " + tr.TableName(tt.TableName), tr); return true;
         }
         ExecDdl(st, tr);
         Done(0, null);

@@ -18,7 +18,8 @@ public static class Functions
         void F(string name, Func<object[], object> f, bool det = true) => c.CreateFunction<object>(name, a => f(a) ?? DBNull.Value, det);
         F("like", a => Null(a[0], a[1]) ? null : Like((string)Str(a[0]), Str(a[1]), a.Length > 2 ? Str(a[2]) : null) ? 1L : 0L);
         F("tsql_add", a => Add(a[0], a[1]));
-        F("tsql_div", a => Null(a[0], a[1]) ? null : Num(a[1]) == 0 ? throw new SqliteException("Divide by zero error encountered.", 1) : Num(a[0]) / Num(a[1]));
+        F("tsql_div", a => Null(a[0], a[1]) ? null : Num(a[1]) == 0 ? throw new SqliteException("Divide by zero error encountered.", 1)
+            : Num(a[2]) == 1 && a[0] is long x && a[1] is long y ? x / y : Num(a[0]) / Num(a[1]));
         F("tsql_convert", a => ConvertTo((string)a[0], a[1], a[2] is DBNull ? -1 : Convert.ToInt32(a[2]), (string)a[3]));
         F("tsql_getdate", a => Tds.DateText(DateTime.Now), false);
         F("tsql_getutcdate", a => Tds.DateText(DateTime.UtcNow), false);

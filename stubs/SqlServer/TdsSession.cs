@@ -200,29 +200,18 @@ public sealed class TdsSession
         {
             switch (req)
             {
-                case 5: // begin
-                    r.Byte();
-                    _engine.BeginTran(r.End ? "" : r.Chars(r.Byte() / 2));
+                case 5: // begin (isolation level and name are not used)
+                    _engine.BeginTran();
                     _out.EnvChangeBytes(8, BitConverter.GetBytes(_engine.TranId), Array.Empty<byte>());
                     break;
                 case 7: // commit
                 case 8: // rollback
                 {
-                    string name = r.End ? "" : r.Chars(r.Byte() / 2);
                     long old = _engine.TranId;
-                    bool again = !r.End && (r.Byte() & 1) != 0;
-                    bool ended = req == 7 ? _engine.Commit() : _engine.Rollback(name);
-                    if (ended) _out.EnvChangeBytes((byte)(req == 7 ? 9 : 10), Array.Empty<byte>(), BitConverter.GetBytes(old));
-                    if (again)
-                    {
-                        _engine.BeginTran("");
-                        _out.EnvChangeBytes(8, BitConverter.GetBytes(_engine.TranId), Array.Empty<byte>());
-                    }
+                    if (req == 7) _engine.Commit(); else _engine.Rollback();
+                    _out.EnvChangeBytes((byte)(req == 7 ? 9 : 10), Array.Empty<byte>(), BitConverter.GetBytes(old));
                     break;
                 }
-                case 9: // save
-                    _engine.Save(r.Chars(r.Byte() / 2));
-                    break;
                 default:
                     throw new SqlError($"unsupported transaction manager request {req}");
             }

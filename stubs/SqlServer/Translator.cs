@@ -333,11 +333,8 @@ public sealed class Translator
             case BinaryExpressionType.Subtract: return l + " - " + r;
             case BinaryExpressionType.Multiply: return l + " * " + r;
             case BinaryExpressionType.Divide:
-            {
-                var lt = TypeOf(b.FirstExpression); var rt = TypeOf(b.SecondExpression);
-                if (lt?.IsInteger == true && rt?.IsInteger == true) return l + " / " + r;
-                return $"tsql_div({l}, {r})";
-            }
+                // integer division only when both sides are integer types (whole decimals are stored as integers)
+                return $"tsql_div({l}, {r}, {(TypeOf(b.FirstExpression)?.IsInteger == true && TypeOf(b.SecondExpression)?.IsInteger == true ? 1 : 0)})";
             case BinaryExpressionType.Modulo: return l + " % " + r;
             case BinaryExpressionType.BitwiseAnd: return l + " & " + r;
             case BinaryExpressionType.BitwiseOr: return l + " | " + r;
@@ -445,7 +442,9 @@ public sealed class Translator
     }
 
     // A comparison; a date column compared with a text literal compares as dates.
-    string Compare(ScalarExpression a, string op, ScalarExpression b) => DateSide(b, a) + " " + op + " " + DateSide(a, b);
+    // Text compares case-insensitively and ignores trailing spaces, as SQL Server's default collation.
+    string Compare(ScalarExpression a, string op, ScalarExpression b) => DateSide(b, a) + " " + op + " " + DateSide(a, b)
+        + (TypeOf(a)?.IsString == true || TypeOf(b)?.IsString == true ? " COLLATE NOCASE" : "");
 
     string DateSide(ScalarExpression other, ScalarExpression e)
     {

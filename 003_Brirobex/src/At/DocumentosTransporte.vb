@@ -35,7 +35,7 @@ Namespace At
         ' time a client is created.
         Porta = Funcoes_Partilhadas.Verifica_Server_AT()
 
-        Me.Url = "https://servicos.portaldasfinancas.gov.pt:" & Porta & "/sgdtws/documentosTransporte"
+        Me.Url = My.Settings.AT_DocumentosTransporteServer & ":" & Porta & "/sgdtws/documentosTransporte"
 
         securityHeaderField = New SecurityHeader(AtUsername, AtPassword)
 

@@ -563,7 +563,7 @@ Namespace Model
         ''' It returns False when the entity is deleted, the existence check fails, the load state
         ''' and the existence check disagree, or an exception is caught and logged.
         ''' </summary>
-        Public Function Save(Optional ByVal writeFieldNames As String() = Nothing) As Object
+        Public Function Save(ByVal ParamArray writeFieldNames As String()) As Object
             Try
                 Init()
                 Dim success As Boolean
@@ -602,7 +602,7 @@ Namespace Model
                 Dim colNames As List(Of String) = Nothing
                 Dim paramColNames As List(Of String) = Nothing
 
-                If IsNothing(writeFieldNames) Then
+                If IsNothing(writeFieldNames) OrElse writeFieldNames.Length = 0 Then
                     ' Here colNames is _tableFieldNames itself, so the Remove below changes that
                     ' list. Init rebuilds it on the next call.
                     colNames = _tableFieldNames

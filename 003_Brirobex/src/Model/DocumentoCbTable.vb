@@ -219,7 +219,11 @@ Partial Public Class DocumentoCbTable
     Public Property CodFR As String
     Public Property Export_FR As Boolean?
     Public Property Extenso As String
-
+    Public Property BLOQUEIA_EXPORTACOES As Boolean?
+    Public Property Data_Inicio As Date?
+    Public Property InEditUser As String
+    Public Property InEditDev As String
+    Public Property InEditDateTime As Date?
 #End Region
 
 #Region "Constructors"

@@ -456,6 +456,33 @@ Namespace My
             End Set
         End Property
 
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("pool.ntp.org;time.google.com;time.windows.com")>  _
+        Public ReadOnly Property NtpServers() As String
+            Get
+                Return CType(Me("NtpServers"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://servicos.portaldasfinancas.gov.pt:422/SeriesWSService")>  _
+        Public ReadOnly Property AT_SeriesWSServiceUrl() As String
+            Get
+                Return CType(Me("AT_SeriesWSServiceUrl"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://servicos.portaldasfinancas.gov.pt")>  _
+        Public ReadOnly Property AT_DocumentosTransporteServer() As String
+            Get
+                Return CType(Me("AT_DocumentosTransporteServer"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
