@@ -611,7 +611,9 @@ CREATE TABLE [dbo].[CONFIGURACOES] (
     [HasDownPayments] bit NULL DEFAULT 0,
     [HasExternalCodes] bit NULL DEFAULT 0,
     [HasGroupedExternalCodes] bit NULL DEFAULT 0,
-    [HasInvoiceReceipt] bit NULL DEFAULT 0
+    [HasInvoiceReceipt] bit NULL DEFAULT 0,
+    [ATComSeriesUsr] varchar(50) NULL,
+    [ATComSeriesPwd] varchar(50) NULL
 );
 GO
 
@@ -2386,7 +2388,8 @@ CREATE TABLE [dbo].[PAGAMENTO_AUTO_FORN_CB] (
     [PaymentStatusDate] datetime NULL,
     [PaymentStatusReason] varchar(255) NULL,
     [PaymentStatusSource] char(1) NULL,
-    [PaymentStatusSourceID] varchar(50) NULL
+    [PaymentStatusSourceID] varchar(50) NULL,
+    [ATCUD] varchar(100) NULL
 );
 GO
 
@@ -2409,7 +2412,8 @@ GO
 CREATE TABLE [dbo].[PAISES] (
     [Bandeira] varchar(250) NULL,
     [Nome] varchar(30) NOT NULL PRIMARY KEY,
-    [ISO] varchar(2) NULL
+    [ISO] varchar(2) NULL,
+    [Abrv] varchar(10) NULL
 );
 GO
 
@@ -2436,7 +2440,7 @@ CREATE TABLE [dbo].[PERFIL_VD_DOCUMENTO] (
 GO
 
 CREATE TABLE [dbo].[Piece] (
-    [ID_Piece] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ID_Piece] int NOT NULL PRIMARY KEY,
     [Id_SheetInfo] int NULL,
     [Num] int NULL,
     [TopX] int NULL,
@@ -2450,7 +2454,8 @@ CREATE TABLE [dbo].[Piece] (
 GO
 
 CREATE TABLE [dbo].[PRGPWDS] (
-    [Codigo] varchar(50) NOT NULL PRIMARY KEY
+    [Codigo] varchar(50) NOT NULL PRIMARY KEY,
+    [Password] varchar(128) NULL
 );
 GO
 
@@ -2822,6 +2827,22 @@ CREATE TABLE [dbo].[SerialDocType] (
     [UpdatedBy] varchar(32) NULL,
     [DeletedAt] datetime NULL,
     [DeletedBy] varchar(32) NULL
+);
+GO
+
+CREATE TABLE [dbo].[SeriesAT] (
+    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Serie] varchar(35) NULL,
+    [TipoSerie] varchar(1) NULL,
+    [ClasseDoc] varchar(2) NULL,
+    [TipoDoc] varchar(2) NULL,
+    [NumInicialSeq] bigint NULL,
+    [DataInicioPrevUtiliz] datetime NULL,
+    [CodValidacaoSerie] varchar(35) NULL,
+    [DataRegisto] datetime NULL,
+    [Estado] varchar(1) NULL,
+    [NifComunicou] varchar(20) NULL,
+    [UpdatedAt] datetime NULL
 );
 GO
 

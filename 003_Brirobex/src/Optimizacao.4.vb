@@ -177,7 +177,7 @@ Partial Class Optimizacao
         If curentSheet <= 0 Then Exit Sub
         curentSheet -= 1
 
-        Draw(draw_Dll.infoSheet.Item(draw_Dll.indexListaDeChapas.Item(curentSheet)))
+        Draw(draw_Dll.infoSheet(draw_Dll.indexListaDeChapas(curentSheet)))
 
         ' Shows a one-based position, e.g. curentSheet 2 of 5 sheets gives "3/5".
         lblChapa.Text = (curentSheet + 1).ToString & "/" & txtTotalChapas.Text
@@ -193,7 +193,7 @@ Partial Class Optimizacao
 
         curentSheet += 1
 
-        Draw(draw_Dll.infoSheet.Item(draw_Dll.indexListaDeChapas.Item(curentSheet)))
+        Draw(draw_Dll.infoSheet(draw_Dll.indexListaDeChapas(curentSheet)))
 
         lblChapa.Text = (curentSheet + 1).ToString & "/" & txtTotalChapas.Text
         Chapa_Actual = Chapa_Actual + 1

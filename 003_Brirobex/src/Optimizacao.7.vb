@@ -16,7 +16,7 @@ Partial Friend Class Optimizacao
     ''' computes the average yield, orders the sheets longest first, and marks each order line's
     ''' pieces. It warns when fewer panes were placed than requested.
     ''' </summary>
-    Private Sub Optimization2DX1_OnFinish()
+    Private Sub Optimization2DX1_OnFinish() Handles Optimization2DX1.OnFinish
 
         Dim Largura_Util As Long
         Dim Altura_Util As Long
@@ -361,7 +361,7 @@ Partial Friend Class Optimizacao
         End If
     End Sub
 
-    Private Sub Optimization2DX1_OnProgress()
+    Private Sub Optimization2DX1_OnProgress() Handles Optimization2DX1.OnProgress
         iteration = iteration + 1
         ' Capping at 100 keeps Value within the bar's range during long runs.
         If tsPrgBar1.Value < 100 Then tsPrgBar1.Value += 1
@@ -374,6 +374,6 @@ Partial Friend Class Optimizacao
 
 #End Region
 
-    Public WithEvents Optimization2DX1 As optimal2dx.Optimization2DX
+    Public WithEvents Optimization2DX1 As New optimal2dx.Optimization2DX
 
 End Class

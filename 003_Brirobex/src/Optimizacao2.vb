@@ -124,8 +124,8 @@ Partial Class Optimizacao
     ' Number of Sheets to Optimize
     Dim NChapas As Integer = 0
 
-    Public LinhasVidros(1) As Total_Vidros          'CONTEM A INFO DOS VIDROS NA CHAPA
-    Dim InfoLinhasVidros(1) As InfoTotal_Vidros     'CONTEM A INFO DE TIPO,SIZE E VARIAS INFOS CONTANDO OS RETALHOS
+    Public LinhasVidros(1) As fmOptiview.Total_Vidros          'CONTEM A INFO DOS VIDROS NA CHAPA
+    Dim InfoLinhasVidros(1) As fmOptiview.InfoTotal_Vidros     'CONTEM A INFO DE TIPO,SIZE E VARIAS INFOS CONTANDO OS RETALHOS
     Public TChapas_Descontadas(1) As Chapas_Descontadas
     Dim msg As String = String.Empty
     Dim ParamName As String = String.Empty

@@ -27,7 +27,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
 
         Dim textObj As TextObject
 
-        If _formMode = FormModeEnum.Edit Then
+        If _formMode = FormModeEnum.Master Then
             If Not IsNothing(DgvPagamentos.CurrentRow) Then
 
                 ' This only warns. Printing goes on, and the "DOCUMENTO ANULADO" stamp is set

@@ -17,8 +17,8 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
     ' ENVIAR EMAIL
     '----------------------------------------------------------------------------------------------
     Private Sub _Envia_Pagamento_Email()
-        ' Sending only happens in Browse mode. Other modes return without any message.
-        If _formMode <> FormModeEnum.Browse Then
+        ' Sending only happens in Master mode (the payment list). Other modes return without any message.
+        If _formMode <> FormModeEnum.Master Then
             Return
         End If
 

@@ -504,16 +504,16 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                                 ' The total, VAT and net are rounded to 3 decimals at every
                                 ' step, so rounding builds up across the lines. While the
                                 ' running total is still zero, VAT and net are reset to zero.
-                                valorProcessoTot = Math.Round(valorProcessoTot + pagamentoLn.VPago, 3, MidpointRounding.AwayFromZero)
+                                valorProcessoTot = Math.Round(valorProcessoTot + CDec(pagamentoLn.VPago), 3, MidpointRounding.AwayFromZero)
 
                                 If valorProcessoTot = 0 Then
                                     valorProcessoVat = 0
                                     valorProcessoLiq = 0
                                 Else
                                     'New 29-11-2022
-                                    valorProcessoVat = Math.Round(valorProcessoVat + pagamentoLn.VPago * vIva / vTot, 3, MidpointRounding.AwayFromZero)
+                                    valorProcessoVat = Math.Round(valorProcessoVat + CDec(pagamentoLn.VPago) * vIva / vTot, 3, MidpointRounding.AwayFromZero)
 
-                                    valorProcessoLiq = Math.Round(valorProcessoLiq + pagamentoLn.VPago * vLiq / vTot, 3, MidpointRounding.AwayFromZero)
+                                    valorProcessoLiq = Math.Round(valorProcessoLiq + CDec(pagamentoLn.VPago) * vLiq / vTot, 3, MidpointRounding.AwayFromZero)
                                 End If
                                 'Se o valor de ajuste for negativo colocar a zero, pois provavelmente devido a arredondamentos ficou essa sobra
                                 If valorProcessoVat < 0 Then

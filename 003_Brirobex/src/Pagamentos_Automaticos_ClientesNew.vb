@@ -12,13 +12,6 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
     Inherits DevComponents.DotNetBar.Office2007Form
 
 #Region "Constants"
-    ''' <summary>
-    ''' The form starts in Master, because _formMode is initialised to it.
-    ''' </summary>
-    Private Enum FormModeEnum
-        Master = 0
-        Detail = 1
-    End Enum
 #End Region
 
 #Region "Members"

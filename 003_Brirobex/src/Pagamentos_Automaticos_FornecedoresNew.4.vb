@@ -187,7 +187,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
             documentoCb.PagoPor = Nothing
             ' Math.Abs adds back the paid and discount amounts whatever sign they were stored
             ' with. For example, a pending 0, paid -80 and discount 20 give a new pending of 100.
-            documentoCb.VPendente = documentoCb.VPendente + Math.Abs(pagamentoAutoLn.VPago) + Math.Abs(pagamentoAutoLn.VDesconto)
+            documentoCb.VPendente = documentoCb.VPendente + Math.Abs(CDec(pagamentoAutoLn.VPago)) + Math.Abs(CDec(pagamentoAutoLn.VDesconto))
             documentoCb.Liquidado = False
             ' UPDATE CB TABLE
             Dim updateCb = documentoCb.Save(New String() {"CodPagamento", "DataPago", "PagoPor", "VPendente", "Liquidado"})

@@ -19,8 +19,8 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
 #Region "Print"
     Private Sub PrintFormDetailData(ByVal logo As Boolean)
 
-        ' Only a payment that is open for modification can be printed.
-        If _formMode <> FormModeEnum.Modify Then Exit Sub
+        ' Only the payment selected in the list (Master mode) can be printed.
+        If _formMode <> FormModeEnum.Master Then Exit Sub
 
         If Not IsNothing(DgvPagamentos.CurrentRow) Then
             ' A void payment ('A') only triggers a warning here; printing goes on, and the void

@@ -12,14 +12,14 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
 #Region "Funções e Rotinas"
 
     ''' <summary>
-    ''' Emails the selected payment as a PDF. It runs only in consultation mode, needs a selected
+    ''' Emails the selected payment as a PDF. It runs only in Master mode (the list), needs a selected
     ''' row and stops for cancelled payments. It exports to the temp folder, lets the user confirm
     ''' the addresses, then sends one message per address.
     ''' </summary>
     Private Sub _Envia_Pagamento_Email()
 
         'Verifica Modo do Form
-        If _formMode <> FormModeEnum.ConsultaMode Then Exit Sub
+        If _formMode <> FormModeEnum.Master Then Exit Sub
 
         ' With no selected row there is nothing to read, so the method leaves quietly.
         If IsNothing(DgvPagamentos.CurrentRow) Then Exit Sub

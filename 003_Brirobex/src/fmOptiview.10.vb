@@ -125,18 +125,18 @@ Partial Public Class fmOptiview
 
             ' Lpedidos is indexed by the piece's external ID, so every placed piece must have an
             ' entry there. Margins and sizes are converted to pixels and rounded to Integer.
-            Cod_Forma = CInt(Lpedidos.Item(Searching_sn_file).CodForma)
-            MrgT = CInt(Lpedidos.Item(Searching_sn_file).MrgT * ratio)
-            MrgB = CInt(Lpedidos.Item(Searching_sn_file).MrgB * ratio)
-            MrgE = CInt(Lpedidos.Item(Searching_sn_file).MrgE * ratio)
-            MrgD = CInt(Lpedidos.Item(Searching_sn_file).MrgD * ratio)
-            Raio = CInt(Lpedidos.Item(Searching_sn_file).Raio * ratio)
-            Diametro = CInt(Lpedidos.Item(Searching_sn_file).Diametro * ratio)
-            Ang_Entrada = CInt(Lpedidos.Item(Searching_sn_file).AnguloEntrada * ratio)
-            Ang_Saida = CInt(Lpedidos.Item(Searching_sn_file).AnguloSaida * ratio)
-            Altura_E = CInt(Lpedidos.Item(Searching_sn_file).AlturaEsq * ratio)
-            Altura_D = CInt(Lpedidos.Item(Searching_sn_file).AlturaDir * ratio)
-            Base_F = CInt(Lpedidos.Item(Searching_sn_file).Base * ratio)
+            Cod_Forma = CInt(Lpedidos(Searching_sn_file).CodForma)
+            MrgT = CInt(Lpedidos(Searching_sn_file).MrgT * ratio)
+            MrgB = CInt(Lpedidos(Searching_sn_file).MrgB * ratio)
+            MrgE = CInt(Lpedidos(Searching_sn_file).MrgE * ratio)
+            MrgD = CInt(Lpedidos(Searching_sn_file).MrgD * ratio)
+            Raio = CInt(Lpedidos(Searching_sn_file).Raio * ratio)
+            Diametro = CInt(Lpedidos(Searching_sn_file).Diametro * ratio)
+            Ang_Entrada = CInt(Lpedidos(Searching_sn_file).AnguloEntrada * ratio)
+            Ang_Saida = CInt(Lpedidos(Searching_sn_file).AnguloSaida * ratio)
+            Altura_E = CInt(Lpedidos(Searching_sn_file).AlturaEsq * ratio)
+            Altura_D = CInt(Lpedidos(Searching_sn_file).AlturaDir * ratio)
+            Base_F = CInt(Lpedidos(Searching_sn_file).Base * ratio)
 
 
             '------------pOSIÇÃO DA PEÇA-------------------------------------
@@ -199,7 +199,7 @@ Partial Public Class fmOptiview
                 Obra = CInt(Sheet.getSheetIndex)
                 ' InfoLinhasVidros is indexed by sheet index and then by piece position i. Its
                 ' lists must follow the same order as Sheet.getUsed.
-                Dim Qtd As String = InfoLinhasVidros.Item(Obra).ActualTotal.Item(i).ToString()
+                Dim Qtd As String = InfoLinhasVidros(Obra).ActualTotal(i).ToString()
                 text_size = Sheet_g.MeasureString(Qtd, Font1)
                 Sheet_g.DrawString(Qtd, Font1, Brushes.DarkBlue, CSng(tx), CSng(by - text_size.Height))
             End If
@@ -207,7 +207,7 @@ Partial Public Class fmOptiview
                 Dim Font1 As New Font("Arial", 12.0!, FontStyle.Bold)
                 Dim Obra As Integer
                 Obra = CInt(Sheet.getSheetIndex)
-                Dim Fim_Ped1 As String = InfoLinhasVidros.Item(Obra).InicioFim.Item(i).ToString()
+                Dim Fim_Ped1 As String = InfoLinhasVidros(Obra).InicioFim(i).ToString()
                 ' The "+" mark is drawn at 22 pt in the bottom-right corner. Any other mark is
                 ' drawn at 30 pt and centred vertically on the bottom edge.
                 If String.Compare(Fim_Ped1, "+", False) = 0 Then
@@ -277,8 +277,8 @@ Partial Public Class fmOptiview
                 ' Each shaped pane uses two File_Linhas_Dat slots: one holding twice the radius as
                 ' P_X and P_Y, then one with P_Molde = 1. The array needs room for two entries per
                 ' shaped pane on the sheet.
-                File_Linhas_Dat(x_v).P_X = Lpedidos.Item(Searching_sn_file).Raio * 2
-                File_Linhas_Dat(x_v).P_Y = Lpedidos.Item(Searching_sn_file).Raio * 2
+                File_Linhas_Dat(x_v).P_X = Lpedidos(Searching_sn_file).Raio * 2
+                File_Linhas_Dat(x_v).P_Y = Lpedidos(Searching_sn_file).Raio * 2
                 x_v += 1
                 File_Linhas_Dat(x_v).P_Molde = 1
                 x_v += 1
@@ -295,17 +295,17 @@ Partial Public Class fmOptiview
                     End If
                 Next
 
-                Dim MrgT_Orig As Double = Lpedidos.Item(Searching_sn_file).MrgT
-                Dim MrgB_Orig As Double = Lpedidos.Item(Searching_sn_file).MrgB
-                Dim MrgE_Orig As Double = Lpedidos.Item(Searching_sn_file).MrgE
-                Dim MrgD_Orig As Double = Lpedidos.Item(Searching_sn_file).MrgD
-                Dim Raio_Orig As Double = Lpedidos.Item(Searching_sn_file).Raio
-                Dim Diametro_Orig As Double = Lpedidos.Item(Searching_sn_file).Diametro
-                Dim Ang_Entrada_Orig As Double = Lpedidos.Item(Searching_sn_file).AnguloEntrada
-                Dim Ang_Saida_Orig As Double = Lpedidos.Item(Searching_sn_file).AnguloSaida
-                Dim Altura_E_Orig As Double = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                Dim Altura_D_Orig As Double = Lpedidos.Item(Searching_sn_file).AlturaDir
-                Dim Base_F_Orig As Double = Lpedidos.Item(Searching_sn_file).Base
+                Dim MrgT_Orig As Double = Lpedidos(Searching_sn_file).MrgT
+                Dim MrgB_Orig As Double = Lpedidos(Searching_sn_file).MrgB
+                Dim MrgE_Orig As Double = Lpedidos(Searching_sn_file).MrgE
+                Dim MrgD_Orig As Double = Lpedidos(Searching_sn_file).MrgD
+                Dim Raio_Orig As Double = Lpedidos(Searching_sn_file).Raio
+                Dim Diametro_Orig As Double = Lpedidos(Searching_sn_file).Diametro
+                Dim Ang_Entrada_Orig As Double = Lpedidos(Searching_sn_file).AnguloEntrada
+                Dim Ang_Saida_Orig As Double = Lpedidos(Searching_sn_file).AnguloSaida
+                Dim Altura_E_Orig As Double = Lpedidos(Searching_sn_file).AlturaEsq
+                Dim Altura_D_Orig As Double = Lpedidos(Searching_sn_file).AlturaDir
+                Dim Base_F_Orig As Double = Lpedidos(Searching_sn_file).Base
 
                 ' The branch is chosen by the value read from GridFormaLinha, not by Cod_Forma
                 ' itself.
@@ -314,8 +314,8 @@ Partial Public Class fmOptiview
                     Case = 1 'Circulo
                         ww = Diametro
                         wh = Diametro
-                        Dim Altura_E_O As Double = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Base_F_O As Double = Lpedidos.Item(Searching_sn_file).Base
+                        Dim Altura_E_O As Double = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Base_F_O As Double = Lpedidos(Searching_sn_file).Base
 
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -345,8 +345,8 @@ Partial Public Class fmOptiview
 
                         ww = Diametro
                         wh = Diametro
-                        Dim Altura_E_O As Double = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Base_F_O As Double = Lpedidos.Item(Searching_sn_file).Base
+                        Dim Altura_E_O As Double = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Base_F_O As Double = Lpedidos(Searching_sn_file).Base
 
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -370,8 +370,8 @@ Partial Public Class fmOptiview
 
                         ww = Diametro
                         wh = Diametro
-                        Dim Altura_E_O As Double = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Base_F_O As Double = Lpedidos.Item(Searching_sn_file).Base
+                        Dim Altura_E_O As Double = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Base_F_O As Double = Lpedidos(Searching_sn_file).Base
 
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -396,8 +396,8 @@ Partial Public Class fmOptiview
 
                         ww = Diametro
                         wh = Diametro
-                        Dim Altura_E_O As Double = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Base_F_O As Double = Lpedidos.Item(Searching_sn_file).Base
+                        Dim Altura_E_O As Double = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Base_F_O As Double = Lpedidos(Searching_sn_file).Base
 
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -420,8 +420,8 @@ Partial Public Class fmOptiview
 
 
                     Case = 5 'Triangulo 
-                        Dim Altura_E_O As Double = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Base_F_O As Double = Lpedidos.Item(Searching_sn_file).Base
+                        Dim Altura_E_O As Double = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Base_F_O As Double = Lpedidos(Searching_sn_file).Base
 
                         tx = CInt(6000 * ratio - objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -461,8 +461,8 @@ Partial Public Class fmOptiview
 
                     Case = 6
 
-                        Dim Altura_E_O As Double = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Base_F_O As Double = Lpedidos.Item(Searching_sn_file).Base
+                        Dim Altura_E_O As Double = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Base_F_O As Double = Lpedidos(Searching_sn_file).Base
 
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -492,8 +492,8 @@ Partial Public Class fmOptiview
 
                     Case = 7 'TRAPÉZIO
 
-                        Dim Diametro_O As Double = Lpedidos.Item(Searching_sn_file).Diametro
-                        Dim Base_F_O As Double = Lpedidos.Item(Searching_sn_file).Base
+                        Dim Diametro_O As Double = Lpedidos(Searching_sn_file).Diametro
+                        Dim Base_F_O As Double = Lpedidos(Searching_sn_file).Base
 
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -531,11 +531,11 @@ Partial Public Class fmOptiview
                         End If
                     Case = 11, 12
 
-                        Dim Esq As Double = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Dir As Double = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Esq_O As Double = Lpedidos.Item(Searching_sn_file).Base
-                        Dim Dir_O As Double = Lpedidos.Item(Searching_sn_file).Base
-                        Dim Raio_O As Double = Lpedidos.Item(Searching_sn_file).Raio
+                        Dim Esq As Double = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Dir As Double = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Esq_O As Double = Lpedidos(Searching_sn_file).Base
+                        Dim Dir_O As Double = Lpedidos(Searching_sn_file).Base
+                        Dim Raio_O As Double = Lpedidos(Searching_sn_file).Raio
 
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -598,11 +598,11 @@ Partial Public Class fmOptiview
                     Case = 13, 15
 
 
-                        Dim Esq As Double = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Dir As Double = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Dir_O As Double = Lpedidos.Item(Searching_sn_file).Base
-                        Dim Esq_O As Double = Lpedidos.Item(Searching_sn_file).Base
-                        Dim Raio_O As Double = Lpedidos.Item(Searching_sn_file).Raio
+                        Dim Esq As Double = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Dir As Double = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Dir_O As Double = Lpedidos(Searching_sn_file).Base
+                        Dim Esq_O As Double = Lpedidos(Searching_sn_file).Base
+                        Dim Raio_O As Double = Lpedidos(Searching_sn_file).Raio
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
                         bx = CInt(objPiece.getBx + bYClip)
@@ -664,23 +664,23 @@ Partial Public Class fmOptiview
                         Dim Diametro_O As Double
 
 
-                        Largura_Esq1 = Lpedidos.Item(Searching_sn_file).Base - Lpedidos.Item(Searching_sn_file).MrgE - Lpedidos.Item(Searching_sn_file).MrgD
-                        Largura_Dir1 = Lpedidos.Item(Searching_sn_file).Base - Lpedidos.Item(Searching_sn_file).MrgE - Lpedidos.Item(Searching_sn_file).MrgD
-                        Raio_O = Lpedidos.Item(Searching_sn_file).Raio
-                        Diametro_O = Lpedidos.Item(Searching_sn_file).Diametro
+                        Largura_Esq1 = Lpedidos(Searching_sn_file).Base - Lpedidos(Searching_sn_file).MrgE - Lpedidos(Searching_sn_file).MrgD
+                        Largura_Dir1 = Lpedidos(Searching_sn_file).Base - Lpedidos(Searching_sn_file).MrgE - Lpedidos(Searching_sn_file).MrgD
+                        Raio_O = Lpedidos(Searching_sn_file).Raio
+                        Diametro_O = Lpedidos(Searching_sn_file).Diametro
                         ' Largura_Esq holds the larger of the two side heights and Largura_Dir the
                         ' smaller. The arc geometry below is computed from that order.
-                        If (Lpedidos.Item(Searching_sn_file).AlturaEsq > Lpedidos.Item(Searching_sn_file).AlturaDir) Then
-                            Largura_Esq = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                            Largura_Dir = Lpedidos.Item(Searching_sn_file).AlturaDir
+                        If (Lpedidos(Searching_sn_file).AlturaEsq > Lpedidos(Searching_sn_file).AlturaDir) Then
+                            Largura_Esq = Lpedidos(Searching_sn_file).AlturaEsq
+                            Largura_Dir = Lpedidos(Searching_sn_file).AlturaDir
                         Else
-                            Largura_Esq = Lpedidos.Item(Searching_sn_file).AlturaDir
-                            Largura_Dir = Lpedidos.Item(Searching_sn_file).AlturaEsq
+                            Largura_Esq = Lpedidos(Searching_sn_file).AlturaDir
+                            Largura_Dir = Lpedidos(Searching_sn_file).AlturaEsq
                         End If
-                        If Lpedidos.Item(Searching_sn_file).AlturaEsq > Lpedidos.Item(Searching_sn_file).AlturaDir Then
-                            MrgT = CInt(Lpedidos.Item(Searching_sn_file).Altura - Largura_Esq)
+                        If Lpedidos(Searching_sn_file).AlturaEsq > Lpedidos(Searching_sn_file).AlturaDir Then
+                            MrgT = CInt(Lpedidos(Searching_sn_file).Altura - Largura_Esq)
                         Else
-                            MrgT = CInt(Lpedidos.Item(Searching_sn_file).Altura - Largura_Dir)
+                            MrgT = CInt(Lpedidos(Searching_sn_file).Altura - Largura_Dir)
                         End If
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -738,7 +738,7 @@ Partial Public Class fmOptiview
 
                         ' The side with the greater height decides which way the arc sweeps. Each
                         ' side then has its own ordered and turned placement.
-                        If Lpedidos.Item(Searching_sn_file).AlturaEsq > Lpedidos.Item(Searching_sn_file).AlturaDir Then
+                        If Lpedidos(Searching_sn_file).AlturaEsq > Lpedidos(Searching_sn_file).AlturaDir Then
                             'Primeira largura
                             If (Largura_Esq1 = WWc) And (Largura_Esq + MrgT_Orig = WHc) Then
                                 Dim rect1t As Rectangle = New Rectangle(CInt(wx - Raio - Mao2t), CInt(wy + MrgE_Orig * ratio + MrgD_Orig * ratio - Mao1t + 1), Raio * 2, Raio * 2)
@@ -752,7 +752,7 @@ Partial Public Class fmOptiview
                                 Sheet_g.DrawArc(Pens.Red, rect1t, Angulo_Inicial1t, Angulo_final1t)
                             End If
                         Else
-                            If Largura_Esq1 + Lpedidos.Item(Searching_sn_file).MrgE + Lpedidos.Item(Searching_sn_file).MrgD = WWc And (Largura_Esq + MrgT_Orig = WHc) Then
+                            If Largura_Esq1 + Lpedidos(Searching_sn_file).MrgE + Lpedidos(Searching_sn_file).MrgD = WWc And (Largura_Esq + MrgT_Orig = WHc) Then
                                 Dim rect1t As Rectangle = New Rectangle(CInt(wx - Raio + Mao2t + ww + (MrgE_Orig * ratio + MrgD_Orig * ratio) / 2), CInt(wy + MrgT_Orig * ratio - Mao1t), CInt(-(MrgE_Orig * ratio) - MrgD_Orig * ratio + (Raio * 2)), Raio * 2)
                                 Dim Angulo_Inicial1t As Single = CSng(180 + (Angulo2 * 180 / Math.PI))
                                 Dim Angulo_final1t As Single = CSng(-(((Angulo2 - Angulo1) * 180) / Math.PI))
@@ -767,8 +767,8 @@ Partial Public Class fmOptiview
 
                     Case = 19
 
-                        Dim Largura_O As Double = Lpedidos.Item(Searching_sn_file).Base
-                        Dim Altura_O As Double = Lpedidos.Item(Searching_sn_file).Altura
+                        Dim Largura_O As Double = Lpedidos(Searching_sn_file).Base
+                        Dim Altura_O As Double = Lpedidos(Searching_sn_file).Altura
 
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -798,8 +798,8 @@ Partial Public Class fmOptiview
                         End If
                     Case = 25
 
-                        Dim Largura_O As Double = Lpedidos.Item(Searching_sn_file).Base
-                        Dim Altura_O As Double = Lpedidos.Item(Searching_sn_file).Altura
+                        Dim Largura_O As Double = Lpedidos(Searching_sn_file).Base
+                        Dim Altura_O As Double = Lpedidos(Searching_sn_file).Altura
 
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -812,10 +812,10 @@ Partial Public Class fmOptiview
                         by = Y1_aux3
                         Dim WWp As Integer = bx - tx
                         Dim WHp As Integer = by - ty
-                        Dim Esq As Integer = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Dir As Integer = Lpedidos.Item(Searching_sn_file).AlturaDir
-                        Dim Base As Integer = Lpedidos.Item(Searching_sn_file).Base
-                        Dim Altura_p As Double = Lpedidos.Item(Searching_sn_file).Altura
+                        Dim Esq As Integer = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Dir As Integer = Lpedidos(Searching_sn_file).AlturaDir
+                        Dim Base As Integer = Lpedidos(Searching_sn_file).Base
+                        Dim Altura_p As Double = Lpedidos(Searching_sn_file).Altura
 
                         ' Esq, Dir and Base are Integer, so the order values are rounded before
                         ' scaling. For example, Base 1000, Esq 200, Dir 100, Altura 500 and ratio
@@ -837,8 +837,8 @@ Partial Public Class fmOptiview
                         End If
                     Case = 26
 
-                        Dim Largura_O As Double = Lpedidos.Item(Searching_sn_file).Base
-                        Dim Altura_O As Double = Lpedidos.Item(Searching_sn_file).Altura
+                        Dim Largura_O As Double = Lpedidos(Searching_sn_file).Base
+                        Dim Altura_O As Double = Lpedidos(Searching_sn_file).Altura
 
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -851,10 +851,10 @@ Partial Public Class fmOptiview
                         by = Y1_aux3
                         Dim WWp As Integer = bx - tx
                         Dim WHp As Integer = by - ty
-                        Dim Esq As Integer = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Dir As Integer = Lpedidos.Item(Searching_sn_file).AlturaDir
-                        Dim Base As Integer = Lpedidos.Item(Searching_sn_file).Base
-                        Dim Altura_p As Double = Lpedidos.Item(Searching_sn_file).Altura
+                        Dim Esq As Integer = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Dir As Integer = Lpedidos(Searching_sn_file).AlturaDir
+                        Dim Base As Integer = Lpedidos(Searching_sn_file).Base
+                        Dim Altura_p As Double = Lpedidos(Searching_sn_file).Altura
 
                         ' This mirrors case 25 left to right. The top edge runs from 0 to Base -
                         ' Dir, and the bottom edge runs from Esq to Base.
@@ -880,8 +880,8 @@ Partial Public Class fmOptiview
                         End If
                     Case = 27
 
-                        Dim Largura_O As Double = Lpedidos.Item(Searching_sn_file).Base
-                        Dim Altura_O As Double = Lpedidos.Item(Searching_sn_file).Altura
+                        Dim Largura_O As Double = Lpedidos(Searching_sn_file).Base
+                        Dim Altura_O As Double = Lpedidos(Searching_sn_file).Altura
 
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -894,10 +894,10 @@ Partial Public Class fmOptiview
                         by = Y1_aux3
                         Dim WWp As Integer = bx - tx
                         Dim WHp As Integer = by - ty
-                        Dim Esq As Integer = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Dir As Integer = Lpedidos.Item(Searching_sn_file).AlturaDir
-                        Dim Base As Integer = Lpedidos.Item(Searching_sn_file).Base
-                        Dim Altura_p As Double = Lpedidos.Item(Searching_sn_file).Altura
+                        Dim Esq As Integer = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Dir As Integer = Lpedidos(Searching_sn_file).AlturaDir
+                        Dim Base As Integer = Lpedidos(Searching_sn_file).Base
+                        Dim Altura_p As Double = Lpedidos(Searching_sn_file).Altura
 
                         ' Here the top edge runs from Esq to Base - Dir and the bottom spans the
                         ' full Base.
@@ -922,8 +922,8 @@ Partial Public Class fmOptiview
                         End If
                     Case = 28
 
-                        Dim Largura_O As Double = Lpedidos.Item(Searching_sn_file).Base
-                        Dim Altura_O As Double = Lpedidos.Item(Searching_sn_file).Altura
+                        Dim Largura_O As Double = Lpedidos(Searching_sn_file).Base
+                        Dim Altura_O As Double = Lpedidos(Searching_sn_file).Altura
 
                         tx = CInt(objPiece.getTx + bYClip)
                         ty = CInt(objPiece.getTy + bXClip)
@@ -936,10 +936,10 @@ Partial Public Class fmOptiview
                         by = Y1_aux3
                         Dim WWp As Integer = bx - tx
                         Dim WHp As Integer = by - ty
-                        Dim Esq As Integer = Lpedidos.Item(Searching_sn_file).AlturaEsq
-                        Dim Dir As Integer = Lpedidos.Item(Searching_sn_file).AlturaDir
-                        Dim Base As Integer = Lpedidos.Item(Searching_sn_file).Base
-                        Dim Altura_p As Double = Lpedidos.Item(Searching_sn_file).Altura
+                        Dim Esq As Integer = Lpedidos(Searching_sn_file).AlturaEsq
+                        Dim Dir As Integer = Lpedidos(Searching_sn_file).AlturaDir
+                        Dim Base As Integer = Lpedidos(Searching_sn_file).Base
+                        Dim Altura_p As Double = Lpedidos(Searching_sn_file).Altura
 
                         ' Here the top spans the full Base and the bottom runs from Esq to Base -
                         ' Dir.
@@ -1026,10 +1026,10 @@ Partial Public Class fmOptiview
 
             ' Each CNC entry is appended once and then cleared, so a later draw starts without the
             ' previous sheet's data.
-            txtCnc.Text = txtCnc.Text & CNC_Dados.Item(wi).Var & CNC_Dados.Item(wi).medida & CNC_Dados.Item(wi).P_Molde
-            CNC_Dados.Item(wi).P_Molde = ""
-            CNC_Dados.Item(wi).Var = ""
-            CNC_Dados.Item(wi).medida = ""
+            txtCnc.Text = txtCnc.Text & CNC_Dados(wi).Var & CNC_Dados(wi).medida & CNC_Dados(wi).P_Molde
+            CNC_Dados(wi).P_Molde = ""
+            CNC_Dados(wi).Var = ""
+            CNC_Dados(wi).medida = ""
             wi = wi + 1
         End While
 

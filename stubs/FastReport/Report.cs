@@ -80,6 +80,8 @@ namespace FastReport
 
         public void Load(string fileName)
         {
+            // The program builds Windows paths ("Reports\X.frx"); on Unix the separator is '/'.
+            if (!System.IO.File.Exists(fileName)) fileName = fileName.Replace('\\', System.IO.Path.DirectorySeparatorChar);
             XDocument doc = XDocument.Load(fileName);
             Clear();
             FileName = fileName;

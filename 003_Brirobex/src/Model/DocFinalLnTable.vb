@@ -134,6 +134,10 @@ Namespace Model
         Public Property ChMdCalc As Boolean?
         Public Property CPrdDesc As String
         Public Property QtCPrd As String
+        Public Property Export_FTA As Boolean?
+        Public Property CodFTA As String
+        Public Property Export_NTCA As Boolean?
+        Public Property CodNTCA As String
 
         Public Sub New(ByVal modelContext As ModelContext, Optional ByVal id As Object = Nothing, Optional ByVal id2 As Object = Nothing)
             MyBase.New(modelContext, id, id2)

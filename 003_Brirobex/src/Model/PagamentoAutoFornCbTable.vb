@@ -54,6 +54,7 @@ Namespace Model
         Public Property PaymentStatusReason As String
         Public Property PaymentStatusSource As String
         Public Property PaymentStatusSourceID As String
+        Public Property Multibanco As Boolean?
 
         Public Sub New(ByVal modelContext As ModelContext, Optional ByVal id As Object = Nothing, Optional ByVal id2 As Object = Nothing)
             MyBase.New(modelContext, id, id2)
@@ -77,6 +78,100 @@ Namespace Model
             TableFieldTextSizes.Add("Criado", 100)
             TableFieldTextSizes.Add("Modificado", 100)
         End Sub
+
+        Public Function GetLines() As Dictionary(Of String, PagamentoAutoFornLnTable)
+            If IsNothing(Me.EntityId) Or IsNothing(Me.EntityLastDatabaseLoad) Or Me.EntityIsDeleted Then Return Nothing
+            Dim myContext As New EntityContext(Of PagamentoAutoFornLnTable)(Me.ModelContext, New PagamentoAutoFornLnTable(Me.ModelContext))
+            Dim criteria As New Dictionary(Of String, Object)
+            ' Lines hold this header's Codigo_Auto in their Codigo column.
+            criteria.Add("Codigo", Me.EntityId)
+            Return myContext.List(criteria)
+        End Function
+
+        Public Function GetImagensRecebimentosList() As Dictionary(Of String, ImagensRecebimentosTable)
+            If IsNothing(Me.EntityId) Or IsNothing(Me.EntityLastDatabaseLoad) Or Me.EntityIsDeleted Then Return Nothing
+            Dim myContext As New EntityContext(Of ImagensRecebimentosTable)(Me.ModelContext, New ImagensRecebimentosTable(Me.ModelContext))
+            Dim criteria As New Dictionary(Of String, Object)
+            criteria.Add("Id_Documento", Me.EntityId)
+            Return myContext.List(criteria)
+        End Function
+
+        ''' <summary>
+        ''' Next code of the payment in the given series: the series line of document type PGF
+        ''' gives the type code and the counter, as "PGC A/7". The counter holds the next number to
+        ''' issue; with update it is moved on and stored.
+        ''' </summary>
+        Public Function GetNextCode2(ByVal serial As SerialTable, ByVal update As Boolean, ByRef codeNumber As Integer) As String
+            If IsNothing(serial) Then Return Nothing
+            Dim serialDocTypes As Dictionary(Of String, SerialDocTypeTable) = serial.GetLines
+            If IsNothing(serialDocTypes) Then Return Nothing
+            Dim serialDocType As SerialDocTypeTable = Nothing
+            For Each d In serialDocTypes.Values
+                If d.DocTypeCode = "PGF" And d.IsActive And Not d.IsDeleted Then
+                    serialDocType = d
+                    Exit For
+                End If
+            Next
+            If IsNothing(serialDocType) OrElse serialDocType.Counter < 1 Then Return Nothing
+            codeNumber = serialDocType.Counter
+            Dim code As String = serialDocType.DocTypeCode & " " & serial.Code & "/" & CStr(codeNumber)
+            If update Then
+                serialDocType.Counter += 1
+                serialDocType.CounterUpdatedAt = Me.GetDate
+                serialDocType.CounterUpdatedBy = Principal.lblUser.Text.Trim
+                If serialDocType.Save("Counter", "CounterUpdatedAt", "CounterUpdatedBy") = False Then Return Nothing
+            End If
+            Return code
+        End Function
+
+        Public Function CheckIfCodeExists() As Boolean
+            Dim parameters As New Dictionary(Of SqlClient.SqlParameter, Object)
+            parameters.Add(New SqlClient.SqlParameter("@Codigo", SqlDbType.VarChar, 20), Me.Codigo)
+            Dim found As Object = Me.ModelContext.ExecuteScalar("SELECT COUNT(*) FROM pagamento_auto_forn_cb WHERE Codigo = @Codigo", parameters)
+            Return Not IsNothing(found) AndAlso Not IsDBNull(found) AndAlso CLng(found) > 0
+        End Function
+
+        ''' <summary>
+        ''' The number of Codigo must be above the highest already used in its series (Min) and
+        ''' exactly one above it (Max).
+        ''' </summary>
+        Public Function CheckCodeNumberSequenceMin() As Boolean
+            Dim number As Integer = Me.CodeNumber(Me.Codigo)
+            Return number > 0 AndAlso number > Me.LastNumber()
+        End Function
+
+        Public Function CheckCodeNumberSequenceMax() As Boolean
+            Dim number As Integer = Me.CodeNumber(Me.Codigo)
+            Return number > 0 AndAlso number = Me.LastNumber() + 1
+        End Function
+
+        Private Function CodeNumber(ByVal code As String) As Integer
+            Dim parts As Dictionary(Of String, Object) = DocumentoCbTable.SplitCode(code)
+            If IsNothing(parts) Then Return 0
+            Return CInt(parts("Number"))
+        End Function
+
+        Private Function LastNumber() As Integer
+            Dim parts As Dictionary(Of String, Object) = DocumentoCbTable.SplitCode(Me.Codigo)
+            If IsNothing(parts) Then Return 0
+            Dim parameters As New Dictionary(Of SqlClient.SqlParameter, Object)
+            parameters.Add(New SqlClient.SqlParameter("@Prefix", SqlDbType.VarChar, 50), parts("Type") & " " & parts("Serie") & "/%")
+            Dim codes As DataTable = Me.ModelContext.ExecuteReader("SELECT Codigo FROM pagamento_auto_forn_cb WHERE Codigo LIKE @Prefix", parameters)
+            Dim last As Integer = 0
+            If Not IsNothing(codes) Then
+                For Each row As DataRow In codes.Rows
+                    last = Math.Max(last, Me.CodeNumber(row("Codigo").ToString))
+                Next
+            End If
+            Return last
+        End Function
+
+        Public Function GetLastDataEmissao() As Date?
+            Dim value As Object = Me.ModelContext.ExecuteScalar("SELECT MAX(Data_Emissao) FROM pagamento_auto_forn_cb")
+            If IsNothing(value) OrElse IsDBNull(value) Then Return Nothing
+            Return CDate(value)
+        End Function
+
 
         Public Overrides Function Clone() As Object
             Return Me.MemberwiseClone()
