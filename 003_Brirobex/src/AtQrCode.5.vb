@@ -608,21 +608,21 @@ Partial Public Class AtQrCode
                 Dim linesTotalSum2 As Decimal = linesTotalSum1 + linesVATSum1
 
                 ' Verify if Doc total is equal to Lines total +- 1
-                If Math.Abs(Math.Round(linesTotalSum1, 0, MidpointRounding.AwayFromZero) - Math.Round(documentoCb.Valor_Base * paymentoAutoCliln.VPago / paymentoAutoCliln.Valor_Recibo, 0, MidpointRounding.AwayFromZero)) > 1 Then
+                If Math.Abs(Math.Round(linesTotalSum1, 0, MidpointRounding.AwayFromZero) - Math.Round(CDec(documentoCb.Valor_Base * paymentoAutoCliln.VPago / paymentoAutoCliln.Valor_Recibo), 0, MidpointRounding.AwayFromZero)) > 1 Then
 
                     errorMessage = "Invalid Base Amount Sum (linesBaseSum [" & linesTotalSum1 & "] <> Document Base Amount [" & documentoCb.Valor_Base & "])"
 
                     Return Nothing
                 End If
 
-                If Math.Abs(Math.Round(linesVATSum1, 0, MidpointRounding.AwayFromZero) - Math.Round(documentoCb.ValorIva * paymentoAutoCliln.VPago / paymentoAutoCliln.Valor_Recibo, 0, MidpointRounding.AwayFromZero)) > 1 Then
+                If Math.Abs(Math.Round(linesVATSum1, 0, MidpointRounding.AwayFromZero) - Math.Round(CDec(documentoCb.ValorIva * paymentoAutoCliln.VPago / paymentoAutoCliln.Valor_Recibo), 0, MidpointRounding.AwayFromZero)) > 1 Then
 
                     errorMessage = "Invalid VAT Amount Sum (linesVATSum <> Document VAT Amount)"
 
                     Return Nothing
                 End If
 
-                If Math.Abs(Math.Round(linesTotalSum2, 0, MidpointRounding.AwayFromZero) - Math.Round(documentoCb.GrandTotal * paymentoAutoCliln.VPago / paymentoAutoCliln.Valor_Recibo, 0, MidpointRounding.AwayFromZero)) > 1 Then
+                If Math.Abs(Math.Round(linesTotalSum2, 0, MidpointRounding.AwayFromZero) - Math.Round(CDec(documentoCb.GrandTotal * paymentoAutoCliln.VPago / paymentoAutoCliln.Valor_Recibo), 0, MidpointRounding.AwayFromZero)) > 1 Then
 
                     errorMessage = "Invalid GrandTotal Amount Sum (linesTotalSum <> Document GrandTotal3D Amount)"
 

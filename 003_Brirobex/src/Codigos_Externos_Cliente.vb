@@ -58,7 +58,7 @@ Partial Public Class Codigos_Externos_Cliente
         Return result
     End Function
 
-    Private Sub BtnPriceAdjustmentByGlassType_Click(sender As Object, e As EventArgs)
+    Private Sub BtnPriceAdjustmentByGlassType_Click(sender As Object, e As EventArgs) Handles BtnPriceAdjustmentByGlassType.Click
 
         Dim form As Brirobex.FrmExternalCodesPriceAdjustment
         ' With no customer code, or only blanks, the click does nothing.
@@ -68,7 +68,7 @@ Partial Public Class Codigos_Externos_Cliente
         End If
 
     End Sub
-    Private Sub BtnReportsPrice_Click(sender As Object, e As EventArgs)
+    Private Sub BtnReportsPrice_Click(sender As Object, e As EventArgs) Handles BtnReportsPrice.Click
         Dim report As New Report
         Dim sqlString As String = String.Empty
         ' Single quotes in the customer code are doubled so the value stays inside the SQL string

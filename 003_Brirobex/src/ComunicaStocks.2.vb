@@ -253,12 +253,12 @@ Partial Public Class ComunicaStocks
 
     End Function
 
-    Private Sub ChkGroup_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ChkGroup_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ChkGroup.CheckedChanged
         ' Reloads the grid so it switches between the grouped and detail layouts.
         _LoadStoredData()
     End Sub
 
-    Private Sub ChkAmount_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ChkAmount_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ChkAmount.CheckedChanged
 
         If ChkAmount.Checked Then
 

@@ -3,7 +3,7 @@ Imports System.Threading
 Partial Public Class ComunicaStocks
     Inherits DevComponents.DotNetBar.OfficeForm
 
-    Private Sub DataGridViewX1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridViewX1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX1.CellDoubleClick
         ' Any double-click disables the lock, even when the edit is then abandoned. Only a
         ' successful stock-value update can enable it again, so quantity edits always leave it
         ' disabled.

@@ -6,7 +6,7 @@ Partial Public Class ComunicaStocks
     Friend WithEvents txtAnoFiscal As System.Windows.Forms.TextBox
     Friend WithEvents CmbXSDVersion As System.Windows.Forms.ComboBox
 
-    Private Sub BtnLock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnLock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnLock.Click
 
         ' The button is disabled before any validation so a second click cannot start the sequence
         ' again. No path in this method enables it again.
@@ -240,7 +240,7 @@ Partial Public Class ComunicaStocks
 
     End Sub
 
-    Private Sub BtnExportXML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnExportXML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExportXML.Click
 
         If (DataGridViewX1.RowCount = 0) Then
             Brirobex.BrirobexComponents.MessageBox.Show("Não filtrou os artigos com existencias em stock.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -372,7 +372,7 @@ Partial Public Class ComunicaStocks
 
     End Sub
 
-    Private Sub BtnExportCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnExportCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExportCSV.Click
 
         If CmbXSDVersion.Text <> "1.02" Then
             Brirobex.BrirobexComponents.MessageBox.Show("Versão de Ficheiro de Stock Inválida.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -24,7 +24,7 @@ Partial Public Class ComunicaStocks
         Return ResulReturn
     End Function
 
-    Private Sub BtnFillEmptyValues_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BtnFillEmptyValues_Click(sender As System.Object, e As System.EventArgs) Handles BtnFillEmptyValues.Click
         'Coloca a zero todos os preços indeterminados
         If BrirobexComponents.MessageBox.Show("Pretende colocar a zero todos os preços indeterminados?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             For Each DataRowX As DataGridViewRow In DataGridViewX1.Rows

@@ -5,7 +5,7 @@ Imports FastReport
 Partial Public Class Controlo_Deb_Clientes
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub CAvisoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CAvisoToolStripMenuItem.Click
+    Private Sub CAvisoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CAvisoToolStripMenuItem.Click, AAvisoToolStripMenuItem.Click, BAvisoToolStripMenuItem.Click
         ' The OK button's Click runs here, before the selection is read, so the grid and whatever
         ' that button's handler prepares are current when the report is built.
         BtnOk.PerformClick()
@@ -30,7 +30,7 @@ Partial Public Class Controlo_Deb_Clientes
        
         ' Any exception from loading the file or setting its connections is reported as a missing
         ' report file, and nothing is shown.
-        Try : report.Load(My.Settings.Reports.ToString & "\Controlo_Debitos_Clientes_C3.frx")
+        Try : report.Load(My.Settings.Reports.ToString & "\Controlo_Debitos_Clientes_C" & If(sender Is AAvisoToolStripMenuItem, "1", If(sender Is BAvisoToolStripMenuItem, "2", "3")) & ".frx")
             ' Every connection in the report file is repointed to the application's configured
             ' database, replacing whatever connection string was saved with the report.
             For IK = 0 To report.Dictionary.Connections.Count - 1

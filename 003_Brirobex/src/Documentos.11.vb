@@ -313,10 +313,10 @@ Partial Public Class Documentos
                                     ' Each side is used only when its text is numeric, not "0",
                                     ' and passes the rounding comparison. Otherwise the side stays
                                     ' 0, and that 0 goes into the lookups and into a new article.
-                                    If AlturaTextBox.Text.Trim.Length > 0 AndAlso IsNumeric(AlturaTextBox.Text.Trim) AndAlso AlturaTextBox.Text.Trim <> "0" AndAlso Convert.ToInt32(Decimal.Round(AlturaTextBox.Text.Trim, 0)) = CType(AlturaTextBox.Text.Trim, Integer) Then
+                                    If AlturaTextBox.Text.Trim.Length > 0 AndAlso IsNumeric(AlturaTextBox.Text.Trim) AndAlso AlturaTextBox.Text.Trim <> "0" AndAlso Convert.ToInt32(Decimal.Round(CDec(AlturaTextBox.Text.Trim), 0)) = CType(AlturaTextBox.Text.Trim, Integer) Then
                                         iHeight = CType(AlturaTextBox.Text.Trim, Integer)
                                     End If
-                                    If LarguraTextBox.Text.Trim.Length > 0 AndAlso IsNumeric(LarguraTextBox.Text.Trim) AndAlso LarguraTextBox.Text.Trim <> "0" AndAlso Convert.ToInt32(Decimal.Round(LarguraTextBox.Text.Trim, 0)) = CType(LarguraTextBox.Text.Trim, Integer) Then
+                                    If LarguraTextBox.Text.Trim.Length > 0 AndAlso IsNumeric(LarguraTextBox.Text.Trim) AndAlso LarguraTextBox.Text.Trim <> "0" AndAlso Convert.ToInt32(Decimal.Round(CDec(LarguraTextBox.Text.Trim), 0)) = CType(LarguraTextBox.Text.Trim, Integer) Then
                                         iWidth = CType(LarguraTextBox.Text.Trim, Integer)
                                     End If
                                     ' Swap the sides so that width is the larger, as with stock

@@ -279,13 +279,13 @@ Partial Public Class Documentos
         For Each _dlr As DocumentoLnTable In dlrs.Values
             If _dlr.LineOrder < 0 Then
                 If lnId > docln Then
-                    If Math.Abs(_dlr.LineOrder) = docln Then
+                    If Math.Abs(CLng(_dlr.LineOrder)) = docln Then
                         _dlr.LineOrder = lnId
                     Else
                         _dlr.LineOrder = lnIdAuto(yi - 1)
                     End If
                 Else
-                    If Math.Abs(_dlr.LineOrder) = docln Then
+                    If Math.Abs(CLng(_dlr.LineOrder)) = docln Then
                         _dlr.LineOrder = lnId
                     Else
                         _dlr.LineOrder = lnIdAuto(yi + 1)

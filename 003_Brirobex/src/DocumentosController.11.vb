@@ -1246,7 +1246,7 @@ Partial Public Class DocumentosController
             ' Example with 2 pieces at 16.67 and a VAT rate of 23: the total is 33.34 and the VAT
             ' is 33.34 * 23 / 100 = 7.6682, rounded to 7.67.
             documentoLn.Preco_Total = Math.Round(CDec(documentoLn.Preco_Unit * documentoLn.Quantidade), 2, MidpointRounding.AwayFromZero)
-            documentoLn.Valor_Iva = CDec(Math.Round(documentoLn.Preco_Total * documentoLn.Taxa_Iva / 100, 2, MidpointRounding.AwayFromZero))
+            documentoLn.Valor_Iva = CDec(Math.Round(CDec(documentoLn.Preco_Total * documentoLn.Taxa_Iva / 100), 2, MidpointRounding.AwayFromZero))
 
             If isGrouped Then
                 If groupedExternalCodeHeader.HasAmount Then
@@ -1263,14 +1263,14 @@ Partial Public Class DocumentosController
                         If totalGroupedPriceDifference < 0 Then
                             ' This rounding omits MidpointRounding, so exact halves here round to
                             ' even, unlike the other prices in this method.
-                            documentoLn.Preco_Total = Math.Round(groupedExternalCodeHeader.Amount * documentoLn.Preco_Total / totalGroupedPriceBefore, 2)
+                            documentoLn.Preco_Total = Math.Round(CDec(groupedExternalCodeHeader.Amount * documentoLn.Preco_Total / totalGroupedPriceBefore), 2)
                             ' The price is derived back from the scaled total, so Preco_Unit times
                             ' Quantidade may differ from Preco_Total by rounding. Example: 33.33 /
                             ' 2 gives PrecoBase 16.665 and Preco_Unit 16.67.
-                            documentoLn.PrecoBase = Math.Round(documentoLn.Preco_Total / documentoLn.Quantidade, 3, MidpointRounding.AwayFromZero)
-                            documentoLn.Preco_Unit = Math.Round(documentoLn.Preco_Total / documentoLn.Quantidade, 2, MidpointRounding.AwayFromZero)
+                            documentoLn.PrecoBase = Math.Round(CDec(documentoLn.Preco_Total / documentoLn.Quantidade), 3, MidpointRounding.AwayFromZero)
+                            documentoLn.Preco_Unit = Math.Round(CDec(documentoLn.Preco_Total / documentoLn.Quantidade), 2, MidpointRounding.AwayFromZero)
                             documentoLn.Preco_M2 = documentoLn.PrecoBase
-                            documentoLn.Valor_Iva = Math.Round(documentoLn.Preco_Total * documentoLn.Taxa_Iva / 100, 2, MidpointRounding.AwayFromZero)
+                            documentoLn.Valor_Iva = Math.Round(CDec(documentoLn.Preco_Total * documentoLn.Taxa_Iva / 100), 2, MidpointRounding.AwayFromZero)
                             ' totalGroupedPrice collects the scaled totals across the loop. The
                             ' last line uses it to absorb the rounding remainder.
                             totalGroupedPrice += documentoLn.Preco_Total
@@ -1282,10 +1282,10 @@ Partial Public Class DocumentosController
                             ' its VAT are then derived again from the new total.
                             If groupedExternalCodeCount = 0 AndAlso totalGroupedPrice <> (groupedExternalCodeHeader.Amount * groupedExternalCodeQuantity) Then
                                 documentoLn.Preco_Total = documentoLn.Preco_Total - (totalGroupedPrice - (groupedExternalCodeHeader.Amount * groupedExternalCodeQuantity))
-                                documentoLn.PrecoBase = Math.Round(documentoLn.Preco_Total / documentoLn.Quantidade, 3, MidpointRounding.AwayFromZero)
-                                documentoLn.Preco_Unit = Math.Round(documentoLn.Preco_Total / documentoLn.Quantidade, 2, MidpointRounding.AwayFromZero)
+                                documentoLn.PrecoBase = Math.Round(CDec(documentoLn.Preco_Total / documentoLn.Quantidade), 3, MidpointRounding.AwayFromZero)
+                                documentoLn.Preco_Unit = Math.Round(CDec(documentoLn.Preco_Total / documentoLn.Quantidade), 2, MidpointRounding.AwayFromZero)
                                 documentoLn.Preco_M2 = documentoLn.PrecoBase
-                                documentoLn.Valor_Iva = Math.Round(documentoLn.Preco_Total * documentoLn.Taxa_Iva / 100, 2, MidpointRounding.AwayFromZero)
+                                documentoLn.Valor_Iva = Math.Round(CDec(documentoLn.Preco_Total * documentoLn.Taxa_Iva / 100), 2, MidpointRounding.AwayFromZero)
                             End If
                         ElseIf totalGroupedPriceDifference > 0 AndAlso groupedExternalCodeCount = 0 Then
                             ' The last argument tells the helper whether existing group lines are

@@ -119,18 +119,18 @@ Partial Public Class DocumentosController
 
                             Select Case itemComponente.MdCalculo
                                 Case 1 ' Peso Por Metro
-                                    qantidadeFinal = Math.Round(quantidadeLnRef * documentoLn.Peso_TL, 3, MidpointRounding.AwayFromZero)
+                                    qantidadeFinal = Math.Round(CDec(quantidadeLnRef * documentoLn.Peso_TL), 3, MidpointRounding.AwayFromZero)
                                 Case 2 ' Un Por Metro
-                                    qantidadeFinal = Math.Round(quantidadeLnRef * documentoLn.Quantidade, 3, MidpointRounding.AwayFromZero)
+                                    qantidadeFinal = Math.Round(CDec(quantidadeLnRef * documentoLn.Quantidade), 3, MidpointRounding.AwayFromZero)
                                 Case 3 ' Metro Por M2
-                                    qantidadeFinal = Math.Round(quantidadeLnRef * documentoLn.Area, 3, MidpointRounding.AwayFromZero)
+                                    qantidadeFinal = Math.Round(CDec(quantidadeLnRef * documentoLn.Area), 3, MidpointRounding.AwayFromZero)
                                 Case 4 ' Kg per Metro Linear
                                     ' Largura and Altura are divided by 1000 for the perimeter,
                                     ' then the total is divided by 1000 again and rounded to 4
                                     ' places. For example, 1000 x 500 with Quantidade 2 and a
                                     ' reference of 5 gives 5 * (3 * 2) / 1000 = 0.03. VT doubles
                                     ' this.
-                                    qantidadeFinal = Math.Round(palete * quantidadeLnRef * ((((2 * (documentoLn.Largura + documentoLn.Altura)) / 1000) * documentoLn.Quantidade) / 1000), 4, MidpointRounding.AwayFromZero)
+                                    qantidadeFinal = Math.Round(CDec(palete * quantidadeLnRef * ((((2 * (documentoLn.Largura + documentoLn.Altura)) / 1000) * documentoLn.Quantidade) / 1000)), 4, MidpointRounding.AwayFromZero)
                                 Case Else
                             End Select
                         End If

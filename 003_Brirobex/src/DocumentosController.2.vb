@@ -321,7 +321,7 @@ Partial Public Class DocumentosController
                 ' types, and after the emission date otherwise. For example, Prazo1 30 gives
                 ' emission day plus 30. With no payment condition, the document is due at the
                 ' server time.
-                documentoCB.DataVencimento = DateAdd(DateInterval.Day, condPagamento.Prazo1, If(DocumentoCbTable.TipoDocumentosFornecedor.Contains(documentoCB.Tipo_Doc), documentoCB.DataDocFor, documentoCB.DataEmissao))
+                documentoCB.DataVencimento = DateAdd(DateInterval.Day, CDbl(condPagamento.Prazo1), If(DocumentoCbTable.TipoDocumentosFornecedor.Contains(documentoCB.Tipo_Doc), documentoCB.DataDocFor, documentoCB.DataEmissao))
             Else
                 documentoCB.DataVencimento = serverDateTime
             End If
@@ -494,7 +494,7 @@ Partial Public Class DocumentosController
                         ' invoice 100, credit note 30 and this document 80: 80 > 70, so
                         ' VPendente becomes 80.00 and the invoice is no longer settled.
                         If documentoCB.GrandTotal3D > (documentoCBFT.GrandTotal3D - documentoCBNTCA.GrandTotal3D) Then
-                            documentoCBFT.VPendente = Math.Round((documentoCBFT.GrandTotal3D - documentoCBNTCA.GrandTotal3D + documentoCB.GrandTotal3D) - (documentoCBFT.GrandTotal3D - documentoCBNTCA.GrandTotal3D), 2, MidpointRounding.AwayFromZero)
+                            documentoCBFT.VPendente = Math.Round(CDec((documentoCBFT.GrandTotal3D - documentoCBNTCA.GrandTotal3D + documentoCB.GrandTotal3D) - (documentoCBFT.GrandTotal3D - documentoCBNTCA.GrandTotal3D)), 2, MidpointRounding.AwayFromZero)
                             If documentoCBFT.VPendente > 0 Then
                                 documentoCBFT.Liquidado = False
                             End If

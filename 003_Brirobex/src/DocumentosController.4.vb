@@ -1167,15 +1167,15 @@ Partial Public Class DocumentosController
                 ' Each header total may differ from the line-derived figure by at most 0.01.
                 ' Total_Sem_Retencao is compared with the rounded sum of value and tax. For
                 ' example, 36.00 + 8.28 requires 44.28 within ±0.01.
-                If Math.Abs(documentoCb.ValorTotal - Math.Round(TotalValor, 2, MidpointRounding.AwayFromZero)) > 0.01 Then
+                If Math.Abs(CDec(documentoCb.ValorTotal - Math.Round(TotalValor, 2, MidpointRounding.AwayFromZero))) > 0.01 Then
                     MessageBox.Show("Erro: o total do documento (ValorTotal) não coincide com o total das linhas (PrecoTotal)!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
                     Return result
-                ElseIf Math.Abs(documentoCb.ValorIva - Math.Round(TotalImposto, 2, MidpointRounding.AwayFromZero)) > 0.01 Then
+                ElseIf Math.Abs(CDec(documentoCb.ValorIva - Math.Round(TotalImposto, 2, MidpointRounding.AwayFromZero))) > 0.01 Then
                     MessageBox.Show("Erro: o total de IVA do documento (ValorIva) não coincide com o total de IVA das linhas (ValorIva)!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
                     Return result
-                ElseIf Math.Abs(documentoCb.Total_Sem_Retencao - Math.Round(TotalValor + TotalImposto, 2, MidpointRounding.AwayFromZero)) > 0.01 Then
+                ElseIf Math.Abs(CDec(documentoCb.Total_Sem_Retencao - Math.Round(TotalValor + TotalImposto, 2, MidpointRounding.AwayFromZero))) > 0.01 Then
                     MessageBox.Show("Erro: o total do documento (Total_Sem_Retencao) não coincide com o total das linhas (PrecoTotal + ValorIva)!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
                     Return result

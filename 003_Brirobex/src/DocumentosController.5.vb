@@ -299,7 +299,7 @@ Partial Public Class DocumentosController
                 .GrandTotal3D = downPaymentHeader.DownPaymentInvoiceTotal - downPaymentHeader.DownPaymentCreditNoteTotal
                 ' GrandTotal3D keeps the unrounded total, and GrandTotal rounds it to 2 places,
                 ' with midpoints going away from zero. Example: 738.457 becomes 738.46.
-                .GrandTotal = Math.Round(.GrandTotal3D, 2, MidpointRounding.AwayFromZero)
+                .GrandTotal = Math.Round(CDec(.GrandTotal3D), 2, MidpointRounding.AwayFromZero)
                 .Total_Sem_Retencao = .GrandTotal
 
                 .VPendente = 0
@@ -1055,7 +1055,7 @@ Partial Public Class DocumentosController
 
         End Try
 
-        Dim documentoCbAux As Model.DocumentoCbTable = Nothing
+        Dim documentoCbAux As Model.DownPaymentHeaderTable = Nothing
         Dim downPaymentBodyListAux As Generic.Dictionary(Of String, Model.DownPaymentBodyTable) = Nothing
         Dim condPagamento As Model.CondPagamentoTable = Nothing
         Dim taxaIva As Decimal = 0D

@@ -27,7 +27,7 @@ Partial Public Class FrmSerial
         Dim _user As String = Funcoes_Partilhadas.GetATComSeriesUsrConfig
         Dim _pwd As String = Funcoes_Partilhadas.GetATComSeriesPwdConfig
         Dim _NIF As String = "666"
-        Dim _serviceUrl As String = "https://servicos.portaldasfinancas.gov.pt:422/SeriesWSService"
+        Dim _serviceUrl As String = My.Settings.AT_SeriesWSServiceUrl
 
         Dim _SubuserNIF As String = Funcoes_Partilhadas.GetSubUserAT
         Dim _SubuserPWD As String = Funcoes_Partilhadas.GetSubUserATpwd

@@ -245,7 +245,7 @@ Public Class GuiasAT
     Private Sub GerarFicheiroToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GerarFicheiroToolStripMenuItem.Click
         ' The click is logged before the export form opens.
         Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text + " : " & Now.ToShortDateString + " - " + Now.ToLongTimeString + " @ " + Me.Text + " - Click: " + Me.GerarFicheiroToolStripMenuItem.Text)
-        Dim frmFuncao As New frmSaft
+        Dim frmFuncao As New FrmSaft10401(My.Settings.BrirobexConnectionString)
         frmFuncao.ShowDialog()
 
 

@@ -324,7 +324,7 @@ Public Class Lotes_Ops
         ' Runs after the batch rows are gone but before commit. If the revert fails, the deletion
         ' is undone as well.
         Dim doc_import As New StockDocImportClass(_modelContext, -1, -1, Nothing, True)
-        Dim errmsg As String = Nothing
+        Dim errmsg As Exception = Nothing
         If Not doc_import.RevertDocument(_modelContext, stockBatchID, -1, errmsg) Then
             If Not IsNothing(errmsg) Then
                 _modelContext.LogException(_modelContext.LastException)

@@ -10,7 +10,7 @@ Partial Friend Class Optimizacao
     End Sub
     Private Sub btnConfigs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConfigs.Click
 
-        Dim v_ObjTela As New Opti_Configs
+        Dim v_ObjTela As New Linhas_Maquinas
         v_ObjTela.Show()
 
 

@@ -341,7 +341,7 @@ Partial Public Class Principal
 
     Private Sub ButtonItem50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem50.Click
         Escreve_Log(lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Click: " & ButtonItem50.Text)
-        AddChildForm(Of FrmControloDocumentos)(sender, True, Nothing)
+        AddChildForm(Of Controlo_Linhas)(sender, True, Nothing)
     End Sub
 
     Private Sub ButtonX21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX21.Click

@@ -96,7 +96,7 @@ Partial Public Class Principal
             Else
                 ' The absolute value means the server clock being ahead or behind by more than 60
                 ' seconds both trigger the warning.
-                Dim secondsDiff As Long = Math.Abs(DateDiff(DateInterval.Second, Date.Now, currentTime))
+                Dim secondsDiff As Long = Math.Abs(DateDiff(DateInterval.Second, Date.Now, currentTime.Value))
 
                 If secondsDiff > 60 Then ' Caso exista uma diferença superior a 1 minuto entre a hora local e a hora do servidor
                     MessageBox.Show("A Hora Local e a Hora do Servidor apresentam uma diferença superior a 60 segundos!" & vbNewLine & _

@@ -240,7 +240,7 @@ Partial Public Class Principal
 
     Private Sub ButtonItem43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Escreve_Log(lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Click: " & BtnFacturasRecibo.Text)
-        Me.AddChildForm(Of Recibos)(sender, True, Nothing)
+        Me.AddChildForm(Of Recibos_For)(sender, True, Nothing)
     End Sub
 
     Private Sub BtnFacturasRecibo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnFacturasRecibo.Click
@@ -369,7 +369,7 @@ Partial Public Class Principal
             Exit Sub
         End If
 
-        Me.AddChildForm(Of Lotes_Tempera_VW)(sender, True, Nothing)
+        Me.AddChildForm(Of Lotes_Tempera)(sender, True, Nothing)
     End Sub
 
     Private Sub ButtonItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem12.Click

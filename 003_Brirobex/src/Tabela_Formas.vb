@@ -29,7 +29,7 @@ Partial Public Class Tabela_Formas
     ''' <summary>
     ''' Each close writes one log line as "user : date - time @ window title - FECHAR".
     ''' </summary>
-    Private Sub Tabela_Formas_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub Tabela_Formas_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Call Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "FECHAR")
         Principal.Refresh()
     End Sub
@@ -38,7 +38,7 @@ Partial Public Class Tabela_Formas
     ''' Runs again whenever the window regains focus, so dimensions changed in the main window show
     ''' up here. Unlike Load, it leaves radius, side heights, base and the margin reset alone.
     ''' </summary>
-    Private Sub Tabela_Formas_GotFocus(sender As Object, e As EventArgs)
+    Private Sub Tabela_Formas_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus
 
         LblAltura.Text = Principal.Vidro_Altura
         LblLargura.Text = Principal.Vidro_Largura
@@ -57,7 +57,7 @@ Partial Public Class Tabela_Formas
 
     End Sub
 
-    Private Sub Tabela_Formas_Load(sender As Object, e As EventArgs)
+    Private Sub Tabela_Formas_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Principal.Refresh()
 

@@ -10,7 +10,7 @@ Public Class CodeTableForm
     Inherits DevComponents.DotNetBar.Office2007Form
 
     Protected WithEvents Grid As New DataGridView With {.Dock = DockStyle.Fill, .Name = "Grid",
-        .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+        .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
     Private ReadOnly Barra As New ToolStrip With {.Dock = DockStyle.Top}
     Private WithEvents BtnGravar As New ToolStripButton("Gravar")
     Private WithEvents BtnActualizar As New ToolStripButton("Actualizar")
@@ -59,6 +59,14 @@ Public Class CodeTableForm
     Protected Sub Filtrar(ByVal coluna As String, ByVal valor As Object)
         _filtroColuna = coluna
         _filtroValor = valor
+    End Sub
+
+    ''' <summary>
+    ''' Rows can be changed but not added or removed.
+    ''' </summary>
+    Protected Sub SoAlterar()
+        Grid.AllowUserToAddRows = False
+        Grid.AllowUserToDeleteRows = False
     End Sub
 
     Protected Sub Carregar()

@@ -24,7 +24,11 @@ Public Class GridDialog
         Text = titulo
         StartPosition = FormStartPosition.CenterParent
         Size = New Size(640, 400)
-        If escolher Then PainelBotoes.Controls.Add(BtnCancelar) : PainelBotoes.Controls.Add(BtnOK) Else BtnCancelar.Text = "Fechar" : PainelBotoes.Controls.Add(BtnCancelar)
+        PainelBotoes.Controls.Add(BtnCancelar)
+        If escolher Then
+            BtnCancelar.Text = "Cancelar"
+            PainelBotoes.Controls.Add(BtnOK)
+        End If
         Controls.Add(DataGridView1)
         Controls.Add(PainelBotoes)
         CancelButton = BtnCancelar

@@ -15,8 +15,8 @@ Public Class ReportFilterForm
     Protected ReadOnly DataFinal As New DateTimePicker With {.Format = DateTimePickerFormat.Custom, .CustomFormat = "dd-MM-yyyy", .Width = 110}
     Protected ReadOnly TxtFiltro As New TextBox With {.Width = 160}
     Protected ReadOnly DataGridView1 As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False,
-        .AllowUserToDeleteRows = False, .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells}
-    Private ReadOnly Painel As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 34, .WrapContents = False}
+        .AllowUserToDeleteRows = False}
+    Protected ReadOnly Painel As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 34, .WrapContents = False}
     Private WithEvents BtnFiltrar As New Button With {.Text = "Filtrar", .AutoSize = True}
     Private WithEvents BtnImprimir As New Button With {.Text = "Imprimir", .AutoSize = True, .Enabled = False}
 

@@ -190,7 +190,6 @@ Partial Public Class DocumentoCbTable
     Public Property Percent_Retencao As Decimal? = 0
     Public Property Valor_Retencao As Decimal? = 0
     Public Property Total_Sem_Retencao As Decimal? = 0
-    Public Property Sinal As Byte()
     Public Property EstOrcamento As String
     Public Property Cod_Contacto As String
     Public Property Referencia_MB As String
@@ -307,6 +306,16 @@ Partial Public Class DocumentoCbTable
         TableFieldTextSizes.Add("AddressTo_Country", 2)
         TableFieldTextSizes.Add("CodFR", 100)
         TableFieldTextSizes.Add("Extenso", 128)
+        TableFieldTextSizes.Add("PagoPor", 255)
+        TableFieldTextSizes.Add("CodPagamento", 255)
+        TableFieldTextSizes.Add("Taxa_Iva", 255)
+        TableFieldTextSizes.Add("TipoDespesa", 255)
+        TableFieldTextSizes.Add("EstOrcamento", 255)
+        TableFieldTextSizes.Add("Cod_Contacto", 255)
+        TableFieldTextSizes.Add("Referencia_MB", 255)
+        TableFieldTextSizes.Add("IMG", 255)
+        TableFieldTextSizes.Add("InEditUser", 50)
+        TableFieldTextSizes.Add("InEditDev", 100)
 
         'Add Table Field Decimal Sizes
         TableFieldDecimalSizes.Add("Area_Total", 10.2D)

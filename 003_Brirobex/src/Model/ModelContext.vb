@@ -6,6 +6,7 @@ Namespace Model
 ''' value and keep the exception for LastException instead of throwing.
 ''' </summary>
 Public Class ModelContext
+  Implements IDisposable
 
 #Region "Enums"
 
@@ -120,6 +121,17 @@ Public Class ModelContext
       End If
     End If
   End Function
+
+  ''' <summary>
+  ''' Ends a Using block: closes the connection as Close does (rolling back a pending
+  ''' transaction) and releases it.
+  ''' </summary>
+  Public Sub Dispose() Implements IDisposable.Dispose
+    Close()
+    If Not IsNothing(_sqlConnection) Then
+      _sqlConnection.Dispose()
+    End If
+  End Sub
 
   Public Function Close() As Boolean
     If (ConnectionState = -1) Then

@@ -81,6 +81,18 @@ Namespace Model
             TableFieldTextSizes.Add("Documentos", 1500)
             TableFieldTextSizes.Add("Criado", 100)
             TableFieldTextSizes.Add("Modificado", 100)
+            TableFieldTextSizes.Add("ATCUD", 100)
+            TableFieldTextSizes.Add("PaymentStatus", 1)
+            TableFieldTextSizes.Add("PaymentStatusReason", 255)
+            TableFieldTextSizes.Add("PaymentStatusSource", 1)
+            TableFieldTextSizes.Add("PaymentStatusSourceID", 50)
+            TableFieldDecimalSizes.Add("Valor_Pagamento", 18.3D)
+            TableFieldDecimalSizes.Add("Desconto", 18.3D)
+            TableFieldDecimalSizes.Add("GrandTotal", 18.3D)
+            TableFieldDecimalSizes.Add("Credito", 18.3D)
+            TableFieldDecimalSizes.Add("CreditoAnterior", 18.3D)
+            TableFieldDecimalSizes.Add("VAtribuido", 18.3D)
+            TableFieldDecimalSizes.Add("NaoReconciliado", 18.3D)
         End Sub
 
         ''' <summary>

@@ -459,7 +459,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("pool.ntp.org;time.google.com;time.windows.com")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1:12300")>  _
         Public ReadOnly Property NtpServers() As String
             Get
                 Return CType(Me("NtpServers"),String)
@@ -468,7 +468,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://servicos.portaldasfinancas.gov.pt:422/SeriesWSService")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:4422/SeriesWSService")>  _
         Public ReadOnly Property AT_SeriesWSServiceUrl() As String
             Get
                 Return CType(Me("AT_SeriesWSServiceUrl"),String)
@@ -477,7 +477,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://servicos.portaldasfinancas.gov.pt")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1")>  _
         Public ReadOnly Property AT_DocumentosTransporteServer() As String
             Get
                 Return CType(Me("AT_DocumentosTransporteServer"),String)

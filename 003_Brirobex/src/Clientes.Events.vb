@@ -1,0 +1,176 @@
+Imports Brirobex.Model
+
+' The customers form's load and the handlers of its navigator, search box, grid and fields: the
+' designer creates the controls and nothing else joined them.
+Partial Public Class Clientes
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    ''' <summary>Column the search box filters on, chosen in the search menu (name by default).</summary>
+    Private _campoPesquisa As String = "Nome_Cliente"
+
+    Private Sub Clientes_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "INICIO")
+        _modelContext = New ModelContext(My.Settings.BrirobexConnectionString)
+        _modelContext.Open()
+        configuracao = LoadConfiguracao()
+
+        Me.TIPO_MOEDATableAdapter.Fill(Me.BrirobexDataSet.TIPO_MOEDA)
+        Me.PAISESTableAdapter.Fill(Me.BrirobexDataSet.PAISES)
+        Me.ISENCOES_IVATableAdapter.Fill(Me.BrirobexDataSet.ISENCOES_IVA)
+        Me.TIPOS_IVATableAdapter.Fill(Me.BrirobexDataSet.TIPOS_IVA)
+        Me.TIPOS_CLIENTETableAdapter.Fill(Me.BrirobexDataSet.TIPOS_CLIENTE)
+        Me.COND_PAGAMENTOTableAdapter.Fill(Me.BrirobexDataSet.COND_PAGAMENTO)
+        Me.GRUPOS_CLIENTESTableAdapter.Fill(Me.BrirobexDataSet.GRUPOS_CLIENTES)
+        Me.TBPRECOS_CBTableAdapter.Fill(Me.BrirobexDataSet.TBPRECOS_CB)
+        Me.ZONASTableAdapter.Fill(Me.BrirobexDataSet.ZONAS)
+        Me.TIPO_RAPPELTableAdapter.Fill(Me.BrirobexDataSet.TIPO_RAPPEL)
+        Me.TIPOS_DESCONTOSTableAdapter.Fill(Me.BrirobexDataSet.TIPOS_DESCONTOS)
+        Me.CLIENTESTableAdapter.Fill(Me.BrirobexDataSet.CLIENTES)
+        Me.DESCONTOS_CLIENTES_WORKSTableAdapter.Fill(Me.BrirobexDataSet.DESCONTOS_CLIENTES_WORKS)
+
+        SecurityFilterRowsAccess()
+        m_blnCloseEnabled = True
+        _isFormLoaded = True
+    End Sub
+
+#Region "Navegação e gravação"
+
+    Private Sub BindingNavigatorAddNewItem_Click(sender As Object, e As System.EventArgs) Handles BindingNavigatorAddNewItem.Click
+        NewCliente = True
+        Me.CLIENTESBindingSource.AddNew()
+        Nome_ClienteTextBox.Focus()
+    End Sub
+
+    Private Sub BindingNavigatorDeleteItem_Click(sender As Object, e As System.EventArgs) Handles BindingNavigatorDeleteItem.Click
+        If Me.CLIENTESBindingSource.Current Is Nothing Then Exit Sub
+        If BrirobexComponents.MessageBox.Show("Pretende apagar o cliente " & Nome_ClienteTextBox.Text & "?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> System.Windows.Forms.DialogResult.Yes Then Exit Sub
+        Try
+            Me.CLIENTESBindingSource.RemoveCurrent()
+            Me.CLIENTESTableAdapter.Update(Me.BrirobexDataSet.CLIENTES)
+        Catch ex As Exception
+            Me.BrirobexDataSet.CLIENTES.RejectChanges()
+            BrirobexComponents.MessageBox.Show("Não é possível apagar o cliente!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub CLIENTESBindingNavigatorSaveItem_Click(sender As Object, e As System.EventArgs) Handles CLIENTESBindingNavigatorSaveItem.Click
+        Try
+            Me.Validate()
+            Me.CLIENTESBindingSource.EndEdit()
+            Me.DESCONTOS_CLIENTES_WORKSBindingSource.EndEdit()
+            Me.CLIENTESTableAdapter.Update(Me.BrirobexDataSet.CLIENTES)
+            Me.DESCONTOS_CLIENTES_WORKSTableAdapter.Update(Me.BrirobexDataSet.DESCONTOS_CLIENTES_WORKS)
+            RIsencaoCodeDatabaseUpdate(Nothing, RIsencaoCodeFromRIsencaoComboBox())
+            NewCliente = False
+            Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - GRAVAR - " & Codigo_ManualTextBox.Text)
+        Catch ex As Exception
+            BrirobexComponents.MessageBox.Show("Erro ao gravar o cliente!" & vbNewLine & ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub CLIENTESDataGridView_DataError(sender As Object, e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles CLIENTESDataGridView.DataError
+        e.ThrowException = False
+    End Sub
+
+#End Region
+
+#Region "Pesquisa"
+
+    Private Sub Escolhe_Pesquisa(ByVal campo As String, ByVal item As ToolStripMenuItem)
+        _campoPesquisa = campo
+        NomeClienteToolStripMenuItem.Checked = item Is NomeClienteToolStripMenuItem
+        CódigoClienteToolStripMenuItem.Checked = item Is CódigoClienteToolStripMenuItem
+        VendedorToolStripMenuItem.Checked = item Is VendedorToolStripMenuItem
+        ZonaToolStripMenuItem.Checked = item Is ZonaToolStripMenuItem
+        ToolStripTextBox1.Focus()
+    End Sub
+
+    Private Sub NomeClienteToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles NomeClienteToolStripMenuItem.Click
+        Escolhe_Pesquisa("Nome_Cliente", NomeClienteToolStripMenuItem)
+    End Sub
+
+    Private Sub CódigoClienteToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles CódigoClienteToolStripMenuItem.Click
+        Escolhe_Pesquisa("Codigo_Manual", CódigoClienteToolStripMenuItem)
+    End Sub
+
+    Private Sub VendedorToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles VendedorToolStripMenuItem.Click
+        Escolhe_Pesquisa("VEND", VendedorToolStripMenuItem)
+    End Sub
+
+    Private Sub ZonaToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles ZonaToolStripMenuItem.Click
+        Escolhe_Pesquisa("Zona_Cliente", ZonaToolStripMenuItem)
+    End Sub
+
+    ''' <summary>Filters the list on the chosen column; the access filter of the user's group stays.</summary>
+    Private Sub ToolStripTextBox1_TextChanged(sender As Object, e As System.EventArgs) Handles ToolStripTextBox1.TextChanged
+        Dim texto As String = ToolStripTextBox1.Text.Trim.Replace("'", "''").Replace("[", "[[]").Replace("%", "[%]").Replace("*", "[*]")
+        If texto.Length = 0 Then
+            Me.CLIENTESBindingSource.Filter = String.Empty
+        Else
+            Me.CLIENTESBindingSource.Filter = "CONVERT(" & _campoPesquisa & ", 'System.String') LIKE '%" & texto & "%'"
+        End If
+        SecurityFilterRowsAccess()
+    End Sub
+
+#End Region
+
+#Region "Campos"
+
+    Private Sub NIFTextBox_Validated(sender As Object, e As System.EventArgs) Handles NIFTextBox.Validated
+        If NIFTextBox.Modified Then
+            FormVerificaNIF()
+            NIFTextBox.Modified = False
+        End If
+    End Sub
+
+    Private Sub NIFTextBox_TextChanged(sender As Object, e As System.EventArgs) Handles NIFTextBox.TextChanged
+        NIFTextBox.BackColor = SystemColors.Window
+    End Sub
+
+    ''' <summary>Only digits, comma, dot and control keys; a dot is typed as a comma (as in the price tables).</summary>
+    Private Sub Numero_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles _
+        AgrAMVSTextBox.KeyPress, AgrDimensionaisMinTextBox.KeyPress, AreaTempMinTextbox.KeyPress, AreaVSminTextBox.KeyPress,
+        AreaVTminTextBox.KeyPress, DescontoTextBox.KeyPress, LimAgrAMVSTextBox.KeyPress, Percent_RetencaoTextbox.KeyPress,
+        TextBox2.KeyPress, TextBox3.KeyPress, TextBox4.KeyPress, TextBox5.KeyPress, TextBox8.KeyPress, TextBox9.KeyPress,
+        TextBox10.KeyPress, TextBox11.KeyPress, TextBox13.KeyPress, TextBox14.KeyPress, TextBox40.KeyPress, TextBox41.KeyPress,
+        TextBox42.KeyPress, TextBox43.KeyPress, TextBox44.KeyPress, TextBox45.KeyPress, TextBox46.KeyPress, TextBox47.KeyPress,
+        Vd_Duplo_Preco_BaseTextBox.KeyPress
+        If "0123456789,.".IndexOf(e.KeyChar) = -1 And Not Char.IsControl(e.KeyChar) Then
+            e.Handled = True
+        End If
+        If e.KeyChar = "." Then
+            e.Handled = True
+            System.Windows.Forms.SendKeys.Send(",")
+        End If
+    End Sub
+
+    Private Sub Desconto_GotFocus(sender As Object, e As System.EventArgs) Handles _
+        Desconto_1TextBox.GotFocus, Desconto_2TextBox.GotFocus, Desconto_3TextBox.GotFocus, Desconto_PPTextBox.GotFocus
+        CType(sender, TextBoxBase).SelectAll()
+    End Sub
+
+    Private Sub Percent_RetencaoTextbox_TextChanged(sender As Object, e As System.EventArgs) Handles Percent_RetencaoTextbox.TextChanged
+        If Val(Percent_RetencaoTextbox.Text.Replace(",", ".")) > 100 Then Percent_RetencaoTextbox.Text = "100"
+    End Sub
+
+#End Region
+
+#Region "Outros dados do cliente"
+
+    Private Sub btnCodigosExternos_Click(sender As Object, e As System.EventArgs) Handles btnCodigosExternos.Click
+        If Codigo_ManualTextBox.Text.Trim.Length = 0 Then Exit Sub
+        Using frm As New Codigos_Externos_Cliente("Edit", Codigo_ManualTextBox.Text.Trim)
+            frm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub btnOutrosContactos_Click(sender As Object, e As System.EventArgs) Handles btnOutrosContactos.Click
+        If Codigo_ManualTextBox.Text.Trim.Length = 0 Then Exit Sub
+        Using frm As New Contactos("C" & Codigo_ManualTextBox.Text.Trim, "Edit")
+            frm.ShowDialog(Me)
+        End Using
+    End Sub
+
+#End Region
+
+End Class
