@@ -2764,7 +2764,7 @@ GO
 
 CREATE TABLE [dbo].[SecurityAppAccess] (
     [RoleID] varchar(3) NOT NULL,
-    [SectionID] int NOT NULL,
+    [SectionID] varchar(64) NOT NULL,
     [C] bit NULL DEFAULT 0,
     [R] bit NULL DEFAULT 0,
     [U] bit NULL DEFAULT 0,
@@ -2776,7 +2776,7 @@ CREATE TABLE [dbo].[SecurityAppAccess] (
 GO
 
 CREATE TABLE [dbo].[SecurityAppSection] (
-    [ID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ID] varchar(64) NOT NULL PRIMARY KEY,
     [Name] varchar(100) NULL,
     [Category] varchar(100) NULL
 );

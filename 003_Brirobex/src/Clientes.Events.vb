@@ -80,8 +80,6 @@ Partial Public Class Clientes
         _campoPesquisa = campo
         NomeClienteToolStripMenuItem.Checked = item Is NomeClienteToolStripMenuItem
         CódigoClienteToolStripMenuItem.Checked = item Is CódigoClienteToolStripMenuItem
-        VendedorToolStripMenuItem.Checked = item Is VendedorToolStripMenuItem
-        ZonaToolStripMenuItem.Checked = item Is ZonaToolStripMenuItem
         ToolStripTextBox1.Focus()
     End Sub
 
@@ -91,14 +89,6 @@ Partial Public Class Clientes
 
     Private Sub CódigoClienteToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles CódigoClienteToolStripMenuItem.Click
         Escolhe_Pesquisa("Codigo_Manual", CódigoClienteToolStripMenuItem)
-    End Sub
-
-    Private Sub VendedorToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles VendedorToolStripMenuItem.Click
-        Escolhe_Pesquisa("VEND", VendedorToolStripMenuItem)
-    End Sub
-
-    Private Sub ZonaToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles ZonaToolStripMenuItem.Click
-        Escolhe_Pesquisa("Zona_Cliente", ZonaToolStripMenuItem)
     End Sub
 
     ''' <summary>Filters the list on the chosen column; the access filter of the user's group stays.</summary>
@@ -169,6 +159,70 @@ Partial Public Class Clientes
         Using frm As New Contactos("C" & Codigo_ManualTextBox.Text.Trim, "Edit")
             frm.ShowDialog(Me)
         End Using
+    End Sub
+
+#End Region
+
+    ''' <summary>
+    ''' The two radio buttons are bound to two columns (Nacional, Estrangeiro); the one that is
+    ''' unticked never validates, so both columns are written here to stay opposite.
+    ''' </summary>
+    Private Sub Origem_CheckedChanged(sender As Object, e As System.EventArgs) Handles _
+        NacionalRadioButton.CheckedChanged, EstrangeiroRadioButton.CheckedChanged
+        Dim linha As DataRowView = TryCast(Me.CLIENTESBindingSource.Current, DataRowView)
+        If linha Is Nothing Then Exit Sub
+        If Not NacionalRadioButton.Checked AndAlso Not EstrangeiroRadioButton.Checked Then Exit Sub
+        If Not linha("Nacional").Equals(NacionalRadioButton.Checked) Then linha("Nacional") = NacionalRadioButton.Checked
+        If Not linha("Estrangeiro").Equals(EstrangeiroRadioButton.Checked) Then linha("Estrangeiro") = EstrangeiroRadioButton.Checked
+    End Sub
+
+#Region "Recarregar, cancelar e descontos em trabalhos"
+
+    ' Reload (navigator): the list is read again, with the search and access filters.
+    Private Sub ToolStripButton1_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton1.Click
+        Me.CLIENTESTableAdapter.Fill(Me.BrirobexDataSet.CLIENTES)
+        Me.DESCONTOS_CLIENTES_WORKSTableAdapter.Fill(Me.BrirobexDataSet.DESCONTOS_CLIENTES_WORKS)
+        SecurityFilterRowsAccess()
+    End Sub
+
+    ' Cancel (navigator): pending changes of the customer are dropped.
+    Private Sub ToolStripButton2_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton2.Click
+        Me.CLIENTESBindingSource.CancelEdit()
+        Me.BrirobexDataSet.CLIENTES.RejectChanges()
+        NewCliente = False
+    End Sub
+
+    ' Discounts on works of the customer (ToolStrip1): new, delete, save, cancel.
+    Private Sub ToolStripButton3_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton3.Click
+        If Me.CLIENTESBindingSource.Current Is Nothing Then Exit Sub
+        Me.DESCONTOS_CLIENTES_WORKSBindingSource.AddNew()
+    End Sub
+
+    Private Sub ToolStripButton4_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton4.Click
+        If Me.DESCONTOS_CLIENTES_WORKSBindingSource.Current Is Nothing Then Exit Sub
+        If BrirobexComponents.MessageBox.Show("Pretende apagar a linha seleccionada?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> System.Windows.Forms.DialogResult.Yes Then Exit Sub
+        Me.DESCONTOS_CLIENTES_WORKSBindingSource.RemoveCurrent()
+        Grava_Descontos_Trabalhos()
+    End Sub
+
+    Private Sub ToolStripButton6_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton6.Click
+        Grava_Descontos_Trabalhos()
+    End Sub
+
+    Private Sub ToolStripButton7_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton7.Click
+        Me.DESCONTOS_CLIENTES_WORKSBindingSource.CancelEdit()
+        Me.BrirobexDataSet.DESCONTOS_CLIENTES_WORKS.RejectChanges()
+    End Sub
+
+    Private Sub Grava_Descontos_Trabalhos()
+        Try
+            Me.Validate()
+            Me.DESCONTOS_CLIENTES_WORKSBindingSource.EndEdit()
+            Me.DESCONTOS_CLIENTES_WORKSTableAdapter.Update(Me.BrirobexDataSet.DESCONTOS_CLIENTES_WORKS)
+        Catch ex As Exception
+            Me.BrirobexDataSet.DESCONTOS_CLIENTES_WORKS.RejectChanges()
+            BrirobexComponents.MessageBox.Show("Erro ao gravar descontos!" & vbNewLine & ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
     End Sub
 
 #End Region

@@ -267,7 +267,7 @@ Partial Public Class Documentos
 
         '' Obter Linhas de Documento
 
-        Dim Linhas As List(Of DocumentoLnTable)
+        Dim Linhas As Dictionary(Of String, DocumentoLnTable)
         Linhas = Doc.GetLines()
         If IsNothing(Linhas) Then
             _modelContext.LogException(_modelContext.LastException)
@@ -322,7 +322,7 @@ Partial Public Class Documentos
             Exit Sub
         End If
 
-        Dim LineAgravamentos As List(Of DocumentoLnIaTable) = LastLine.GetAgravamentos()
+        Dim LineAgravamentos As Dictionary(Of String, AgravamentosLinhaTable) = LastLine.GetAgravamentos()
         If IsNothing(DocCb) Then
             _modelContext.LogException(_modelContext.LastException)
 
@@ -330,7 +330,7 @@ Partial Public Class Documentos
             Exit Sub
         End If
 
-        Dim LastLineWorkLine As List(Of DocumentoWorkLnTable) = LastLine.GetWorkLines
+        Dim LastLineWorkLine As Dictionary(Of String, DocumentoWorkLnTable) = LastLine.GetWorkLines
         If IsNothing(LastLineWorkLine) Then
             _modelContext.LogException(_modelContext.LastException)
 
@@ -338,7 +338,7 @@ Partial Public Class Documentos
             Exit Sub
         End If
 
-        Dim LastLineWorkLine2 As List(Of DocumentoWorkLnTable) = LastLine.GetWorkLines2
+        Dim LastLineWorkLine2 As Dictionary(Of String, DocumentoWorkLn2Table) = LastLine.GetWorkLines2
         If IsNothing(LastLineWorkLine2) Then
             _modelContext.LogException(_modelContext.LastException)
 
@@ -346,7 +346,7 @@ Partial Public Class Documentos
             Exit Sub
         End If
 
-        Dim LastLineWorkLine3 As List(Of DocumentoWorkLnTable) = LastLine.GetWorkLines3
+        Dim LastLineWorkLine3 As Dictionary(Of String, DocumentoWorkLn3Table) = LastLine.GetWorkLines3
         If IsNothing(LastLineWorkLine3) Then
             _modelContext.LogException(_modelContext.LastException)
 
@@ -354,7 +354,7 @@ Partial Public Class Documentos
             Exit Sub
         End If
 
-        Dim LastLineRincaoVdDocumento As DocumentoLnVdTable = LastLine.GetRincaoVdDocumento
+        Dim LastLineRincaoVdDocumento As Dictionary(Of String, RincaoVdDocumentoTable) = LastLine.GetRincaoVdDocumento
         If IsNothing(LastLineRincaoVdDocumento) Then
             _modelContext.LogException(_modelContext.LastException)
 
@@ -362,7 +362,7 @@ Partial Public Class Documentos
             Exit Sub
         End If
 
-        Dim LastLinePerfilVdDocumento As DocumentoLnVdTable = LastLine.GetPerfilVdDocumento
+        Dim LastLinePerfilVdDocumento As Dictionary(Of String, PerfilVdDocumentoTable) = LastLine.GetPerfilVdDocumento
         If IsNothing(LastLinePerfilVdDocumento) Then
             _modelContext.LogException(_modelContext.LastException)
 

@@ -59,24 +59,39 @@ Partial Public Class Documentos
         Call Principal.AddChildFormArgs(GetType(Tree_Export_Doc), sender, New Object() {"EXPORTA", CodigoTextBox2.Text}, True, Nothing)
     End Sub
 
+    ''' <summary>
+    ''' Opens Tree_Export_Doc_FC to turn issued documents of this type into a new sale document
+    ''' of the destination type (the "Documentos de Venda" items).
+    ''' </summary>
+    Private Sub Exportar_Para_Venda(ByVal sender As Object, ByVal descricao As String, ByVal destino As Integer)
+        Call Escreve_Log(Principal.lblUser.Text & " : " & Date.Now.ToShortDateString & " - " & Date.Now.ToLongTimeString & " @ " & Me.Text & " - " & "Exportar Documentos para " & descricao)
+        If Val(Verifica_Validade_Licensa()) >= 0 Then
+            BrirobexComponents.MessageBox.Show("Validade da licença de utilização expirada.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+        Principal.TpDocOrigem_FC = CInt(Val(lblTipoDoc.Text))
+        Principal.TpDocDestino_FC = destino
+        Principal.AddChildForm(Of Tree_Export_Doc_FC)(sender, True, Nothing)
+    End Sub
+
     Private Sub FacturaToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FacturaToolStripMenuItem1.Click
-        FacturaToolStripMenuItem_Click(sender, e)
+        Exportar_Para_Venda(sender, "Factura", DocumentoEnum.Venda_Fatura)
     End Sub
 
     Private Sub GuiaDeRemessaToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GuiaDeRemessaToolStripMenuItem1.Click
-        GuiaDeRemessaToolStripMenuItem_Click(sender, e)
+        Exportar_Para_Venda(sender, "Guia de Remessa", DocumentoEnum.Venda_GuiaRemessa)
     End Sub
 
     Private Sub GuiaDeTransporteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GuiaDeTransporteToolStripMenuItem1.Click
-        GuiaDeTransporteToolStripMenuItem_Click(sender, e)
+        Exportar_Para_Venda(sender, "Guia de Transporte", DocumentoEnum.Venda_GuiaTransporte)
     End Sub
 
     Private Sub GuiaDeTransporteObraToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GuiaDeTransporteObraToolStripMenuItem1.Click
-        GuiaDeTransporteObraToolStripMenuItem_Click(sender, e)
+        Exportar_Para_Venda(sender, "Guia de Transporte Obra", DocumentoEnum.Venda_GuiaObras)
     End Sub
 
     Private Sub VendaADinheiroToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VendaADinheiroToolStripMenuItem.Click
-        Exportar_Para(sender, "Vendas a Dinheiro", DocumentoEnum.Venda_FaturaSimplificada, DocumentoEnum.Compra_FaturaSimplificada)
+        Exportar_Para_Venda(sender, "Venda a Dinheiro", DocumentoEnum.Venda_FaturaSimplificada)
     End Sub
 
     Private Sub VendasADinheiroToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VendasADinheiroToolStripMenuItem.Click

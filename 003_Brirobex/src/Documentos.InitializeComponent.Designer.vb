@@ -817,67 +817,67 @@ Partial Class Documentos
         'ColumnHeader1
         '
         Me.ColumnHeader1.Name = "ColumnHeader1"
-        Me.ColumnHeader1.Text = "Column Header"
+        Me.ColumnHeader1.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader1)
         '
         'ColumnHeader2
         '
         Me.ColumnHeader2.Name = "ColumnHeader2"
-        Me.ColumnHeader2.Text = "Column Header"
+        Me.ColumnHeader2.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader2)
         '
         'ColumnHeader3
         '
         Me.ColumnHeader3.Name = "ColumnHeader3"
-        Me.ColumnHeader3.Text = "Column Header"
+        Me.ColumnHeader3.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader3)
         '
         'ColumnHeader4
         '
         Me.ColumnHeader4.Name = "ColumnHeader4"
-        Me.ColumnHeader4.Text = "Column Header"
+        Me.ColumnHeader4.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader4)
         '
         'ColumnHeader5
         '
         Me.ColumnHeader5.Name = "ColumnHeader5"
-        Me.ColumnHeader5.Text = "Column Header"
+        Me.ColumnHeader5.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader5)
         '
         'ColumnHeader6
         '
         Me.ColumnHeader6.Name = "ColumnHeader6"
-        Me.ColumnHeader6.Text = "Column Header"
+        Me.ColumnHeader6.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader6)
         '
         'ColumnHeader7
         '
         Me.ColumnHeader7.Name = "ColumnHeader7"
-        Me.ColumnHeader7.Text = "Column Header"
+        Me.ColumnHeader7.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader7)
         '
         'ColumnHeader8
         '
         Me.ColumnHeader8.Name = "ColumnHeader8"
-        Me.ColumnHeader8.Text = "Column Header"
+        Me.ColumnHeader8.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader8)
         '
         'ColumnHeader9
         '
         Me.ColumnHeader9.Name = "ColumnHeader9"
-        Me.ColumnHeader9.Text = "Column Header"
+        Me.ColumnHeader9.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader9)
         '
         'ColumnHeader10
         '
         Me.ColumnHeader10.Name = "ColumnHeader10"
-        Me.ColumnHeader10.Text = "Column Header"
+        Me.ColumnHeader10.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader10)
         '
         'ColumnHeader11
         '
         Me.ColumnHeader11.Name = "ColumnHeader11"
-        Me.ColumnHeader11.Text = "Column Header"
+        Me.ColumnHeader11.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader11)
         '
         'NodeConnector1
@@ -895,13 +895,13 @@ Partial Class Documentos
         'ColumnHeader12
         '
         Me.ColumnHeader12.Name = "ColumnHeader12"
-        Me.ColumnHeader12.Text = "Column Header"
+        Me.ColumnHeader12.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader12)
         '
         'ColumnHeader13
         '
         Me.ColumnHeader13.Name = "ColumnHeader13"
-        Me.ColumnHeader13.Text = "Column Header"
+        Me.ColumnHeader13.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader13)
         '
         'btnAdicionaDesconto
@@ -1086,7 +1086,7 @@ Partial Class Documentos
         '
         Me.Orig_RetalhosLabel1.Name = "Orig_RetalhosLabel1"
         Me.Orig_RetalhosLabel1.AutoSize = True
-        Me.Orig_RetalhosLabel1.Text = "Orig Retalhos Label"
+        Me.Orig_RetalhosLabel1.Text = "Orig Retalhos"
         '
         'PaisComboBox
         '
@@ -1119,7 +1119,7 @@ Partial Class Documentos
         'Button2
         '
         Me.Button2.Name = "Button2"
-        Me.Button2.Text = "Button"
+        Me.Button2.Text = ""
         '
         'TextBox2
         '
@@ -1129,7 +1129,7 @@ Partial Class Documentos
         '
         Me.Label34.Name = "Label34"
         Me.Label34.AutoSize = True
-        Me.Label34.Text = "Label"
+        Me.Label34.Text = ""
         '
         'MoedaTextBox
         '
@@ -1145,79 +1145,79 @@ Partial Class Documentos
         '
         Me.Label19.Name = "Label19"
         Me.Label19.AutoSize = True
-        Me.Label19.Text = "Label"
+        Me.Label19.Text = ""
         '
         'Label18
         '
         Me.Label18.Name = "Label18"
         Me.Label18.AutoSize = True
-        Me.Label18.Text = "Label"
+        Me.Label18.Text = ""
         '
         'Label17
         '
         Me.Label17.Name = "Label17"
         Me.Label17.AutoSize = True
-        Me.Label17.Text = "Label"
+        Me.Label17.Text = ""
         '
         'Label16
         '
         Me.Label16.Name = "Label16"
         Me.Label16.AutoSize = True
-        Me.Label16.Text = "Label"
+        Me.Label16.Text = ""
         '
         'Label15
         '
         Me.Label15.Name = "Label15"
         Me.Label15.AutoSize = True
-        Me.Label15.Text = "Label"
+        Me.Label15.Text = ""
         '
         'Label14
         '
         Me.Label14.Name = "Label14"
         Me.Label14.AutoSize = True
-        Me.Label14.Text = "Label"
+        Me.Label14.Text = ""
         '
         'Label13
         '
         Me.Label13.Name = "Label13"
         Me.Label13.AutoSize = True
-        Me.Label13.Text = "Label"
+        Me.Label13.Text = ""
         '
         'Label32
         '
         Me.Label32.Name = "Label32"
         Me.Label32.AutoSize = True
-        Me.Label32.Text = "Label"
+        Me.Label32.Text = ""
         '
         'Label28
         '
         Me.Label28.Name = "Label28"
         Me.Label28.AutoSize = True
-        Me.Label28.Text = "Label"
+        Me.Label28.Text = ""
         '
         'Label27
         '
         Me.Label27.Name = "Label27"
         Me.Label27.AutoSize = True
-        Me.Label27.Text = "Label"
+        Me.Label27.Text = ""
         '
         'Label40
         '
         Me.Label40.Name = "Label40"
         Me.Label40.AutoSize = True
-        Me.Label40.Text = "Label"
+        Me.Label40.Text = ""
         '
         'Label52
         '
         Me.Label52.Name = "Label52"
         Me.Label52.AutoSize = True
-        Me.Label52.Text = "Label"
+        Me.Label52.Text = ""
         '
         'Label54
         '
         Me.Label54.Name = "Label54"
         Me.Label54.AutoSize = True
-        Me.Label54.Text = "Label"
+        Me.Label54.Text = ""
         '
         'MoedaSecTextBox
         '
@@ -1272,7 +1272,7 @@ Partial Class Documentos
         'ColumnHeader14
         '
         Me.ColumnHeader14.Name = "ColumnHeader14"
-        Me.ColumnHeader14.Text = "Column Header"
+        Me.ColumnHeader14.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader14)
         '
         'ZONASBindingSource
@@ -1310,7 +1310,7 @@ Partial Class Documentos
         'Button3
         '
         Me.Button3.Name = "Button3"
-        Me.Button3.Text = "Button"
+        Me.Button3.Text = ""
         '
         'TextBox3
         '
@@ -1354,7 +1354,7 @@ Partial Class Documentos
         'ToolStripButton11
         '
         Me.ToolStripButton11.Name = "ToolStripButton11"
-        Me.ToolStripButton11.Text = "Tool Strip Button"
+        Me.ToolStripButton11.Text = ""
         '
         'BtnSendEmail
         '
@@ -1369,7 +1369,7 @@ Partial Class Documentos
         'ColumnHeader15
         '
         Me.ColumnHeader15.Name = "ColumnHeader15"
-        Me.ColumnHeader15.Text = "Column Header"
+        Me.ColumnHeader15.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader15)
         '
         'BtnEntityForm
@@ -1397,7 +1397,7 @@ Partial Class Documentos
         'ColumnHeader18
         '
         Me.ColumnHeader18.Name = "ColumnHeader18"
-        Me.ColumnHeader18.Text = "Column Header"
+        Me.ColumnHeader18.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader18)
         '
         'ToolStripSeparator8
@@ -1441,13 +1441,13 @@ Partial Class Documentos
         'ColumnHeader16
         '
         Me.ColumnHeader16.Name = "ColumnHeader16"
-        Me.ColumnHeader16.Text = "Column Header"
+        Me.ColumnHeader16.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader16)
         '
         'ColumnHeader17
         '
         Me.ColumnHeader17.Name = "ColumnHeader17"
-        Me.ColumnHeader17.Text = "Column Header"
+        Me.ColumnHeader17.Text = ""
         Me.AdvTree1.Columns.Add(Me.ColumnHeader17)
         '
         'ToolStripSeparator9
@@ -2028,7 +2028,7 @@ Partial Class Documentos
         '
         Me.Label9.Name = "Label9"
         Me.Label9.AutoSize = True
-        Me.Label9.Text = "Label"
+        Me.Label9.Text = ""
         '
         'NArestasAltLabel
         '
@@ -2073,7 +2073,7 @@ Partial Class Documentos
         'GroupBox5
         '
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Text = "Group Box"
+        Me.GroupBox5.Text = ""
         '
         'DescontosTextBox
         '
@@ -2144,7 +2144,7 @@ Partial Class Documentos
         'GroupBox2
         '
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Text = "Group Box"
+        Me.GroupBox2.Text = ""
         '
         'Total_VDTextBox
         '
@@ -2184,7 +2184,7 @@ Partial Class Documentos
         'GroupBox1
         '
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Text = "Group Box"
+        Me.GroupBox1.Text = ""
         '
         'txtDescrObra
         '
@@ -2193,7 +2193,7 @@ Partial Class Documentos
         'Button9
         '
         Me.Button9.Name = "Button9"
-        Me.Button9.Text = "Button"
+        Me.Button9.Text = ""
         '
         'Cod_ObraTextBox
         '
@@ -2222,7 +2222,7 @@ Partial Class Documentos
         'Button7
         '
         Me.Button7.Name = "Button7"
-        Me.Button7.Text = "Button"
+        Me.Button7.Text = ""
         '
         'Codigo_AutoTextBox
         '
@@ -2306,13 +2306,13 @@ Partial Class Documentos
         '
         Me.Label12.Name = "Label12"
         Me.Label12.AutoSize = True
-        Me.Label12.Text = "Label"
+        Me.Label12.Text = ""
         '
         'Label11
         '
         Me.Label11.Name = "Label11"
         Me.Label11.AutoSize = True
-        Me.Label11.Text = "Label"
+        Me.Label11.Text = ""
         '
         'LarguraTextBox
         '
@@ -2327,25 +2327,25 @@ Partial Class Documentos
         '
         Me.Label7.Name = "Label7"
         Me.Label7.AutoSize = True
-        Me.Label7.Text = "Label"
+        Me.Label7.Text = ""
         '
         'Label5
         '
         Me.Label5.Name = "Label5"
         Me.Label5.AutoSize = True
-        Me.Label5.Text = "Label"
+        Me.Label5.Text = ""
         '
         'Label6
         '
         Me.Label6.Name = "Label6"
         Me.Label6.AutoSize = True
-        Me.Label6.Text = "Label"
+        Me.Label6.Text = ""
         '
         'Label4
         '
         Me.Label4.Name = "Label4"
         Me.Label4.AutoSize = True
-        Me.Label4.Text = "Label"
+        Me.Label4.Text = ""
         '
         'NotasLabel
         '
@@ -2390,7 +2390,7 @@ Partial Class Documentos
         '
         Me.Label31.Name = "Label31"
         Me.Label31.AutoSize = True
-        Me.Label31.Text = "Label"
+        Me.Label31.Text = ""
         '
         'Area_UnitLabel
         '
@@ -2484,7 +2484,7 @@ Partial Class Documentos
         'Button6
         '
         Me.Button6.Name = "Button6"
-        Me.Button6.Text = "Button"
+        Me.Button6.Text = ""
         '
         'DOCUMENTO_BDataGridView
         '
@@ -2554,7 +2554,7 @@ Partial Class Documentos
         'ToolStripDropDownButton2
         '
         Me.ToolStripDropDownButton2.Name = "ToolStripDropDownButton2"
-        Me.ToolStripDropDownButton2.Text = "Tool Strip Drop Down Button"
+        Me.ToolStripDropDownButton2.Text = ""
         '
         'OrçamentoAToolStripMenuItem
         '
@@ -2578,7 +2578,7 @@ Partial Class Documentos
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "Tool Strip Button"
+        Me.ToolStripButton1.Text = ""
         '
         'ToolStripSeparator1
         '
@@ -2587,7 +2587,7 @@ Partial Class Documentos
         'ToolStripDropDownButton1
         '
         Me.ToolStripDropDownButton1.Name = "ToolStripDropDownButton1"
-        Me.ToolStripDropDownButton1.Text = "Tool Strip Drop Down Button"
+        Me.ToolStripDropDownButton1.Text = ""
         '
         'FacturaToolStripMenuItem
         '
@@ -2642,7 +2642,7 @@ Partial Class Documentos
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = "Tool Strip Button"
+        Me.ToolStripButton2.Text = ""
         '
         'ToolStripSeparator2
         '
@@ -2651,7 +2651,7 @@ Partial Class Documentos
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = "Tool Strip Button"
+        Me.ToolStripButton3.Text = ""
         '
         'DOCUMENTO_CBBindingNavigator
         '
@@ -2723,30 +2723,30 @@ Partial Class Documentos
         '
         Me.CBarrasLabel1.Name = "CBarrasLabel1"
         Me.CBarrasLabel1.AutoSize = True
-        Me.CBarrasLabel1.Text = "CBarras Label"
+        Me.CBarrasLabel1.Text = "CBarras"
         '
         'CBarrasLabel2
         '
         Me.CBarrasLabel2.Name = "CBarrasLabel2"
         Me.CBarrasLabel2.AutoSize = True
-        Me.CBarrasLabel2.Text = "CBarras Label"
+        Me.CBarrasLabel2.Text = "CBarras"
         '
         'Label35
         '
         Me.Label35.Name = "Label35"
         Me.Label35.AutoSize = True
-        Me.Label35.Text = "Label"
+        Me.Label35.Text = ""
         '
         'Label36
         '
         Me.Label36.Name = "Label36"
         Me.Label36.AutoSize = True
-        Me.Label36.Text = "Label"
+        Me.Label36.Text = ""
         '
         'Button10
         '
         Me.Button10.Name = "Button10"
-        Me.Button10.Text = "Button"
+        Me.Button10.Text = ""
         '
         'FormaTextBox
         '
@@ -3082,7 +3082,6 @@ Partial Class Documentos
         Me.DOCUMENTO_CBDataGridView.Name = "DOCUMENTO_CBDataGridView"
         Me.DOCUMENTO_CBDataGridView.DataSource = Me.DOCUMENTO_CBBindingSource
         Me.DOCUMENTO_CBDataGridView.AllowUserToAddRows = False
-        Me.DOCUMENTO_CBDataGridView.ContextMenuStrip = Me.ctxmnuDocs
         Me.DOCUMENTO_CBDataGridView.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DOCUMENTO_CBDataGridView.ReadOnly = True
         '
@@ -3123,7 +3122,7 @@ Partial Class Documentos
         '
         Me.Label30.Name = "Label30"
         Me.Label30.AutoSize = True
-        Me.Label30.Text = "Label"
+        Me.Label30.Text = ""
         '
         'CodFTTextBox
         '
@@ -3295,13 +3294,13 @@ Partial Class Documentos
         '
         Me.Label38.Name = "Label38"
         Me.Label38.AutoSize = True
-        Me.Label38.Text = "Label"
+        Me.Label38.Text = ""
         '
         'Label37
         '
         Me.Label37.Name = "Label37"
         Me.Label37.AutoSize = True
-        Me.Label37.Text = "Label"
+        Me.Label37.Text = ""
         '
         'ArestaMM_3NumericUpDown
         '
@@ -3366,7 +3365,7 @@ Partial Class Documentos
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = "Tool Strip Button"
+        Me.ToolStripButton6.Text = ""
         '
         'ImprimirEtiquetasToolStripMenuItem
         '
@@ -3400,22 +3399,22 @@ Partial Class Documentos
         'ComLogotipoToolStripMenuItem1
         '
         Me.ComLogotipoToolStripMenuItem1.Name = "ComLogotipoToolStripMenuItem1"
-        Me.ComLogotipoToolStripMenuItem1.Text = "Com Logotipo Tool Strip Menu Item"
+        Me.ComLogotipoToolStripMenuItem1.Text = "Com Logotipo"
         '
         'SemLogotipoToolStripMenuItem1
         '
         Me.SemLogotipoToolStripMenuItem1.Name = "SemLogotipoToolStripMenuItem1"
-        Me.SemLogotipoToolStripMenuItem1.Text = "Sem Logotipo Tool Strip Menu Item"
+        Me.SemLogotipoToolStripMenuItem1.Text = "Sem Logotipo"
         '
         'ComLogotipoToolStripMenuItem2
         '
         Me.ComLogotipoToolStripMenuItem2.Name = "ComLogotipoToolStripMenuItem2"
-        Me.ComLogotipoToolStripMenuItem2.Text = "Com Logotipo Tool Strip Menu Item"
+        Me.ComLogotipoToolStripMenuItem2.Text = "Com Logotipo"
         '
         'SemLogotipoToolStripMenuItem2
         '
         Me.SemLogotipoToolStripMenuItem2.Name = "SemLogotipoToolStripMenuItem2"
-        Me.SemLogotipoToolStripMenuItem2.Text = "Sem Logotipo Tool Strip Menu Item"
+        Me.SemLogotipoToolStripMenuItem2.Text = "Sem Logotipo"
         '
         'Valor3TextBox
         '
@@ -3466,10 +3465,12 @@ Partial Class Documentos
         'InstalacaoComboBox
         '
         Me.InstalacaoComboBox.Name = "InstalacaoComboBox"
+        Me.InstalacaoComboBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DOCUMENTO_LNBindingSource, "Instalacao", True))
         '
         'InstalacaoComboBox1
         '
         Me.InstalacaoComboBox1.Name = "InstalacaoComboBox1"
+        Me.InstalacaoComboBox1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DOCUMENTO_BBindingSource, "Instalacao", True))
         '
         'Vd1
         '
@@ -3530,7 +3531,7 @@ Partial Class Documentos
         '
         Me.Label41.Name = "Label41"
         Me.Label41.AutoSize = True
-        Me.Label41.Text = "Label"
+        Me.Label41.Text = ""
         '
         'ReferenciaTextBox
         '
@@ -3621,37 +3622,37 @@ Partial Class Documentos
         '
         Me.Label45.Name = "Label45"
         Me.Label45.AutoSize = True
-        Me.Label45.Text = "Label"
+        Me.Label45.Text = ""
         '
         'Label44
         '
         Me.Label44.Name = "Label44"
         Me.Label44.AutoSize = True
-        Me.Label44.Text = "Label"
+        Me.Label44.Text = ""
         '
         'Label43
         '
         Me.Label43.Name = "Label43"
         Me.Label43.AutoSize = True
-        Me.Label43.Text = "Label"
+        Me.Label43.Text = ""
         '
         'Label42
         '
         Me.Label42.Name = "Label42"
         Me.Label42.AutoSize = True
-        Me.Label42.Text = "Label"
+        Me.Label42.Text = ""
         '
         'Label47
         '
         Me.Label47.Name = "Label47"
         Me.Label47.AutoSize = True
-        Me.Label47.Text = "Label"
+        Me.Label47.Text = ""
         '
         'Label46
         '
         Me.Label46.Name = "Label46"
         Me.Label46.AutoSize = True
-        Me.Label46.Text = "Label"
+        Me.Label46.Text = ""
         '
         'DecaladoCheckBox
         '
@@ -3719,30 +3720,30 @@ Partial Class Documentos
         '
         Me.Label8.Name = "Label8"
         Me.Label8.AutoSize = True
-        Me.Label8.Text = "Label"
+        Me.Label8.Text = ""
         '
         'Label10
         '
         Me.Label10.Name = "Label10"
         Me.Label10.AutoSize = True
-        Me.Label10.Text = "Label"
+        Me.Label10.Text = ""
         '
         'Label3
         '
         Me.Label3.Name = "Label3"
         Me.Label3.AutoSize = True
-        Me.Label3.Text = "Label"
+        Me.Label3.Text = ""
         '
         'Label2
         '
         Me.Label2.Name = "Label2"
         Me.Label2.AutoSize = True
-        Me.Label2.Text = "Label"
+        Me.Label2.Text = ""
         '
         'ToolStripMenuItem12
         '
         Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
-        Me.ToolStripMenuItem12.Text = "Tool Strip Menu Item"
+        Me.ToolStripMenuItem12.Text = ""
         '
         'txtPesquisa
         '
@@ -3761,22 +3762,22 @@ Partial Class Documentos
         'CódigoDaFacturaToolStripMenuItem1
         '
         Me.CódigoDaFacturaToolStripMenuItem1.Name = "CódigoDaFacturaToolStripMenuItem1"
-        Me.CódigoDaFacturaToolStripMenuItem1.Text = "Código Da Factura Tool Strip Menu Item"
+        Me.CódigoDaFacturaToolStripMenuItem1.Text = "Código Da Factura"
         '
         'CódigoClienteToolStripMenuItem1
         '
         Me.CódigoClienteToolStripMenuItem1.Name = "CódigoClienteToolStripMenuItem1"
-        Me.CódigoClienteToolStripMenuItem1.Text = "Código Cliente Tool Strip Menu Item"
+        Me.CódigoClienteToolStripMenuItem1.Text = "Código Cliente"
         '
         'NomeClienteToolStripMenuItem1
         '
         Me.NomeClienteToolStripMenuItem1.Name = "NomeClienteToolStripMenuItem1"
-        Me.NomeClienteToolStripMenuItem1.Text = "Nome Cliente Tool Strip Menu Item"
+        Me.NomeClienteToolStripMenuItem1.Text = "Nome Cliente"
         '
         'DataDeEmissaoToolStripMenuItem1
         '
         Me.DataDeEmissaoToolStripMenuItem1.Name = "DataDeEmissaoToolStripMenuItem1"
-        Me.DataDeEmissaoToolStripMenuItem1.Text = "Data De Emissao Tool Strip Menu Item"
+        Me.DataDeEmissaoToolStripMenuItem1.Text = "Data De Emissao"
         '
         'ToolStripMenuItem14
         '
@@ -3883,7 +3884,7 @@ Partial Class Documentos
         'Button1
         '
         Me.Button1.Name = "Button1"
-        Me.Button1.Text = "Button"
+        Me.Button1.Text = ""
         '
         'Total_MLTextBox
         '
@@ -3893,7 +3894,7 @@ Partial Class Documentos
         'ToolStripButton7
         '
         Me.ToolStripButton7.Name = "ToolStripButton7"
-        Me.ToolStripButton7.Text = "Tool Strip Button"
+        Me.ToolStripButton7.Text = ""
         '
         'SubDividirLinhaToolStripMenuItem
         '
@@ -3913,12 +3914,12 @@ Partial Class Documentos
         'ComLogotipoToolStripMenuItem3
         '
         Me.ComLogotipoToolStripMenuItem3.Name = "ComLogotipoToolStripMenuItem3"
-        Me.ComLogotipoToolStripMenuItem3.Text = "Com Logotipo Tool Strip Menu Item"
+        Me.ComLogotipoToolStripMenuItem3.Text = "Com Logotipo"
         '
         'SemLogotipoToolStripMenuItem3
         '
         Me.SemLogotipoToolStripMenuItem3.Name = "SemLogotipoToolStripMenuItem3"
-        Me.SemLogotipoToolStripMenuItem3.Text = "Sem Logotipo Tool Strip Menu Item"
+        Me.SemLogotipoToolStripMenuItem3.Text = "Sem Logotipo"
         '
         'ProFormaBToolStripMenuItem
         '
@@ -3928,12 +3929,12 @@ Partial Class Documentos
         'ComLogotipoToolStripMenuItem4
         '
         Me.ComLogotipoToolStripMenuItem4.Name = "ComLogotipoToolStripMenuItem4"
-        Me.ComLogotipoToolStripMenuItem4.Text = "Com Logotipo Tool Strip Menu Item"
+        Me.ComLogotipoToolStripMenuItem4.Text = "Com Logotipo"
         '
         'SemLogotipoToolStripMenuItem4
         '
         Me.SemLogotipoToolStripMenuItem4.Name = "SemLogotipoToolStripMenuItem4"
-        Me.SemLogotipoToolStripMenuItem4.Text = "Sem Logotipo Tool Strip Menu Item"
+        Me.SemLogotipoToolStripMenuItem4.Text = "Sem Logotipo"
         '
         'ToolStripMenuItem16
         '
@@ -3956,27 +3957,27 @@ Partial Class Documentos
         'FacturaToolStripMenuItem1
         '
         Me.FacturaToolStripMenuItem1.Name = "FacturaToolStripMenuItem1"
-        Me.FacturaToolStripMenuItem1.Text = "Factura Tool Strip Menu Item"
+        Me.FacturaToolStripMenuItem1.Text = "Factura"
         '
         'GuiasToolStripMenuItem1
         '
         Me.GuiasToolStripMenuItem1.Name = "GuiasToolStripMenuItem1"
-        Me.GuiasToolStripMenuItem1.Text = "Guias Tool Strip Menu Item"
+        Me.GuiasToolStripMenuItem1.Text = "Guias"
         '
         'GuiaDeRemessaToolStripMenuItem1
         '
         Me.GuiaDeRemessaToolStripMenuItem1.Name = "GuiaDeRemessaToolStripMenuItem1"
-        Me.GuiaDeRemessaToolStripMenuItem1.Text = "Guia De Remessa Tool Strip Menu Item"
+        Me.GuiaDeRemessaToolStripMenuItem1.Text = "Guia De Remessa"
         '
         'GuiaDeTransporteToolStripMenuItem1
         '
         Me.GuiaDeTransporteToolStripMenuItem1.Name = "GuiaDeTransporteToolStripMenuItem1"
-        Me.GuiaDeTransporteToolStripMenuItem1.Text = "Guia De Transporte Tool Strip Menu Item"
+        Me.GuiaDeTransporteToolStripMenuItem1.Text = "Guia De Transporte"
         '
         'GuiaDeTransporteObraToolStripMenuItem1
         '
         Me.GuiaDeTransporteObraToolStripMenuItem1.Name = "GuiaDeTransporteObraToolStripMenuItem1"
-        Me.GuiaDeTransporteObraToolStripMenuItem1.Text = "Guia De Transporte Obra Tool Strip Menu Item"
+        Me.GuiaDeTransporteObraToolStripMenuItem1.Text = "Guia De Transporte Obra"
         '
         'MdCalcComboBox
         '
@@ -4011,7 +4012,7 @@ Partial Class Documentos
         '
         Me.Label26.Name = "Label26"
         Me.Label26.AutoSize = True
-        Me.Label26.Text = "Label"
+        Me.Label26.Text = ""
         '
         'TDocs
         '
@@ -4040,12 +4041,12 @@ Partial Class Documentos
         '
         'ContainerColumnHeader14
         '
-        Me.ContainerColumnHeader14.Text = "Container Column Header"
+        Me.ContainerColumnHeader14.Text = "Container"
         Me.treeTrabalhos.Columns.Add(Me.ContainerColumnHeader14)
         '
         'ContainerColumnHeader15
         '
-        Me.ContainerColumnHeader15.Text = "Container Column Header"
+        Me.ContainerColumnHeader15.Text = "Container"
         Me.treeTrabalhos.Columns.Add(Me.ContainerColumnHeader15)
         '
         'DesbloquaToolStripMenuItem
@@ -4084,7 +4085,7 @@ Partial Class Documentos
         'ToolStripButton10
         '
         Me.ToolStripButton10.Name = "ToolStripButton10"
-        Me.ToolStripButton10.Text = "Tool Strip Button"
+        Me.ToolStripButton10.Text = ""
         '
         'DescricaoDataGridViewTextBoxColumn
         '
@@ -4123,7 +4124,7 @@ Partial Class Documentos
         '
         Me.Label21.Name = "Label21"
         Me.Label21.AutoSize = True
-        Me.Label21.Text = "Label"
+        Me.Label21.Text = ""
         '
         'TabPage3
         '
@@ -4135,11 +4136,12 @@ Partial Class Documentos
         '
         Me.Label22.Name = "Label22"
         Me.Label22.AutoSize = True
-        Me.Label22.Text = "Label"
+        Me.Label22.Text = ""
         '
         'DescricaoTextBox2
         '
         Me.DescricaoTextBox2.Name = "DescricaoTextBox2"
+        Me.DescricaoTextBox2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DOCUMENTO_BBindingSource, "Descricao", True))
         '
         'BrirobexDataSet
         '
@@ -4177,22 +4179,27 @@ Partial Class Documentos
         'Codigo_AutoTextBox4
         '
         Me.Codigo_AutoTextBox4.Name = "Codigo_AutoTextBox4"
+        Me.Codigo_AutoTextBox4.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DOCUMENTO_BBindingSource, "Codigo_Auto", True))
         '
         'CodigoTextBox3
         '
         Me.CodigoTextBox3.Name = "CodigoTextBox3"
+        Me.CodigoTextBox3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DOCUMENTO_BBindingSource, "Codigo", True))
         '
         'QuantidadeTextBox1
         '
         Me.QuantidadeTextBox1.Name = "QuantidadeTextBox1"
+        Me.QuantidadeTextBox1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DOCUMENTO_BBindingSource, "Quantidade", True))
         '
         'LarguraTextBox1
         '
         Me.LarguraTextBox1.Name = "LarguraTextBox1"
+        Me.LarguraTextBox1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DOCUMENTO_BBindingSource, "Largura", True))
         '
         'AlturaTextBox1
         '
         Me.AlturaTextBox1.Name = "AlturaTextBox1"
+        Me.AlturaTextBox1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.DOCUMENTO_BBindingSource, "Altura", True))
         '
         'DGWorks
         '
@@ -4202,7 +4209,7 @@ Partial Class Documentos
         'ToolStripMenuItem1
         '
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "Tool Strip Menu Item"
+        Me.ToolStripMenuItem1.Text = ""
         '
         'CódigoToolStripMenuItem
         '
@@ -4235,12 +4242,12 @@ Partial Class Documentos
         'ToolStripButton5
         '
         Me.ToolStripButton5.Name = "ToolStripButton5"
-        Me.ToolStripButton5.Text = "Tool Strip Button"
+        Me.ToolStripButton5.Text = ""
         '
         'ToolStripButton4
         '
         Me.ToolStripButton4.Name = "ToolStripButton4"
-        Me.ToolStripButton4.Text = "Tool Strip Button"
+        Me.ToolStripButton4.Text = ""
         '
         'AlturaLabel
         '
@@ -4278,12 +4285,12 @@ Partial Class Documentos
         '
         Me.Label33.Name = "Label33"
         Me.Label33.AutoSize = True
-        Me.Label33.Text = "Label"
+        Me.Label33.Text = ""
         '
         'ToolStripButton9
         '
         Me.ToolStripButton9.Name = "ToolStripButton9"
-        Me.ToolStripButton9.Text = "Tool Strip Button"
+        Me.ToolStripButton9.Text = ""
         '
         'ArestaMMNumericUpDown
         '
@@ -4317,7 +4324,7 @@ Partial Class Documentos
         'ToolStripButton8
         '
         Me.ToolStripButton8.Name = "ToolStripButton8"
-        Me.ToolStripButton8.Text = "Tool Strip Button"
+        Me.ToolStripButton8.Text = ""
         '
         'NArestasAltNumericUpDown
         '
@@ -4373,7 +4380,7 @@ Partial Class Documentos
         'ToolStripMenuItem6
         '
         Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Text = "Tool Strip Menu Item"
+        Me.ToolStripMenuItem6.Text = ""
         '
         'OBRASTableAdapter
         '
@@ -4381,7 +4388,7 @@ Partial Class Documentos
         'ToolStripMenuItem5
         '
         Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Text = "Tool Strip Menu Item"
+        Me.ToolStripMenuItem5.Text = ""
         '
         'PERFIL_VD_FACTURABindingSource
         '
@@ -4389,12 +4396,12 @@ Partial Class Documentos
         'ToolStripMenuItem4
         '
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Text = "Tool Strip Menu Item"
+        Me.ToolStripMenuItem4.Text = ""
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "Tool Strip Menu Item"
+        Me.ToolStripMenuItem3.Text = ""
         '
         'OBRASBindingSource
         '
@@ -4426,7 +4433,7 @@ Partial Class Documentos
         'RastrearLinhaToolStripMenuItem1
         '
         Me.RastrearLinhaToolStripMenuItem1.Name = "RastrearLinhaToolStripMenuItem1"
-        Me.RastrearLinhaToolStripMenuItem1.Text = "Rastrear Linha Tool Strip Menu Item"
+        Me.RastrearLinhaToolStripMenuItem1.Text = "Rastrear Linha"
         '
         'VerificarIntegridadeToolStripMenuItem
         '

@@ -321,7 +321,7 @@ Partial Public Class DocumentosController
                 ' types, and after the emission date otherwise. For example, Prazo1 30 gives
                 ' emission day plus 30. With no payment condition, the document is due at the
                 ' server time.
-                documentoCB.DataVencimento = DateAdd(DateInterval.Day, CDbl(condPagamento.Prazo1), If(DocumentoCbTable.TipoDocumentosFornecedor.Contains(documentoCB.Tipo_Doc), documentoCB.DataDocFor, documentoCB.DataEmissao))
+                documentoCB.DataVencimento = DateAdd(DateInterval.Day, CDbl(condPagamento.Prazo1), CDate(If(DocumentoCbTable.TipoDocumentosFornecedor.Contains(documentoCB.Tipo_Doc), documentoCB.DataDocFor, documentoCB.DataEmissao)))
             Else
                 documentoCB.DataVencimento = serverDateTime
             End If

@@ -16,7 +16,7 @@ Partial Public Class FrmSaft10401
 
         Dim Groups As Dictionary(Of String, String) = Nothing
 
-        Dim DictionaryTiposIvaTableCollection As Dictionary(Of String, TiposIvaTable) = DictionaryTiposIvaTable.List(Criteria, Orders, Groups)
+        Dim DictionaryTiposIvaTableCollection As Dictionary(Of String, TiposIvaTable) = DictionaryTiposIvaTable.List(Criteria, Orders)
 
         If IsNothing(DictionaryTiposIvaTableCollection) Then
             Return Nothing
@@ -104,7 +104,7 @@ Partial Public Class FrmSaft10401
         Dim Criteria As Dictionary(Of String, Object) = Nothing
         Dim Orders As Dictionary(Of String, String) = Nothing
         Dim Groups As Dictionary(Of String, String) = Nothing
-        Dim DictionaryEmpresaTableCollection As Dictionary(Of String, EmpresaTable) = DictionaryEmpresaTable.List(Criteria, Orders, Groups)
+        Dim DictionaryEmpresaTableCollection As Dictionary(Of String, EmpresaTable) = DictionaryEmpresaTable.List(Criteria, Orders)
         If IsNothing(DictionaryEmpresaTableCollection) Then
             Return Nothing
         Else
@@ -141,7 +141,7 @@ Partial Public Class FrmSaft10401
             {"DataEmissao", "ASC"}
         }
         Dim Groups As Dictionary(Of String, String) = Nothing
-        Dim DictionaryDocFinalCbCollection As Dictionary(Of String, DocFinalCbTable) = EntityContextDocFinalCb.List(Criteria, Orders, Groups)
+        Dim DictionaryDocFinalCbCollection As Dictionary(Of String, DocFinalCbTable) = EntityContextDocFinalCb.List(Criteria, Orders)
         Return DictionaryDocFinalCbCollection
     End Function
 
@@ -155,7 +155,7 @@ Partial Public Class FrmSaft10401
             {"Data_Emissao", "ASC"}
         }
         Dim Groups As Dictionary(Of String, String) = Nothing
-        Dim DictionaryPagamentoAutoCliCbCollection As Dictionary(Of String, PagamentoAutoCliCbTable) = EntityContextPagamentoAutoCliCb.List(Criteria, Orders, Groups)
+        Dim DictionaryPagamentoAutoCliCbCollection As Dictionary(Of String, PagamentoAutoCliCbTable) = EntityContextPagamentoAutoCliCb.List(Criteria, Orders)
         Return DictionaryPagamentoAutoCliCbCollection
     End Function
 

@@ -20,7 +20,7 @@ Partial Public Class Tree_Export_Doc_FC
     Dim Tipo_Pesquisa As Integer = 0
 
 
-    Private _modelContext As Model.ModelContext
+    Private _modelContext As New Model.ModelContext(My.Settings.BrirobexConnectionString)
 
     ''' <summary>
     ''' Nullable, so a state that has not been set stays distinct from False.

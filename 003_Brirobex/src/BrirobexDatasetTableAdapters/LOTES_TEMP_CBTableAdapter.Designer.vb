@@ -192,8 +192,13 @@ Namespace BrirobexDatasetTableAdapters
             Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
             Me._commandCollection(1) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(1).Connection = Me.Connection
-            Me._commandCollection(1).CommandText = "INSERT INTO LOTES_TEMP_CB (Data) VALUES (GETDATE())"
+            Me._commandCollection(1).CommandText = "INSERT INTO LOTES_TEMP_CB (Cod_Produto, Data, Optz, Cortado, Utilizador) VALUES (@Cod_Produto, @Data, @Optz, @Cortado, @Utilizador)"
             Me._commandCollection(1).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Cod_Produto", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Cod_Produto", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Data", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Data", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Optz", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Optz", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Cortado", Global.System.Data.SqlDbType.Bit, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Cortado", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._commandCollection(1).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Utilizador", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Utilizador", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._commandCollection(2) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(2).Connection = Me.Connection
             Me._commandCollection(2).CommandText = "SELECT MAX(Cod_Lote) FROM LOTES_TEMP_CB"
@@ -227,9 +232,14 @@ Namespace BrirobexDatasetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
-         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, false)>  _
-        Public Overloads Overridable Function InsertQuery() As Integer
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, false)>  _
+        Public Overloads Overridable Function InsertQuery(ByVal Cod_Produto As String, ByVal Data As Global.System.Nullable(Of Date), ByVal Optz As Global.System.Nullable(Of Boolean), ByVal Cortado As Global.System.Nullable(Of Boolean), ByVal Utilizador As String) As Integer
             Dim command As Global.System.Data.SqlClient.SqlCommand = Me.CommandCollection(1)
+            command.Parameters(0).Value = If(Cod_Produto Is Nothing, CType(Global.System.DBNull.Value, Object), CType(Cod_Produto, Object))
+            command.Parameters(1).Value = If(Data.HasValue, CType(Data.Value, Object), CType(Global.System.DBNull.Value, Object))
+            command.Parameters(2).Value = If(Optz.HasValue, CType(Optz.Value, Object), CType(Global.System.DBNull.Value, Object))
+            command.Parameters(3).Value = If(Cortado.HasValue, CType(Cortado.Value, Object), CType(Global.System.DBNull.Value, Object))
+            command.Parameters(4).Value = If(Utilizador Is Nothing, CType(Global.System.DBNull.Value, Object), CType(Utilizador, Object))
             Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
             If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
                         <> Global.System.Data.ConnectionState.Open) Then

@@ -1,0 +1,52 @@
+' Form events of the optimisation that no piece held: opening (data context, machines, the lot's
+' panes and its sheets), resizing (redraw of the current sheet) and closing.
+Partial Class Optimizacao
+
+    ''' <summary>
+    ''' Opens the data context, lists the cutting machines (the selection change fills the stock
+    ''' sheets for the chosen machine) and the panes of the lot being optimised
+    ''' (Principal.CodLoteOptz).
+    ''' </summary>
+    Private Sub Optimizacao_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Principal.Refresh()
+        _modelContext = New Model.ModelContext(My.Settings.BrirobexConnectionString)
+        If Not _modelContext.Open() Then
+            BrirobexComponents.MessageBox.Show("Erro ao aceder a base de dados!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Close()
+            Exit Sub
+        End If
+
+        CodLote = Principal.CodLoteOptz.ToString
+        lblVersao.Text = Application.ProductVersion
+        Try
+            View_MaquinasTableAdapter.Fill(BrirobexDataSet.View_Maquinas)
+            LOTES_LNTableAdapter.FillByCodigoLote(BrirobexDataSet.LOTES_LN, CInt(Val(CodLote)))
+        Catch ex As Exception
+            LogException(ex)
+            BrirobexComponents.MessageBox.Show("Erro ao carregar dados do lote!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+        RefreshDisplay()
+    End Sub
+
+    ''' <summary>
+    ''' Redraws the current sheet at the new size.
+    ''' </summary>
+    Private Sub Optimizacao_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        Try
+            If draw_Dll.infoSheet IsNot Nothing AndAlso draw_Dll.indexListaDeChapas IsNot Nothing AndAlso NoUsedSheets > 0 Then
+                Draw(draw_Dll.infoSheet(draw_Dll.indexListaDeChapas(curentSheet)))
+            End If
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Logs the closing and releases the data context.
+    ''' </summary>
+    Private Sub Optimizacao_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - FECHAR")
+        If _modelContext IsNot Nothing Then _modelContext.Close()
+        Principal.Refresh()
+    End Sub
+
+End Class

@@ -1,0 +1,155 @@
+Imports System.Reflection
+
+' Login: the licence check that Button1 runs before the password, and the password check behind it.
+Public Class LoginTests
+
+    Public Sub New()
+        TestDatabase.Create()
+    End Sub
+
+    <Fact>
+    Public Sub LoginStopsAtTheLicenceCheckWithoutALicence()
+        ' Every refusal of the licence check ends the program (End), so the click runs in a child
+        ' process: Login with the right user and password, as the user would press Entrar.
+        Dim psi As New Diagnostics.ProcessStartInfo("csharp", "-r:""" & GetType(LoginTests).Assembly.Location & """ -e ""Brirobex.Tests.LoginTests.ClickInChild(\""" &
+                                        TestDatabase.ConnectionString & "\"");""") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        Dim output As String
+        Using child = Diagnostics.Process.Start(psi)
+            Dim errors = child.StandardError.ReadToEndAsync()
+            output = child.StandardOutput.ReadToEndAsync().Result
+            Assert.True(child.WaitForExit(120000), "the child did not end")
+            Assert.True(child.ExitCode = 0, "exit code " & child.ExitCode & ": " & output & errors.Result)
+        End Using
+
+        Assert.Contains("Licensa", output)
+        Assert.DoesNotContain("RETURNED", output)
+        ' The password check would have registered the session (On_Users2) and shown Principal.
+        Assert.Equal(0, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM ON_USERS2")))
+    End Sub
+
+    ''' <summary>Child side of the licence test: prints each message box, then clicks Entrar.</summary>
+    Public Shared Sub ClickInChild(connectionString As String)
+        Dim settings = TestDatabase.Settings()
+        settings("BrirobexConnectionString") = connectionString
+        settings("Brirobex_Server") = connectionString
+        Using dialogs As New Dialogs(Sub(text) Console.WriteLine("MESSAGE: " & text))
+            Dim login As New Brirobex.Login()
+            Ui.Member(Of TextBox)(login, "TextBox1").Text = "admin"
+            Ui.Member(Of TextBox)(login, "TextBox2").Text = "admin"
+            Ui.Member(Of ComboBox)(login, "ComboBox1").SelectedIndex = 0
+            Ui.Invoke(login, "Button1_Click", login, EventArgs.Empty)
+        End Using
+        Console.WriteLine("RETURNED")
+        Environment.Exit(2)
+    End Sub
+
+    <Fact>
+    Public Sub PasswordCheckRefusesAWrongPassword()
+        ' Behind the licence check: the check Button1 makes with the typed user and password.
+        Using login As New Brirobex.Login()
+            Ui.Member(Of TextBox)(login, "TextBox1").Text = "admin"
+            Dim passField = GetType(Brirobex.Login).GetField("EPass", BindingFlags.NonPublic Or BindingFlags.Instance)
+
+            passField.SetValue(login, Brirobex.Funcoes_Partilhadas.SimpleCrypt("errada"))
+            Assert.Equal(0, CInt(Ui.Invoke(login, "Verifica_Login")))
+
+            passField.SetValue(login, Brirobex.Funcoes_Partilhadas.SimpleCrypt("admin"))
+            Assert.Equal(1, CInt(Ui.Invoke(login, "Verifica_Login")))
+        End Using
+    End Sub
+End Class
+
+''' <summary>
+''' Answers the program's modal boxes while a test drives a form: each message box is recorded and
+''' answered with the next reply given (its first button when none is left); any other modal
+''' dialog goes to the test's handler, which returns True once it has dealt with it.
+''' </summary>
+Friend NotInheritable Class Dialogs
+    Implements IDisposable
+
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly _replies As Queue(Of String)
+    Private ReadOnly _other As Func(Of Form, Boolean)
+    Private ReadOnly _seen As Action(Of String)
+    Private ReadOnly _done As New HashSet(Of Form)
+    Private ReadOnly _timer As New Timer With {.Interval = 100}
+
+    Public Sub New(Optional seen As Action(Of String) = Nothing, Optional other As Func(Of Form, Boolean) = Nothing, Optional replies As String() = Nothing)
+        _seen = seen
+        _other = other
+        _replies = New Queue(Of String)(If(replies, {}))
+        AddHandler _timer.Tick, AddressOf Tick
+        _timer.Start()
+    End Sub
+
+    Private Sub Tick(sender As Object, e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
+            If _done.Contains(f) Then Continue For
+            Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If text IsNot Nothing Then
+                _done.Add(f)
+                Messages.Add(CStr(text.GetValue(f)))
+                If _seen IsNot Nothing Then _seen(CStr(text.GetValue(f)))
+                Dim reply = If(_replies.Count > 0, _replies.Dequeue(), Nothing)
+                Dim buttons = f.Controls.OfType(Of Button)().ToList()
+                Dim button = If(reply Is Nothing, buttons.First(), buttons.First(Function(b) b.Text.Replace("&", "") = reply))
+                button.PerformClick()
+            ElseIf f.Modal AndAlso _other IsNot Nothing Then
+                If _other(f) Then _done.Add(f)
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Dispose()
+    End Sub
+End Class
+
+''' <summary>Reaches the program's Friend controls, private handlers and default forms.</summary>
+Friend Module Ui
+
+    Private Const Any As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+
+    Public Function Member(Of T)(owner As Object, name As String) As T
+        Dim type = owner.GetType()
+        While type IsNot Nothing
+            Dim p = type.GetProperty(name, Any Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return CType(p.GetValue(owner), T)
+            Dim f = type.GetField(name, Any Or BindingFlags.DeclaredOnly)
+            If f IsNot Nothing Then Return CType(f.GetValue(owner), T)
+            type = type.BaseType
+        End While
+        Throw New MissingMemberException(owner.GetType().Name, name)
+    End Function
+
+    Public Function Invoke(owner As Object, name As String, ParamArray args() As Object) As Object
+        Dim type = owner.GetType()
+        While type IsNot Nothing
+            Dim m = type.GetMethod(name, Any Or BindingFlags.DeclaredOnly)
+            If m IsNot Nothing Then Return m.Invoke(owner, args)
+            type = type.BaseType
+        End While
+        Throw New MissingMethodException(owner.GetType().Name, name)
+    End Function
+
+    ''' <summary>The program's default instance of Principal (My.Forms.Principal).</summary>
+    Public Function Principal() As Brirobex.Principal
+        Dim project = GetType(Brirobex.Principal).Assembly.GetType("Brirobex.My.MyProject")
+        Dim forms = project.GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Static).GetValue(Nothing)
+        Return CType(forms.GetType().GetProperty("Principal").GetValue(forms), Brirobex.Principal)
+    End Function
+
+    ''' <summary>Signs the user in as Principal's status bar shows it (the program's logs and permissions read it).</summary>
+    Public Sub SignIn(user As String)
+        Member(Of Object)(Principal(), "lblUser").Text = user
+    End Sub
+
+    ''' <summary>Lets the form's queued events (Shown, BeginInvoke) run.</summary>
+    Public Sub Pump()
+        For i = 1 To 10
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Next
+    End Sub
+End Module

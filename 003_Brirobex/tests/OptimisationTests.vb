@@ -1,0 +1,67 @@
+' Cutting optimisation of a batch (Optimizacao, run from Lotes_Ops) through the form's own code,
+' on the optimal2dx stand-in, which lays the pieces on the sheets.
+Public Class OptimisationTests
+
+    Public Sub New()
+        TestDatabase.Create()
+        ' A cutting line (maker, machine, line), the sheet glass in the sheet warehouse and a batch
+        ' of two glass lines: 2 of 1000 x 800 and 1 of 500 x 400 (mm).
+        TestDatabase.Execute("INSERT INTO FABRICANTES_MAQUINAS (Descricao) VALUES ('Bottero')")
+        TestDatabase.Execute("INSERT INTO MAQUINAS (Codigo_Fabricante, Modelo, Max_Chapa_X, Max_Chapa_Y, N_Niveis, Corte_Maximo) VALUES (1, 'VSX', 6000, 3210, 4, 0)")
+        TestDatabase.Execute("INSERT INTO LINHA_MAQUINAS (Descricao, Fabricante, Maquina, Pasta_OPT, Predefinicao, Posicao_Chapa) VALUES ('Linha 1', 1, 1, '" & IO.Path.GetTempPath() & "', 1, 'Horizontal')")
+        TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Armazem, Med_X, Med_Y, Existencias, Espessura, Recorte_X1, Recorte_Y1, Recorte_X2, Recorte_Y2, Distancia_Min, Tipo_Prod_3, Prioritario) " &
+                             "VALUES ('FL4', 'Float 4mm', 'Armazém Chapa', 3210, 2250, 2, 4, 0, 0, 0, 0, 10, 0, 0)")
+        TestDatabase.Execute("INSERT INTO LOTES_CB (Data, Optz, Cod_Produto) VALUES ('2026-01-05', 0, 'FL4')")
+        TestDatabase.Execute("INSERT INTO LOTES_LN (Cod_Lote, Cod_OP, Cod_Linha, Med_X, Med_Y, Quantidade, CodForma) VALUES (1, '10', '1', 1000, 800, 2, '0')")
+        TestDatabase.Execute("INSERT INTO LOTES_LN (Cod_Lote, Cod_OP, Cod_Linha, Med_X, Med_Y, Quantidade, CodForma) VALUES (1, '10', '2', 500, 400, 1, '0')")
+    End Sub
+
+    <Fact>
+    Public Sub OptimisingABatchLaysItsPiecesOnSheets()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.Principal().CodLoteOptz = "1"
+                ProgramForms.Principal().CodProdOptz = "FL4"
+
+                Using form = ProgramForms.Create("Optimizacao", "Optimizacao")
+                    Dim messages = ProgramForms.Answering(DialogResult.OK,
+                        Sub()
+                            form.Show()
+                            Application.DoEvents()
+                            ProgramForms.Click(form, "cbStart")
+                        End Sub)
+
+                    Assert.Empty(messages)
+                    ' The three pieces (1000 x 800 twice and 500 x 400) fit on one 3210 x 2250 sheet.
+                    Assert.Equal("3", ProgramForms.Control(Of Control)(form, "txtTotalVidros").Text)
+                    Assert.Equal("1", ProgramForms.Control(Of Control)(form, "txtTotalChapas").Text)
+                    Assert.NotNull(ProgramForms.Control(Of PictureBox)(form, "Picture1").Image)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TooLittleSheetStockWarnsThatNotAllPiecesWerePlaced()
+        ProgramForms.RunSta(
+            Sub()
+                ' The 1000 x 800 line now asks for 30 pieces: at most 8 fit on each of the two sheets in stock.
+                TestDatabase.Execute("UPDATE LOTES_LN SET Quantidade = 30 WHERE Cod_Linha = '1'")
+                ProgramForms.Principal().CodLoteOptz = "1"
+                ProgramForms.Principal().CodProdOptz = "FL4"
+
+                Using form = ProgramForms.Create("Optimizacao", "Optimizacao")
+                    Dim messages = ProgramForms.Answering(DialogResult.OK,
+                        Sub()
+                            form.Show()
+                            Application.DoEvents()
+                            ProgramForms.Click(form, "cbStart")
+                        End Sub)
+
+                    Assert.Equal("31", ProgramForms.Control(Of Control)(form, "txtVD").Text)
+                    Assert.Equal("2", ProgramForms.Control(Of Control)(form, "txtTotalChapas").Text)
+                    Assert.True(CInt(ProgramForms.Control(Of Control)(form, "txtTotalVidros").Text) < 31)
+                    Assert.Single(messages)
+                End Using
+            End Sub)
+    End Sub
+End Class
