@@ -63,7 +63,7 @@ Partial Public Class Documentos
 
     Public Sub New()
         ' Windows Forms controls need a single-threaded apartment on the thread that creates them.
-        System.Threading.Thread.CurrentThread.SetApartmentState(System.Threading.ApartmentState.STA)
+        If System.Threading.Thread.CurrentThread.GetApartmentState() <> System.Threading.ApartmentState.STA Then System.Threading.Thread.CurrentThread.SetApartmentState(System.Threading.ApartmentState.STA)
         InitializeComponent()
         ' Until another filter replaces this one, the bound list shows only rows whose Codigo_Auto
         ' is 0.

@@ -111,15 +111,29 @@ Partial Public Class Documentos
     End Sub
 
     ''' <summary>
-    ''' Filters the document list by the search text (number, customer code or name, reference).
+    ''' Filters the document list by the search text, in the field of the search option checked
+    ''' (document code, customer code or name, issue date, order reference, supplier document);
+    ''' with none checked, in the code, customer and reference.
     ''' </summary>
     Private Sub MasterFind()
         Dim texto As String = txtPesquisa.Text.Replace("'", "''").Replace("[", "[[]").Replace("%", "[%]").Replace("*", "[*]")
         If texto.Trim = "" Then
             DOCUMENTO_CBBindingSource.Filter = String.Empty
-        Else
-            DOCUMENTO_CBBindingSource.Filter = "Codigo LIKE '%" & texto & "%' OR Cod_Cliente LIKE '%" & texto & "%' OR Nome_Cliente LIKE '%" & texto & "%' OR Requisicao LIKE '%" & texto & "%'"
+            Exit Sub
         End If
+        Dim campos As New List(Of String)
+        If CódigoDaFacturaToolStripMenuItem1.Checked Then campos.Add("Codigo")
+        If CódigoClienteToolStripMenuItem1.Checked Then campos.Add("Cod_Cliente")
+        If NomeClienteToolStripMenuItem1.Checked Then campos.Add("Nome_Cliente")
+        If DataDeEmissaoToolStripMenuItem1.Checked Then campos.Add("CONVERT(DataEmissao, 'System.String')")
+        If RequisiçãoToolStripMenuItem.Checked Then campos.Add("Requisicao")
+        If FacturaFornecedorToolStripMenuItem.Checked Then campos.Add("CodDocFor")
+        If campos.Count = 0 Then campos.AddRange(New String() {"Codigo", "Cod_Cliente", "Nome_Cliente", "Requisicao"})
+        Dim condicoes As New List(Of String)
+        For Each campo As String In campos
+            condicoes.Add(campo & " LIKE '%" & texto & "%'")
+        Next
+        DOCUMENTO_CBBindingSource.Filter = String.Join(" OR ", condicoes.ToArray)
     End Sub
 
     ''' <summary>

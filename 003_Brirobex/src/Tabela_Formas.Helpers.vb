@@ -3,7 +3,8 @@ Imports System.Data.SqlClient
 ' Pieces of the shape editor that its Designer and code call and no file held: the component
 ' container and constructor (Pick_Molde opens it with "C" for a template or "S" for a
 ' parametric shape), the preview (Draw) and the handlers of its size, cut and save controls, in
-' the manner of the margin handlers of Tabela_Formas.4/5 and of Tabelaformas3.
+' the manner of the margin handlers of Tabela_Formas.4/5 and of Tabelaformas3. The handlers do
+' nothing while InitializeComponent fills the controls; Load draws the first preview.
 Partial Public Class Tabela_Formas
 
     Private components As System.ComponentModel.IContainer
@@ -109,6 +110,7 @@ Partial Public Class Tabela_Formas
     End Sub
 
     Private Sub AltDirTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles AltDirTextBox.KeyPress
+        If Not IsHandleCreated Then Exit Sub
         Apenas_Digitos(e)
     End Sub
 
@@ -116,6 +118,7 @@ Partial Public Class Tabela_Formas
     ''' The right side is kept within the pane height; the total height follows the taller side.
     ''' </summary>
     Private Sub AltDirTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles AltDirTextBox.KeyUp
+        If Not IsHandleCreated Then Exit Sub
         Zero_Se_Vazio(AltDirTextBox)
         If Num(AltDirTextBox.Text) > Num(Principal.Vidro_Altura & "") AndAlso Num(Principal.Vidro_Altura & "") > 0 Then AltDirTextBox.Text = CInt(Num(Principal.Vidro_Altura & ""))
         AlturaTextBox.Text = CInt(Math.Max(Num(AltEsqTextBox.Text), Num(AltDirTextBox.Text)))
@@ -123,65 +126,79 @@ Partial Public Class Tabela_Formas
     End Sub
 
     Private Sub AltDirTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AltDirTextBox.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Zero_Se_Vazio(AltDirTextBox)
         Textaval()
     End Sub
 
     Private Sub AltEsqTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AltEsqTextBox.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Zero_Se_Vazio(AltEsqTextBox)
         Textaval()
     End Sub
 
     Private Sub AlturaTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles AlturaTextBox.KeyUp
+        If Not IsHandleCreated Then Exit Sub
         Desenha()
     End Sub
 
     Private Sub AlturaTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlturaTextBox.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Zero_Se_Vazio(AlturaTextBox)
         Textaval()
     End Sub
 
     Private Sub AnguloEntTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles AnguloEntTextBox.KeyPress
+        If Not IsHandleCreated Then Exit Sub
         Apenas_Digitos(e)
     End Sub
 
     Private Sub AnguloEntTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AnguloEntTextBox.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Zero_Se_Vazio(AnguloEntTextBox)
         Desenha()
     End Sub
 
     Private Sub AnguloSaiTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles AnguloSaiTextBox.KeyPress
+        If Not IsHandleCreated Then Exit Sub
         Apenas_Digitos(e)
     End Sub
 
     Private Sub AnguloSaiTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AnguloSaiTextBox.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Zero_Se_Vazio(AnguloSaiTextBox)
         Desenha()
     End Sub
 
     Private Sub BaseTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BaseTextBox.KeyUp
+        If Not IsHandleCreated Then Exit Sub
         If Num(BaseTextBox.Text) > Num(Principal.Vidro_Largura & "") AndAlso Num(Principal.Vidro_Largura & "") > 0 Then BaseTextBox.Text = CInt(Num(Principal.Vidro_Largura & ""))
         Desenha()
     End Sub
 
     Private Sub BaseTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BaseTextBox.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Zero_Se_Vazio(BaseTextBox)
         Textaval()
     End Sub
 
     Private Sub FlechaTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles FlechaTextBox.KeyUp
+        If Not IsHandleCreated Then Exit Sub
         Desenha()
     End Sub
 
     Private Sub FlechaTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FlechaTextBox.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Zero_Se_Vazio(FlechaTextBox)
     End Sub
 
     Private Sub LblAltura_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblAltura.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Desenha()
     End Sub
 
     Private Sub LblLargura_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblLargura.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Desenha()
     End Sub
 
@@ -194,6 +211,7 @@ Partial Public Class Tabela_Formas
     ''' vertical cut, Y for a horizontal one, X, Y and diameter for a hole.
     ''' </summary>
     Private Sub DataRepeater3_CurrentItemIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataRepeater3.CurrentItemIndexChanged
+        If Not IsHandleCreated Then Exit Sub
         Try
             Tipo_SubMolde = CType(DataRepeater3.CurrentItem, Control).Controls(0).Text.Trim
         Catch
@@ -211,11 +229,13 @@ Partial Public Class Tabela_Formas
     End Sub
 
     Private Sub DataRepeater3_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataRepeater3.DoubleClick
+        If Not IsHandleCreated Then Exit Sub
         DataRepeater3_CurrentItemIndexChanged(sender, e)
         If Txt_X.Enabled Then Txt_X.Focus() Else Txt_Y.Focus()
     End Sub
 
     Private Sub ImagemPictureBox2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImagemPictureBox2.DoubleClick
+        If Not IsHandleCreated Then Exit Sub
         DataRepeater3_DoubleClick(sender, e)
     End Sub
 
@@ -224,6 +244,7 @@ Partial Public Class Tabela_Formas
     ''' hole coordinates.
     ''' </summary>
     Private Sub Picture1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Picture1.Click
+        If Not IsHandleCreated Then Exit Sub
         Dim len As Double = Num(LblAltura.Text)
         Dim wid As Double = Num(LblLargura.Text)
         If len <= 0 OrElse wid <= 0 Then Exit Sub
@@ -234,39 +255,48 @@ Partial Public Class Tabela_Formas
     End Sub
 
     Private Sub TxtDiametro_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtDiametro.KeyPress
+        If Not IsHandleCreated Then Exit Sub
         Apenas_Digitos(e)
     End Sub
 
     Private Sub TxtDiametro_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TxtDiametro.MouseClick
+        If Not IsHandleCreated Then Exit Sub
         TxtDiametro.SelectAll()
     End Sub
 
     Private Sub TxtDiametro_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiametro.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Zero_Se_Vazio(TxtDiametro)
     End Sub
 
     Private Sub Txt_X_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_X.KeyPress
+        If Not IsHandleCreated Then Exit Sub
         Apenas_Digitos(e)
     End Sub
 
     Private Sub Txt_X_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Txt_X.MouseClick
+        If Not IsHandleCreated Then Exit Sub
         Txt_X.SelectAll()
     End Sub
 
     Private Sub Txt_X_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_X.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Zero_Se_Vazio(Txt_X)
         If Num(Txt_X.Text) > Num(LblLargura.Text) Then Txt_X.Text = LblLargura.Text
     End Sub
 
     Private Sub Txt_Y_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_Y.KeyPress
+        If Not IsHandleCreated Then Exit Sub
         Apenas_Digitos(e)
     End Sub
 
     Private Sub Txt_Y_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Txt_Y.MouseClick
+        If Not IsHandleCreated Then Exit Sub
         Txt_Y.SelectAll()
     End Sub
 
     Private Sub Txt_Y_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Y.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Zero_Se_Vazio(Txt_Y)
         If Num(Txt_Y.Text) > Num(LblAltura.Text) Then Txt_Y.Text = LblAltura.Text
     End Sub

@@ -35,10 +35,10 @@ Public Class LoginTests
         settings("Brirobex_Server") = connectionString
         Using dialogs As New Dialogs(Sub(text) Console.WriteLine("MESSAGE: " & text))
             Dim login As New Brirobex.Login()
-            Ui.Member(Of TextBox)(login, "TextBox1").Text = "admin"
-            Ui.Member(Of TextBox)(login, "TextBox2").Text = "admin"
-            Ui.Member(Of ComboBox)(login, "ComboBox1").SelectedIndex = 0
-            Ui.Invoke(login, "Button1_Click", login, EventArgs.Empty)
+            ProgramForms.Control(Of TextBox)(login, "TextBox1").Text = "admin"
+            ProgramForms.Control(Of TextBox)(login, "TextBox2").Text = "admin"
+            ProgramForms.Control(Of ComboBox)(login, "ComboBox1").SelectedIndex = 0
+            ProgramForms.Invoke(login, "Button1_Click", login, EventArgs.Empty)
         End Using
         Console.WriteLine("RETURNED")
         Environment.Exit(2)
@@ -48,14 +48,14 @@ Public Class LoginTests
     Public Sub PasswordCheckRefusesAWrongPassword()
         ' Behind the licence check: the check Button1 makes with the typed user and password.
         Using login As New Brirobex.Login()
-            Ui.Member(Of TextBox)(login, "TextBox1").Text = "admin"
+            ProgramForms.Control(Of TextBox)(login, "TextBox1").Text = "admin"
             Dim passField = GetType(Brirobex.Login).GetField("EPass", BindingFlags.NonPublic Or BindingFlags.Instance)
 
             passField.SetValue(login, Brirobex.Funcoes_Partilhadas.SimpleCrypt("errada"))
-            Assert.Equal(0, CInt(Ui.Invoke(login, "Verifica_Login")))
+            Assert.Equal(0, CInt(ProgramForms.Invoke(login, "Verifica_Login")))
 
             passField.SetValue(login, Brirobex.Funcoes_Partilhadas.SimpleCrypt("admin"))
-            Assert.Equal(1, CInt(Ui.Invoke(login, "Verifica_Login")))
+            Assert.Equal(1, CInt(ProgramForms.Invoke(login, "Verifica_Login")))
         End Using
     End Sub
 End Class
@@ -106,46 +106,8 @@ Friend NotInheritable Class Dialogs
     End Sub
 End Class
 
-''' <summary>Reaches the program's Friend controls, private handlers and default forms.</summary>
+''' <summary>Lets a form's queued events (Shown, BeginInvoke) run.</summary>
 Friend Module Ui
-
-    Private Const Any As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
-
-    Public Function Member(Of T)(owner As Object, name As String) As T
-        Dim type = owner.GetType()
-        While type IsNot Nothing
-            Dim p = type.GetProperty(name, Any Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return CType(p.GetValue(owner), T)
-            Dim f = type.GetField(name, Any Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return CType(f.GetValue(owner), T)
-            type = type.BaseType
-        End While
-        Throw New MissingMemberException(owner.GetType().Name, name)
-    End Function
-
-    Public Function Invoke(owner As Object, name As String, ParamArray args() As Object) As Object
-        Dim type = owner.GetType()
-        While type IsNot Nothing
-            Dim m = type.GetMethod(name, Any Or BindingFlags.DeclaredOnly)
-            If m IsNot Nothing Then Return m.Invoke(owner, args)
-            type = type.BaseType
-        End While
-        Throw New MissingMethodException(owner.GetType().Name, name)
-    End Function
-
-    ''' <summary>The program's default instance of Principal (My.Forms.Principal).</summary>
-    Public Function Principal() As Brirobex.Principal
-        Dim project = GetType(Brirobex.Principal).Assembly.GetType("Brirobex.My.MyProject")
-        Dim forms = project.GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Static).GetValue(Nothing)
-        Return CType(forms.GetType().GetProperty("Principal").GetValue(forms), Brirobex.Principal)
-    End Function
-
-    ''' <summary>Signs the user in as Principal's status bar shows it (the program's logs and permissions read it).</summary>
-    Public Sub SignIn(user As String)
-        Member(Of Object)(Principal(), "lblUser").Text = user
-    End Sub
-
-    ''' <summary>Lets the form's queued events (Shown, BeginInvoke) run.</summary>
     Public Sub Pump()
         For i = 1 To 10
             Application.DoEvents()

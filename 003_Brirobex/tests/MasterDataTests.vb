@@ -3,12 +3,11 @@ Public Class MasterDataTests
 
     Public Sub New()
         TestDatabase.Create()
-        Ui.SignIn("admin")
     End Sub
 
     ''' <summary>Types into a bound field and leaves it, so its binding writes the value.</summary>
     Private Shared Sub Enter(form As Form, name As String, value As Object)
-        Dim field = Ui.Member(Of Control)(form, name)
+        Dim field = ProgramForms.Control(Of Control)(form, name)
         If TypeOf field Is ComboBox Then
             CType(field, ComboBox).SelectedValue = value
         ElseIf TypeOf field Is CheckBox Then
@@ -21,124 +20,140 @@ Public Class MasterDataTests
         Next
     End Sub
 
-    Private Shared Sub Click(form As Form, name As String)
-        Ui.Member(Of ToolStripItem)(form, name).PerformClick()
-    End Sub
-
     <Fact>
     Public Sub ClientesAddsEditsAndSavesACustomer()
-        Using dialogs As New Dialogs(), form As New Brirobex.Clientes()
-            form.Show()
-            Ui.Pump()
-            Click(form, "BindingNavigatorAddNewItem")
-            Enter(form, "Codigo_ManualTextBox", "C1")
-            Enter(form, "Nome_ClienteTextBox", "Vidraria Lda")
-            Click(form, "CLIENTESBindingNavigatorSaveItem")
-            Assert.Equal("Vidraria Lda", TestDatabase.Scalar("SELECT Nome_Cliente FROM CLIENTES WHERE Codigo_Manual = 'C1'"))
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Using dialogs As New Dialogs(), form As New Brirobex.Clientes()
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "BindingNavigatorAddNewItem")
+                    Enter(form, "Codigo_ManualTextBox", "C1")
+                    Enter(form, "Nome_ClienteTextBox", "Vidraria Lda")
+                    ProgramForms.Click(form, "CLIENTESBindingNavigatorSaveItem")
+                    Assert.Equal("Vidraria Lda", TestDatabase.Scalar("SELECT Nome_Cliente FROM CLIENTES WHERE Codigo_Manual = 'C1'"))
 
-            Enter(form, "Nome_ClienteTextBox", "Vidraria SA")
-            Click(form, "CLIENTESBindingNavigatorSaveItem")
+                    Enter(form, "Nome_ClienteTextBox", "Vidraria SA")
+                    ProgramForms.Click(form, "CLIENTESBindingNavigatorSaveItem")
 
-            Assert.Equal("Vidraria SA", TestDatabase.Scalar("SELECT Nome_Cliente FROM CLIENTES WHERE Codigo_Manual = 'C1'"))
-            Assert.Equal(1, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM CLIENTES")))
-            Assert.Empty(dialogs.Messages)
-        End Using
+                    Assert.Equal("Vidraria SA", TestDatabase.Scalar("SELECT Nome_Cliente FROM CLIENTES WHERE Codigo_Manual = 'C1'"))
+                    Assert.Equal(1, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM CLIENTES")))
+                    Assert.Empty(dialogs.Messages)
+                End Using
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub ClientesRefusesAnInvalidPortugueseNif()
-        Using dialogs As New Dialogs(), form As New Brirobex.Clientes()
-            form.Show()
-            Ui.Pump()
-            Click(form, "BindingNavigatorAddNewItem")
-            Enter(form, "PaisComboBox", "Portugal")
-            Dim nif = Ui.Member(Of TextBox)(form, "NIFTextBox")
-            nif.Text = "123456780"
-            nif.Modified = True
-            Ui.Invoke(form, "NIFTextBox_Validated", nif, EventArgs.Empty)
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Using dialogs As New Dialogs(), form As New Brirobex.Clientes()
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "BindingNavigatorAddNewItem")
+                    Enter(form, "PaisComboBox", "Portugal")
+                    Dim nif = ProgramForms.Control(Of TextBox)(form, "NIFTextBox")
+                    nif.Text = "123456780"
+                    nif.Modified = True
+                    ProgramForms.Invoke(form, "NIFTextBox_Validated", nif, EventArgs.Empty)
 
-            Assert.Equal({"NIF Inválido!"}, dialogs.Messages)
-            Assert.Equal(Drawing.Color.Red, nif.BackColor)
-        End Using
+                    Assert.Equal({"NIF Inválido!"}, dialogs.Messages)
+                    Assert.Equal(Drawing.Color.Red, nif.BackColor)
+                End Using
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub ProdutosSavesAnArticleBehindTheLicenceCheck()
-        TestDatabase.Execute("INSERT INTO CATEGORIAS (Cod_Categoria, Descricao) VALUES (1, 'Vidro'); " &
-                             "INSERT INTO TIPOS_PRODUTOS (TipoProd) VALUES ('Vidro'); INSERT INTO UMEDIDA (Descricao) VALUES ('m2')")
-        Using dialogs As New Dialogs(), form As New Brirobex.Produtos()
-            form.Show()
-            Ui.Pump()
-            Click(form, "BindingNavigatorAddNewItem")
-            Enter(form, "CodigoTextBox", "VD4")
-            Enter(form, "DescricaoTextBox", "Float 4mm")
-            Enter(form, "CategoriaComboBox", "Vidro")
-            Enter(form, "TipoProdComboBox", "Vidro")
-            Enter(form, "Tipo_Prod_4CheckBox", True)
-            Enter(form, "Move_StockCheckBox", False)
-            Enter(form, "PesoTextBox", "10")
-            Enter(form, "UM_CompraComboBox", 1)
-            Enter(form, "UM_VendaComboBox", 1)
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO CATEGORIAS (Cod_Categoria, Descricao) VALUES (1, 'Vidro'); " &
+                                     "INSERT INTO TIPOS_PRODUTOS (TipoProd) VALUES ('Vidro'); INSERT INTO UMEDIDA (Descricao) VALUES ('m2')")
+                Using dialogs As New Dialogs(), form As New Brirobex.Produtos()
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "BindingNavigatorAddNewItem")
+                    Enter(form, "CodigoTextBox", "VD4")
+                    Enter(form, "DescricaoTextBox", "Float 4mm")
+                    Enter(form, "CategoriaComboBox", "Vidro")
+                    Enter(form, "TipoProdComboBox", "Vidro")
+                    Enter(form, "Tipo_Prod_4CheckBox", True)
+                    Enter(form, "Move_StockCheckBox", False)
+                    Enter(form, "PesoTextBox", "10")
+                    Enter(form, "UM_CompraComboBox", 1)
+                    Enter(form, "UM_VendaComboBox", 1)
 
-            ' Without a licence the save button refuses.
-            Click(form, "PRODUTOSBindingNavigatorSaveItem")
-            Assert.Equal({"Validade da licença de utilização expirada."}, dialogs.Messages)
-            Assert.Equal(0, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM PRODUTOS")))
+                    ' Without a licence the save button refuses.
+                    ProgramForms.Click(form, "PRODUTOSBindingNavigatorSaveItem")
+                    Assert.Equal({"Validade da licença de utilização expirada."}, dialogs.Messages)
+                    Assert.Equal(0, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM PRODUTOS")))
 
-            Ui.Invoke(form, "Gravar_Artigo")
+                    ProgramForms.Invoke(form, "Gravar_Artigo")
 
-            Assert.Equal("Float 4mm", TestDatabase.Scalar("SELECT Descricao FROM PRODUTOS WHERE Codigo = 'VD4' AND Categoria = 'Vidro'"))
-            Assert.Single(dialogs.Messages)
-        End Using
+                    Assert.Equal("Float 4mm", TestDatabase.Scalar("SELECT Descricao FROM PRODUTOS WHERE Codigo = 'VD4' AND Categoria = 'Vidro'"))
+                    Assert.Single(dialogs.Messages)
+                End Using
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub TabelasPrecosAppliesAPercentageToACategory()
-        TestDatabase.Execute("INSERT INTO CATEGORIAS (Cod_Categoria, Descricao) VALUES (1, 'Vidro'); " &
-                             "INSERT INTO PRODUTOS (Codigo, Descricao, Categoria, Activo) VALUES ('VD4', 'Float 4mm', 'Vidro', 1); " &
-                             "INSERT INTO TBPRECOS_CB (Descricao) VALUES ('Geral'); " &
-                             "INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco) VALUES (1, 'VD4', 12.5); " &
-                             "INSERT INTO SecurityAppAccess (RoleID, SectionID, C) VALUES ('ADM', 'FRM.TABELAS.TABELA_PRECOS', 1)")
-        ' The percentage is typed into the program's InputBox.
-        Dim percentage = Function(f As Form)
-                             If f.Text <> "Percentagem" Then Return False
-                             f.Controls.OfType(Of TextBox)().First().Text = "-10"
-                             f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
-                             Return True
-                         End Function
-        Using dialogs As New Dialogs(other:=percentage), form As New Brirobex.Tabelas_Precos()
-            form.Show()
-            Ui.Pump()
-            Dim tree = Ui.Member(Of TreeView)(form, "TreeView1")
-            Ui.Invoke(form, "TreeView1_NodeMouseClick", tree, New TreeNodeMouseClickEventArgs(tree.Nodes(0), MouseButtons.Left, 1, 0, 0))
-            Click(form, "AlterarPreçoToolStripMenuItem")
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO CATEGORIAS (Cod_Categoria, Descricao) VALUES (1, 'Vidro'); " &
+                                     "INSERT INTO PRODUTOS (Codigo, Descricao, Categoria, Activo) VALUES ('VD4', 'Float 4mm', 'Vidro', 1); " &
+                                     "INSERT INTO TBPRECOS_CB (Descricao) VALUES ('Geral'); " &
+                                     "INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco) VALUES (1, 'VD4', 12.5); " &
+                                     "INSERT INTO SecurityAppAccess (RoleID, SectionID, C) VALUES ('ADM', 'FRM.TABELAS.TABELA_PRECOS', 1)")
+                ' The percentage is typed into the program's InputBox.
+                Dim percentage = Function(f As Form)
+                                     If f.Text <> "Percentagem" Then Return False
+                                     f.Controls.OfType(Of TextBox)().First().Text = "-10"
+                                     f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                     Return True
+                                 End Function
+                Using dialogs As New Dialogs(other:=percentage), form As New Brirobex.Tabelas_Precos()
+                    form.Show()
+                    Ui.Pump()
+                    Dim tree = ProgramForms.Control(Of TreeView)(form, "TreeView1")
+                    ProgramForms.Invoke(form, "TreeView1_NodeMouseClick", tree, New TreeNodeMouseClickEventArgs(tree.Nodes(0), MouseButtons.Left, 1, 0, 0))
+                    ProgramForms.Click(form, "AlterarPreçoToolStripMenuItem")
 
-            Assert.Equal(11.25D, Convert.ToDecimal(TestDatabase.Scalar("SELECT Preco FROM TBPRECOS_LN WHERE CodProduto = 'VD4'")))
-            Assert.Equal(3, dialogs.Messages.Count)
-            Assert.StartsWith("Confirma que Pretende REDUZIR", dialogs.Messages(1))
-        End Using
+                    Assert.Equal(11.25D, Convert.ToDecimal(TestDatabase.Scalar("SELECT Preco FROM TBPRECOS_LN WHERE CodProduto = 'VD4'")))
+                    Assert.Equal(3, dialogs.Messages.Count)
+                    Assert.StartsWith("Confirma que Pretende REDUZIR", dialogs.Messages(1))
+                End Using
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub FrmSerialsSavesANewSeries()
-        ' Novo opens the series dialog, where the user fills the series and saves it.
-        Dim fill = Function(f As Form)
-                       If Not TypeOf f Is Brirobex.FrmSerial Then Return False
-                       Enter(f, "TxtSerialCode", "A2026")
-                       Enter(f, "TxtSerialDescription", "Faturas 2026")
-                       Ui.Member(Of ComboBox)(f, "CmbTypes").SelectedIndex = 1
-                       Ui.Member(Of ComboBox)(f, "CmbPeriods").SelectedIndex = 1
-                       Ui.Member(Of ToolStripItem)(f, "BtnSave").PerformClick()
-                       Return True
-                   End Function
-        Using dialogs As New Dialogs(other:=fill), form As New Brirobex.FrmSerials()
-            form.Show()
-            Ui.Pump()
-            Click(form, "BtnToolbarNew")
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                ' Novo opens the series dialog, where the user fills the series and saves it.
+                Dim fill = Function(f As Form)
+                               If Not TypeOf f Is Brirobex.FrmSerial Then Return False
+                               Enter(f, "TxtSerialCode", "A2026")
+                               Enter(f, "TxtSerialDescription", "Faturas 2026")
+                               ProgramForms.Control(Of ComboBox)(f, "CmbTypes").SelectedIndex = 1
+                               ProgramForms.Control(Of ComboBox)(f, "CmbPeriods").SelectedIndex = 1
+                               ProgramForms.Control(Of ToolStripItem)(f, "BtnSave").PerformClick()
+                               Return True
+                           End Function
+                Using dialogs As New Dialogs(other:=fill), form As New Brirobex.FrmSerials()
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "BtnToolbarNew")
 
-            Assert.Empty(dialogs.Messages)
-            Assert.Equal("Faturas 2026", TestDatabase.Scalar("SELECT Description FROM Serial WHERE Code = 'A2026'"))
-            Assert.Equal("admin", TestDatabase.Scalar("SELECT CreatedBy FROM Serial WHERE Code = 'A2026'"))
-        End Using
+                    Assert.Empty(dialogs.Messages)
+                    Assert.Equal("Faturas 2026", TestDatabase.Scalar("SELECT Description FROM Serial WHERE Code = 'A2026'"))
+                    Assert.Equal("admin", TestDatabase.Scalar("SELECT CreatedBy FROM Serial WHERE Code = 'A2026'"))
+                End Using
+            End Sub)
     End Sub
 End Class

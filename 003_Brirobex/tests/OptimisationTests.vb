@@ -12,14 +12,15 @@ Public Class OptimisationTests
         TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Armazem, Med_X, Med_Y, Existencias, Espessura, Recorte_X1, Recorte_Y1, Recorte_X2, Recorte_Y2, Distancia_Min, Tipo_Prod_3, Prioritario) " &
                              "VALUES ('FL4', 'Float 4mm', 'Armazém Chapa', 3210, 2250, 2, 4, 0, 0, 0, 0, 10, 0, 0)")
         TestDatabase.Execute("INSERT INTO LOTES_CB (Data, Optz, Cod_Produto) VALUES ('2026-01-05', 0, 'FL4')")
-        TestDatabase.Execute("INSERT INTO LOTES_LN (Cod_Lote, Cod_OP, Cod_Linha, Med_X, Med_Y, Quantidade, CodForma) VALUES (1, '10', '1', 1000, 800, 2, '0')")
-        TestDatabase.Execute("INSERT INTO LOTES_LN (Cod_Lote, Cod_OP, Cod_Linha, Med_X, Med_Y, Quantidade, CodForma) VALUES (1, '10', '2', 500, 400, 1, '0')")
+        TestDatabase.Execute("INSERT INTO LOTES_LN (Cod_Lote, Cod_OP, Cod_Linha, Med_X, Med_Y, Quantidade, Quant_Seguranca, CodForma) VALUES (1, 'OP A/25', '1', 1000, 800, 2, 0, '0')")
+        TestDatabase.Execute("INSERT INTO LOTES_LN (Cod_Lote, Cod_OP, Cod_Linha, Med_X, Med_Y, Quantidade, Quant_Seguranca, CodForma) VALUES (1, 'OP A/25', '2', 500, 400, 1, 0, '0')")
     End Sub
 
     <Fact>
     Public Sub OptimisingABatchLaysItsPiecesOnSheets()
         ProgramForms.RunSta(
             Sub()
+                ProgramForms.LoggedIn()
                 ProgramForms.Principal().CodLoteOptz = "1"
                 ProgramForms.Principal().CodProdOptz = "FL4"
 
@@ -35,7 +36,8 @@ Public Class OptimisationTests
                     ' The three pieces (1000 x 800 twice and 500 x 400) fit on one 3210 x 2250 sheet.
                     Assert.Equal("3", ProgramForms.Control(Of Control)(form, "txtTotalVidros").Text)
                     Assert.Equal("1", ProgramForms.Control(Of Control)(form, "txtTotalChapas").Text)
-                    Assert.NotNull(ProgramForms.Control(Of PictureBox)(form, "Picture1").Image)
+                    Dim drawing = CType(ProgramForms.Member(form, "draw_Dll"), FensaRia.FensaRia)
+                    Assert.Equal(3, drawing.infoSheet(drawing.indexListaDeChapas(0)).getNoPieces())
                 End Using
             End Sub)
     End Sub
@@ -46,6 +48,7 @@ Public Class OptimisationTests
             Sub()
                 ' The 1000 x 800 line now asks for 30 pieces: at most 8 fit on each of the two sheets in stock.
                 TestDatabase.Execute("UPDATE LOTES_LN SET Quantidade = 30 WHERE Cod_Linha = '1'")
+                ProgramForms.LoggedIn()
                 ProgramForms.Principal().CodLoteOptz = "1"
                 ProgramForms.Principal().CodProdOptz = "FL4"
 

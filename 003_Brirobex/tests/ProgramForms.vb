@@ -33,6 +33,11 @@ Friend NotInheritable Class ProgramForms
         Return CType(forms.GetType().GetProperty("Principal").GetValue(forms), Brirobex.Principal)
     End Function
 
+    ''' <summary>Puts the user name on the main form, as Login does once the user is let in.</summary>
+    Public Shared Sub LoggedIn(Optional user As String = "admin")
+        Control(Of ToolStripItem)(Principal(), "lblUser").Text = user
+    End Sub
+
     Public Shared Function Create(typeName As String, ParamArray args() As Object) As Form
         Return CType(Activator.CreateInstance(Program.GetType("Brirobex." & typeName), Members, Nothing, args, Nothing), Form)
     End Function

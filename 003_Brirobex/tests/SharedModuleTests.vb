@@ -1,49 +1,24 @@
 ' Rules of the shared modules (Funcoes_Partilhadas, the NumeroTo* modules, VerificaNIF) that the
 ' jobs rest on.
-Imports System.Reflection
 Imports Brirobex
 
 Public Class SharedModuleTests
-
-    ' Runs action, answering each message box it shows with OK; returns the texts each box held.
-    Private Shared Function AnswerMessageBoxes(action As Action) As List(Of String)
-        Dim shown As New List(Of String)
-        Using timer As New Timer With {.Interval = 100}
-            AddHandler timer.Tick,
-                Sub()
-                    For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
-                        Dim ok = f.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "OK")
-                        If ok Is Nothing Then Continue For
-                        Dim texts = f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))
-                        shown.Add(f.Text & "|" & String.Join("|", texts))
-                        ok.PerformClick()
-                    Next
-                End Sub
-            timer.Start()
-            action()
-        End Using
-        Return shown
-    End Function
-
-    ' The logged-in user, as Login leaves it in Principal's status bar (My.Forms.Principal.lblUser).
-    Private Shared Sub LogIn(user As String)
-        Dim myProject = GetType(Funcoes_Partilhadas).Assembly.GetType("Brirobex.My.MyProject")
-        Dim forms = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(Nothing)
-        Dim principal = forms.GetType().GetProperty("Principal").GetValue(forms)
-        Dim label = principal.GetType().GetProperty("lblUser", BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(principal)
-        label.Text = user
-    End Sub
 
     <Fact>
     Public Sub SecurityAppAccessRefusesARightTheUsersDepartmentLacks()
         TestDatabase.Create()
         TestDatabase.Execute("INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.TOP10CLIENTES', 'Top 10', 'Mapas')")
         TestDatabase.Execute("INSERT INTO SecurityAppAccess (RoleID, SectionID, C, R, U, D, L, A) VALUES ('ADM', 'FRM.MAPAS.TOP10CLIENTES', 1, 1, 1, 1, 1, 0)")
-        LogIn("admin")
+        Dim granted As New List(Of Boolean)
 
-        Assert.True(Funcoes_Partilhadas.SecurityAppAccess("FRM.MAPAS.TOP10CLIENTES", "R"))
-        Assert.False(Funcoes_Partilhadas.SecurityAppAccess("FRM.MAPAS.TOP10CLIENTES", "A"))
-        Assert.False(Funcoes_Partilhadas.SecurityAppAccess("FRM.OUTRA", "R"))
+        ProgramForms.RunSta(Sub()
+                                ProgramForms.LoggedIn("admin")
+                                granted.Add(Funcoes_Partilhadas.SecurityAppAccess("FRM.MAPAS.TOP10CLIENTES", "R"))
+                                granted.Add(Funcoes_Partilhadas.SecurityAppAccess("FRM.MAPAS.TOP10CLIENTES", "A"))
+                                granted.Add(Funcoes_Partilhadas.SecurityAppAccess("FRM.OUTRA", "R"))
+                            End Sub)
+
+        Assert.Equal({True, False, False}, granted)
     End Sub
 
     <Fact>
@@ -58,11 +33,10 @@ Public Class SharedModuleTests
         TestDatabase.Create()
         Dim result As Integer
 
-        Dim shown = AnswerMessageBoxes(Sub() result = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Integer("SELECT Nada FROM Tabela_Inexistente", "", "Erro de teste!", 7))
+        Dim shown = ProgramForms.Answering(DialogResult.OK, Sub() result = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Integer("SELECT Nada FROM Tabela_Inexistente", "", "Erro de teste!", 7))
 
         Assert.Equal(7, result)
-        Assert.Single(shown)
-        Assert.Contains("Erro de teste!", shown(0))
+        Assert.Equal({"Erro de teste!"}, shown)
     End Sub
 
     <Fact>
@@ -70,7 +44,7 @@ Public Class SharedModuleTests
         TestDatabase.Create()
         Dim result As String = Nothing
 
-        Dim shown = AnswerMessageBoxes(Sub() result = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String_No_ErrorMsg("SELECT Nada FROM Tabela_Inexistente", "", "Erro de teste!", "x"))
+        Dim shown = ProgramForms.Answering(DialogResult.OK, Sub() result = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String_No_ErrorMsg("SELECT Nada FROM Tabela_Inexistente", "", "Erro de teste!", "x"))
 
         Assert.Equal("x", result)
         Assert.Empty(shown)
@@ -81,7 +55,7 @@ Public Class SharedModuleTests
         TestDatabase.Create()
         Dim days As Long
 
-        AnswerMessageBoxes(Sub() days = Funcoes_Partilhadas.Verifica_Validade_Licensa())
+        ProgramForms.Answering(DialogResult.OK, Sub() days = Funcoes_Partilhadas.Verifica_Validade_Licensa())
 
         Assert.True(days >= 0)
     End Sub

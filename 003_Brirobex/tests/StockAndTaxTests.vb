@@ -18,6 +18,7 @@ Public Class StockAndTaxTests
 
     ' Opens the manual stock note, picks the warehouse and fills one line as the user would.
     Private Shared Function SubmitStockLine(operation As String, quantity As Decimal) As List(Of String)
+        ProgramForms.LoggedIn()
         Using form = ProgramForms.Create("FrmStockManual")
             Return ProgramForms.Answering({DialogResult.Yes, DialogResult.OK},
                 Sub()
