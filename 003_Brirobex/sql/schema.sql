@@ -608,6 +608,8 @@ CREATE TABLE [dbo].[CONFIGURACOES] (
     [BccEmail] varchar(150) NULL,
     [HasMolde] bit NULL DEFAULT 0,
     [HasDxf] bit NULL DEFAULT 0,
+    [StockManagementV2] bit NULL DEFAULT 0,
+    [HasOptiviewStockManagement] bit NULL DEFAULT 0,
     [HasDownPayments] bit NULL DEFAULT 0,
     [HasExternalCodes] bit NULL DEFAULT 0,
     [HasGroupedExternalCodes] bit NULL DEFAULT 0,

@@ -227,4 +227,206 @@ Partial Public Class Clientes
 
 #End Region
 
+#Region "Impressão"
+
+    ''' <summary>
+    ''' Previews a customer layout of the Reports folder on the application's database. The layout's
+    ''' own query keeps the access filter of the user's group; codigos, when given, restricts it to
+    ''' those customers.
+    ''' </summary>
+    Private Sub Imprime_Clientes(ByVal ficheiro As String, Optional ByVal codigos As List(Of Long) = Nothing)
+        Dim report As New FastReport.Report
+        Try
+            report.Load(My.Settings.Reports.ToString & "\" & ficheiro)
+            For i As Integer = 0 To report.Dictionary.Connections.Count - 1
+                report.Dictionary.Connections(i).ConnectionString = My.Settings.BrirobexConnectionString
+            Next
+        Catch ex As Exception
+            BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End Try
+        Dim fonte As FastReport.Data.TableDataSource = CType(report.GetDataSource("ADOQuery1"), FastReport.Data.TableDataSource)
+        Dim sql As String = fonte.SelectCommand
+        If codigos IsNot Nothing Then
+            Dim nomes As New List(Of String)
+            For i As Integer = 0 To codigos.Count - 1
+                nomes.Add("@Codigo" & i)
+                fonte.Parameters.Add(New FastReport.Data.CommandParameter With {.Name = "@Codigo" & i, .DataType = SqlDbType.BigInt, .Value = codigos(i)})
+            Next
+            Dim pos As Integer = sql.IndexOf("ORDER BY")
+            If pos = -1 Then pos = sql.Length
+            sql = sql.Substring(0, pos).Trim & " WHERE Codigo IN (" & String.Join(", ", nomes) & ") " & sql.Substring(pos)
+        End If
+        fonte.SelectCommand = SecurityFilterRowsAccessSqlFilter(sql)
+        report.Show()
+        report.Dispose()
+    End Sub
+
+    Private Sub GeralToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles GeralToolStripMenuItem.Click
+        Imprime_Clientes("Listagem_Clientes.frx")
+    End Sub
+
+    ''' <summary>Only the customers selected in the list.</summary>
+    Private Sub SeleccionadosToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles SeleccionadosToolStripMenuItem.Click
+        Dim codigos As New List(Of Long)
+        For Each linha As DataGridViewRow In CLIENTESDataGridView.SelectedRows
+            Dim vista As DataRowView = TryCast(linha.DataBoundItem, DataRowView)
+            If vista IsNot Nothing AndAlso Not IsDBNull(vista("Codigo")) Then codigos.Add(CLng(vista("Codigo")))
+        Next
+        If codigos.Count = 0 Then
+            BrirobexComponents.MessageBox.Show("Seleccione os clientes a imprimir!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+        Imprime_Clientes("Listagem_Clientes.frx", codigos)
+    End Sub
+
+    Private Sub VendedorToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles VendedorToolStripMenuItem.Click
+        Imprime_Clientes("Listagem_Clientes_Vendedor.frx")
+    End Sub
+
+    Private Sub ZonaToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles ZonaToolStripMenuItem.Click
+        Imprime_Clientes("Listagem_Clientes_Zona.frx")
+    End Sub
+
+    Private Sub CondiçõesDeVendaToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles CondiçõesDeVendaToolStripMenuItem.Click
+        Imprime_Clientes("Listagem_Clientes_CondVenda.frx")
+    End Sub
+
+    Private Sub EtiquetasToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles EtiquetasToolStripMenuItem.Click
+        Imprime_Clientes("Etiqueta_Clientes.frx")
+    End Sub
+
+    Private Sub CartaTiposToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles CartaTiposToolStripMenuItem.Click
+        Imprime_Clientes("Carta_Clientes.frx")
+    End Sub
+
+#End Region
+
+#Region "Lista e barra de navegação"
+
+    ''' <summary>F2 stands in for the Add button, as in the other tables' forms (levels 1 and 2).</summary>
+    Private Sub Lista_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles _
+        CLIENTESBindingNavigator.KeyDown, CLIENTESDataGridView.KeyDown
+        Select Case Principal.User_Level.Text.Substring(0, 1)
+            Case 1, 2
+                If e.KeyCode = Keys.F2 Then BindingNavigatorAddNewItem.PerformClick()
+        End Select
+    End Sub
+
+    ''' <summary>Level 3 sees the customers read-only: save, add and delete stay off.</summary>
+    Private Sub Lista_SoLeitura(sender As Object, e As System.EventArgs) Handles _
+        CLIENTESBindingNavigator.MouseHover, CLIENTESDataGridView.CellClick, CLIENTESDataGridView.CellContentClick,
+        CLIENTESDataGridView.MouseUp
+        If Principal.User_Level.Text.Substring(0, 1) = "3" Then
+            CLIENTESBindingNavigatorSaveItem.Enabled = False
+            BindingNavigatorAddNewItem.Enabled = False
+            BindingNavigatorDeleteItem.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>A right click selects the customer under the mouse, so the context menu acts on it.</summary>
+    Private Sub CLIENTESDataGridView_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles CLIENTESDataGridView.MouseDown
+        hit = CLIENTESDataGridView.HitTest(e.X, e.Y)
+        If e.Button = MouseButtons.Right AndAlso hit.RowIndex >= 0 Then
+            CLIENTESDataGridView.ClearSelection()
+            CLIENTESDataGridView.Rows(hit.RowIndex).Selected = True
+            CLIENTESBindingSource.Position = hit.RowIndex
+        End If
+        Lista_SoLeitura(sender, e)
+    End Sub
+
+    ''' <summary>A double click opens the customer on the first page.</summary>
+    Private Sub CLIENTESDataGridView_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles _
+        CLIENTESDataGridView.CellDoubleClick, CLIENTESDataGridView.CellContentDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        TabControl1.SelectedTab = TabPage1
+        Nome_ClienteTextBox.Focus()
+    End Sub
+
+    ''' <summary>Clicking a column header makes the search box look in that column.</summary>
+    Private Sub CLIENTESDataGridView_ColumnHeaderMouseClick(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles CLIENTESDataGridView.ColumnHeaderMouseClick
+        clickedColumn = CLIENTESDataGridView.Columns(e.ColumnIndex).DataPropertyName
+        If clickedColumn.Length = 0 Then Exit Sub
+        _campoPesquisa = clickedColumn
+        NomeClienteToolStripMenuItem.Checked = clickedColumn = "Nome_Cliente"
+        CódigoClienteToolStripMenuItem.Checked = clickedColumn = "Codigo_Manual"
+        ToolStripTextBox1_TextChanged(ToolStripTextBox1, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Unlocks the customer: its late receipts no longer block its documents.</summary>
+    Private Sub DesbloquearClienteToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles DesbloquearClienteToolStripMenuItem.Click
+        Dim linha As DataRowView = TryCast(Me.CLIENTESBindingSource.Current, DataRowView)
+        If linha Is Nothing Then Exit Sub
+        Try
+            linha("PagAtrasoBloqueiaDocs") = False
+            Me.CLIENTESBindingSource.EndEdit()
+            Me.CLIENTESTableAdapter.Update(Me.BrirobexDataSet.CLIENTES)
+            Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - DESBLOQUEAR - " & linha("Codigo_Manual").ToString)
+        Catch ex As Exception
+            Me.BrirobexDataSet.CLIENTES.RejectChanges()
+            BrirobexComponents.MessageBox.Show("Erro ao desbloquear o cliente!" & vbNewLine & ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    ''' <summary>Opens the customer's web page.</summary>
+    Private Sub ToolStripButton5_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton5.Click
+        Dim endereco As String = WwwTextBox.Text.Trim
+        If endereco.Length = 0 Then Exit Sub
+        If Not endereco.Contains("://") Then endereco = "http://" & endereco
+        Try
+            System.Diagnostics.Process.Start(endereco)
+        Catch ex As Exception
+            BrirobexComponents.MessageBox.Show("Não é possível abrir a página " & endereco & "!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+#End Region
+
+#Region "Outros campos"
+
+    ''' <summary>Choosing Portugal marks the customer national, any other country foreign.</summary>
+    Private Sub PaisComboBox_TextChanged(sender As Object, e As System.EventArgs) Handles PaisComboBox.TextChanged
+        If Not PaisComboBox.Focused OrElse PaisComboBox.Text.Trim.Length = 0 Then Exit Sub
+        If String.Compare(PaisComboBox.Text.Trim, "Portugal", True) = 0 Then
+            NacionalRadioButton.Checked = True
+        Else
+            EstrangeiroRadioButton.Checked = True
+        End If
+    End Sub
+
+    ''' <summary>The customer's base glass and price are only edited when the customer uses them.</summary>
+    Private Sub UsaPBaseClienteCheckBox_CheckedChanged(sender As Object, e As System.EventArgs) Handles UsaPBaseClienteCheckBox.CheckedChanged
+        GroupBox15.Enabled = UsaPBaseClienteCheckBox.Checked
+    End Sub
+
+    ''' <summary>A double click on a discount line opens its discount for editing.</summary>
+    Private Sub DESCONTOS_CLIENTES_WORKSDataGridView_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles _
+        DESCONTOS_CLIENTES_WORKSDataGridView.CellDoubleClick, DESCONTOS_CLIENTES_WORKSDataGridView.CellContentDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        DescontoTextBox.Focus()
+        DescontoTextBox.SelectAll()
+    End Sub
+
+    ''' <summary>A double click in the works list puts that work on the current discount line.</summary>
+    Private Sub DataGridView2_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles _
+        DataGridView2.CellDoubleClick, DataGridView2.CellContentDoubleClick
+        If e.RowIndex < 0 OrElse DataGridView2.Columns.Count = 0 Then Exit Sub
+        Dim linha As DataRowView = TryCast(Me.DESCONTOS_CLIENTES_WORKSBindingSource.Current, DataRowView)
+        If linha Is Nothing Then Exit Sub
+        linha("CodWork") = DataGridView2.Rows(e.RowIndex).Cells(0).Value
+        linha("CodCli") = Codigo_ManualTextBox.Text.Trim
+        linha("Nome_Cliente") = Nome_ClienteTextBox.Text.Trim
+        DescontoTextBox.Focus()
+    End Sub
+
+    ''' <summary>Shows a picture chosen from disk in the picture box beside the button.</summary>
+    Private Sub ButtonX1_Click(sender As Object, e As System.EventArgs) Handles ButtonX1.Click
+        OpenFileDialog1.Filter = "Imagens|*.bmp;*.jpg;*.jpeg;*.png;*.gif"
+        If OpenFileDialog1.ShowDialog(Me) <> System.Windows.Forms.DialogResult.OK Then Exit Sub
+        PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+        PictureBox1.Image = Image.FromFile(OpenFileDialog1.FileName)
+    End Sub
+
+#End Region
+
 End Class

@@ -3,8 +3,10 @@
 Partial Public Class Documentos
 
     ''' <summary>
-    ''' Saves the document header (BtnDocumentClose checks Emitir first and calls this to close
-    ''' the document), then recomputes its totals.
+    ''' Saves the document header and recomputes its totals. With Emitir checked on a document
+    ''' not yet issued (BtnDocumentClose checks it and calls this to close the document), the
+    ''' header is saved unissued and then issued through DocumentosController.EmitirDocumento,
+    ''' which gives it its final number.
     ''' </summary>
     Private Sub DOCUMENTO_CBBindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DOCUMENTO_CBBindingNavigatorSaveItem.Click
         If Val(Verifica_Validade_Licensa()) >= 0 Then
@@ -12,6 +14,10 @@ Partial Public Class Documentos
             Exit Sub
         End If
         If Not ValidateData() Then Exit Sub
+
+        Dim id As Long = CLng(Val(Codigo_AutoTextBox.Text))
+        Dim emitir As Boolean = EmitirCheckBox.Checked AndAlso id > 0 AndAlso Not isDocumentIssued(id)
+        If emitir Then EmitirCheckBox.Checked = False
 
         Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Gravar Documento " & CodigoTextBox2.Text)
         Try
@@ -24,6 +30,22 @@ Partial Public Class Documentos
             Exit Sub
         End Try
         Calcula_Totais_Documento(Codigo_AutoTextBox.Text, Cod_ClienteTextBox.Text)
+
+        If emitir Then
+            Dim processo As Integer = 0
+            If CmbDownPaymentProcess.SelectedValue IsNot Nothing AndAlso IsNumeric(CmbDownPaymentProcess.SelectedValue) Then processo = CInt(CmbDownPaymentProcess.SelectedValue)
+            Dim fs2ft As Boolean = False
+            Dim controller As New DocumentosController(My.Settings.BrirobexConnectionString, Principal.lblUser.Text)
+            Dim codigo As String = controller.EmitirDocumento(id, processo, fs2ft)
+            If IsNothing(codigo) Then
+                Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Documento #" & id & " não foi emitido")
+                MessageBox.Show("Ocorreram erros. O documento não foi emitido!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+                Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Documento #" & id & " => " & codigo & " Emitido com sucesso!")
+                MessageBox.Show("Documento Emitido (" & codigo & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+            DOCUMENTO_CBTableAdapter.FillByCodigoAuto(BrirobexDataSet.DOCUMENTO_CB, id)
+        End If
     End Sub
 
     ''' <summary>

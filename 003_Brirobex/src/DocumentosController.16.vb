@@ -214,7 +214,7 @@ Partial Public Class DocumentosController
             End If
 
             For Each lineTargetId In linesTargetIds
-                Dim lineSource As New DocumentoLnTable(modelContext, lineTargetId, Nothing)
+                Dim lineSource As New DocumentoLnTable(modelContext, CLng(lineTargetId), Nothing)
                 If Not lineSource.Refresh Then
                     modelContext.LogException(modelContext.LastException)
                     MessageBox.Show("Erro ao ler linha de documento de origem!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -142,4 +142,154 @@ Partial Public Class Fornecedores
         If Not linha("Estrangeiro").Equals(EstrangeiroRadioButton.Checked) Then linha("Estrangeiro") = EstrangeiroRadioButton.Checked
     End Sub
 
+#Region "Impressão"
+
+    ''' <summary>
+    ''' Previews a supplier layout of the Reports folder on the application's database; codigos,
+    ''' when given, restricts the layout's query to those suppliers.
+    ''' </summary>
+    Private Sub Imprime_Fornecedores(ByVal ficheiro As String, Optional ByVal codigos As List(Of Long) = Nothing)
+        Dim report As New FastReport.Report
+        Try
+            report.Load(My.Settings.Reports.ToString & "\" & ficheiro)
+            For i As Integer = 0 To report.Dictionary.Connections.Count - 1
+                report.Dictionary.Connections(i).ConnectionString = My.Settings.BrirobexConnectionString
+            Next
+        Catch ex As Exception
+            BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End Try
+        If codigos IsNot Nothing Then
+            Dim fonte As FastReport.Data.TableDataSource = CType(report.GetDataSource("ADOQuery1"), FastReport.Data.TableDataSource)
+            Dim sql As String = fonte.SelectCommand
+            Dim nomes As New List(Of String)
+            For i As Integer = 0 To codigos.Count - 1
+                nomes.Add("@Codigo" & i)
+                fonte.Parameters.Add(New FastReport.Data.CommandParameter With {.Name = "@Codigo" & i, .DataType = SqlDbType.BigInt, .Value = codigos(i)})
+            Next
+            Dim pos As Integer = sql.IndexOf("ORDER BY")
+            If pos = -1 Then pos = sql.Length
+            fonte.SelectCommand = sql.Substring(0, pos).Trim & " WHERE Codigo IN (" & String.Join(", ", nomes) & ") " & sql.Substring(pos)
+        End If
+        report.Show()
+        report.Dispose()
+    End Sub
+
+    Private Sub GeralToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles GeralToolStripMenuItem.Click
+        Imprime_Fornecedores("Listagem_Fornecedores.frx")
+    End Sub
+
+    ''' <summary>Only the suppliers selected in the list.</summary>
+    Private Sub SeleccionadosToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles SeleccionadosToolStripMenuItem.Click
+        Dim codigos As New List(Of Long)
+        For Each linha As DataGridViewRow In FORNECEDORESDataGridView.SelectedRows
+            Dim vista As DataRowView = TryCast(linha.DataBoundItem, DataRowView)
+            If vista IsNot Nothing AndAlso Not IsDBNull(vista("Codigo")) Then codigos.Add(CLng(vista("Codigo")))
+        Next
+        If codigos.Count = 0 Then
+            BrirobexComponents.MessageBox.Show("Seleccione os fornecedores a imprimir!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+        Imprime_Fornecedores("Listagem_Fornecedores.frx", codigos)
+    End Sub
+
+    Private Sub EtiquetasToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles EtiquetasToolStripMenuItem.Click
+        Imprime_Fornecedores("Etiqueta_Fornecedores.frx")
+    End Sub
+
+    Private Sub CartasTipoToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles CartasTipoToolStripMenuItem.Click
+        Imprime_Fornecedores("Carta_Fornecedores.frx")
+    End Sub
+
+#End Region
+
+#Region "Lista e barra de navegação"
+
+    ' Reload (navigator): the list is read again.
+    Private Sub ToolStripButton1_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton1.Click
+        Me.FORNECEDORESTableAdapter.Fill(Me.BrirobexDataSet.FORNECEDORES)
+    End Sub
+
+    ' Cancel (navigator): pending changes of the supplier are dropped.
+    Private Sub ToolStripButton2_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton2.Click
+        Me.FORNECEDORESBindingSource.CancelEdit()
+        Me.BrirobexDataSet.FORNECEDORES.RejectChanges()
+        NewFornecedor = False
+    End Sub
+
+    ''' <summary>The supplier's other contacts, as the customers form opens a customer's.</summary>
+    Private Sub ToolStripButton3_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton3.Click
+        If Codigo_ManualTextBox.Text.Trim.Length = 0 Then Exit Sub
+        Using frm As New Contactos("F" & Codigo_ManualTextBox.Text.Trim, "Edit")
+            frm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    ''' <summary>Opens the supplier's web page.</summary>
+    Private Sub ToolStripButton4_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton4.Click
+        Dim endereco As String = WwwTextBox.Text.Trim
+        If endereco.Length = 0 Then Exit Sub
+        If Not endereco.Contains("://") Then endereco = "http://" & endereco
+        Try
+            System.Diagnostics.Process.Start(endereco)
+        Catch ex As Exception
+            BrirobexComponents.MessageBox.Show("Não é possível abrir a página " & endereco & "!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    ''' <summary>F2 stands in for the Add button, as in the other tables' forms (levels 1 and 2).</summary>
+    Private Sub Lista_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles _
+        FORNECEDORESBindingNavigator.KeyDown, FORNECEDORESDataGridView.KeyDown
+        Select Case Principal.User_Level.Text.Substring(0, 1)
+            Case 1, 2
+                If e.KeyCode = Keys.F2 Then BindingNavigatorAddNewItem.PerformClick()
+        End Select
+    End Sub
+
+    ''' <summary>Level 3 sees the suppliers read-only: save, add and delete stay off.</summary>
+    Private Sub FORNECEDORESBindingNavigator_MouseHover(sender As Object, e As System.EventArgs) Handles FORNECEDORESBindingNavigator.MouseHover
+        If Principal.User_Level.Text.Substring(0, 1) = "3" Then
+            FORNECEDORESBindingNavigatorSaveItem.Enabled = False
+            BindingNavigatorAddNewItem.Enabled = False
+            BindingNavigatorDeleteItem.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>A double click opens the supplier on the first page.</summary>
+    Private Sub FORNECEDORESDataGridView_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles _
+        FORNECEDORESDataGridView.CellDoubleClick, FORNECEDORESDataGridView.CellContentDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        TabControl1.SelectedTab = TabPage1
+        NomeTextBox.Focus()
+    End Sub
+
+    ''' <summary>Clicking a column header makes the search box look in that column.</summary>
+    Private Sub FORNECEDORESDataGridView_ColumnHeaderMouseClick(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles FORNECEDORESDataGridView.ColumnHeaderMouseClick
+        Dim coluna As String = FORNECEDORESDataGridView.Columns(e.ColumnIndex).DataPropertyName
+        If coluna.Length = 0 Then Exit Sub
+        _campoPesquisa = coluna
+        NomeClienteToolStripMenuItem.Checked = coluna = "Nome"
+        CódigoClienteToolStripMenuItem.Checked = coluna = "Codigo_Manual"
+        ToolStripTextBox1_TextChanged(ToolStripTextBox1, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Each supplier shows its stored exemption (new ones get the M17 default).</summary>
+    Private Sub FORNECEDORESBindingSource_CurrentChanged(sender As Object, e As System.EventArgs) Handles FORNECEDORESBindingSource.CurrentChanged
+        Dim linha As DataRowView = TryCast(Me.FORNECEDORESBindingSource.Current, DataRowView)
+        If linha Is Nothing OrElse _modelContext Is Nothing OrElse RIsencaoComboBox.Items.Count = 0 Then Exit Sub
+        RIsencaoCodeDatabaseRead(linha("Codigo_Manual").ToString)
+    End Sub
+
+    ''' <summary>Choosing Portugal marks the supplier national, any other country foreign.</summary>
+    Private Sub PaisComboBox_TextChanged(sender As Object, e As System.EventArgs) Handles PaisComboBox.TextChanged
+        If Not PaisComboBox.Focused OrElse PaisComboBox.Text.Trim.Length = 0 Then Exit Sub
+        If String.Compare(PaisComboBox.Text.Trim, "Portugal", True) = 0 Then
+            NacionalRadioButton.Checked = True
+        Else
+            EstrangeiroRadioButton.Checked = True
+        End If
+    End Sub
+
+#End Region
+
 End Class

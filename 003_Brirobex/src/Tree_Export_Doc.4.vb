@@ -623,8 +623,7 @@ Partial Public Class Tree_Export_Doc
         ' returning -1.
         sqlParams.Add(New SqlParameter("@TipoDoc", SqlDbType.Int), CType(TpDocExportar, Integer))
         sqlParams.Add(New SqlParameter("@IntNumero", SqlDbType.Int), CType(_newCodINT, Integer))
-        ' No size is given, so the parameter takes its length from CodDocSelec.
-        sqlParams.Add(New SqlParameter("@CodDocSelec", SqlDbType.VarChar), CodDocSelec)
+        sqlParams.Add(New SqlParameter("@CodDocSelec", SqlDbType.VarChar, 20), CodDocSelec)
 
         Dim scalarResult As String = _modelContext.ExecuteScalar(sqlStr, sqlParams, success)
         If success = False Then

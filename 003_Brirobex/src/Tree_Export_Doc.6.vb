@@ -748,7 +748,8 @@ Partial Public Class Tree_Export_Doc
         ' A Nothing value is sent as an empty string, never as DBNull, so it matches '' rather
         ' than NULL in the WHERE clauses.
         Dim text As String = If(value, String.Empty)
-        parameters.Add(New SqlParameter(name, text), text)
+        ' ModelContext prepares its commands, and Prepare needs a non-zero size on a text parameter.
+        parameters.Add(New SqlParameter(name, SqlDbType.VarChar, Math.Max(text.Length, 1)), text)
     End Sub
 
 #End Region

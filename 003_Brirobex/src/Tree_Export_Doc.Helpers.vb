@@ -17,7 +17,7 @@ Partial Public Class Tree_Export_Doc
 
     Private Shared Sub AddParameterId(ByRef parameters As Dictionary(Of SqlParameter, Object), ByVal name As String, ByVal value As Long)
         If parameters Is Nothing Then parameters = New Dictionary(Of SqlParameter, Object)
-        parameters.Add(New SqlParameter(name, value), value)
+        parameters.Add(New SqlParameter(name, SqlDbType.BigInt), value)
     End Sub
 
     ''' <summary>

@@ -16,6 +16,7 @@ Friend NotInheritable Class ProgramForms
         Dim failure As Exception = Nothing
         Dim thread As New Threading.Thread(Sub()
                                                Try
+                                                   RegionalSettings()
                                                    body()
                                                Catch ex As Exception
                                                    failure = ex
@@ -25,6 +26,12 @@ Friend NotInheritable Class ProgramForms
         thread.Start()
         thread.Join()
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>The program's own regional settings (dd-MM-yyyy dates, decimal comma), as its start applies them.</summary>
+    Private Shared Sub RegionalSettings()
+        Dim app = Program.GetType("Brirobex.My.MyProject").GetProperty("Application", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Nothing)
+        app.GetType().GetMethod("ApplyRegionalSettingsOrTerminate", Members).Invoke(app, Nothing)
     End Sub
 
     ''' <summary>The program's main form as its code reaches it (My.Forms.Principal).</summary>

@@ -1,0 +1,58 @@
+' Sales documents: a quote (Orçamento, type 12) converted to an invoice (type 1) through
+' Tree_Export_Doc, as Documentos' "Exportar para Factura" opens it.
+Public Class DocumentTests
+
+    Public Sub New()
+        TestDatabase.Create()
+        ' The stock model in use is the second one (stock notes), which the export leaves to the documents' emission.
+        TestDatabase.Execute("UPDATE CONFIGURACOES SET StockManagementV2 = 1")
+        TestDatabase.Execute("INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, Descricao, TmpAbrv) VALUES (1, 1, 'FT', 0, 'Factura', 'TFT')")
+        TestDatabase.Execute("INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, Descricao, TmpAbrv) VALUES (12, 12, 'ORC', 1, 'Orçamento', 'TORC')")
+        TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tipo_Cliente, Activo) VALUES ('C1', 'Cliente Um', 1, 1)")
+        TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Med_X, Med_Y, Existencias, Move_Stock) VALUES ('FL4', 'Float 4mm', 1, 3210, 2250, 10, 0)")
+    End Sub
+
+    ' A saved quote of this year with two glass lines: 2 x (1000 x 500) and 1 x (800 x 600) of FL4,
+    ' at 20.00/m2 with 23% VAT (line totals 20.00 and 9.60; base 29.60, VAT 6.81, total 36.41).
+    Private Shared Sub SavedQuote()
+        Dim today = Date.Today.ToString("yyyy-MM-dd")
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, Emitir, BLOQUEIA_EXPORTACOES, InvoiceStatus, N_Linhas, Area_Total, Valor_Base, Descontos, ValorTotal, ValorIva, GrandTotal, Taxa_Iva, Moeda, Cambio) " &
+                             "VALUES ('ORC " & Date.Today.Year & "/1', 12, 'C1', 'Cliente Um', '" & today & "', 1, 0, 'N', 2, 1.48, 29.6, 0, 29.6, 6.81, 36.41, '23', 'EUR', 1)")
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Area_Unit, Area, Preco_M2, Preco_Unit, Preco_Total, Taxa_Iva, Valor_Iva, BLOQUEIA_EXPORTACOES, Tipo_Doc) " &
+                             "VALUES (1, 1, 'FL4', 'Float 4mm', 'VS', 2, 1000, 500, 0.5, 1, 20, 10, 20, 23, 4.6, 0, 12)")
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Area_Unit, Area, Preco_M2, Preco_Unit, Preco_Total, Taxa_Iva, Valor_Iva, BLOQUEIA_EXPORTACOES, Tipo_Doc) " &
+                             "VALUES (1, 2, 'FL4', 'Float 4mm', 'VS', 1, 800, 600, 0.48, 0.48, 20, 9.6, 9.6, 23, 2.21, 0, 12)")
+    End Sub
+
+    <Fact>
+    Public Sub AQuoteConvertedToAnInvoiceCarriesItsLinesAndTotals()
+        ProgramForms.RunSta(
+            Sub()
+                SavedQuote()
+                ProgramForms.LoggedIn()
+                ProgramForms.Principal().TpDocOrigem = 12
+                ProgramForms.Principal().TpDocDestino = 1
+
+                Dim messages As List(Of String)
+                Using form = ProgramForms.Create("Tree_Export_Doc", "EXPORTA", "ORC " & Date.Today.Year & "/1")
+                    messages = ProgramForms.Answering({DialogResult.Yes, DialogResult.OK},
+                        Sub()
+                            form.Show()
+                            Application.DoEvents()
+                            Dim tree = ProgramForms.Member(form, "TreeListView")
+                            Dim nodes = tree.GetType().GetProperty("Nodes").GetValue(tree)
+                            Dim header = nodes.GetType().GetProperty("Item", {GetType(Integer)}).GetValue(nodes, {0})
+                            header.GetType().GetProperty("Selected").SetValue(header, True)
+                            ProgramForms.Click(form, "btnOK")
+                        End Sub)
+                End Using
+
+                Dim invoiceId = TestDatabase.Scalar("SELECT Codigo_Auto FROM DOCUMENTO_CB WHERE Tipo_Doc = 1")
+                Assert.True(invoiceId IsNot Nothing, String.Join(" | ", messages))
+                Assert.Equal(36.41D, Convert.ToDecimal(TestDatabase.Scalar("SELECT GrandTotal FROM DOCUMENTO_CB WHERE Tipo_Doc = 1")))
+                Assert.Equal(6.81D, Convert.ToDecimal(TestDatabase.Scalar("SELECT ValorIva FROM DOCUMENTO_CB WHERE Tipo_Doc = 1")))
+                Assert.Equal(2, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM DOCUMENTO_LN WHERE Codigo = " & invoiceId.ToString())))
+                Assert.Equal(29.6D, Convert.ToDecimal(TestDatabase.Scalar("SELECT SUM(Preco_Total) FROM DOCUMENTO_LN WHERE Codigo = " & invoiceId.ToString())))
+            End Sub)
+    End Sub
+End Class
