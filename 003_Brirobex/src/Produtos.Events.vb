@@ -382,4 +382,172 @@ Partial Public Class Produtos
 
 #End Region
 
+#Region "Lista, árvore e barra de navegação"
+
+    ''' <summary>F2 stands in for the Add button wherever the focus is (levels 1 and 2), as Produtos_KeyDown.</summary>
+    Private Sub Lista_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles _
+        PRODUTOSBindingNavigator.KeyDown, PRODUTOSDataGridView.KeyDown, SplitContainer1.KeyDown, TabControl1.KeyDown, TreeView1.KeyDown
+        Select Case Principal.User_Level.Text.Substring(0, 1)
+            Case 1, 2
+                If e.KeyCode = Keys.F2 Then BindingNavigatorAddNewItem.PerformClick()
+        End Select
+    End Sub
+
+    ''' <summary>Level 3 sees the products read-only: save, add and delete stay off.</summary>
+    Private Sub Lista_SoLeitura(sender As Object, e As System.EventArgs) Handles _
+        PRODUTOSBindingNavigator.MouseEnter, PRODUTOSBindingNavigator.MouseHover, PRODUTOSDataGridView.CellClick,
+        PRODUTOSDataGridView.CellContentClick, PRODUTOSDataGridView.MouseDown, PRODUTOSDataGridView.MouseUp
+        If Principal.User_Level.Text.Substring(0, 1) = "3" Then
+            Me.PRODUTOSBindingNavigatorSaveItem.Enabled = False
+            BindingNavigatorAddNewItem.Enabled = False
+            btnApagarArtigo.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>A double click opens the product for editing, as the Edit button (not for level 3).</summary>
+    Private Sub PRODUTOSDataGridView_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles _
+        PRODUTOSDataGridView.CellDoubleClick, PRODUTOSDataGridView.CellContentDoubleClick
+        If e.RowIndex < 0 OrElse Principal.User_Level.Text.Substring(0, 1) = "3" Then Exit Sub
+        ToolStripButton1.PerformClick()
+    End Sub
+
+    ' Reload (navigator): products, their detail lists and the category tree are read again.
+    Private Sub ToolStripButton2_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton2.Click
+        Me.PRODUTOSTableAdapter.Fill(Me.BrirobexDataSet.PRODUTOS)
+        Me.PRODUTOS_CLIENTESTableAdapter.Fill(Me.BrirobexDataSet.PRODUTOS_CLIENTES)
+        Me.PRODUTOS_FORNECEDORESTableAdapter.Fill(Me.BrirobexDataSet.PRODUTOS_FORNECEDORES)
+        Me.STOCKLOTESTableAdapter.Fill(Me.BrirobexDataSet.STOCKLOTES)
+        Arvore()
+    End Sub
+
+    ' Labels (navigator): the article labels window.
+    Private Sub ToolStripButton4_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton4.Click
+        Using frm As New Etiquetas_Artigos
+            frm.ShowDialog(Me)
+        End Using
+    End Sub
+
+#End Region
+
+#Region "Listagens"
+
+    Private Sub ListagemGeralPorCategoriasToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles ListagemGeralPorCategoriasToolStripMenuItem.Click
+        Mostra_Listagem("Listagem_Artigos_Categorias.frx")
+    End Sub
+
+    Private Sub ListagemGeralDePreçosDeCompraToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles ListagemGeralDePreçosDeCompraToolStripMenuItem.Click
+        Mostra_Listagem("Listagem_Precos_Compra.frx")
+    End Sub
+
+    ''' <summary>The article list of the category chosen in the tree (a product node stands for its category).</summary>
+    Private Sub ImprimirCategoriaToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles ImprimirCategoriaToolStripMenuItem.Click
+        Dim no As TreeNode = TreeView1.SelectedNode
+        If no Is Nothing Then Exit Sub
+        If no.Parent IsNot Nothing Then no = no.Parent
+        Dim report As New FastReport.Report
+        Try
+            report.Load(My.Settings.Reports.ToString & "\Listagem_Artigos_Categorias.frx")
+            For i As Integer = 0 To report.Dictionary.Connections.Count - 1
+                report.Dictionary.Connections(i).ConnectionString = My.Settings.BrirobexConnectionString
+            Next
+        Catch ex As Exception
+            MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End Try
+        Dim fonte As FastReport.Data.TableDataSource = CType(report.GetDataSource("ADOQuery1"), FastReport.Data.TableDataSource)
+        fonte.SelectCommand = "SELECT Codigo, Descricao, Categoria, Existencias, Existen_Dispon FROM PRODUTOS WHERE Categoria = @Categoria ORDER BY Descricao"
+        fonte.Parameters.Add(New FastReport.Data.CommandParameter With {.Name = "@Categoria", .DataType = SqlDbType.VarChar, .Value = no.Text})
+        report.Show()
+        report.Dispose()
+    End Sub
+
+#End Region
+
+#Region "Campos do artigo e dos seus fornecedores, clientes e lotes"
+
+    ''' <summary>The racks offered are those of the product's warehouse.</summary>
+    Private Sub ArmazemComboBox_TextChanged(sender As Object, e As System.EventArgs) Handles ArmazemComboBox.TextChanged
+        If ArmazemComboBox.Text.Trim.Length = 0 Then
+            Me.CAVALETESBindingSource.RemoveFilter()
+        Else
+            Me.CAVALETESBindingSource.Filter = "Armazem = '" & ArmazemComboBox.Text.Trim.Replace("'", "''") & "'"
+        End If
+    End Sub
+
+    ''' <summary>The priority chosen in the list (1 to 4) goes to the product while editing.</summary>
+    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        If ComboBox1.SelectedIndex < 0 OrElse Not EditReg Then Exit Sub
+        Dim linha As DataRowView = TryCast(Me.PRODUTOSBindingSource.Current, DataRowView)
+        If linha IsNot Nothing Then linha("Prioritario") = CInt(ComboBox1.Text)
+    End Sub
+
+    ''' <summary>A weight typed by hand clears "weight automatic" unless it equals the computed one.</summary>
+    Private Sub PesoTextBox_TextChanged(sender As Object, e As System.EventArgs) Handles PesoTextBox.TextChanged
+        If EditReg AndAlso PesoTextBox.Focused Then
+            ChkPesoAuto.Checked = (Val(PesoTextBox.Text.Trim.Replace(",", ".")) = Val(GetPesoAuto().ToString.Trim.Replace(",", ".")))
+        End If
+    End Sub
+
+    ''' <summary>Name of the customer or supplier whose code (Codigo_Manual) is typed; empty when unknown.</summary>
+    Private Function Nome_Entidade(ByVal tabela As DataTable, ByVal campoNome As String, ByVal codigo As String) As String
+        If codigo.Trim.Length = 0 Then Return String.Empty
+        Dim linhas() As DataRow = tabela.Select("Codigo_Manual = '" & codigo.Trim.Replace("'", "''") & "'")
+        If linhas.Length = 0 Then Return String.Empty
+        Return linhas(0)(campoNome).ToString
+    End Function
+
+    ''' <summary>Typing a supplier's code on a supplier line writes its name on the line.</summary>
+    Private Sub CodFornecedorTextBox_TextChanged(sender As Object, e As System.EventArgs) Handles CodFornecedorTextBox.TextChanged
+        If Not CodFornecedorTextBox.Focused Then Exit Sub
+        Dim linha As DataRowView = TryCast(Me.PRODUTOS_FORNECEDORESBindingSource.Current, DataRowView)
+        If linha IsNot Nothing Then linha("NomeFornecedor") = Nome_Entidade(Me.BrirobexDataSet.FORNECEDORES, "Nome", CodFornecedorTextBox.Text)
+    End Sub
+
+    ''' <summary>Typing a customer's code on a customer line writes its name on the line.</summary>
+    Private Sub CodClienteTextBox_TextChanged(sender As Object, e As System.EventArgs) Handles CodClienteTextBox.TextChanged
+        If Not CodClienteTextBox.Focused Then Exit Sub
+        Dim linha As DataRowView = TryCast(Me.PRODUTOS_CLIENTESBindingSource1.Current, DataRowView)
+        If linha IsNot Nothing Then linha("NomeCliente") = Nome_Entidade(Me.BrirobexDataSet.CLIENTES, "Nome_Cliente", CodClienteTextBox.Text)
+    End Sub
+
+    ''' <summary>The lot's supplier name is shown beside its code.</summary>
+    Private Sub CodFornecedorTextBox1_TextChanged(sender As Object, e As System.EventArgs) Handles CodFornecedorTextBox1.TextChanged
+        txtForn.Text = Nome_Entidade(Me.BrirobexDataSet.FORNECEDORES, "Nome", CodFornecedorTextBox1.Text)
+    End Sub
+
+    ''' <summary>
+    ''' The two radio buttons are bound to two columns (VALOR, DESCNT); the one that is unticked
+    ''' never validates, so both columns are written here to stay opposite (as the origin of a customer).
+    ''' </summary>
+    Private Sub VALORRadioButton_CheckedChanged(sender As Object, e As System.EventArgs) Handles VALORRadioButton.CheckedChanged
+        Dim linha As DataRowView = TryCast(Me.PRODUTOS_CLIENTESBindingSource1.Current, DataRowView)
+        If linha Is Nothing Then Exit Sub
+        If Not VALORRadioButton.Checked AndAlso Not DESCNTRadioButton.Checked Then Exit Sub
+        If Not linha("VALOR").Equals(VALORRadioButton.Checked) Then linha("VALOR") = VALORRadioButton.Checked
+        If Not linha("DESCNT").Equals(DESCNTRadioButton.Checked) Then linha("DESCNT") = DESCNTRadioButton.Checked
+    End Sub
+
+    ''' <summary>A lot's expiry date is only given when the lot has one.</summary>
+    Private Sub TemValidadeCheckBox_CheckedChanged(sender As Object, e As System.EventArgs) Handles TemValidadeCheckBox.CheckedChanged
+        ValidadeDateTimePicker.Enabled = TemValidadeCheckBox.Checked
+    End Sub
+
+    ''' <summary>A double click on a detail line opens it at its code.</summary>
+    Private Sub PRODUTOS_FORNECEDORESDataGridView_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles _
+        PRODUTOS_FORNECEDORESDataGridView.CellDoubleClick, PRODUTOS_FORNECEDORESDataGridView.CellContentDoubleClick
+        If e.RowIndex >= 0 Then CodFornecedorTextBox.Focus()
+    End Sub
+
+    Private Sub PRODUTOS_CLIENTESDataGridView_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles _
+        PRODUTOS_CLIENTESDataGridView.CellDoubleClick, PRODUTOS_CLIENTESDataGridView.CellContentDoubleClick
+        If e.RowIndex >= 0 Then CodClienteTextBox.Focus()
+    End Sub
+
+    Private Sub STOCKLOTESDataGridView_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles _
+        STOCKLOTESDataGridView.CellDoubleClick, STOCKLOTESDataGridView.CellContentDoubleClick
+        If e.RowIndex >= 0 Then CodLoteTextBox.Focus()
+    End Sub
+
+#End Region
+
 End Class

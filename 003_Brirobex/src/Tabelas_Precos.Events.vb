@@ -108,4 +108,37 @@ Partial Public Class Tabelas_Precos
 
 #End Region
 
+#Region "Transformações: grelhas e campos"
+
+    ''' <summary>A double click on a transformation or on one of its ranges opens it at its first field.</summary>
+    Private Sub New_Transform_CBDataGridView_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles _
+        New_Transform_CBDataGridView.CellDoubleClick, New_Transform_CBDataGridView.CellContentDoubleClick
+        If e.RowIndex >= 0 Then CodigoTextBox.Focus()
+    End Sub
+
+    Private Sub New_Transform_LNDataGridView_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles _
+        New_Transform_LNDataGridView.CellDoubleClick, New_Transform_LNDataGridView.CellContentDoubleClick
+        If e.RowIndex >= 0 Then Espessura_MinTextBox.Focus()
+    End Sub
+
+    ''' <summary>The default edge counts and sizes are only given when the transformation has default edges.</summary>
+    Private Sub ChkArestaOmissao_CheckedChanged(sender As Object, e As System.EventArgs) Handles ChkArestaOmissao.CheckedChanged
+        For Each controlo As Control In GrpArestaOmissao.Controls
+            If TypeOf controlo Is NumericUpDown Then controlo.Enabled = ChkArestaOmissao.Checked
+        Next
+    End Sub
+
+    ''' <summary>Base glass and box codes are product codes, typed in capitals (as a product's code).</summary>
+    Private Sub Base_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles _
+        Caixa_baseComboBox.KeyPress, Caixa_Trp_BaseComboBox.KeyPress, Vd_Duplo_BaseComboBox.KeyPress, Vd_Triplo_BaseComboBox.KeyPress
+        e.KeyChar = Char.ToUpper(e.KeyChar)
+    End Sub
+
+#End Region
+
+    ''' <summary>Raising the prices is the price change by percentage of the category chosen in the tree.</summary>
+    Private Sub AumentarNoPreçoToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles AumentarNoPreçoToolStripMenuItem.Click
+        AlterarPreçoToolStripMenuItem_Click(sender, e)
+    End Sub
+
 End Class

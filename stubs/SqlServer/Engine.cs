@@ -136,7 +136,8 @@ public sealed partial class Engine : IDisposable
     {
         var set = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
         using var cmd = _db.CreateCommand();
-        cmd.CommandText = "SELECT name FROM __columns WHERE tbl = $t AND ident = 1";
+        // table variables are not in __columns: their identity is the INTEGER PRIMARY KEY column
+        cmd.CommandText = "SELECT name FROM __columns WHERE tbl = $t AND ident = 1 UNION SELECT name FROM pragma_table_info($t) WHERE pk > 0 AND type = 'INTEGER'";
         cmd.Parameters.AddWithValue("$t", table);
         using var r = cmd.ExecuteReader();
         while (r.Read()) set.Add(r.GetString(0));
@@ -439,12 +440,11 @@ public sealed partial class Engine : IDisposable
             if (!string.IsNullOrEmpty(baseTable) && !string.IsNullOrEmpty(baseCol))
             {
                 Columns(baseTable).TryGetValue(baseCol, out type);
-                if (hint.name != null && hint.name.Equals(baseCol, StringComparison.OrdinalIgnoreCase)) name = baseCol;
-                else if (hints == null && name.Equals(baseCol, StringComparison.OrdinalIgnoreCase)) name = baseCol;
+                if (hints == null && name.Equals(baseCol, StringComparison.OrdinalIgnoreCase)) name = baseCol;
             }
             string decl = r.GetDataTypeName(i);
             type ??= hint.type ?? (decl is "INTEGER" or "REAL" or "TEXT" or "BLOB" ? null : SqlType.Parse(decl)) ?? FromValues(rows, i);
-            if (hint.name == "") name = "";
+            if (hint.name != null) name = hint.name;   // the spelling of the select list
             cols.Add((name, type));
         }
         _out.ColMetadata(cols);

@@ -12,6 +12,7 @@ public sealed class Translator
     readonly Engine _eng;
     public readonly HashSet<string> UsedVars = new(StringComparer.OrdinalIgnoreCase);
     readonly List<List<(string alias, string table, Dictionary<string, SqlType> cols)>> _scopes = new();
+    readonly Dictionary<string, QueryDerivedTable> _applies = new(StringComparer.OrdinalIgnoreCase);   // OUTER APPLY (query) alias
 
     public Translator(Engine eng) { _eng = eng; }
 
@@ -83,6 +84,8 @@ public sealed class Translator
             case QueryDerivedTable d:
                 scope.Add((d.Alias?.Value, null, QueryColumns(d.QueryExpression)));
                 break;
+            case UnqualifiedJoin { UnqualifiedJoinType: UnqualifiedJoinType.OuterApply, SecondTableReference: QueryDerivedTable a } u:
+                AddScope(scope, u.FirstTableReference); AddScope(scope, a); _applies[a.Alias.Value] = a; break;
             case JoinTableReference j: AddScope(scope, j.FirstTableReference); AddScope(scope, j.SecondTableReference); break;
             case JoinParenthesisTableReference p: AddScope(scope, p.Join); break;
         }
@@ -266,6 +269,8 @@ public sealed class Translator
                 string col = Q(ids[^1].Value);
                 if (ids.Count == 1) return col;
                 string qual = ids[^2].Value;
+                // SQLite has no APPLY: a column of an OUTER APPLY query is its first row's value, or NULL
+                if (ids.Count == 2 && _applies.TryGetValue(qual, out var ap)) return $"(SELECT {col} FROM ({Query(ap.QueryExpression)}) LIMIT 1)";
                 var trig = _eng.Trigger;
                 if (trig != null && ids.Count == 2 && qual.Equals("inserted", StringComparison.OrdinalIgnoreCase)) qual = trig.Inserted;
                 else if (trig != null && ids.Count == 2 && qual.Equals("deleted", StringComparison.OrdinalIgnoreCase)) qual = trig.Deleted;
@@ -431,7 +436,7 @@ public sealed class Translator
             case LikePredicate l:
                 return Expr(l.FirstExpression) + (l.NotDefined ? " NOT LIKE " : " LIKE ") + Expr(l.SecondExpression) + (l.EscapeExpression != null ? " ESCAPE " + Expr(l.EscapeExpression) : "");
             case InPredicate ip:
-                return Expr(ip.Expression) + (ip.NotDefined ? " NOT IN (" : " IN (") + (ip.Subquery != null ? Query(ip.Subquery.QueryExpression) : string.Join(", ", ip.Values.Select(Expr))) + ")";
+                return Expr(ip.Expression) + (ip.NotDefined ? " NOT IN (" : " IN (") + (ip.Subquery != null ? Query(ip.Subquery.QueryExpression) : string.Join(", ", ip.Values.Select(v => DateSide(ip.Expression, v)))) + ")";
             case ExistsPredicate ep: return "EXISTS (" + Query(ep.Subquery.QueryExpression) + ")";
             case BooleanTernaryExpression t:
                 return Expr(t.FirstExpression) + (t.TernaryExpressionType == BooleanTernaryExpressionType.NotBetween ? " NOT BETWEEN " : " BETWEEN ")
@@ -441,14 +446,18 @@ public sealed class Translator
         throw Unsupported(b);
     }
 
-    // A comparison; a date column compared with a text literal compares as dates.
+    // A comparison; a date compared with a string compares as dates.
     // Text compares case-insensitively and ignores trailing spaces, as SQL Server's default collation.
     string Compare(ScalarExpression a, string op, ScalarExpression b) => DateSide(b, a) + " " + op + " " + DateSide(a, b)
         + (TypeOf(a)?.IsString == true || TypeOf(b)?.IsString == true ? " COLLATE NOCASE" : "");
 
+    // A string compared with a date is converted to the date's type first (data type precedence).
     string DateSide(ScalarExpression other, ScalarExpression e)
     {
-        if (e is StringLiteral s && TypeOf(other)?.IsDate == true && Tds.TryDate(s.Value, out var d)) return Lit(Tds.DateText(d));
+        var ot = TypeOf(other);
+        if (ot?.IsDate != true) return Expr(e);
+        if (e is StringLiteral s && Tds.TryDate(s.Value, out var d)) return Lit(Tds.DateText(ot.Name == "date" ? d.Date : d));
+        if (e is not StringLiteral && TypeOf(e)?.IsString == true) return $"tsql_convert({Lit(ot.ToString())}, {Expr(e)}, NULL, '')";
         return Expr(e);
     }
 
@@ -608,6 +617,8 @@ public sealed class Translator
                 };
                 return Table(j.FirstTableReference) + kind + Table(j.SecondTableReference) + " ON " + Bool(j.SearchCondition);
             }
+            case UnqualifiedJoin u when u.UnqualifiedJoinType == UnqualifiedJoinType.OuterApply && u.SecondTableReference is QueryDerivedTable:
+                return Table(u.FirstTableReference);   // its columns are read through subqueries, see Expr
             case UnqualifiedJoin u when u.UnqualifiedJoinType == UnqualifiedJoinType.CrossJoin:
                 return Table(u.FirstTableReference) + " CROSS JOIN " + Table(u.SecondTableReference);
             case JoinParenthesisTableReference p: return "(" + Table(p.Join) + ")";
