@@ -80,7 +80,7 @@ SELECT cb.Codigo, cb.Cod_Cliente, cb.Nome_Cliente AS Cliente, cb.DataEmissao AS 
     cb.GrandTotal AS Debito, ISNULL(cb.GrandTotal, 0) - ISNULL(cb.VPendente, 0) AS Pago,
     cb.VPendente AS Divida, cb.Tipo_Doc, ISNULL(cb.Contencioso, 0) AS Contencioso, cb.Vendedor
 FROM DOCUMENTO_CB cb
-WHERE ISNULL(cb.VPendente, 0) > 0 AND ISNULL(cb.Liquidado, 0) = 0 AND ISNULL(cb.InvoiceStatus, 'N') <> 'A';
+WHERE cb.Tipo_Doc IN (1, 7, 8, 9, 13, 18, 20, 45) AND ISNULL(cb.VPendente, 0) > 0 AND ISNULL(cb.Liquidado, 0) = 0 AND ISNULL(cb.InvoiceStatus, 'N') <> 'A';
 GO
 
 -- A customer's credit left on the latest payment, as a line of the debt control.
