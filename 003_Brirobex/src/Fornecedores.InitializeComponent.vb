@@ -1,4 +1,4 @@
-﻿' Designer part of Fornecedores that the repository lacked: InitializeComponent, written from the
+' Designer part of Fornecedores that the repository lacked: InitializeComponent, written from the
 ' controls that Fornecedores.vb and Fornecedores.Designer.vb declare, in the layout of the customers
 ' form (navigator on top, tabs of data, the searchable list below). It creates each control, binds
 ' the fields to FORNECEDORESBindingSource and the lists to their tables, and places each control in
@@ -510,7 +510,7 @@ Partial Class Fornecedores
         Me.NacionalRadioButton.AutoSize = True
         Me.NacionalRadioButton.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.FORNECEDORESBindingSource, "Nacional", True))
         Me.NacionalRadioButton.Text = "Nacional"
-        Me.NacionalRadioButton.Location = New System.Drawing.Point(490, 20)
+        Me.NacionalRadioButton.Location = New System.Drawing.Point(490, 46)
         Me.NacionalRadioButton.Name = "NacionalRadioButton"
         Me.NacionalRadioButton.TabIndex = 3
         Me.NacionalRadioButton.TabStop = True
@@ -520,7 +520,7 @@ Partial Class Fornecedores
         Me.EstrangeiroRadioButton.AutoSize = True
         Me.EstrangeiroRadioButton.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.FORNECEDORESBindingSource, "Estrangeiro", True))
         Me.EstrangeiroRadioButton.Text = "Estrangeiro"
-        Me.EstrangeiroRadioButton.Location = New System.Drawing.Point(610, 20)
+        Me.EstrangeiroRadioButton.Location = New System.Drawing.Point(610, 46)
         Me.EstrangeiroRadioButton.Name = "EstrangeiroRadioButton"
         Me.EstrangeiroRadioButton.TabIndex = 4
         Me.EstrangeiroRadioButton.TabStop = True
@@ -553,7 +553,7 @@ Partial Class Fornecedores
         Me.GroupBox2.Controls.Add(WwwLabel)
         Me.GroupBox2.Location = New System.Drawing.Point(8, 98)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(980, 168)
+        Me.GroupBox2.Size = New System.Drawing.Size(980, 180)
         Me.GroupBox2.TabIndex = 1
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Morada e contactos"
@@ -767,9 +767,9 @@ Partial Class Fornecedores
         Me.GroupBox3.Controls.Add(Criado_porLabel)
         Me.GroupBox3.Controls.Add(ActivoLabel)
         Me.GroupBox3.Controls.Add(SimboloMoedaLabel)
-        Me.GroupBox3.Location = New System.Drawing.Point(8, 272)
+        Me.GroupBox3.Location = New System.Drawing.Point(8, 284)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(980, 110)
+        Me.GroupBox3.Size = New System.Drawing.Size(980, 100)
         Me.GroupBox3.TabIndex = 2
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "Outros dados"

@@ -550,4 +550,22 @@ Partial Public Class Produtos
 
 #End Region
 
+    ''' <summary>The price tables' lines of the product chosen in the list are shown beside the tree.</summary>
+    Private Sub PRODUTOSDataGridView_SelectionChanged(sender As Object, e As System.EventArgs) Handles PRODUTOSDataGridView.SelectionChanged
+        Dim linha As DataRowView = TryCast(Me.PRODUTOSBindingSource.Current, DataRowView)
+        If linha Is Nothing OrElse _modelContext Is Nothing Then Exit Sub
+        Dim precos As New DataTable
+        Try
+            Using connectionObj As New SqlConnection(My.Settings.BrirobexConnectionString)
+                Using cmd As New SqlDataAdapter("SELECT cb.Descricao, ln.Preco, ln.Preco_Duplo, ln.Preco_Triplo, ln.Preco_Chapa, ln.DESCONTO FROM TBPRECOS_LN ln INNER JOIN TBPRECOS_CB cb ON cb.ID = ln.Id_CB WHERE ln.CodProduto = @Codigo ORDER BY cb.Descricao", connectionObj)
+                    cmd.SelectCommand.Parameters.AddWithValue("@Codigo", linha("Codigo").ToString)
+                    cmd.Fill(precos)
+                End Using
+            End Using
+        Catch ex As Exception
+            Exit Sub
+        End Try
+        DGPrecos_CB.DataSource = precos
+    End Sub
+
 End Class

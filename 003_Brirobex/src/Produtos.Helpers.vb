@@ -31,7 +31,7 @@ Partial Public Class Produtos
                     End Using
                 End If
                 Using cmd As New SqlCommand("INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco, Preco_Duplo, Preco_Triplo, Preco_Chapa, DESCONTO) " &
-                                            "SELECT cb.ID, p.Codigo, ISNULL(p.Preco, 0), 0, 0, 0, 0 FROM TBPRECOS_CB cb INNER JOIN PRODUTOS p ON p.Codigo = @Codigo " &
+                                            "SELECT cb.ID, p.Codigo, 0, 0, 0, 0, 0 FROM TBPRECOS_CB cb INNER JOIN PRODUTOS p ON p.Codigo = @Codigo " &
                                             "WHERE NOT EXISTS (SELECT 1 FROM TBPRECOS_LN ln WHERE ln.Id_CB = cb.ID AND ln.CodProduto = @Codigo)", cn)
                     cmd.Parameters.AddWithValue("@Codigo", codigo)
                     cmd.ExecuteNonQuery()

@@ -134,7 +134,7 @@ Partial Public Class Tree_Export_Doc
         AddParameter(parameters, "@Codigo", Codprod)
         AddParameter(parameters, "@MedX", MedX)
         AddParameter(parameters, "@MedY", MedY)
-        parameters.Add(New SqlParameter("@Quant", Val(If(Quant, "").Replace(",", "."))), Val(If(Quant, "").Replace(",", ".")))
+        parameters.Add(New SqlParameter("@Quant", SqlDbType.Float), Val(If(Quant, "").Replace(",", ".")))
         Return If(Executa_Export("UPDATE PRODUTOS SET Existen_Encom = CASE WHEN ISNULL(Existen_Encom,0) - @Quant < 0 THEN 0 ELSE ISNULL(Existen_Encom,0) - @Quant END " &
                                  "WHERE Codigo = @Codigo AND MED_X = @MedX AND MED_Y = @MedY", parameters), 0, -1)
     End Function
@@ -149,7 +149,7 @@ Partial Public Class Tree_Export_Doc
         AddParameter(parameters, "@Codigo", Codprod)
         AddParameter(parameters, "@MedX", MedX)
         AddParameter(parameters, "@MedY", MedY)
-        parameters.Add(New SqlParameter("@Quant", Val(If(Quant, "").Replace(",", "."))), Val(If(Quant, "").Replace(",", ".")))
+        parameters.Add(New SqlParameter("@Quant", SqlDbType.Float), Val(If(Quant, "").Replace(",", ".")))
         Return If(Executa_Export("UPDATE PRODUTOS SET Existen_Dispon = ISNULL(Existen_Dispon,0) - @Quant WHERE Codigo = @Codigo AND MED_X = @MedX AND MED_Y = @MedY", parameters), 0, -1)
     End Function
 

@@ -18,7 +18,7 @@ Public Class DataLayerTests
     <Fact>
     Public Sub EntityIsInsertedListedUpdatedAndDeleted()
         Using model = OpenContext()
-            Dim zona As New ZonasTable(model) With {.Descricao = " Norte ", .Mercado = "PT"}
+            Dim zona As New ZonasTable(model) With {.Descricao = "Norte", .Mercado = "PT"}
             Dim id = zona.Save()
             Assert.Equal(1L, CLng(id))
 

@@ -56,3 +56,32 @@ Public Class DocumentTests
             End Sub)
     End Sub
 End Class
+
+' Saving a line of a quote (Documentos) sits behind the licence-validity check, which a test
+' database (no licence) never passes; the line's own checks (description, quantity, sizes) come after it.
+Public Class DocumentLineTests
+
+    Public Sub New()
+        TestDatabase.Create()
+    End Sub
+
+    <Fact>
+    Public Sub SavingAQuoteLineIsRefusedWithoutAValidLicence()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                ProgramForms.Principal().TipoDocumento = "12"
+                Using form = ProgramForms.Create("Documentos")
+                    Dim messages = ProgramForms.Answering(DialogResult.OK,
+                        Sub()
+                            form.Show()
+                            Application.DoEvents()
+                            ProgramForms.Click(form, "btnGravaOrc_B")
+                        End Sub)
+
+                    Assert.Contains("Validade da licença de utilização expirada.", messages)
+                End Using
+                Assert.Equal(0, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM DOCUMENTO_LN")))
+            End Sub)
+    End Sub
+End Class

@@ -10,8 +10,9 @@ Public Class LoginTests
     <Fact>
     Public Sub LoginStopsAtTheLicenceCheckWithoutALicence()
         ' Every refusal of the licence check ends the program (End), so the click runs in a child
-        ' process: Login with the right user and password, as the user would press Entrar.
-        Dim psi As New Diagnostics.ProcessStartInfo("csharp", "-r:""" & GetType(LoginTests).Assembly.Location & """ -e ""Brirobex.Tests.LoginTests.ClickInChild(\""" &
+        ' process (Mono's csharp shell, which only calls ClickInChild): Login with the right user and
+        ' password, as the user would press Entrar.
+        Dim psi As New Diagnostics.ProcessStartInfo("csharp", "-r:""" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Brirobex.Tests.dll") & """ -e ""Brirobex.Tests.LoginTests.ClickInChild(\""" &
                                         TestDatabase.ConnectionString & "\"");""") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         Dim output As String
@@ -19,10 +20,9 @@ Public Class LoginTests
             Dim errors = child.StandardError.ReadToEndAsync()
             output = child.StandardOutput.ReadToEndAsync().Result
             Assert.True(child.WaitForExit(120000), "the child did not end")
-            Assert.True(child.ExitCode = 0, "exit code " & child.ExitCode & ": " & output & errors.Result)
+            Assert.True(child.ExitCode = 0 AndAlso output.Contains("MESSAGE: Erro ao verificar Licensa"), "exit code " & child.ExitCode & ": " & output & errors.Result)
         End Using
 
-        Assert.Contains("Licensa", output)
         Assert.DoesNotContain("RETURNED", output)
         ' The password check would have registered the session (On_Users2) and shown Principal.
         Assert.Equal(0, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM ON_USERS2")))
@@ -30,6 +30,13 @@ Public Class LoginTests
 
     ''' <summary>Child side of the licence test: prints each message box, then clicks Entrar.</summary>
     Public Shared Sub ClickInChild(connectionString As String)
+        ' The child has no config of its own: its assemblies bind to the test's folder, as the test's config redirects them.
+        Dim folder = IO.Path.GetDirectoryName(GetType(LoginTests).Assembly.Location)
+        AddHandler AppDomain.CurrentDomain.AssemblyResolve,
+            Function(sender, e)
+                Dim file = IO.Path.Combine(folder, New AssemblyName(e.Name).Name & ".dll")
+                Return If(IO.File.Exists(file), Assembly.LoadFrom(file), Nothing)
+            End Function
         Dim settings = TestDatabase.Settings()
         settings("BrirobexConnectionString") = connectionString
         settings("Brirobex_Server") = connectionString
@@ -84,7 +91,8 @@ Friend NotInheritable Class Dialogs
     End Sub
 
     Private Sub Tick(sender As Object, e As EventArgs)
-        For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
+        ' Message boxes first: a dialog may be waiting behind one.
+        For Each f In Application.OpenForms.Cast(Of Form)().OrderBy(Function(x) x.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance) Is Nothing).ToArray()
             If _done.Contains(f) Then Continue For
             Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             If text IsNot Nothing Then

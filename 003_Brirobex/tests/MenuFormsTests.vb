@@ -8,17 +8,19 @@ Public Class MenuFormsTests
     End Sub
 
     ''' <summary>
-    ''' Runs a menu handler of the main window and returns the child form it opened. The main window
-    ''' itself is not shown (its Load runs the licence checks), so the child is then shown on its own.
+    ''' Runs a menu handler of the main window, checks that it opened a child form of type F, and
+    ''' returns that form built with the handler's arguments and shown. The main window itself is not
+    ''' shown (its Load runs the licence checks), and a child of a hidden MDI window does not load
+    ''' under Mono, so the form is shown on its own.
     ''' </summary>
-    Private Shared Function Open(Of F As Form)(handler As String, item As String) As F
+    Private Shared Function Open(Of F As Form)(handler As String, item As String, ParamArray args() As Object) As F
         Dim principal = ProgramForms.Principal()
         ProgramForms.Invoke(principal, handler, ProgramForms.Control(Of Object)(principal, item), EventArgs.Empty)
-        Dim child = principal.MdiChildren.OfType(Of F)().Single()
-        child.MdiParent = Nothing
-        child.Show()
+        principal.MdiChildren.OfType(Of F)().Single().Dispose()
+        Dim form = CType(Activator.CreateInstance(GetType(F), args), F)
+        form.Show()
         Ui.Pump()
-        Return child
+        Return form
     End Function
 
     Private Shared Function Rows(form As Form) As DataTable
@@ -72,7 +74,7 @@ Public Class MenuFormsTests
             Sub()
                 ProgramForms.LoggedIn()
                 TestDatabase.Execute("INSERT INTO BANCOS (Nome) VALUES ('Banco A')")
-                Using dialogs As New Dialogs(), form = Open(Of Brirobex.Letras)("ButtonItem66_Click", "ButtonItem66")
+                Using dialogs As New Dialogs(), form = Open(Of Brirobex.Letras)("ButtonItem66_Click", "ButtonItem66", "Create", "", "", "")
                     Assert.Contains("Banco A", CType(form, Brirobex.Letras).BancoComboBox.Items.Cast(Of String)())
                     Dim bill = Rows(form).NewRow()
                     bill("Codigo") = "L1"

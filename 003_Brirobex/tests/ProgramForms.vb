@@ -40,9 +40,15 @@ Friend NotInheritable Class ProgramForms
         Return CType(forms.GetType().GetProperty("Principal").GetValue(forms), Brirobex.Principal)
     End Function
 
-    ''' <summary>Puts the user name on the main form, as Login does once the user is let in.</summary>
+    ''' <summary>
+    ''' Puts the user name on the main form, as Login does once the user is let in, and the user's
+    ''' seller and customer group, as the main form's start then reads them.
+    ''' </summary>
     Public Shared Sub LoggedIn(Optional user As String = "admin")
-        Control(Of ToolStripItem)(Principal(), "lblUser").Text = user
+        Dim main = Principal()
+        Control(Of ToolStripItem)(main, "lblUser").Text = user
+        Control(Of ToolStripItem)(main, "lblSeller").Text = CStr(Invoke(main, "GetSecuritySeller"))
+        Control(Of ToolStripItem)(main, "lblClientsGroup").Text = CStr(Invoke(main, "GetSecurityClientsGroup"))
     End Sub
 
     Public Shared Function Create(typeName As String, ParamArray args() As Object) As Form

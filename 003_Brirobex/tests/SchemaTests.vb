@@ -12,6 +12,7 @@ Public Class SchemaTests
         Assert.Equal(2, adapter.Fill(data.CLIENTES))
 
         Assert.Equal({"9", "10"}, data.CLIENTES.Select(Function(r) r.Codigo_Manual))
-        Assert.True(data.CLIENTES(0).Activo = False)
+        ' The schema's default: the typed row refuses to read a NULL flag.
+        Assert.False(data.CLIENTES(0).Activo)
     End Sub
 End Class

@@ -194,7 +194,7 @@ Partial Public Module Funcoes_Partilhadas
     End Function
 
     Public Function Executa_Query_Retorna_Scalar_String_No_ErrorMsg(ByVal sql As String, ByVal okMsg As String, ByVal errMsg As String, ByVal defaultValue As String) As String
-        Return ScalarOuDefeito(sql, errMsg, defaultValue, Function(v) CStr(v)) 'mut
+        Return ScalarOuDefeito(sql, Nothing, defaultValue, Function(v) CStr(v))
     End Function
 
     Public Function Executa_Query_Retorna_Scalar_Boolean(ByVal sql As String, ByVal okMsg As String, ByVal errMsg As String, ByVal defaultValue As Boolean) As Boolean
