@@ -254,6 +254,13 @@ Partial Public Class FrmSerial
         'Definir a lista de tipos
         _types = {"Convencional", "Eletrónica"}
         _periods = {"Anual", "Plurianual"}
+        ' A blank first item, which _SaveData rejects, so a stored Type or Period of 1 is the first entry.
+        CmbTypes.Items.Add(String.Empty)
+        CmbTypes.Items.AddRange(_types)
+        CmbTypes.SelectedIndex = 0
+        CmbPeriods.Items.Add(String.Empty)
+        CmbPeriods.Items.AddRange(_periods)
+        CmbPeriods.SelectedIndex = 0
 
         'Carregar elementos iniciais
         _tiposDocumentosList = LoadDocumentTypes()

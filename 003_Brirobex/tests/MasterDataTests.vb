@@ -155,7 +155,7 @@ Public Class MasterDataTests
             End Sub)
     End Sub
 
-    <Fact(Skip:="FrmSerial._LoadInitialData (FrmSerial.3.vb:269) reads CmbTypes.Items(SelectedIndex) but nothing fills CmbTypes/CmbPeriods from _types/_periods: the new series dialog fails on Shown")>
+    <Fact>
     Public Sub FrmSerialsSavesANewSeries()
         ProgramForms.RunSta(
             Sub()

@@ -80,7 +80,7 @@ Public Class ShapeTableTests
         TestDatabase.Execute("INSERT INTO MOLDES_LN (CodigoCB, Descricao, Desactivado) VALUES (1, 'Círculo pelo raio', 0)")
     End Sub
 
-    <Fact(Skip:="The PowerPacks stand-in's DataRepeater makes its items only on BindingContextChanged, which has not come when Tabela_Formas_Load reads DataRepeater2.CurrentItem (Nothing), so Load fails; stubs/PowerPacks must bind before the form's Load.")>
+    <Fact()>
     Public Sub PickingAShapeUnlocksItsSizesAndFillsThemFromThePane()
         ProgramForms.RunSta(
             Sub()

@@ -41,7 +41,7 @@ namespace Microsoft.VisualBasic.PowerPacks
         public Color SelectionColor { get; set; } = SystemColors.Highlight;
         public bool AllowUserToAddItems { get; set; } = true;
         public bool AllowUserToDeleteItems { get; set; } = true;
-        public int ItemCount => _items.Length;
+        public int ItemCount => Items.Length;
 
         public object DataSource
         {
@@ -55,14 +55,25 @@ namespace Microsoft.VisualBasic.PowerPacks
             set { _dataMember = value ?? ""; Bind(); }
         }
 
-        public DataRepeaterItem CurrentItem => _current >= 0 && _current < _items.Length ? _items[_current] : null;
+        public DataRepeaterItem CurrentItem => Items.Length > _current && _current >= 0 ? _items[_current] : null;
+
+        /// <summary>The items, made from the data source on first use when no binding context change has come yet
+        /// (a form's Load reads them before that).</summary>
+        private DataRepeaterItem[] Items
+        {
+            get
+            {
+                if (_cm == null) Bind();
+                return _items;
+            }
+        }
 
         public int CurrentItemIndex
         {
-            get { return _current; }
+            get { return Items.Length > _current ? _current : -1; }
             set
             {
-                if (value < 0 || value >= _items.Length) return;
+                if (value < 0 || value >= Items.Length) return;
                 if (_cm != null && _cm.Position != value) _cm.Position = value; else SetCurrent(value);
             }
         }
