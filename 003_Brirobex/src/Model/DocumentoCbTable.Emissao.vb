@@ -50,15 +50,15 @@ Partial Public Class DocumentoCbTable
     ''' <summary>
     ''' The tax authority's document type code for each of our types.
     ''' </summary>
-    Public Shared ReadOnly BrirobexATDocTypeTranslator As Dictionary(Of TipoDocumento, String) = New Dictionary(Of TipoDocumento, String) From {
-        {TipoDocumento.FaturaCliente, "FT"}, {TipoDocumento.FaturaAdiantamentoCliente, "FT"},
-        {TipoDocumento.FaturaSimplificadaCliente, "FS"}, {TipoDocumento.FaturaReciboCliente, "FR"},
-        {TipoDocumento.NotaDebitoCliente, "ND"}, {TipoDocumento.NotaCreditoCliente, "NC"},
-        {TipoDocumento.NotaCreditoAdiantamentoCliente, "NC"}, {TipoDocumento.GuiaRemesaCliente, "GR"},
-        {TipoDocumento.GuiaTransporteCliente, "GT"}, {TipoDocumento.GuiaTransporteInternacionalCliente, "GT"},
-        {TipoDocumento.GuiaDevolucaoCliente, "GD"}, {TipoDocumento.GuiaDevolucaoFornecedor, "GD"},
-        {TipoDocumento.GuiaMovimentacaoAtivosPropriosFornecedor, "GA"}, {TipoDocumento.OrcamentoCliente, "OR"},
-        {TipoDocumento.OrdemProducaoManualCliente, "OU"}, {TipoDocumento.OrdemProducaoAutomaticaCliente, "OU"}}
+    Public Shared ReadOnly BrirobexATDocTypeTranslator As Dictionary(Of TipoDocumento, BrirobexAT.SeriesWSProxy.TipoDocEnum) = New Dictionary(Of TipoDocumento, BrirobexAT.SeriesWSProxy.TipoDocEnum) From {
+        {TipoDocumento.FaturaCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.FT}, {TipoDocumento.FaturaAdiantamentoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.FT},
+        {TipoDocumento.FaturaSimplificadaCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.FS}, {TipoDocumento.FaturaReciboCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.FR},
+        {TipoDocumento.NotaDebitoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.ND}, {TipoDocumento.NotaCreditoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.NC},
+        {TipoDocumento.NotaCreditoAdiantamentoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.NC}, {TipoDocumento.GuiaRemesaCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.GR},
+        {TipoDocumento.GuiaTransporteCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.GT}, {TipoDocumento.GuiaTransporteInternacionalCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.GT},
+        {TipoDocumento.GuiaDevolucaoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.GD}, {TipoDocumento.GuiaDevolucaoFornecedor, BrirobexAT.SeriesWSProxy.TipoDocEnum.GD},
+        {TipoDocumento.GuiaMovimentacaoAtivosPropriosFornecedor, BrirobexAT.SeriesWSProxy.TipoDocEnum.GA}, {TipoDocumento.OrcamentoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.[OR]},
+        {TipoDocumento.OrdemProducaoManualCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.OU}, {TipoDocumento.OrdemProducaoAutomaticaCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.OU}}
 #End Region
 
 #Region "Linked entities"
