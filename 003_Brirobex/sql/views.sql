@@ -100,15 +100,16 @@ FROM DOCUMENTO_CB cb
 WHERE cb.Tipo_Doc IN (1, 7, 8, 9, 13, 18, 20, 45) AND ISNULL(cb.InvoiceStatus, 'N') <> 'A';
 GO
 
--- Current account of a customer: sales documents as debits, payments as credits.
+-- Current account of a customer: sales documents in Credito and payments in Debito, the columns
+-- ContaCorrente_Clientes heads "Debito" and "Credito"; the balance (Saldo) is Credito - Debito.
 CREATE VIEW [dbo].[ContaCorrente_Cliente] AS
-SELECT ISNULL(td.Descricao, '') AS Descricao, cb.Codigo, cb.DataEmissao, CAST(0 AS decimal(18,3)) AS Credito,
-    ISNULL(cb.GrandTotal, 0) AS Debito, ISNULL(cb.GrandTotal, 0) AS Saldo, cb.Cod_Cliente
+SELECT ISNULL(td.Descricao, '') AS Descricao, cb.Codigo, cb.DataEmissao, ISNULL(cb.GrandTotal, 0) AS Credito,
+    CAST(0 AS decimal(18,3)) AS Debito, ISNULL(cb.GrandTotal, 0) AS Saldo, cb.Cod_Cliente
 FROM DOCUMENTO_CB cb LEFT OUTER JOIN TIPOS_DOCUMENTOS td ON td.Codigo = cb.Tipo_Doc
 WHERE cb.Tipo_Doc IN (1, 7, 8, 9, 13, 18, 20, 45) AND ISNULL(cb.InvoiceStatus, 'N') <> 'A'
 UNION ALL
-SELECT 'Recebimento' AS Descricao, p.Codigo, p.Data_Emissao AS DataEmissao, ISNULL(p.Valor_Pagamento, 0) AS Credito,
-    CAST(0 AS decimal(18,3)) AS Debito, -ISNULL(p.Valor_Pagamento, 0) AS Saldo, p.Cod_Cliente
+SELECT 'Recebimento' AS Descricao, p.Codigo, p.Data_Emissao AS DataEmissao, CAST(0 AS decimal(18,3)) AS Credito,
+    ISNULL(p.Valor_Pagamento, 0) AS Debito, -ISNULL(p.Valor_Pagamento, 0) AS Saldo, p.Cod_Cliente
 FROM PAGAMENTO_AUTO_CLI_CB p
 WHERE ISNULL(p.PaymentStatus, 'N') <> 'A';
 GO

@@ -313,10 +313,13 @@ Partial Public Class Clientes
         End Select
     End Sub
 
-    ''' <summary>Level 3 sees the customers read-only: save, add and delete stay off.</summary>
+    ''' <summary>
+    ''' Level 3 sees the customers read-only: save, add and delete stay off, whether the user clicks
+    ''' the list, the navigator or the customer's own groups of fields.
+    ''' </summary>
     Private Sub Lista_SoLeitura(sender As Object, e As System.EventArgs) Handles _
         CLIENTESBindingNavigator.MouseHover, CLIENTESDataGridView.CellClick, CLIENTESDataGridView.CellContentClick,
-        CLIENTESDataGridView.MouseUp
+        CLIENTESDataGridView.MouseUp, GroupBox1.Click, GroupBox2.Click, GroupBox3.Click
         If Principal.User_Level.Text.Substring(0, 1) = "3" Then
             CLIENTESBindingNavigatorSaveItem.Enabled = False
             BindingNavigatorAddNewItem.Enabled = False

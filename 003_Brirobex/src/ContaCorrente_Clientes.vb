@@ -97,7 +97,7 @@ Public Class ContaCorrente_Clientes
             For i As Integer = 1 To (DGConta.RowCount - 1)
                 If DGConta.Rows(i).Cells("Credito").Value = 0 And DGConta.Rows(i).Cells("Debito").Value = 0 Then
                     DGConta.Rows(i).Cells("Saldo").Value = 0
-                    InicioDoc = 2
+                    InicioDoc += 1
                 Else
                     DGConta.Rows(i).Cells("Saldo").Value = Math.Round(((DGConta.Rows(i).Cells("Credito").Value - DGConta.Rows(i).Cells("Debito").Value) + DGConta.Rows(i - InicioDoc).Cells("Saldo").Value), 2, MidpointRounding.AwayFromZero)
                     InicioDoc = 1

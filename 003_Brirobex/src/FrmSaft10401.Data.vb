@@ -23,6 +23,10 @@ Partial Public Class FrmSaft10401
     ' The number this program prints on its documents as its AT certificate ("n.º 666/AT").
     Private Const SoftwareCertificateNumber As String = "666"
 
+    ' The user who makes the file (its SourceID), read on the form's thread: the XML thread would
+    ' reach another instance of the main form.
+    Private _user As String
+
 #Region "Mensagens"
 
     ''' <summary>
@@ -53,6 +57,7 @@ Partial Public Class FrmSaft10401
     ''' </summary>
     Private Function LoadData() As Boolean
         PgbProgress.Value = 5
+        _user = Principal.lblUser.Text
         BtnCreate.Text = "A obter dados ..."
         Application.DoEvents()
 
@@ -423,7 +428,8 @@ Partial Public Class FrmSaft10401
             w.WriteElementString("Quantity", Quantity(If(linha.Quantidade, 1D)))
             w.WriteElementString("UnitOfMeasure", SaftText(linha.UMedida, 20, "UN"))
             w.WriteElementString("UnitPrice", Amount(linha.Preco_Unit))
-            w.WriteElementString("TaxPointDate", If(documento.DataEmissao, DtpDateEnd.Value).ToString("yyyy-MM-dd"))
+            ' Goods movement lines carry no tax point date.
+            If Not _movementOfGoodsDocFinalCbList.ContainsKey(documento.Codigo) Then w.WriteElementString("TaxPointDate", If(documento.DataEmissao, DtpDateEnd.Value).ToString("yyyy-MM-dd"))
             w.WriteElementString("Description", SaftText(linha.Descricao, 200))
             w.WriteElementString(If(credit, "DebitAmount", "CreditAmount"), Amount(Math.Abs(If(linha.Preco_Total, 0D))))
             w.WriteStartElement("Tax")
@@ -469,7 +475,7 @@ Partial Public Class FrmSaft10401
             w.WriteStartElement("DocumentStatus")
             w.WriteElementString("InvoiceStatus", SaftText(d.InvoiceStatus, 1, "N"))
             w.WriteElementString("InvoiceStatusDate", If(d.DataEmissao, DtpDateEnd.Value).ToString("yyyy-MM-ddTHH:mm:ss"))
-            w.WriteElementString("SourceID", SaftText(Principal.lblUser.Text, 30))
+            w.WriteElementString("SourceID", SaftText(_user, 30))
             w.WriteElementString("SourceBilling", "P")
             w.WriteEndElement()
             w.WriteElementString("Hash", SaftText(d.Hash, 172, "0"))
@@ -481,7 +487,7 @@ Partial Public Class FrmSaft10401
             w.WriteElementString("CashVATSchemeIndicator", "0")
             w.WriteElementString("ThirdPartiesBillingIndicator", "0")
             w.WriteEndElement()
-            w.WriteElementString("SourceID", SaftText(Principal.lblUser.Text, 30))
+            w.WriteElementString("SourceID", SaftText(_user, 30))
             w.WriteElementString("SystemEntryDate", If(d.DataEmissao, DtpDateEnd.Value).ToString("yyyy-MM-ddTHH:mm:ss"))
             w.WriteElementString("CustomerID", EntityId(d.Cod_Cliente, If(d.Tipo_Doc, 0)).ToString)
             WriteLines(w, d, IsCredit(d))
@@ -511,15 +517,16 @@ Partial Public Class FrmSaft10401
             w.WriteStartElement("DocumentStatus")
             w.WriteElementString("MovementStatus", SaftText(d.InvoiceStatus, 1, "N"))
             w.WriteElementString("MovementStatusDate", If(d.DataEmissao, DtpDateEnd.Value).ToString("yyyy-MM-ddTHH:mm:ss"))
-            w.WriteElementString("SourceID", SaftText(Principal.lblUser.Text, 30))
+            w.WriteElementString("SourceID", SaftText(_user, 30))
             w.WriteElementString("SourceBilling", "P")
             w.WriteEndElement()
             w.WriteElementString("Hash", SaftText(d.Hash, 172, "0"))
+            w.WriteElementString("HashControl", SaftText(d.HashControl, 70, "0"))
             w.WriteElementString("MovementDate", If(d.DataEmissao, DtpDateEnd.Value).ToString("yyyy-MM-dd"))
             w.WriteElementString("MovementType", DocTypeCode(d.Codigo))
             w.WriteElementString("SystemEntryDate", If(d.DataEmissao, DtpDateEnd.Value).ToString("yyyy-MM-ddTHH:mm:ss"))
             w.WriteElementString(If(supplier, "SupplierID", "CustomerID"), EntityId(d.Cod_Cliente, If(d.Tipo_Doc, 0)).ToString)
-            w.WriteElementString("SourceID", SaftText(Principal.lblUser.Text, 30))
+            w.WriteElementString("SourceID", SaftText(_user, 30))
             w.WriteElementString("MovementStartTime", If(d.Data_Carga, If(d.DataEmissao, DtpDateEnd.Value)).ToString("yyyy-MM-ddTHH:mm:ss"))
             WriteLines(w, d, supplier)
             WriteTotals(w, d)
@@ -544,13 +551,14 @@ Partial Public Class FrmSaft10401
             w.WriteStartElement("DocumentStatus")
             w.WriteElementString("WorkStatus", SaftText(d.InvoiceStatus, 1, "N"))
             w.WriteElementString("WorkStatusDate", If(d.DataEmissao, DtpDateEnd.Value).ToString("yyyy-MM-ddTHH:mm:ss"))
-            w.WriteElementString("SourceID", SaftText(Principal.lblUser.Text, 30))
+            w.WriteElementString("SourceID", SaftText(_user, 30))
             w.WriteElementString("SourceBilling", "P")
             w.WriteEndElement()
             w.WriteElementString("Hash", SaftText(d.Hash, 172, "0"))
+            w.WriteElementString("HashControl", SaftText(d.HashControl, 70, "0"))
             w.WriteElementString("WorkDate", If(d.DataEmissao, DtpDateEnd.Value).ToString("yyyy-MM-dd"))
             w.WriteElementString("WorkType", DocTypeCode(d.Codigo))
-            w.WriteElementString("SourceID", SaftText(Principal.lblUser.Text, 30))
+            w.WriteElementString("SourceID", SaftText(_user, 30))
             w.WriteElementString("SystemEntryDate", If(d.DataEmissao, DtpDateEnd.Value).ToString("yyyy-MM-ddTHH:mm:ss"))
             w.WriteElementString("CustomerID", EntityId(d.Cod_Cliente, If(d.Tipo_Doc, 0)).ToString)
             WriteLines(w, d, False)
@@ -578,7 +586,7 @@ Partial Public Class FrmSaft10401
             w.WriteStartElement("DocumentStatus")
             w.WriteElementString("PaymentStatus", SaftText(p.PaymentStatus, 1, "N"))
             w.WriteElementString("PaymentStatusDate", If(p.PaymentStatusDate, If(p.Data_Emissao, DtpDateEnd.Value)).ToString("yyyy-MM-ddTHH:mm:ss"))
-            w.WriteElementString("SourceID", SaftText(If(p.PaymentStatusSourceID, Principal.lblUser.Text), 30))
+            w.WriteElementString("SourceID", SaftText(If(p.PaymentStatusSourceID, _user), 30))
             w.WriteElementString("SourcePayment", "P")
             w.WriteEndElement()
             w.WriteStartElement("PaymentMethod")
@@ -586,7 +594,7 @@ Partial Public Class FrmSaft10401
             w.WriteElementString("PaymentAmount", Amount(p.Valor_Pagamento))
             w.WriteElementString("PaymentDate", If(p.Data_Emissao, DtpDateEnd.Value).ToString("yyyy-MM-dd"))
             w.WriteEndElement()
-            w.WriteElementString("SourceID", SaftText(Principal.lblUser.Text, 30))
+            w.WriteElementString("SourceID", SaftText(_user, 30))
             w.WriteElementString("SystemEntryDate", If(p.Data_Emissao, DtpDateEnd.Value).ToString("yyyy-MM-ddTHH:mm:ss"))
             w.WriteElementString("CustomerID", EntityId(p.Cod_Cliente, 0).ToString)
             Dim numero As Integer = 0

@@ -818,6 +818,15 @@ Partial Class FrmSaft10401
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart5()
+        ' The rest of DgvDownPaymentCreditNotes, which part 4 begins.
+        Me.DgvDownPaymentCreditNotes.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DgvDownPaymentCreditNotes.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DgcDownPaymentCreditNotesCode, Me.DgcDownPaymentCreditNotesInvoiceStatus, Me.DgcDownPaymentCreditNotesInvoiceDate, Me.DgcDownPaymentCreditNotesCustomerId, Me.DgcDownPaymentCreditNotesCustomerName, Me.DgcDownPaymentCreditNotesTaxPayable, Me.DgcDownPaymentCreditNotesNetTotal, Me.DgcDownPaymentCreditNotesGrossTotal})
+        Me.DgvDownPaymentCreditNotes.Location = New System.Drawing.Point(8, 33)
+        Me.DgvDownPaymentCreditNotes.Name = "DgvDownPaymentCreditNotes"
+        Me.DgvDownPaymentCreditNotes.ReadOnly = True
+        Me.DgvDownPaymentCreditNotes.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DgvDownPaymentCreditNotes.Size = New System.Drawing.Size(1202, 291)
+        Me.DgvDownPaymentCreditNotes.TabIndex = 3
         '
         'DgcDownPaymentCreditNotesCode
         '
@@ -1474,14 +1483,6 @@ Partial Class FrmSaft10401
         '
         Me.DgvSupplierReturnGuides.AllowUserToAddRows = False
         Me.DgvSupplierReturnGuides.AllowUserToDeleteRows = False
-        Me.DgvSupplierReturnGuides.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DgvSupplierReturnGuides.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DgcSupplierReturnGuidesCode, Me.DgcSupplierReturnGuidesMovementStatus, Me.DgcSupplierReturnGuidesInvoiceDate, Me.DgcSupplierReturnGuidesSupplierId, Me.DgcSupplierReturnGuidesCustomerName, Me.DgcSupplierReturnGuidesTaxPayable, Me.DgcSupplierReturnGuidesNetTotal, Me.DgcSupplierReturnGuidesGrossTotal})
-        Me.DgvSupplierReturnGuides.Name = "DgvSupplierReturnGuides"
-        Me.DgvSupplierReturnGuides.ReadOnly = True
-        Me.DgvSupplierReturnGuides.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.DgvSupplierReturnGuides.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DgvSupplierReturnGuides.Location = New System.Drawing.Point(8, 33)
-        Me.DgvSupplierReturnGuides.Size = New System.Drawing.Size(1202, 291)
         '
         'TbpSupplierReturnGuides
         '
@@ -1866,6 +1867,15 @@ Partial Class FrmSaft10401
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart7()
         Dim CsSaft82 As New System.Windows.Forms.DataGridViewCellStyle()
+        ' The rest of DgvBudgets, which part 6 begins.
+        Me.DgvBudgets.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DgvBudgets.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DgcBudgetsCode, Me.DgcBudgetsWorkStatus, Me.DgcBudgetsInvoiceDate, Me.DgcBudgetsCustomerId, Me.DgcBudgetsCustomerName, Me.DgcBudgetsTaxPayable, Me.DgcBudgetsNetTotal, Me.DgcBudgetsGrossTotal})
+        Me.DgvBudgets.Location = New System.Drawing.Point(8, 33)
+        Me.DgvBudgets.Name = "DgvBudgets"
+        Me.DgvBudgets.ReadOnly = True
+        Me.DgvBudgets.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DgvBudgets.Size = New System.Drawing.Size(1202, 291)
+        Me.DgvBudgets.TabIndex = 3
         '
         'DgcBudgetLinesLineNumber
         '

@@ -97,6 +97,7 @@ Partial Public Class Produtos
         UM_CompraComboBox.Enabled = True
         UM_VendaComboBox.Enabled = True
         Move_StockCheckBox.Enabled = True
+        GrpConsumosVidroDuplo.Enabled = Tipo_Prod_4CheckBox.Checked
         Me.PRODUTOSBindingNavigatorSaveItem.Enabled = True
     End Sub
 
@@ -238,17 +239,7 @@ Partial Public Class Produtos
     Private Sub TipoVidro_CheckedChanged(sender As Object, e As System.EventArgs) Handles _
         Tipo_Prod_1CheckBox.CheckedChanged, Tipo_Prod_2CheckBox.CheckedChanged, Tipo_Prod_6CheckBox.CheckedChanged
         If EditReg = False Then Exit Sub
-        Dim vidro As Boolean = Tipo_Prod_1CheckBox.Checked Or Tipo_Prod_2CheckBox.Checked Or Tipo_Prod_3CheckBox.Checked Or
-                               Tipo_Prod_6CheckBox.Checked Or chkTemperado.Checked
-        PRODUTOSDataGridView.Columns("Med_X").Visible = vidro
-        PRODUTOSDataGridView.Columns("Med_Y").Visible = vidro
-        ChkPesoAuto.Enabled = vidro
-        Med_XTextBox.Enabled = vidro
-        Med_YTextBox.Enabled = vidro
-        EspessuraTextBox.Enabled = vidro
-        Espessura2TextBox.Enabled = vidro
-        txtTotal.Enabled = vidro
-        PeliculaTextBox.Enabled = vidro
+        Campos_Tipo()
         If CType(sender, CheckBox).Checked Then
             ChkPesoAuto.Checked = (Val(PesoTextBox.Text.Trim.Replace(",", ".")) = Val(GetPesoAuto().ToString.Trim.Replace(",", ".")))
         Else

@@ -80,7 +80,7 @@ Public Class ShapeTableTests
         TestDatabase.Execute("INSERT INTO MOLDES_LN (CodigoCB, Descricao, Desactivado) VALUES (1, 'Círculo pelo raio', 0)")
     End Sub
 
-    <Fact(Skip:="Under Mono a BindingSource whose DataSource is another BindingSource and whose DataMember is a relation (MOLDES_LNBindingSource) does not follow its parent's rows (Count stays 0 after the fills), so DataRepeater2 has no items and Tabela_Formas_Load's DataRepeater2.CurrentItem is Nothing; Mono's own limit, outside the PowerPacks stand-in.")>
+    <Fact>
     Public Sub PickingAShapeUnlocksItsSizesAndFillsThemFromThePane()
         ProgramForms.RunSta(
             Sub()

@@ -28,6 +28,10 @@ namespace Microsoft.VisualBasic.PowerPacks
         private int _current = -1;
         private DataRepeaterItem[] _items = new DataRepeaterItem[0];
 
+        /// <summary>Mono's Binding constructor drops formattingEnabled (the Designer always passes true), so a
+        /// copy bound to a null image throws instead of showing none; the property keeps it.</summary>
+        private static readonly bool CtorDropsFormatting = !new Binding("Tag", new object(), "", true).FormattingEnabled;
+
         public DataRepeater()
         {
             AutoScroll = true;
@@ -144,7 +148,9 @@ namespace Microsoft.VisualBasic.PowerPacks
                     foreach (Binding b in t.DataBindings)
                     {
                         Show(c, b.PropertyName, TypeDescriptor.GetProperties(record)[b.BindingMemberInfo.BindingField]?.GetValue(record));
-                        c.DataBindings.Add(new Binding(b.PropertyName, record, b.BindingMemberInfo.BindingField, b.FormattingEnabled, b.DataSourceUpdateMode, b.NullValue, b.FormatString));
+                        var copy = new Binding(b.PropertyName, record, b.BindingMemberInfo.BindingField, b.FormattingEnabled, b.DataSourceUpdateMode, b.NullValue, b.FormatString);
+                        if (CtorDropsFormatting) copy.FormattingEnabled = true;
+                        c.DataBindings.Add(copy);
                     }
                     c.Click += (s, e) => CurrentItemIndex = item.ItemIndex;
                     item.Controls.Add(c);

@@ -5,7 +5,7 @@ Public Class Balancete
     Inherits ReportFilterForm
 
     Private Const Sql As String =
-        "SELECT cc.Cod_Cliente, SUM(cc.Debito) AS Debito, SUM(cc.Credito) AS Credito, SUM(cc.Saldo) AS Saldo " &
+        "SELECT cc.Cod_Cliente, SUM(cc.Credito) AS Debito, SUM(cc.Debito) AS Credito, SUM(cc.Saldo) AS Saldo " &
         "FROM ContaCorrente_Cliente cc WHERE cc.DataEmissao BETWEEN @DataInicial AND @DataFinal AND (@Filtro " &
         "= '' OR cc.Cod_Cliente = @Filtro) GROUP BY cc.Cod_Cliente ORDER BY cc.Cod_Cliente"
 

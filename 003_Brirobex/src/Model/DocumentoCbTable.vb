@@ -28,8 +28,8 @@ Partial Public Class DocumentoCbTable
         Encomenda_Fornecedor = 23
         GuiaMovimentacaoAtivosPropriosFornecedor = 25
         GuiaDevolucaoCliente = 28
-        FaturaAdiantamentoCliente = 33
-        NotaCreditoAdiantamentoCliente = 34
+        FaturaAdiantamentoCliente = 31
+        NotaCreditoAdiantamentoCliente = 32
         FaturaReciboCliente = 45
         NotaStock = 46
     End Enum
