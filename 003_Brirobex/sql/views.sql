@@ -80,7 +80,7 @@ SELECT cb.Codigo, cb.Cod_Cliente, cb.Nome_Cliente AS Cliente, cb.DataEmissao AS 
     cb.GrandTotal AS Debito, ISNULL(cb.GrandTotal, 0) - ISNULL(cb.VPendente, 0) AS Pago,
     cb.VPendente AS Divida, cb.Tipo_Doc, ISNULL(cb.Contencioso, 0) AS Contencioso, cb.Vendedor
 FROM DOCUMENTO_CB cb
-WHERE cb.Tipo_Doc IN (1, 7, 8, 9, 13, 18, 20, 45) AND ISNULL(cb.VPendente, 0) > 0 AND ISNULL(cb.Liquidado, 0) = 0 AND ISNULL(cb.InvoiceStatus, 'N') <> 'A';
+WHERE cb.Tipo_Doc IN (1, 7, 8, 9, 13, 45) AND ISNULL(cb.VPendente, 0) > 0 AND ISNULL(cb.Liquidado, 0) = 0 AND ISNULL(cb.InvoiceStatus, 'N') <> 'A';
 GO
 
 -- A customer's credit left on the latest payment, as a line of the debt control.
@@ -97,7 +97,7 @@ GO
 CREATE VIEW [dbo].[RECAPITULATIVO_CLI] AS
 SELECT cb.Cod_Cliente, cb.Nome_Cliente, cb.GrandTotal, cb.DataEmissao, cb.Tipo_Doc, cb.Codigo
 FROM DOCUMENTO_CB cb
-WHERE cb.Tipo_Doc IN (1, 7, 8, 9, 13, 18, 20, 45) AND ISNULL(cb.InvoiceStatus, 'N') <> 'A';
+WHERE cb.Tipo_Doc IN (1, 7, 8, 9, 13, 45) AND ISNULL(cb.InvoiceStatus, 'N') <> 'A';
 GO
 
 -- Current account of a customer: sales documents in Credito and payments in Debito, the columns
@@ -106,7 +106,7 @@ CREATE VIEW [dbo].[ContaCorrente_Cliente] AS
 SELECT ISNULL(td.Descricao, '') AS Descricao, cb.Codigo, cb.DataEmissao, ISNULL(cb.GrandTotal, 0) AS Credito,
     CAST(0 AS decimal(18,3)) AS Debito, ISNULL(cb.GrandTotal, 0) AS Saldo, cb.Cod_Cliente
 FROM DOCUMENTO_CB cb LEFT OUTER JOIN TIPOS_DOCUMENTOS td ON td.Codigo = cb.Tipo_Doc
-WHERE cb.Tipo_Doc IN (1, 7, 8, 9, 13, 18, 20, 45) AND ISNULL(cb.InvoiceStatus, 'N') <> 'A'
+WHERE cb.Tipo_Doc IN (1, 7, 8, 9, 13, 45) AND ISNULL(cb.InvoiceStatus, 'N') <> 'A'
 UNION ALL
 SELECT 'Recebimento' AS Descricao, p.Codigo, p.Data_Emissao AS DataEmissao, CAST(0 AS decimal(18,3)) AS Credito,
     ISNULL(p.Valor_Pagamento, 0) AS Debito, -ISNULL(p.Valor_Pagamento, 0) AS Saldo, p.Cod_Cliente
@@ -119,7 +119,7 @@ CREATE VIEW [dbo].[ContaCorrente_Fornecedor] AS
 SELECT ISNULL(td.Descricao, '') AS Descricao, cb.Codigo, cb.DataEmissao, ISNULL(cb.GrandTotal, 0) AS Credito,
     CAST(0 AS decimal(18,3)) AS Debito, ISNULL(cb.GrandTotal, 0) AS Saldo, cb.Cod_Cliente AS Cod_Fornecedor
 FROM DOCUMENTO_CB cb LEFT OUTER JOIN TIPOS_DOCUMENTOS td ON td.Codigo = cb.Tipo_Doc
-WHERE cb.Tipo_Doc IN (11, 14, 16, 22, 24) AND ISNULL(cb.InvoiceStatus, 'N') <> 'A'
+WHERE cb.Tipo_Doc IN (14, 16, 22, 24) AND ISNULL(cb.InvoiceStatus, 'N') <> 'A'
 UNION ALL
 SELECT 'Pagamento' AS Descricao, p.Codigo, p.Data_Emissao AS DataEmissao, CAST(0 AS decimal(18,3)) AS Credito,
     ISNULL(p.Valor_Pagamento, 0) AS Debito, -ISNULL(p.Valor_Pagamento, 0) AS Saldo, p.Cod_Fornecedor

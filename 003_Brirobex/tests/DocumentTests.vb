@@ -6,8 +6,7 @@ Public Class DocumentTests
         TestDatabase.Create()
         ' The stock model in use is the second one (stock notes), which the export leaves to the documents' emission.
         TestDatabase.Execute("UPDATE CONFIGURACOES SET StockManagementV2 = 1")
-        TestDatabase.Execute("INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, Descricao, TmpAbrv) VALUES (1, 1, 'FT', 0, 'Factura', 'TFT')")
-        TestDatabase.Execute("INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, Descricao, TmpAbrv) VALUES (12, 12, 'ORC', 1, 'Orçamento', 'TORC')")
+        TestDatabase.Execute("UPDATE TIPOS_DOCUMENTOS SET Contador = 0 WHERE Codigo = 1")
         TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tipo_Cliente, Activo) VALUES ('C1', 'Cliente Um', 1, 1)")
         TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Med_X, Med_Y, Existencias, Move_Stock) VALUES ('FL4', 'Float 4mm', 1, 3210, 2250, 10, 0)")
     End Sub

@@ -160,7 +160,6 @@ Public Class MasterDataTests
         ProgramForms.RunSta(
             Sub()
                 SignIn()
-                TestDatabase.Execute("INSERT INTO TIPOS_DOCUMENTOS (Codigo, Abreviatura, Descricao) VALUES (1, 'FT', 'Factura')")
         ' Novo opens the series dialog, where the user fills the series and saves it.
                 Dim fill = Function(f As Form)
                                If Not TypeOf f Is Brirobex.FrmSerial OrElse ProgramForms.Control(Of ComboBox)(f, "CmbPeriods").Items.Count < 2 Then Return False

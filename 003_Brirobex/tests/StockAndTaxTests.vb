@@ -6,11 +6,10 @@ Public Class StockAndTaxTests
         TestDatabase.Create()
     End Sub
 
-    ' The stock-note document type (46, NotaStock) with its series, and an article with 10 in stock.
+    ' The stock-note document type's series (type 33, NotaStock, from the seed), and an article with 10 in stock.
     Private Shared Sub StockNoteSetup()
-        TestDatabase.Execute("INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, Descricao, TmpAbrv) VALUES (46, 46, 'NS', 1, 'Nota de Stock', 'NS')")
         TestDatabase.Execute("INSERT INTO Serial (Code, Description, Type, BeginDate, EndDate, ATCode, IsDefault, IsActive, IsDeleted) VALUES ('A', 'Série A', 1, '2000-01-01', '2099-12-31', 'AT1', 1, 1, 0)")
-        TestDatabase.Execute("INSERT INTO SerialDocType (Code, SerialID, SerialCode, DocTypeID, DocTypeCode, Start, Counter, IsDefault, IsActive, IsDeleted) VALUES ('NS A', 1, 'A', 46, 'NS', 1, 1, 1, 1, 0)")
+        TestDatabase.Execute("INSERT INTO SerialDocType (Code, SerialID, SerialCode, DocTypeID, DocTypeCode, Start, Counter, IsDefault, IsActive, IsDeleted) VALUES ('NS A', 1, 'A', 33, 'NS', 1, 1, 1, 1, 0)")
         TestDatabase.Execute("INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Unidade', 'UN')")
         TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo, ModoCalculo, Existencias, Tipo_Prod_1, Tipo_Prod_2, Tipo_Prod_3, Tipo_Prod_4, Tipo_Prod_6) VALUES ('PERFIL', 'Perfil U', 1, 1, 10, 0, 0, 0, 0, 0)")
         TestDatabase.Execute("INSERT INTO StockZero (ID, Code, Stock, IsArchived) VALUES (1, 'PERFIL', 10, 0)")
@@ -44,7 +43,7 @@ Public Class StockAndTaxTests
                 Assert.Contains("Criada Nota de Stock NS A/1.", messages)
                 Assert.Equal(15D, Convert.ToDecimal(TestDatabase.Scalar("SELECT Existencias FROM PRODUTOS WHERE Codigo = 'PERFIL'")))
                 Assert.Equal(5D, Convert.ToDecimal(TestDatabase.Scalar("SELECT StockIn FROM StockBody WHERE ProductCode = 'PERFIL' AND Type = 1 AND StockTypeID = 'E=0A.ACE'")))
-                Assert.Equal(2, Convert.ToInt32(TestDatabase.Scalar("SELECT Counter FROM SerialDocType WHERE DocTypeID = 46")))
+                Assert.Equal(2, Convert.ToInt32(TestDatabase.Scalar("SELECT Counter FROM SerialDocType WHERE DocTypeID = 33")))
             End Sub)
     End Sub
 

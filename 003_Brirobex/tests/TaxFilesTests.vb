@@ -36,7 +36,6 @@ Public Class TaxFilesTests
 
     ' An invoice in March 2025 and another in April 2025 of one customer, each with one line.
     Private Shared Sub InvoicesOfTwoMonths()
-        TestDatabase.Execute("INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, Descricao, TmpAbrv) VALUES (1, 1, 'FT', 3, 'Factura', 'TFT')")
         TestDatabase.Execute("INSERT INTO TIPOS_IVA (Codigo, Descricao, Taxa, Activo, TaxCountryRegion, TaxTableEntry) VALUES ('NOR', 'Taxa normal', 23, 1, 'PT', 'NOR')")
         TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tipo_Cliente, Activo, NIF, Morada, Cidade, Cod_Postal, Pais) VALUES ('C1', 'Cliente Um', 1, 1, '123456789', 'Rua Um', 'Leiria', '2400-001', 'PT')")
         TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Med_X, Med_Y, Existencias, Move_Stock) VALUES ('FL4', 'Float 4mm', 1, 3210, 2250, 10, 0)")
@@ -111,7 +110,7 @@ Public Class TaxFilesTests
         TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Move_Stock, Tipo, UM_Compra) VALUES ('FL4', 'Float 4mm', 1, 1, 'M', 1)")
         TestDatabase.Execute("INSERT INTO StockZero (ID, Code, Stock, IsArchived) SELECT Cod_Auto, Codigo, CASE Codigo WHEN 'PERFIL' THEN 10 ELSE 3 END, 0 FROM PRODUTOS")
         For Each movement In {New With {.Day = "2025-03-10", .Quantity = 5}, New With {.Day = "2025-04-10", .Quantity = 7}}
-            TestDatabase.Execute("INSERT INTO StockHeader (Code, DocDate, DocTypeID, SourceDate, Lines, IsActive, CreatedAt) VALUES ('NS', '" & movement.Day & "', 46, '" & movement.Day & "', 1, 1, '" & movement.Day & "')")
+            TestDatabase.Execute("INSERT INTO StockHeader (Code, DocDate, DocTypeID, SourceDate, Lines, IsActive, CreatedAt) VALUES ('NS', '" & movement.Day & "', 33, '" & movement.Day & "', 1, 1, '" & movement.Day & "')")
             TestDatabase.Execute("INSERT INTO StockBody (StockHeaderID, Type, StockTypeID, ProductID, ProductCode, StockIn, IsArchived, IsActive) " &
                                  "SELECT MAX(h.ID), 1, 'E=0A.ACE', p.Cod_Auto, p.Codigo, " & movement.Quantity & ", 0, 1 FROM StockHeader h, PRODUTOS p WHERE p.Codigo = 'PERFIL' GROUP BY p.Cod_Auto, p.Codigo")
         Next

@@ -390,6 +390,7 @@ public sealed partial class Engine : IDisposable
                 if ((ps.Options & SetOptions.NoCount) != 0) _noCount = ps.IsOn;
                 return true;
             case SetCommandStatement: return true;
+            case SetIdentityInsertStatement: return true;   // SQLite takes explicit values of an identity column anyway
             case ReturnStatement: return false;
         }
         ExecDdl(st, tr);

@@ -11,7 +11,7 @@ Public Class Exporta_InfologiaNew
     Private Const Sql As String =
         "SELECT cb.Codigo_Auto, cb.Tipo_Doc, cb.Codigo, cb.DataEmissao, cb.Cod_Cliente, cb.Nome_Cliente, cb.NIF, " &
         "cb.ValorTotal, cb.ValorIva, cb.GrandTotal FROM DOCUMENTO_CB cb " &
-        "WHERE cb.DataEmissao BETWEEN @DataInicial AND @DataFinal AND cb.Tipo_Doc IN (1, 10, 11, 13, 45, 14, 16, 20, 22, 24) " &
+        "WHERE cb.DataEmissao BETWEEN @DataInicial AND @DataFinal AND cb.Tipo_Doc IN (1, 10, 11, 13, 45, 14, 16, 18, 22, 24) " &
         "AND ISNULL(cb.InvoiceStatus, 'N') <> 'A' AND ISNULL(cb.ExportCont, 0) = 0 ORDER BY cb.Tipo_Doc, cb.DataEmissao, cb.Codigo"
 
     Private WithEvents BtnExportar As New Button With {.Text = "Exportar", .AutoSize = True}

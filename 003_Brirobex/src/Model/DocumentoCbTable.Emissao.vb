@@ -55,10 +55,10 @@ Partial Public Class DocumentoCbTable
         {TipoDocumento.FaturaSimplificadaCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.FS}, {TipoDocumento.FaturaReciboCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.FR},
         {TipoDocumento.NotaDebitoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.ND}, {TipoDocumento.NotaCreditoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.NC},
         {TipoDocumento.NotaCreditoAdiantamentoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.NC}, {TipoDocumento.GuiaRemesaCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.GR},
-        {TipoDocumento.GuiaTransporteCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.GT}, {TipoDocumento.GuiaTransporteInternacionalCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.GT},
+        {TipoDocumento.GuiaTransporteCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.GT}, {TipoDocumento.GuiaTransporteInternacionalCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.FO},
         {TipoDocumento.GuiaDevolucaoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.GD}, {TipoDocumento.GuiaDevolucaoFornecedor, BrirobexAT.SeriesWSProxy.TipoDocEnum.GD},
         {TipoDocumento.GuiaMovimentacaoAtivosPropriosFornecedor, BrirobexAT.SeriesWSProxy.TipoDocEnum.GA}, {TipoDocumento.OrcamentoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.[OR]},
-        {TipoDocumento.OrdemProducaoManualCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.OU}, {TipoDocumento.OrdemProducaoAutomaticaCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.OU}}
+        {TipoDocumento.OrdemProducaoManualCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.NE}, {TipoDocumento.OrdemProducaoAutomaticaCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.NE}}
 #End Region
 
 #Region "Linked entities"
@@ -223,15 +223,16 @@ Partial Public Class DocumentoCbTable
 
     ''' <summary>
     ''' Next definitive code of this document's type and series: Abreviatura, a space, Serie, "/"
-    ''' and the type's counter plus one. With updateCounter the counter is stored.
+    ''' and the type's counter, which holds the next number (the settings reset it to 1 for a new
+    ''' period). With updateCounter the counter moves on by one.
     ''' </summary>
     Public Function GetEmissaoNextCode2(ByVal updateCounter As Boolean, ByRef number As Integer) As String
         If IsNothing(Me.Tipo_Doc) Then Return Nothing
         Dim tipoDocumento As New TiposDocumentosTable(MyBase.ModelContext, Me.Tipo_Doc.Value, Nothing)
         If tipoDocumento.Refresh() = False Then Return Nothing
-        number = CInt(If(tipoDocumento.Contador, 0)) + 1
+        number = Math.Max(1, CInt(If(tipoDocumento.Contador, 1)))
         If updateCounter Then
-            tipoDocumento.Contador = number
+            tipoDocumento.Contador = number + 1
             If tipoDocumento.Save("Contador") = False Then Return Nothing
         End If
         Return Me.BuildCode(tipoDocumento, number)

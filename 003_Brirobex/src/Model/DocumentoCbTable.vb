@@ -14,24 +14,24 @@ Partial Public Class DocumentoCbTable
     ''' </summary>
     Public Enum TipoDocumento As Integer
         FaturaCliente = 1
-        OrdemProducaoManualCliente = 2
-        OrcamentoCliente = 3
-        OrdemProducaoAutomaticaCliente = 4
-        NotaDebitoCliente = 5
+        OrdemProducaoManualCliente = 4
+        OrcamentoCliente = 12
+        OrdemProducaoAutomaticaCliente = 3
+        NotaDebitoCliente = 10
         GuiaRemesaCliente = 7
         GuiaTransporteCliente = 8
         GuiaTransporteInternacionalCliente = 9
         NotaCreditoCliente = 11
         FaturaSimplificadaCliente = 13
-        NotaCreditoFornecedor = 20
-        GuiaDevolucaoFornecedor = 18
+        NotaCreditoFornecedor = 18
+        GuiaDevolucaoFornecedor = 20
         Encomenda_Fornecedor = 23
-        GuiaMovimentacaoAtivosPropriosFornecedor = 25
-        GuiaDevolucaoCliente = 28
+        GuiaMovimentacaoAtivosPropriosFornecedor = 15
+        GuiaDevolucaoCliente = 19
         FaturaAdiantamentoCliente = 31
         NotaCreditoAdiantamentoCliente = 32
         FaturaReciboCliente = 45
-        NotaStock = 46
+        NotaStock = 33
     End Enum
 
     ''' <summary>
@@ -42,14 +42,14 @@ Partial Public Class DocumentoCbTable
         TipoDocumento.OrdemProducaoAutomaticaCliente, TipoDocumento.NotaDebitoCliente, TipoDocumento.GuiaRemesaCliente,
         TipoDocumento.GuiaTransporteCliente, TipoDocumento.GuiaTransporteInternacionalCliente, TipoDocumento.NotaCreditoCliente,
         TipoDocumento.FaturaSimplificadaCliente, TipoDocumento.GuiaDevolucaoCliente, TipoDocumento.FaturaAdiantamentoCliente,
-        TipoDocumento.NotaCreditoAdiantamentoCliente, TipoDocumento.FaturaReciboCliente}
+        TipoDocumento.NotaCreditoAdiantamentoCliente, TipoDocumento.FaturaReciboCliente, 5, 6}
 
     ''' <summary>
     ''' The types whose Cod_Cliente holds a supplier code.
     ''' </summary>
     Public Shared ReadOnly TipoDocumentosFornecedor As List(Of Integer) = New List(Of Integer) From {
         TipoDocumento.NotaCreditoFornecedor, TipoDocumento.GuiaDevolucaoFornecedor, TipoDocumento.Encomenda_Fornecedor,
-        TipoDocumento.GuiaMovimentacaoAtivosPropriosFornecedor, 14, 16, 19, 22, 24}
+        TipoDocumento.GuiaMovimentacaoAtivosPropriosFornecedor, 14, 16, 17, 21, 22, 24, 25}
 #End Region
 
 #Region "Properties"
