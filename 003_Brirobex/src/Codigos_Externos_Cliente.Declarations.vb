@@ -14,6 +14,8 @@ Partial Public Class Codigos_Externos_Cliente
 
     Public Sub New(ByVal modo As String, ByVal codCliente As String)
         InitializeComponent()
+        ' Lists bound to a relation of another list (parents first): see RelatedBindingSources.
+        Follow(Me, CODIGOS_EXTERNOS_CLIENTE_CBBindingSource, CODIGOS_EXTERNOS_CLIENTE_LNBindingSource, "CODIGOS_EXTERNOS_CLIENTE_CB_CODIGOS_EXTERNOS_CLIENTE_LN")
         Me.Modo = modo
         Me.CodCliente = codCliente
     End Sub

@@ -13,6 +13,8 @@ Public Class Optimiza_ORC
         ' Stored before InitializeComponent so the value is set before the form can raise Load.
         CodigoDocumento = CodDocumento
         InitializeComponent()
+        ' Lists bound to a relation of another list (parents first): see RelatedBindingSources.
+        Follow(Me, LOTES_TEMP_CBBindingSource, LOTES_TEMP_LNBindingSource, "FK__LOTES_TEMP_LN__Cod_Lo__03BB8E22")
     End Sub
 
 

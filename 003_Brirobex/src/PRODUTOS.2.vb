@@ -20,6 +20,10 @@ Partial Public Class Produtos
 
     Public Sub New()
         InitializeComponent()
+        ' Lists bound to a relation of another list (parents first): see RelatedBindingSources.
+        Follow(Me, PRODUTOSBindingSource, PRODUTOS_FORNECEDORESBindingSource, "FK__PRODUTOS___CodPr__190BB0C3")
+        Follow(Me, PRODUTOSBindingSource, PRODUTOS_CLIENTESBindingSource1, "PRODUTOS_CLIENTES_PRODUTOS")
+        Follow(Me, PRODUTOSBindingSource, STOCKLOTESBindingSource, "PRODUTOS_STOCKLOTES")
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -13,9 +13,8 @@ Partial Public Class Tabela_Formas
 
     Public Sub New(ByVal TipoMolde As String)
         InitializeComponent()
-        ' Mono's BindingSource drops a relation DataMember set while its parent BindingSource is still
-        ' initialising (the Designer's order); set it again now that both are initialised (no change under .NET).
-        If MOLDES_LNBindingSource.DataMember = "" Then MOLDES_LNBindingSource.DataMember = "FK__MOLDES_LN__Codig__0DC4E6A0"
+        ' Lists bound to a relation of another list (parents first): see RelatedBindingSources.
+        Follow(Me, MOLDES_CBBindingSource, MOLDES_LNBindingSource, "FK__MOLDES_LN__Codig__0DC4E6A0")
         CMolde = TipoMolde
     End Sub
 

@@ -21,6 +21,11 @@ Partial Public Class fmOptiview
    Public Sub New(Optional CodLote As String = "")
       CodeLoteV = CodLote
       InitializeComponent()
+      ' Lists bound to a relation of another list (parents first): see RelatedBindingSources.
+      Follow(Me, OptimizacoesBindingSource, SheetInfoBindingSource, "FK_SheetInfo_Optimizacoes")
+      Follow(Me, SheetInfoBindingSource, PieceBindingSource, "FK_Piece_Optimizacoes")
+      Follow(Me, SheetInfoBindingSource, WasteBindingSource, "FK_Waste_SheetInfo")
+      Follow(Me, SheetInfoBindingSource, CutBindingSource, "FK_Cut_SheetInfo")
 
       ' Add any initialization after the InitializeComponent() call.
 
