@@ -1,7 +1,7 @@
 ' Forms whose queries use T-SQL that SQL Server runs and the stand-in must run alike: a UNION
 ' whose first query gives an empty text (FrmSecurityAppAccess), an aggregate of an outer query's
 ' column inside a subquery (FrmStock's running stock), a recursive common table expression
-' (Documentos' export status).
+' (Documentos' export status), IDENT_CURRENT of a table that has had no row (Contactos' next code).
 Public Class SqlDialectTests
 
     Public Sub New()
@@ -60,6 +60,50 @@ Public Class SqlDialectTests
                     Assert.Empty(dialogs.Messages)
                     Assert.NotNull(ProgramForms.Member(form, "_documentExportedStatusDataTable"))
                 End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>Focuses a box of a form and types into it, as the user does.</summary>
+    Private Shared Sub TypeInto(form As Form, name As String, text As String)
+        Dim box = ProgramForms.Control(Of Control)(form, name)
+        box.Focus()
+        box.Text = text
+    End Sub
+
+    <Fact>
+    Public Sub ClientesSavesTheFirstContactOfACustomer()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Dim suggestedCode As String = Nothing
+                ' The contacts form is driven from its own message loop, where the boxes it opens get answered.
+                Dim contacts = Function(f As Form)
+                                   If TypeOf f IsNot Brirobex.Contactos Then Return False
+                                   f.BeginInvoke(Sub()
+                                                     ProgramForms.Click(f, "ToolStripButton1")
+                                                     suggestedCode = ProgramForms.Control(Of TextBox)(f, "CodigoTextBox").Text
+                                                     TypeInto(f, "NomeTextBox", "Ana Silva")
+                                                     TypeInto(f, "MoradaTextBox", "Rua Direita 1")
+                                                     TypeInto(f, "Cod_PostalTextBox", "3000-001")
+                                                     TypeInto(f, "CidadeTextBox", "Coimbra")
+                                                     ProgramForms.Click(f, "CONTACTOSBindingNavigatorSaveItem")
+                                                     f.Close()
+                                                 End Sub)
+                                   Return True
+                               End Function
+                Using dialogs As New Dialogs(other:=contacts), form As New Brirobex.Clientes()
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "BindingNavigatorAddNewItem")
+                    TypeInto(form, "Codigo_ManualTextBox", "1")
+                    TypeInto(form, "Nome_ClienteTextBox", "Vidraria Lda")
+                    ProgramForms.Click(form, "CLIENTESBindingNavigatorSaveItem")
+                    ProgramForms.Click(form, "btnOutrosContactos")
+
+                    Assert.Empty(dialogs.Messages)
+                End Using
+                Assert.Equal("1", suggestedCode)
+                Assert.Equal(1, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM CONTACTOS WHERE Nome = 'Ana Silva' AND Morada = 'Rua Direita 1'")))
             End Sub)
     End Sub
 End Class

@@ -389,7 +389,8 @@ public sealed class Translator
             case "getutcdate": return "tsql_getutcdate()";
             case "newid": return "tsql_newid()";
             case "scope_identity": return "last_insert_rowid()";
-            case "ident_current": return $"(SELECT seq FROM sqlite_sequence WHERE name = tsql_objname({A(0)}) COLLATE NOCASE)";
+            case "ident_current":   // an identity that never gave a value gives its seed (1; a table of another seed holds seed - 1 in sqlite_sequence)
+                return $"coalesce((SELECT seq FROM sqlite_sequence WHERE name = tsql_objname({A(0)}) COLLATE NOCASE), (SELECT 1 FROM __columns WHERE tbl = tsql_objname({A(0)}) AND ident = 1))";
             case "object_id":
                 return $"(SELECT id FROM sysobjects WHERE name = tsql_objname({A(0)}) COLLATE NOCASE AND ({(ps.Count > 1 ? A(1) : "NULL")} IS NULL OR xtype = trim({(ps.Count > 1 ? A(1) : "NULL")})))";
             case "db_name": return Lit(_eng.Catalog);
