@@ -59,6 +59,13 @@ Public Class FrmPelvaLix
             Return
         End If
 
+        Call StartUpdate()
+    End Sub
+
+    ''' <summary>
+    ''' prepare the update and verify if update(s) are available (once the license is valid).
+    ''' </summary>
+    Private Sub StartUpdate()
         ' delete log file
         Try
             File.Delete(Path.Combine(appDirectory, "PelvaLix.log"))
@@ -162,6 +169,21 @@ Public Class FrmPelvaLix
             ' no updates. terminate
             Call ShowMessage("sem atualizações.", Nothing, False, True, False)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono a message box or DoEvents run after this window has closed takes the quit message that would end
+    ''' the program, and the process stays alive with no window; there, once no window is left, the program ends,
+    ''' as it does on Windows when its window closes (only when the updater is the program run, not a caller of it).
+    ''' </summary>
+    Private Sub FrmPelvaLix_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Reflection.Assembly.GetEntryAssembly() IsNot GetType(FrmPelvaLix).Assembly Then Return
+
+        Dim waitForWindows As New Timer With {.Interval = 200}
+        AddHandler waitForWindows.Tick, Sub()
+                                            If Application.OpenForms.Count = 0 Then End
+                                        End Sub
+        waitForWindows.Start()
     End Sub
 
     ''' <summary>
@@ -951,6 +973,9 @@ Public Class FrmPelvaLix
     ''' <returns>true or false</returns>
     Private Function HasDotNetFrameworkV4() As Boolean
         Dim allDotNet As New Collection
+
+        ' Mono keeps no machine registry (OpenRemoteBaseKey is not implemented there): the updater runs on its .NET 4 profile.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then Return True
 
         ' get framework only from HKEY_LOCAL_MACHINE registry hive:
         ' all installed .NET-related versions can be viewed under the following regitry path: 

@@ -15,11 +15,16 @@ Partial Public Module Funcoes_Partilhadas
         tmp = ""
 
         For P = 0 To Ser.GetUpperBound(0)
-            tmp = tmp & Ser(P).ProcessName & vbLf & vbCr
+            ' Mono reads a process's name when asked, so a process that has ended since the list was taken has
+            ' none (InvalidOperationException): it is not one to end.
+            Try
+                tmp = tmp & Ser(P).ProcessName & vbLf & vbCr
 
-            If Ser(P).ProcessName = processname Then
-                Ser(P).Kill()
-            End If
+                If Ser(P).ProcessName = processname Then
+                    Ser(P).Kill()
+                End If
+            Catch ex As InvalidOperationException When Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Ser(P).HasExited
+            End Try
         Next
         Return 0
     End Function

@@ -3,12 +3,15 @@
 -- CONFIGURACOES.DTA/DTV, MODULOS.Hash and Lic stay NULL or without rows, so every licence, expiry
 -- and module check runs as it does on any database that was never licensed.
 
--- One settings row. The updater reads the BD_update* columns as strings, so they hold '' (no
--- update server configured). Reports are looked for in the folder named by LocReports.
+-- One settings row. The update server is the stand-in on this machine (stubs/UpdateServer, FTP port
+-- 21); its password is kept as the program keeps it (SimpleCrypt of 'brirobex'). The updater reads the
+-- BD_update* columns as strings, so the Optiview ones hold ''. Reports are looked for in the folder
+-- named by LocReports.
 INSERT INTO CONFIGURACOES (LocReports, LocReportsExpress, Actualiza_Automatico, Actualiza_Cambio_Auto,
     BD_updateServer, BD_updateFileName, BD_changesFileName, BD_updateUserName, BD_updatePassword,
     BD_updateFileNameOptiview, BD_changesFileNameOptiview, Actualiza_Optiview, SimbMoeda)
-VALUES ('Reports', 'Reports', 0, 0, '', '', '', '', '', '', '', 0, 'EUR');
+VALUES ('Reports', 'Reports', 0, 0, '127.0.0.1', 'ftp://127.0.0.1/public_html/UPDATES/INO/update.txt',
+    'ftp://127.0.0.1/public_html/UPDATES/INO/Changes.log', 'brirobex', 'âòéòïâåø', '', '', 0, 'EUR');
 GO
 
 -- The modules row that login lists (Id 1). Every module flag is off and Hash is empty.

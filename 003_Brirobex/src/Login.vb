@@ -20,8 +20,8 @@ Public Class Login
     Private updateUserName As String = Executa_Query_Retorna_Scalar_String("SELECT BD_updateUserName FROM CONFIGURACOES", "", "Erro ao verificar utilizador do servidor de actualizações!", "")
     Private updatePassword As String = SimpleCrypt(Executa_Query_Retorna_Scalar_String("SELECT BD_updatePassword FROM CONFIGURACOES", "", "Erro ao verificar password do servidor de actualizações!", ""))
 
-    Private updateServerBak As String = "8.8.8.8"
-    Private updateFileNameBak As String = "ftp://203.0.113.10/public_html/UPDATES/INO/update.txt"
+    Private updateServerBak As String = My.Settings.UpdateServerBak
+    Private updateFileNameBak As String = My.Settings.UpdateFileNameBak
     Private updateUserNameBak As String = "ftp-user"
     Private updatePasswordBak As String = "FTP_PASSWORD_PLACEHOLDER"
 

@@ -1581,6 +1581,7 @@ Partial Class Principal
         Me.LabelItem6.Name = "LabelItem6"
         Me.stsBDados.Name = "stsBDados"
         Me.lblBuild.Name = "lblBuild"
+        Me.lblBuild.Text = "build: 15.12.2026-00.00"
         Me.LabelItem1.Name = "LabelItem1"
         Me.ToolStripStatusLabel.Name = "ToolStripStatusLabel"
         Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"

@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ' Every form of the program, constructed and shown, each in a child process (Mono's csharp shell,
-' as in LoginTests: some constructors and Loads open modal boxes, and Login ends the process at its
-' device check). The test fails naming each form that throws for a missing resource: a .resx or
+' as in LoginTests: some constructors and Loads open modal boxes, and Login ends the process when its
+' device or update check fails). The test fails naming each form that throws for a missing resource: a .resx or
 ' messages file the program lacks, or a designer control never created. Other exceptions (a query
 ' the empty database can't answer, a licence check refusing) are not its business.
 Public Class FormResourcesTests

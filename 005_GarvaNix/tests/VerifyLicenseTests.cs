@@ -1,7 +1,6 @@
 using System;
 using System.Collections.Generic;
 using System.IO;
-using System.Reflection;
 using Xunit;
 
 namespace GarvaNix.Tests
@@ -13,10 +12,6 @@ namespace GarvaNix.Tests
         public VerifyLicenseTests()
         {
             Directory.CreateDirectory(dir);
-            // Mono has no WMI, so DeviceFingerPrint cannot read the hardware here: a device id is
-            // put in its cache so that verifyLicense goes on to the licence file.
-            typeof(DeviceFingerPrint).GetField("fingerPrint", BindingFlags.NonPublic | BindingFlags.Static)
-                .SetValue(null, "0123-4567-89AB-CDEF-0123-4567-89AB-CDEF");
         }
 
         public void Dispose()

@@ -79,7 +79,7 @@ Partial Public Module Funcoes_Partilhadas
     End Sub
 
     ''' <summary>
-    ''' Records the running build ("build: dd-MM-yyyy-HH.mm") in versao.log, the file Login reads
+    ''' Records the running build ("build: dd.MM.yyyy-HH.mm") in versao.log, the file Login reads
     ''' as the installed version.
     ''' </summary>
     Public Sub Escreve_Log_Version(ByVal build As String)

@@ -483,6 +483,24 @@ Namespace My
                 Return CType(Me("AT_DocumentosTransporteServer"),String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")>  _
+        Public ReadOnly Property UpdateServerBak() As String
+            Get
+                Return CType(Me("UpdateServerBak"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp://127.0.0.1/public_html/UPDATES/INO/update.txt")>  _
+        Public ReadOnly Property UpdateFileNameBak() As String
+            Get
+                Return CType(Me("UpdateFileNameBak"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
