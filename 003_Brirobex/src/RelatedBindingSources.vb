@@ -1,30 +1,52 @@
 ' Mono's BindingSource drops a relation DataMember set while its parent BindingSource is still
 ' initialising (the Designer's order), finds a relation of a relation only while the parent lists rows,
 ' and leaves a related list as it was when its parent's rows arrive by a table adapter's Fill (the
-' forms' Load). The forms whose Designer binds a list to a relation of another list call Follow after
-' InitializeComponent, parents first; under .NET the list is already the relation's (a DataView) and
-' nothing changes.
+' forms' Load); Mono's DataGridView keeps the columns of the first list it was given, so a grid on such
+' a list shows its rows with empty cells. The forms whose Designer binds a list to a relation of another
+' list call Follow after InitializeComponent, parents first; under .NET nothing changes.
 Friend Module RelatedBindingSources
 
-    ''' <summary>Binds child to relation of parent's current row now and again when the form is shown (after its Load).</summary>
+    ''' <summary>Binds child to relation of parent's current row now, whenever parent's list changes and when the form is shown.</summary>
     Public Sub Follow(ByVal form As Form, ByVal parent As BindingSource, ByVal child As BindingSource, ByVal relation As String)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
+        ' The relation is set while the list has no source: through the parent's own list (DataMember "")
+        ' it would hand the parent the list's filter, none, in place of the parent's. A parent whose rows
+        ' have come but not yet its current row is waited for.
         Dim bind = Sub()
-                       If TypeOf child.List Is DataView OrElse Not TypeOf parent.List Is DataView Then Exit Sub
-                       child.RaiseListChangedEvents = False
-                       child.DataMember = ""
-                       child.RaiseListChangedEvents = True
+                       If TypeOf child.List Is DataView OrElse Not TypeOf parent.List Is DataView OrElse (parent.Count > 0 AndAlso parent.Position < 0) Then Exit Sub
+                       child.DataSource = Nothing
                        child.DataMember = relation
+                       child.DataSource = parent
                    End Sub
+        Dim shown As Type = Nothing
+        AddHandler child.ListChanged, Sub(sender, e)
+                                          If e.ListChangedType <> ComponentModel.ListChangedType.PropertyDescriptorChanged OrElse child.List.GetType() Is shown Then Exit Sub
+                                          shown = child.List.GetType()
+                                          Regrid(form, child)
+                                      End Sub
         bind()
         ' A control bound to the lists may refuse a row's value under Mono (a bit in a CheckState, a NULL in a
         ' NumericUpDown or DateTimePicker) once the list is set; the lists after it are bound all the same.
-        AddHandler form.VisibleChanged, Sub()
-                                            Try
-                                                bind()
-                                            Catch ex As InvalidCastException
-                                            Catch ex As ArgumentException
-                                            End Try
-                                        End Sub
+        ' Such a refusal also ends the parent's change before it reaches this list: it is bound again when
+        ' the form is shown (after its Load) as well.
+        Dim follow = Sub()
+                         Try
+                             bind()
+                         Catch ex As InvalidCastException
+                         Catch ex As ArgumentException
+                         End Try
+                     End Sub
+        AddHandler parent.ListChanged, Sub() follow()
+        AddHandler form.VisibleChanged, Sub() follow()
+    End Sub
+
+    ''' <summary>Binds the grids of owner that show list again, so that their columns are the list's.</summary>
+    Private Sub Regrid(ByVal owner As Control, ByVal list As BindingSource)
+        For Each control As Control In owner.Controls
+            Dim grid = TryCast(control, DataGridView)
+            If grid IsNot Nothing AndAlso grid.DataSource Is list Then grid.DataSource = Nothing : grid.DataSource = list
+            Regrid(control, list)
+        Next
     End Sub
 
 End Module

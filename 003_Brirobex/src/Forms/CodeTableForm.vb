@@ -25,6 +25,7 @@ Public Class CodeTableForm
     Private _filtroColuna As String
     Private _filtroValor As Object
     Private _dados As DataTable
+    Private ReadOnly _mono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
 
     ''' <param name="titulo">Window title.</param>
     ''' <param name="tabela">Table name.</param>
@@ -83,6 +84,14 @@ Public Class CodeTableForm
         End Using
         If _filtroColuna IsNot Nothing AndAlso _dados.Columns.Contains(_filtroColuna) Then _dados.Columns(_filtroColuna).DefaultValue = _filtroValor
         Grid.DataSource = _dados
+        ' Mono's DataGridView adds rows to the table as its new-row line is entered and loses count of
+        ' them (typed rows lost, blank ones stored, rows shown one short): under Mono the table ends in
+        ' an empty row in place of that line, and Gravar leaves rows nobody typed in out.
+        If _mono AndAlso Grid.AllowUserToAddRows Then
+            _dados.DefaultView.AllowNew = False
+            _dados.Rows.Add()
+            AddHandler _dados.ColumnChanged, Sub(sender, e) If e.Row Is _dados.Rows(_dados.Rows.Count - 1) Then _dados.Rows.Add()
+        End If
         If _chaveAuto AndAlso Grid.Columns.Contains(_chave) Then Grid.Columns(_chave).ReadOnly = True
     End Sub
 
@@ -105,6 +114,7 @@ Public Class CodeTableForm
                             cmd.CommandText = "DELETE FROM [" & _tabela & "] WHERE [" & _chave & "] = @Chave"
                             cmd.Parameters.AddWithValue("@Chave", linha(_chave, DataRowVersion.Original))
                         Else
+                            If _mono AndAlso linha.RowState = DataRowState.Added AndAlso alteracoes.Columns.Cast(Of DataColumn)().All(Function(c) linha(c).Equals(c.DefaultValue)) Then Continue For
                             Dim nomes As New List(Of String)
                             For Each coluna As DataColumn In alteracoes.Columns
                                 If _chaveAuto AndAlso coluna.ColumnName = _chave Then Continue For
