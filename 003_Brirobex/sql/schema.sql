@@ -1909,7 +1909,7 @@ GO
 CREATE TABLE [dbo].[IMAGENS_RECEBIMENTOS] (
     [Id] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Id_Documento] bigint NULL,
-    [Imagem] tinyint NULL,
+    [Imagem] image NULL,
     [Ficheiro] varchar(150) NULL,
     [FileType] varchar(10) NULL
 );

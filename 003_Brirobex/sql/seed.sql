@@ -33,10 +33,10 @@ INSERT INTO FUNCIONARIOS (Departamento, Nome, Apelido, User_Pass, Activo, User_L
 VALUES ('ADM', 'Administrador', 'admin', 'áäíéî', 1, 1, 0);
 GO
 
--- The currency and country the settings above name.
+-- The currency and country the settings above name; Abrv is the country code a receipt's QR code prints.
 INSERT INTO TIPO_MOEDA (Codigo, Descricao, Pais, Cambio, SimbMoeda) VALUES ('EUR', 'Euro', 'Portugal', 1, 'EUR');
 GO
-INSERT INTO PAISES (Nome, ISO) VALUES ('Portugal', 'PT');
+INSERT INTO PAISES (Nome, ISO, Abrv) VALUES ('Portugal', 'PT', 'PT');
 GO
 
 -- The document types the menus and forms create, numbered as Tipo_Doc holds them (Codigo_Auto
@@ -67,8 +67,8 @@ INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopia
 INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopias, Descricao, TmpAbrv) VALUES (23, 23, 'ENC', 1, 1, 'Encomenda a Fornecedor', 'TENC');
 INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopias, Descricao, TmpAbrv) VALUES (24, 24, 'FSF', 1, 1, 'Fatura Simplificada de Fornecedor', 'TFSF');
 INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopias, Descricao, TmpAbrv) VALUES (25, 25, 'NCO', 1, 1, 'Não Conformidade', 'TNCO');
-INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopias, Descricao, TmpAbrv) VALUES (26, 26, 'RG', 1, 1, 'Recibo', 'TRG');
-INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopias, Descricao, TmpAbrv) VALUES (27, 27, 'RGF', 1, 1, 'Recibo de Fornecedor', 'TRGF');
+INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopias, Descricao, TmpAbrv) VALUES (26, 26, 'PGC', 1, 1, 'Recibo', 'TPGC');
+INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopias, Descricao, TmpAbrv) VALUES (27, 27, 'PGF', 1, 1, 'Recibo de Fornecedor', 'TPGF');
 INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopias, Descricao, TmpAbrv) VALUES (28, 28, 'DV', 1, 1, 'Devolução de Pagamento', 'TDV');
 INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopias, Descricao, TmpAbrv) VALUES (30, 30, 'LDV', 1, 1, 'Liquidação de Devolução', 'TLDV');
 INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopias, Descricao, TmpAbrv) VALUES (31, 31, 'FTA', 1, 1, 'Fatura de Adiantamento', 'TFTA');

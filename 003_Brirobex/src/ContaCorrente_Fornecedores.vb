@@ -123,9 +123,9 @@ Public Class ContaCorrente_Fornecedores
             ' into a dot first.
             Me.TextBox1.Text = Math.Round((Val(Me.TextBox1.Text.Replace(",", ".")) + (Me.DGConta.Rows(i).Cells("Credito").Value)), 2, MidpointRounding.AwayFromZero)
             Me.TextBox3.Text = Math.Round((Val(Me.TextBox3.Text.Replace(",", ".")) + (Me.DGConta.Rows(i).Cells("Debito").Value)), 2, MidpointRounding.AwayFromZero)
-            ' The balance total is the credit total minus the debit total.
-            Me.TextBox2.Text = CStr(Val(Me.TextBox1.Text.Replace(",", ".")) - Val(Me.TextBox3.Text.Replace(",", ".")))
         Next
+        ' The balance total is the credit total minus the debit total, row 0 included.
+        Me.TextBox2.Text = CStr(Val(Me.TextBox1.Text.Replace(",", ".")) - Val(Me.TextBox3.Text.Replace(",", ".")))
 
         ' The currency symbol is placed inside the format string, after the two fixed decimals.
         Me.TextBox1.Text = (Val(Me.TextBox1.Text.Replace(",", "."))).ToString("##,##,###.00 " & SimbMoeda)

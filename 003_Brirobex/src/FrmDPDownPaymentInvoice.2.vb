@@ -64,6 +64,9 @@ Partial Public Class FrmDPDownPaymentInvoice
             Return
         End If
 
+        ' Load Document Series
+        _series = __LoadDocumentSeries(_documentoCb.Serie, _downPaymentBody.IsIssued)
+
         With Me.CmbDocumentSerie
             .DataSource = EntityContext(Of SerialTable).KeyValueDataSource(_series, "ID", "Code", True)
             .DisplayMember = "Value"

@@ -124,7 +124,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
     End Sub
     Private Sub DgvPagamentos_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DgvPagamentos.CellDoubleClick
         ' RowIndex -1 is the header row, so header double-clicks are ignored here.
-        If (_formMode <> FormModeEnum.Detail) OrElse (e.RowIndex = -1) Then
+        If (_formMode <> FormModeEnum.Master) OrElse (e.RowIndex = -1) Then
             Exit Sub
         End If
 

@@ -189,12 +189,12 @@ Public Class Recibos_For
         Dim i As Integer
         For i = 0 To RECIBOS_FOR_CBDataGridView.RowCount - 1
             If RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Recpago").Value = True Then
-                RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Estado").Value = Image.FromFile(Application.StartupPath & "\imagens\ok.png")
+                RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Estado").Value = Image.FromFile(IO.Path.Combine(Application.StartupPath, "imagens", "ok.png"))
             Else
-                If RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Data_Pagamento").Value < Date.Today Then
-                    RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Estado").Value = Image.FromFile(Application.StartupPath & "\imagens\red.png")
+                If Not IsDBNull(RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Data_Pagamento").Value) AndAlso RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Data_Pagamento").Value < Date.Today Then
+                    RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Estado").Value = Image.FromFile(IO.Path.Combine(Application.StartupPath, "imagens", "red.png"))
                 Else
-                    RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Estado").Value = Image.FromFile(Application.StartupPath & "\imagens\idle.png")
+                    RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Estado").Value = Image.FromFile(IO.Path.Combine(Application.StartupPath, "imagens", "idle.png"))
                 End If
             End If
         Next

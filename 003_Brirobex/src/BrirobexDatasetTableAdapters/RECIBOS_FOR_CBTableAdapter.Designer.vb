@@ -339,7 +339,11 @@ Namespace BrirobexDatasetTableAdapters
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, false)>  _
-        Public Overloads Overridable Function FillByAno_e_Mes(ByVal dataTable As BrirobexDataset.RECIBOS_FOR_CBDataTable, ByVal Mes As Integer, ByVal Ano As Integer) As Integer
+        Public Overloads Overridable Function FillByAno_e_Mes(ByVal dataTable As BrirobexDataset.RECIBOS_FOR_CBDataTable, ByVal Mes As Integer, ByVal Ano As String) As Integer
+            'Ano is the text of Recibos_For's year list, whose "+" stands for every year.
+            If (Ano = "+") Then
+                Return Me.FillByMesX(dataTable, Mes)
+            End If
             Me.Adapter.SelectCommand = Me.CommandCollection(1)
             Me.Adapter.SelectCommand.Parameters(0).Value = CType(Mes,Integer)
             Me.Adapter.SelectCommand.Parameters(1).Value = CType(Ano,Integer)

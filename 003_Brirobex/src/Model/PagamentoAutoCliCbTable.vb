@@ -230,8 +230,11 @@ Namespace Model
         End Function
 
         Public Function GetLastDataEmissao() As Date?
-            Dim value As Object = Me.ModelContext.ExecuteScalar("SELECT MAX(Data_Emissao) FROM pagamento_auto_cli_cb")
-            If IsNothing(value) OrElse IsDBNull(value) Then Return Nothing
+            Dim success As Boolean
+            Dim value As Object = Me.ModelContext.ExecuteScalar("SELECT MAX(Data_Emissao) FROM pagamento_auto_cli_cb", Nothing, success)
+            If Not success Then Return Nothing
+            ' No payment yet (MAX gives NULL): nothing was issued before, so any date follows.
+            If IsNothing(value) OrElse IsDBNull(value) Then Return Date.MinValue
             Return CDate(value)
         End Function
 
