@@ -5,6 +5,7 @@ Partial Class Recibos_For
         ' Lists bound to a relation of another list (parents first): see RelatedBindingSources.
         Follow(Me, RECIBOS_FOR_CBBindingSource, RECIBOS_FOR_LNBindingSource, "FK__RECIBOS_L__Codig__68")
         Follow(Me, RECIBOS_CBBindingSource, RECIBOS_LNBindingSource, "FK__RECIBOS_L__Codig__68336F3E")
+        BoundControls.Track(Me)
         ' Mono's DataGridView rebuilds its rows when a fill resets the receipts but, unlike .NET,
         ' raises no DataBindingComplete then: the receipts' state icons are set here after it.
         If Type.GetType("Mono.Runtime") IsNot Nothing Then
