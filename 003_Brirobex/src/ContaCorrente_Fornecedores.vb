@@ -10,6 +10,7 @@ Public Class ContaCorrente_Fornecedores
 
 
     Private Sub ContaCorrente_Fornecedores_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        BoundControls.Track(Me)
         Principal.Refresh()
         ' The currency symbol is read once, when the form loads, and is used to format the totals.
         SimbMoeda = Get_Simbolo_Moeda()
@@ -123,9 +124,9 @@ Public Class ContaCorrente_Fornecedores
             ' into a dot first.
             Me.TextBox1.Text = Math.Round((Val(Me.TextBox1.Text.Replace(",", ".")) + (Me.DGConta.Rows(i).Cells("Credito").Value)), 2, MidpointRounding.AwayFromZero)
             Me.TextBox3.Text = Math.Round((Val(Me.TextBox3.Text.Replace(",", ".")) + (Me.DGConta.Rows(i).Cells("Debito").Value)), 2, MidpointRounding.AwayFromZero)
-            ' The balance total is the credit total minus the debit total.
-            Me.TextBox2.Text = CStr(Val(Me.TextBox1.Text.Replace(",", ".")) - Val(Me.TextBox3.Text.Replace(",", ".")))
         Next
+        ' The balance total is the credit total minus the debit total, row 0 included.
+        Me.TextBox2.Text = CStr(Val(Me.TextBox1.Text.Replace(",", ".")) - Val(Me.TextBox3.Text.Replace(",", ".")))
 
         ' The currency symbol is placed inside the format string, after the two fixed decimals.
         Me.TextBox1.Text = (Val(Me.TextBox1.Text.Replace(",", "."))).ToString("##,##,###.00 " & SimbMoeda)

@@ -84,7 +84,7 @@ Public Class Recibos_For
 
         Dim Codigo As String = CodigoTextBox.Text
 
-        ' The picker is disabled and its value is set through Text when the last payment settles
+        ' The picker is disabled and its value is set by the code when the last payment settles
         ' the receipt. WriteValue pushes that value into the row before EndEdit, so it gets saved.
         Data_PagoDateTimePicker.DataBindings(0).WriteValue()
 
@@ -189,12 +189,12 @@ Public Class Recibos_For
         Dim i As Integer
         For i = 0 To RECIBOS_FOR_CBDataGridView.RowCount - 1
             If RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Recpago").Value = True Then
-                RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Estado").Value = Image.FromFile(Application.StartupPath & "\imagens\ok.png")
+                RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Estado").Value = Image.FromFile(IO.Path.Combine(Application.StartupPath, "imagens", "ok.png"))
             Else
-                If RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Data_Pagamento").Value < Date.Today Then
-                    RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Estado").Value = Image.FromFile(Application.StartupPath & "\imagens\red.png")
+                If Not IsDBNull(RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Data_Pagamento").Value) AndAlso RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Data_Pagamento").Value < Date.Today Then
+                    RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Estado").Value = Image.FromFile(IO.Path.Combine(Application.StartupPath, "imagens", "red.png"))
                 Else
-                    RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Estado").Value = Image.FromFile(Application.StartupPath & "\imagens\idle.png")
+                    RECIBOS_FOR_CBDataGridView.Rows(i).Cells("Estado").Value = Image.FromFile(IO.Path.Combine(Application.StartupPath, "imagens", "idle.png"))
                 End If
             End If
         Next
@@ -208,7 +208,7 @@ Public Class Recibos_For
         If Me.PagoRadioButton.Checked = False Then
             Me.RECIBOS_FOR_LNDataGridView.Visible = False
             Me.RECIBOS_FOR_LNBindingSource.AddNew()
-            Me.Data_PagoDateTimePicker1.Text = DateTime.Now.Date.ToString
+            Me.Data_PagoDateTimePicker1.Value = DateTime.Now.Date
             Me.ToolStripButton3.Enabled = True
             Me.ToolStripButton4.Enabled = True
             Me.NewPagamento = True
@@ -266,7 +266,7 @@ Public Class Recibos_For
             ' the database when the navigator save button runs, not through the line Update above.
             PagoRadioButton.Checked = True
             PendenteRadioButton.Checked = False
-            Data_PagoDateTimePicker.Text = DateTime.Now.Date.ToString
+            Data_PagoDateTimePicker.Value = DateTime.Now.Date
         End If
 
         ValorTextBox.BackColor = Color.White
