@@ -10,7 +10,9 @@ Imports System.ComponentModel
 '   code puts into a box, never reach the row; and a box that loses the focus writes its value even
 '   when nobody changed it, which edits rows only browsed. Here the row takes each value the user or
 '   the code gives a box (not the values the binding itself shows), as .NET's EndEdit would take it;
-' - its BindingSource.AddNew (also a BindingNavigator's AddNewItem) leaves Position on the row shown.
+' - its BindingSource.AddNew (also a BindingNavigator's AddNewItem) leaves Position on the row shown;
+' - it raises a TabControl's Selected before it shows the page, whose boxes are then not yet bound;
+' - its Close validates every box of the form, where .NET's validates the one with the focus.
 ' The forms that bind boxes to a list call Track after InitializeComponent (or first in their Load);
 ' under .NET nothing changes.
 Friend Module BoundControls
@@ -30,6 +32,8 @@ Friend Module BoundControls
                 RowTakes(b, list)
                 If lists.Add(list) Then AddHandler list.ListChanged, Sub(s, e) ShowAdded(list, e)
             Next
+            Dim tabs = TryCast(box, TabControl)
+            If tabs IsNot Nothing Then AddHandler tabs.Selecting, Sub(s, e) If e.TabPage IsNot Nothing Then Bind(e.TabPage)
         Next
     End Sub
 
@@ -65,6 +69,28 @@ Friend Module BoundControls
         Dim row = TryCast(list(e.NewIndex), DataRowView)
         If row IsNot Nothing AndAlso row.IsNew Then list.Position = e.NewIndex
     End Sub
+
+    ''' <summary>Creates the bound boxes of a page about to be shown, which binds them.</summary>
+    Private Sub Bind(ByVal page As Control)
+        For Each box In Boxes(page).Where(Function(c) c.DataBindings.Count > 0)
+            box.Handle.ToInt64()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A form's ValidateChildren as .NET's Close validates: the box with the focus only (a form whose
+    ''' boxes check the row they show when left returns this from its ValidateChildren).
+    ''' </summary>
+    Public Function ValidateFocused(ByVal form As Control, ByVal validate As Func(Of Boolean)) As Boolean
+        If Type.GetType("Mono.Runtime") Is Nothing Then Return validate()
+        Dim others = Boxes(form).Where(Function(c) c.CausesValidation AndAlso Not c.ContainsFocus).ToList()
+        others.ForEach(Sub(c) c.CausesValidation = False)
+        Try
+            Return validate()
+        Finally
+            others.ForEach(Sub(c) c.CausesValidation = True)
+        End Try
+    End Function
 
     ''' <summary>A bit (or NULL) shown in a CheckState, as .NET's formatter shows it.</summary>
     Private Sub ToCheckState(ByVal sender As Object, ByVal e As ConvertEventArgs)

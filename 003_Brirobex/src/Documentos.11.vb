@@ -18,7 +18,11 @@ Partial Public Class Documentos
             MessageBox.Show("Validade da licença de utilização expirada.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
+        Grava_Linha()
+    End Sub
 
+    ''' <summary>Checks and saves the line being edited (once the licence is valid).</summary>
+    Private Sub Grava_Linha()
         ' This does not stop the save. Moving focus raises Leave and Validated on the control that
         ' had it, and DoEvents lets those events run before the checks below read the form.
         If If(IsNothing(Vd1.SelectedValue), String.Empty, Vd1.SelectedValue).ToString.Trim = String.Empty Then

@@ -71,6 +71,11 @@ Partial Public Class Documentos
         DOCUMENTO_CBBindingSource.Filter = "Codigo_Auto = 0"
     End Sub
 
+    ''' <summary>Closing validates the box with the focus only (the lines' boxes read the line shown, if any).</summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return BoundControls.ValidateFocused(Me, AddressOf MyBase.ValidateChildren)
+    End Function
+
     Private Sub Preenche_cbo_Anos_Meses(ByVal TipoDoc As String)
 
         Dim n As Integer

@@ -236,7 +236,11 @@ Partial Public Class Documentos
             BrirobexComponents.MessageBox.Show("Validade da licença de utilização expirada.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
+        Novo_Documento()
+    End Sub
 
+    ''' <summary>Starts a new document of the form's type (New, once the licence is valid).</summary>
+    Private Sub Novo_Documento()
         ' These types cannot be created here and must come from document export. CDbl throws if
         ' lblTipoDoc holds non-numeric text.
         If CDbl(lblTipoDoc.Text) = 10 Or CDbl(lblTipoDoc.Text) = 11 Or CDbl(lblTipoDoc.Text) = 32 Or CDbl(lblTipoDoc.Text) = 17 Or CDbl(lblTipoDoc.Text) = 18 Or CDbl(lblTipoDoc.Text) = 22 Or CDbl(lblTipoDoc.Text) = 16 Or CDbl(lblTipoDoc.Text) = 20 Or CDbl(lblTipoDoc.Text) = 8 Or CDbl(lblTipoDoc.Text) = 7 Or CDbl(lblTipoDoc.Text) = 19 Or CDbl(lblTipoDoc.Text) = 5 Then

@@ -108,6 +108,11 @@ Partial Public Class Documentos
             MessageBox.Show("Validade da licença de utilização expirada.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
+        Abre_Linha(Tipo)
+    End Sub
+
+    ''' <summary>Starts the new line (once the licence is valid).</summary>
+    Private Sub Abre_Linha(ByVal Tipo As String)
         If Codigo_AutoTextBox.Text.Trim = "" OrElse isDocumentIssued(CLng(Val(Codigo_AutoTextBox.Text))) Then Exit Sub
 
         Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Nova Linha " & Tipo & " - Documento " & CodigoTextBox2.Text)

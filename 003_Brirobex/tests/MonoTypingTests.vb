@@ -185,6 +185,79 @@ Public Class MonoTypingTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Documentos for quotes, signed in on this device, with customer C1 and glass FL4 at 20.00 per
+    ''' m² in C1's price table.
+    ''' </summary>
+    Private Shared Function Quotes() As Form
+        SignIn()
+        ProgramForms.Principal().TipoDocumento = "12"
+        ProgramForms.Control(Of Object)(ProgramForms.Principal(), "LblDeviceID").Text = "PC1"
+        TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tipo_Cliente, Activo, Pais, Tb_Precos) VALUES ('C1', 'Cliente Um', 1, 1, 'Portugal', 1); " &
+                             "INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Med_X, Med_Y, Existencias, Move_Stock, Tipo_Prod_1) VALUES ('FL4', 'Float 4mm', 1, 3210, 2250, 10, 0, 1); " &
+                             "INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Peso', 'kg'); INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Unidade', 'un'); " &
+                             "INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Área', 'm2'); " &
+                             "INSERT INTO TBPRECOS_CB (Descricao) VALUES ('Geral'); INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco, MdCalculo) VALUES (1, 'FL4', 20, 3)")
+        Return ProgramForms.Create("Documentos")
+    End Function
+
+    ''' <summary>New (behind its licence check), the customer's code, then the lines tab, as the user starts a quote.</summary>
+    Private Shared Sub StartQuote(form As Form)
+        form.Show()
+        Ui.Pump()
+        ProgramForms.Invoke(form, "Novo_Documento")
+        Type(form, "Cod_ClienteTextBox", "C1")
+        ProgramForms.Control(Of TabControl)(form, "TabControl1").SelectedIndex = 1
+        Ui.Pump()
+    End Sub
+
+    ''' <summary>
+    ''' A quote typed as the user types it (New, the customer's code, the lines tab, then two lines:
+    ''' glass, calculation by area, quantity and sizes, each saved) is stored with its header, whose
+    ''' code and type the lines tab saves, and both lines, with their values and totals. New, the
+    ''' line's New and its Save begin behind the licence check.
+    ''' </summary>
+    <Fact>
+    Public Sub DocumentosStoresAQuoteAndItsTwoLines()
+        ProgramForms.RunSta(
+            Sub()
+                Using dialogs As New Dialogs(), form = Quotes()
+                    StartQuote(form)
+                    For Each linha In {({"2", "1000", "500"}), ({"1", "800", "600"})}
+                        ProgramForms.Invoke(form, "Abre_Linha", "VS")
+                        ProgramForms.Control(Of ComboBox)(form, "Vd1").SelectedValue = "FL4"
+                        ProgramForms.Control(Of ComboBox)(form, "MdCalcComboBox").SelectedValue = 3
+                        Type(form, "QuantidadeTextBox", linha(0))
+                        Type(form, "LarguraTextBox", linha(1))
+                        Type(form, "AlturaTextBox", linha(2))
+                        ProgramForms.Invoke(form, "Grava_Linha")
+                    Next
+
+                    Assert.Equal({"TOR " & Date.Today.Year & "/1", "12", "C1", "Cliente Um", "2", "1,480", "29,600", "29,600"},
+                                 Row("SELECT Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, N_Linhas, Area_Total, Valor_Base, GrandTotal FROM DOCUMENTO_CB"))
+                    Assert.Equal({"1", "FL4", "2,000", "1000", "500", "1,000", "20,000", "20,000"},
+                                 Row("SELECT Codigo, Cod_Prod, Quantidade, Largura, Altura, Area, Preco_M2, Preco_Total FROM DOCUMENTO_LN WHERE Linha = 1"))
+                    Assert.Equal({"1", "FL4", "1,000", "800", "600", "0,480", "20,000", "9,600"},
+                                 Row("SELECT Codigo, Cod_Prod, Quantidade, Largura, Altura, Area, Preco_M2, Preco_Total FROM DOCUMENTO_LN WHERE Linha = 2"))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>A quote left without lines closes (the boxes of the lines tab, with no line, are not validated).</summary>
+    <Fact>
+    Public Sub DocumentosClosesAQuoteWithoutLines()
+        ProgramForms.RunSta(
+            Sub()
+                Using dialogs As New Dialogs(), form = Quotes()
+                    StartQuote(form)
+                    form.Close()
+                    Ui.Pump()
+
+                    Assert.True(form.IsDisposed)
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>The values of the first row the query gives, as text.</summary>
     Private Shared Function Row(sql As String) As String()
         Using conn As New Data.SqlClient.SqlConnection(TestDatabase.ConnectionString), cmd As New Data.SqlClient.SqlCommand(sql, conn)

@@ -65,7 +65,8 @@ Partial Public Class DocumentoCbTable
     Public Function GetDocFinalCb() As DocFinalCbTable
         If IsNothing(Me.EntityId) Or IsNothing(Me.EntityLastDatabaseLoad) Or Me.EntityIsDeleted Then Return Nothing
         Dim myDocFinal As DocFinalCbTable = New DocFinalCbTable(MyBase.ModelContext, Me.EntityId, Nothing)
-        If myDocFinal.Refresh() = False Then Return Nothing
+        ' A document not yet issued has no final record: it gets an empty one (no id, not issued).
+        If myDocFinal.Refresh() = False Then Return If(Me.Emitir.GetValueOrDefault(), Nothing, New DocFinalCbTable(MyBase.ModelContext))
         Return myDocFinal
     End Function
 
