@@ -6,6 +6,20 @@ Public Class MonoTypingTests
         TestDatabase.Create()
     End Sub
 
+    ''' <summary>Focuses a box and types into it as the user does (the binding is left to the form).</summary>
+    Private Shared Sub Type(form As Form, name As String, text As String)
+        Dim box = ProgramForms.Control(Of Control)(form, name)
+        box.Focus()
+        box.Text = text
+    End Sub
+
+    ''' <summary>Signs in as Login and Principal's Load leave the session: the user and their customer group.</summary>
+    Private Shared Sub SignIn()
+        ProgramForms.LoggedIn()
+        Dim principal = ProgramForms.Principal()
+        ProgramForms.Control(Of Object)(principal, "lblClientsGroup").Text = ProgramForms.Invoke(principal, "GetSecurityClientsGroup")
+    End Sub
+
     ''' <summary>A sales document, whose supplier date is NULL, is listed (its date box left as it was).</summary>
     <Fact>
     Public Sub DocumentosListsAQuoteWithoutASupplierDate()
@@ -45,5 +59,214 @@ Public Class MonoTypingTests
                 End Using
             End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Two customers added one after the other (New, type, Save) are both stored, each with every box
+    ''' typed, the last one before Save included.
+    ''' </summary>
+    <Fact>
+    Public Sub ClientesStoresTwoCustomersTypedOneAfterTheOther()
+        ProgramForms.RunSta(
+            Sub()
+                SignIn()
+                Using dialogs As New Dialogs(), form As New Brirobex.Clientes()
+                    form.Show()
+                    Ui.Pump()
+                    For Each n In {1, 2}
+                        ProgramForms.Click(form, "BindingNavigatorAddNewItem")
+                        Type(form, "Codigo_ManualTextBox", "C" & n)
+                        Type(form, "Nome_ClienteTextBox", "Vidraria " & n)
+                        Type(form, "MoradaTextBox", "Rua " & n)
+                        Type(form, "LocalidadeTextBox", "Leiria")
+                        Type(form, "EmailTextBox", "c" & n & "@vidraria.pt")
+                        ProgramForms.Click(form, "CLIENTESBindingNavigatorSaveItem")
+                    Next
+
+                    Assert.Empty(dialogs.Messages)
+                    For Each n In {1, 2}
+                        Assert.Equal({"Vidraria " & n, "Rua " & n, "Leiria", "c" & n & "@vidraria.pt"},
+                                     Row("SELECT Nome_Cliente, Morada, Localidade, Email FROM CLIENTES WHERE Codigo_Manual = 'C" & n & "'"))
+                    Next
+                    Assert.Equal(2, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM CLIENTES")))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>Two suppliers added one after the other are both stored with every box typed; Cancel then drops an edit.</summary>
+    <Fact>
+    Public Sub FornecedoresStoresTwoSuppliersTypedOneAfterTheOther()
+        ProgramForms.RunSta(
+            Sub()
+                SignIn()
+                Using dialogs As New Dialogs(), form As New Brirobex.Fornecedores()
+                    form.Show()
+                    Ui.Pump()
+                    For Each n In {1, 2}
+                        ProgramForms.Click(form, "BindingNavigatorAddNewItem")
+                        Type(form, "Codigo_ManualTextBox", "V7" & n)
+                        Type(form, "NomeTextBox", "Fornecedor " & n)
+                        Type(form, "CidadeTextBox", "Porto")
+                        ProgramForms.Click(form, "FORNECEDORESBindingNavigatorSaveItem")
+                    Next
+                    Type(form, "NomeTextBox", "Outro nome")
+                    ProgramForms.Click(form, "ToolStripButton2")
+
+                    Assert.Empty(dialogs.Messages)
+                    Assert.Equal("Fornecedor 2", ProgramForms.Control(Of TextBox)(form, "NomeTextBox").Text)
+                    For Each n In {1, 2}
+                        Assert.Equal({"Fornecedor " & n, "Porto"}, Row("SELECT Nome, Cidade FROM FORNECEDORES WHERE Codigo_Manual = 'V7" & n & "'"))
+                    Next
+                    Assert.Equal(2, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM FORNECEDORES")))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A contact added from a customer's contacts is stored with the owner and country the form puts
+    ''' into its boxes, and with the boxes typed.
+    ''' </summary>
+    <Fact>
+    Public Sub ContactosStoresANewContactWithItsCustomer()
+        ProgramForms.RunSta(
+            Sub()
+                SignIn()
+                TestDatabase.Execute("INSERT INTO CONTACTOS (Codigo, Nome, Id_Cli) VALUES ('1', 'Outro', 8)")
+                Using dialogs As New Dialogs(), form As New Brirobex.Contactos("C7", "Edit")
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "ToolStripButton1")
+                    Type(form, "NomeTextBox", "Ana Silva")
+                    Type(form, "MoradaTextBox", "Rua Um")
+                    Type(form, "Cod_PostalTextBox", "2400-001")
+                    Type(form, "CidadeTextBox", "Leiria")
+                    ProgramForms.Click(form, "CONTACTOSBindingNavigatorSaveItem")
+
+                    Assert.Empty(dialogs.Messages)
+                    Assert.Equal({"7", "", "Ana Silva", "Rua Um", "Leiria", "Portugal"}, Row("SELECT Id_Cli, Id_For, Nome, Morada, Cidade, Pais FROM CONTACTOS WHERE Codigo = '2'"))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Two articles, each with its own check boxes ticked, are saved one after the other (behind the
+    ''' licence check, where the save button's Gravar_Artigo begins) and stored with them.
+    ''' </summary>
+    <Fact>
+    Public Sub ProdutosSavesArticlesWithTheirCheckBoxes()
+        ProgramForms.RunSta(
+            Sub()
+                SignIn()
+                TestDatabase.Execute("INSERT INTO CATEGORIAS (Cod_Categoria, Descricao) VALUES (1, 'Vidro'); " &
+                                     "INSERT INTO TIPOS_PRODUTOS (TipoProd) VALUES ('Vidro'); INSERT INTO UMEDIDA (Descricao) VALUES ('m2'); " &
+                                     "INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Area', 'm2')")
+                Using dialogs As New Dialogs(), form As New Brirobex.Produtos()
+                    form.Show()
+                    Ui.Pump()
+                    For Each artigo In {({"VD4", "Tipo_Prod_4CheckBox", "chkActivo"}), ({"TP8", "chkTemperado", "Move_StockCheckBox"})}
+                        ProgramForms.Click(form, "BindingNavigatorAddNewItem")
+                        Type(form, "CodigoTextBox", artigo(0))
+                        Type(form, "DescricaoTextBox", "Artigo " & artigo(0))
+                        ProgramForms.Control(Of ComboBox)(form, "CategoriaComboBox").SelectedValue = "Vidro"
+                        ProgramForms.Control(Of ComboBox)(form, "TipoProdComboBox").SelectedValue = "Vidro"
+                        Type(form, "PesoTextBox", "10")
+                        ProgramForms.Control(Of ComboBox)(form, "UM_CompraComboBox").SelectedValue = 1
+                        ProgramForms.Control(Of ComboBox)(form, "UM_VendaComboBox").SelectedValue = 1
+                        For Each caixa In {"Tipo_Prod_4CheckBox", "chkTemperado", "chkActivo", "Move_StockCheckBox"}
+                            ProgramForms.Control(Of CheckBox)(form, caixa).Checked = artigo.Contains(caixa)
+                        Next
+                        ProgramForms.Control(Of ComboBox)(form, "ModoCalculoComboBox").SelectedValue = 1
+                        ProgramForms.Invoke(form, "Gravar_Artigo")
+                    Next
+
+                    Assert.Empty(dialogs.Messages)
+                    Assert.Equal({"True", "False", "True", "False"}, Row("SELECT Tipo_Prod_4, TpTemperado, Activo, Move_Stock FROM PRODUTOS WHERE Codigo = 'VD4'"))
+                    Assert.Equal({"False", "True", "False", "True"}, Row("SELECT Tipo_Prod_4, TpTemperado, Activo, Move_Stock FROM PRODUTOS WHERE Codigo = 'TP8'"))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Documentos for quotes, signed in on this device, with customer C1 and glass FL4 at 20.00 per
+    ''' m² in C1's price table.
+    ''' </summary>
+    Private Shared Function Quotes() As Form
+        SignIn()
+        ProgramForms.Principal().TipoDocumento = "12"
+        ProgramForms.Control(Of Object)(ProgramForms.Principal(), "LblDeviceID").Text = "PC1"
+        TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tipo_Cliente, Activo, Pais, Tb_Precos) VALUES ('C1', 'Cliente Um', 1, 1, 'Portugal', 1); " &
+                             "INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Med_X, Med_Y, Existencias, Move_Stock, Tipo_Prod_1) VALUES ('FL4', 'Float 4mm', 1, 3210, 2250, 10, 0, 1); " &
+                             "INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Peso', 'kg'); INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Unidade', 'un'); " &
+                             "INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Área', 'm2'); " &
+                             "INSERT INTO TBPRECOS_CB (Descricao) VALUES ('Geral'); INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco, MdCalculo) VALUES (1, 'FL4', 20, 3)")
+        Return ProgramForms.Create("Documentos")
+    End Function
+
+    ''' <summary>New (behind its licence check), the customer's code, then the lines tab, as the user starts a quote.</summary>
+    Private Shared Sub StartQuote(form As Form)
+        form.Show()
+        Ui.Pump()
+        ProgramForms.Invoke(form, "Novo_Documento")
+        Type(form, "Cod_ClienteTextBox", "C1")
+        ProgramForms.Control(Of TabControl)(form, "TabControl1").SelectedIndex = 1
+        Ui.Pump()
+    End Sub
+
+    ''' <summary>
+    ''' A quote typed as the user types it (New, the customer's code, the lines tab, then two lines:
+    ''' glass, calculation by area, quantity and sizes, each saved) is stored with its header, whose
+    ''' code and type the lines tab saves, and both lines, with their values and totals. New, the
+    ''' line's New and its Save begin behind the licence check.
+    ''' </summary>
+    <Fact>
+    Public Sub DocumentosStoresAQuoteAndItsTwoLines()
+        ProgramForms.RunSta(
+            Sub()
+                Using dialogs As New Dialogs(), form = Quotes()
+                    StartQuote(form)
+                    For Each linha In {({"2", "1000", "500"}), ({"1", "800", "600"})}
+                        ProgramForms.Invoke(form, "Abre_Linha", "VS")
+                        ProgramForms.Control(Of ComboBox)(form, "Vd1").SelectedValue = "FL4"
+                        ProgramForms.Control(Of ComboBox)(form, "MdCalcComboBox").SelectedValue = 3
+                        Type(form, "QuantidadeTextBox", linha(0))
+                        Type(form, "LarguraTextBox", linha(1))
+                        Type(form, "AlturaTextBox", linha(2))
+                        ProgramForms.Invoke(form, "Grava_Linha")
+                    Next
+
+                    Assert.Equal({"TOR " & Date.Today.Year & "/1", "12", "C1", "Cliente Um", "2", "1,480", "29,600", "29,600"},
+                                 Row("SELECT Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, N_Linhas, Area_Total, Valor_Base, GrandTotal FROM DOCUMENTO_CB"))
+                    Assert.Equal({"1", "FL4", "2,000", "1000", "500", "1,000", "20,000", "20,000"},
+                                 Row("SELECT Codigo, Cod_Prod, Quantidade, Largura, Altura, Area, Preco_M2, Preco_Total FROM DOCUMENTO_LN WHERE Linha = 1"))
+                    Assert.Equal({"1", "FL4", "1,000", "800", "600", "0,480", "20,000", "9,600"},
+                                 Row("SELECT Codigo, Cod_Prod, Quantidade, Largura, Altura, Area, Preco_M2, Preco_Total FROM DOCUMENTO_LN WHERE Linha = 2"))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>A quote left without lines closes (the boxes of the lines tab, with no line, are not validated).</summary>
+    <Fact>
+    Public Sub DocumentosClosesAQuoteWithoutLines()
+        ProgramForms.RunSta(
+            Sub()
+                Using dialogs As New Dialogs(), form = Quotes()
+                    StartQuote(form)
+                    form.Close()
+                    Ui.Pump()
+
+                    Assert.True(form.IsDisposed)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>The values of the first row the query gives, as text.</summary>
+    Private Shared Function Row(sql As String) As String()
+        Using conn As New Data.SqlClient.SqlConnection(TestDatabase.ConnectionString), cmd As New Data.SqlClient.SqlCommand(sql, conn)
+            conn.Open()
+            Using reader = cmd.ExecuteReader()
+                If Not reader.Read() Then Return {}
+                Return Enumerable.Range(0, reader.FieldCount).Select(Function(i) Convert.ToString(reader(i))).ToArray()
+            End Using
+        End Using
+    End Function
 
 End Class
