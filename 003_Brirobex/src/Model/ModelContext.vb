@@ -297,7 +297,6 @@ Public Class ModelContext
     End If
     Try
 
-      sqlCommand.Prepare()
       isSuccess = True
       Dim hasNulls As Boolean = False
 
