@@ -404,10 +404,10 @@ Public Class CopiarArtigo
                     SParams.Add(New SqlParameter("@Code", SqlDbType.VarChar, 50), TextBoxX1.Text.Trim())
                     ' Height takes the Y dimension and Width the X dimension. Both are stored as
                     ' decimal(18,3) and are 0 when the boxes are hidden.
-                    SParams.Add(New SqlParameter("@Height", SqlDbType.Decimal), IIf(TxtMedY.Visible, CInt(TxtMedY.Text.Trim()), 0))
+                    SParams.Add(New SqlParameter("@Height", SqlDbType.Decimal), If(TxtMedY.Visible, CInt(TxtMedY.Text.Trim()), 0))
                     SParams.Last.Key.Precision = 18
                     SParams.Last.Key.Scale = 3
-                    SParams.Add(New SqlParameter("@Width", SqlDbType.Decimal), IIf(TxtMedX.Visible, CInt(TxtMedX.Text.Trim()), 0))
+                    SParams.Add(New SqlParameter("@Width", SqlDbType.Decimal), If(TxtMedX.Visible, CInt(TxtMedX.Text.Trim()), 0))
                     SParams.Last.Key.Precision = 18
                     SParams.Last.Key.Scale = 3
                     SParams.Add(New SqlParameter("@CreatedBy", SqlDbType.VarChar, 32), Principal.lblUser.Text.Trim())

@@ -213,7 +213,8 @@ Partial Public Class Produtos
         ' Example: Cod_Auto "15" and code "VF4" give "*15-VF4*".
         CBarrasLabel1.Text = "*" & Cod_AutoTextBox.Text & "-" & CodigoTextBox.Text & "*"
 
-        ' This id is both the product row id and the StockZero ID used below.
+        ' This id is both the product row id and the StockZero ID used below (a new article's is
+        ' read again once its insert has given it one).
         rowid = CLng(Cod_AutoTextBox.Text.Trim())
         codigo = CodigoTextBox.Text
 
@@ -283,8 +284,11 @@ Partial Public Class Produtos
         ' Validate and EndEdit push pending control edits into the dataset. Without them,
         ' Update would write the previous values.
         Me.Validate()
+        Dim artigo As DataRow = CType(Me.PRODUTOSBindingSource.Current, DataRowView).Row
         Me.PRODUTOSBindingSource.EndEdit()
         Me.PRODUTOSTableAdapter.Update(Me.BrirobexDataSet.PRODUTOS)
+        ' The insert reads a new article's Cod_Auto back into its row.
+        rowid = CLng(artigo("Cod_Auto"))
 
         ' Runs after the product row is written, using the code and category from before the
         ' edit.

@@ -2321,7 +2321,7 @@ Partial Class Produtos
         '
         'PRODUTOSBindingNavigator
         '
-        Me.PRODUTOSBindingNavigator.AddNewItem = Me.BindingNavigatorAddNewItem
+        Me.PRODUTOSBindingNavigator.AddNewItem = Nothing
         resources.ApplyResources(Me.PRODUTOSBindingNavigator, "PRODUTOSBindingNavigator")
         Me.PRODUTOSBindingNavigator.BindingSource = Me.PRODUTOSBindingSource
         Me.PRODUTOSBindingNavigator.CountItem = Nothing
