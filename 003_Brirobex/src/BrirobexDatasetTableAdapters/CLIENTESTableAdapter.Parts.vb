@@ -613,9 +613,12 @@ Namespace BrirobexDatasetTableAdapters
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], false)>  _
         Public Overloads Overridable Function GetNome(ByVal Codigo_Manual As String) As Object
             Dim command As Global.System.Data.SqlClient.SqlCommand = Me.OwnCommand("SELECT Nome_Cliente FROM CLIENTES WHERE (Codigo_Manual = @Codigo_Manual)", 0)
+            command.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Codigo_Manual", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Codigo_Manual", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             If (Codigo_Manual Is Nothing) Then
-                Else
-                End If
+                command.Parameters(0).Value = Global.System.DBNull.Value
+            Else
+                command.Parameters(0).Value = CType(Codigo_Manual,String)
+            End If
             Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
             If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
                         <> Global.System.Data.ConnectionState.Open) Then
