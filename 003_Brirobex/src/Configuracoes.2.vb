@@ -7,7 +7,7 @@ Partial Public Class Configuracoes
     ''' Writes one log line per close: user, date, time, the form caption and FECHAR. The main
     ''' screen is then repainted.
     ''' </summary>
-    Private Sub Configuracoes_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Configuracoes_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - FECHAR")
 
         ' Actualiza ecrã principal
@@ -40,7 +40,7 @@ Partial Public Class Configuracoes
     ''' The checkbox tests below come after all table fills, so they see any values the fills place
     ''' in bound controls.
     ''' </summary>
-    Private Sub Configuracoes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Configuracoes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         GRUPOS_CLIENTESTableAdapter.Fill(BrirobexDataSet.GRUPOS_CLIENTES)
 
