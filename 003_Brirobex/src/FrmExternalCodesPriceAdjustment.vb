@@ -23,6 +23,8 @@ Public Class FrmExternalCodesPriceAdjustment
 
     Public Sub New(ByVal type As ExternalCodesType, ByVal customerCode As String)
         InitializeComponent()
+        ' Closing the filter makes the grid editable: see ReadOnlyGridColumns.
+        Editable(DgvData)
 
         _isLoaded = False
         ' The filter query also returns CustomerCode and Quantity, which get no grid column. Every

@@ -35,6 +35,8 @@ Public Class FrmGroupedExternalCodes
         _formMode = FormModeEnum.Master
 
         InitializeComponent()
+        ' Pick mode makes the grid editable: see ReadOnlyGridColumns.
+        Editable(DgvMain)
     End Sub
 
     ''' <summary>

@@ -13,6 +13,8 @@ Public Class FrmSecurityAppAccess
     ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles Me.Load
 
+        ' Editar makes the permissions grid editable: see ReadOnlyGridColumns.
+        Editable(DgvAccess)
         ' carregar configurações
         _modelContext = New Model.ModelContext(My.Settings.BrirobexConnectionString)
         ' If the database cannot be opened, the form closes before the Shown handler runs any
