@@ -1,17 +1,88 @@
-' Mono's Binding constructor drops formattingEnabled (the Designer always passes True), so a row
-' value a box cannot take (a NULL date in a DateTimePicker, a NULL in a NumericUpDown) throws out of
-' the list's move and leaves the boxes bound after it as they were, where .NET leaves that one box
-' as it is. The forms that bind boxes to a list call Track after InitializeComponent (or first in
-' their Load); under .NET nothing changes.
+Imports System.ComponentModel
+
+' Where a form's bound boxes meet their rows, Mono's Windows Forms part from .NET's:
+' - its Binding constructor drops formattingEnabled (the Designer always passes True), so a row value
+'   a box cannot take (a NULL date in a DateTimePicker, a NULL in a NumericUpDown) throws out of the
+'   list's move and leaves the boxes bound after it as they were, where .NET leaves that one box as
+'   it is; and it has no conversion between a bit (or NULL) and a CheckState, which .NET's has;
+' - its ContainerControl.Validate does nothing and its EndEdit does not pull the boxes' values into
+'   the row as .NET's CurrencyManager does, so the last box typed before a save, and a value the
+'   code puts into a box, never reach the row; and a box that loses the focus writes its value even
+'   when nobody changed it, which edits rows only browsed. Here the row takes each value the user or
+'   the code gives a box (not the values the binding itself shows), as .NET's EndEdit would take it;
+' - its BindingSource.AddNew (also a BindingNavigator's AddNewItem) leaves Position on the row shown.
+' The forms that bind boxes to a list call Track after InitializeComponent (or first in their Load);
+' under .NET nothing changes.
 Friend Module BoundControls
 
     Public Sub Track(ByVal form As Control)
         If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
+        Dim lists As New HashSet(Of BindingSource)
         For Each box In Boxes(form)
             For Each b As Binding In box.DataBindings
                 b.FormattingEnabled = True
+                If b.PropertyName = "CheckState" Then
+                    AddHandler b.Format, AddressOf ToCheckState
+                    AddHandler b.Parse, AddressOf FromCheckState
+                End If
+                Dim list = TryCast(b.DataSource, BindingSource)
+                If list Is Nothing Then Continue For
+                RowTakes(b, list)
+                If lists.Add(list) Then AddHandler list.ListChanged, Sub(s, e) ShowAdded(list, e)
             Next
         Next
+    End Sub
+
+    ''' <summary>
+    ''' The row takes each value the user or the code gives the box, not those the binding shows (a
+    ''' CheckState on CheckedChanged: Mono's Checked raises no CheckStateChanged).
+    ''' </summary>
+    Private Sub RowTakes(ByVal b As Binding, ByVal list As BindingSource)
+        Dim changed = b.Control.GetType().GetEvent(If(b.PropertyName = "CheckState", "Checked", b.PropertyName) & "Changed")
+        If b.DataSourceUpdateMode <> DataSourceUpdateMode.OnValidation OrElse changed Is Nothing OrElse changed.EventHandlerType IsNot GetType(EventHandler) Then Exit Sub
+        ' Leaving the box no longer writes it: the row already has what was changed.
+        b.DataSourceUpdateMode = DataSourceUpdateMode.Never
+        Dim showing = False
+        AddHandler b.Format, Sub() showing = True
+        AddHandler b.BindingComplete, Sub(s, e) If e.BindingCompleteContext = BindingCompleteContext.ControlUpdate Then showing = False
+        changed.AddEventHandler(b.Control, New EventHandler(
+            Sub()
+                If showing Then Exit Sub
+                ' In an edit of the row, as .NET's, which EndEdit ends and CancelEdit drops; quietly,
+                ' so the boxes are not shown the row again while the user types.
+                Dim row = TryCast(list.Current, IEditableObject)
+                If row IsNot Nothing Then row.BeginEdit()
+                Dim raise = list.RaiseListChangedEvents
+                list.RaiseListChangedEvents = False
+                b.WriteValue()
+                list.RaiseListChangedEvents = raise
+            End Sub))
+    End Sub
+
+    ''' <summary>A row added by AddNew becomes the current one.</summary>
+    Private Sub ShowAdded(ByVal list As BindingSource, ByVal e As ListChangedEventArgs)
+        If e.ListChangedType <> ListChangedType.ItemAdded OrElse e.NewIndex = list.Position OrElse e.NewIndex >= list.Count Then Exit Sub
+        Dim row = TryCast(list(e.NewIndex), DataRowView)
+        If row IsNot Nothing AndAlso row.IsNew Then list.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>A bit (or NULL) shown in a CheckState, as .NET's formatter shows it.</summary>
+    Private Sub ToCheckState(ByVal sender As Object, ByVal e As ConvertEventArgs)
+        If TypeOf e.Value Is Boolean Then
+            e.Value = If(CBool(e.Value), CheckState.Checked, CheckState.Unchecked)
+        ElseIf IsDBNull(e.Value) Then
+            e.Value = CheckState.Indeterminate
+        End If
+    End Sub
+
+    ''' <summary>A CheckState written to a bit (Indeterminate as NULL), as .NET's formatter writes it.</summary>
+    Private Sub FromCheckState(ByVal sender As Object, ByVal e As ConvertEventArgs)
+        If Not TypeOf e.Value Is CheckState Then Exit Sub
+        If CType(e.Value, CheckState) = CheckState.Indeterminate Then
+            e.Value = DBNull.Value
+        Else
+            e.Value = (CType(e.Value, CheckState) = CheckState.Checked)
+        End If
     End Sub
 
     ''' <summary>The control and every control inside it.</summary>

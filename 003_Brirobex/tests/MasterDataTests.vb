@@ -12,29 +12,17 @@ Public Class MasterDataTests
         ProgramForms.Control(Of Object)(principal, "lblClientsGroup").Text = ProgramForms.Invoke(principal, "GetSecurityClientsGroup")
     End Sub
 
-    ''' <summary>Types into a bound field and leaves it, so its binding writes the value.</summary>
+    ''' <summary>Focuses a bound field and types (or picks, or ticks) its value, as the user does.</summary>
     Private Shared Sub Enter(form As Form, name As String, value As Object)
         Dim field = ProgramForms.Control(Of Control)(form, name)
+        field.Focus()
         If TypeOf field Is ComboBox Then
             CType(field, ComboBox).SelectedValue = value
         ElseIf TypeOf field Is CheckBox Then
-            ' Mono cannot write a CheckState binding to a bit column: the box alone is set.
             CType(field, CheckBox).Checked = CBool(value)
-            Return
         Else
             field.Text = CStr(value)
         End If
-        For Each b As Binding In field.DataBindings
-            b.WriteValue()
-        Next
-    End Sub
-
-    ''' <summary>
-    ''' Mono stops filling a form's bound boxes at a DateTimePicker bound to a NULL date, so a box the
-    ''' code reads is read from its row, as Windows shows it.
-    ''' </summary>
-    Private Shared Sub Refresh(form As Form, name As String)
-        ProgramForms.Control(Of Control)(form, name).DataBindings(0).ReadValue()
     End Sub
 
     <Fact>
@@ -94,7 +82,6 @@ Public Class MasterDataTests
                     form.Show()
                     Ui.Pump()
                     ProgramForms.Click(form, "BindingNavigatorAddNewItem")
-                    Refresh(form, "Cod_AutoTextBox")
                     Enter(form, "CodigoTextBox", "VD4")
                     Enter(form, "DescricaoTextBox", "Float 4mm")
                     Enter(form, "CategoriaComboBox", "Vidro")
@@ -144,7 +131,6 @@ Public Class MasterDataTests
                     ProgramForms.Invoke(form, "TBPRECOS_CBDataGridView_CellDoubleClick", Nothing, New DataGridViewCellEventArgs(0, 0))
                     Dim tree = ProgramForms.Control(Of TreeView)(form, "TreeView2")
                     ProgramForms.Invoke(form, "TreeView2_NodeMouseClick", tree, New TreeNodeMouseClickEventArgs(tree.Nodes(0), MouseButtons.Left, 1, 0, 0))
-                    Refresh(form, "DescricaoTextBox")
                     ProgramForms.Click(form, "AlterarPreçoToolStripMenuItem")
 
                     Assert.Equal(11.25D, Convert.ToDecimal(TestDatabase.Scalar("SELECT Preco FROM TBPRECOS_LN WHERE CodProduto = 'VD4'")))

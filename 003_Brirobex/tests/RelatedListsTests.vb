@@ -6,20 +6,6 @@ Public Class RelatedListsTests
         TestDatabase.Create()
     End Sub
 
-    ''' <summary>Mono cannot push a bit column into a CheckState binding: the check boxes are bound by Checked, as Windows shows them.</summary>
-    Private Shared Sub CheckBoxesByChecked(parent As Control)
-        For Each child As Control In parent.Controls
-            Dim caixa = TryCast(child, CheckBox)
-            If caixa IsNot Nothing Then
-                For Each b In caixa.DataBindings.Cast(Of Binding)().Where(Function(x) x.PropertyName = "CheckState").ToArray()
-                    caixa.DataBindings.Remove(b)
-                    caixa.DataBindings.Add("Checked", b.DataSource, b.BindingMemberInfo.BindingMember, True)
-                Next
-            End If
-            CheckBoxesByChecked(child)
-        Next
-    End Sub
-
     ''' <summary>
     ''' The thickness ranges shown are those of the current transformation of the open price table, and
     ''' typing a range's thickness stamps the transformation as modified and gives the range that table.
@@ -35,7 +21,6 @@ Public Class RelatedListsTests
                                      "INSERT INTO NEW_TRANSFORM_LN (CodigoCB, Espessura_Min, Espessura_Max, Valor) VALUES (1, 4, 6, 2.5); " &
                                      "INSERT INTO NEW_TRANSFORM_LN (CodigoCB, Espessura_Min, Espessura_Max, Valor, ID_TB_Precos) VALUES (2, 8, 10, 3, 2)")
                 Using dialogs As New Dialogs(), form As New Brirobex.Tabelas_Precos()
-                    CheckBoxesByChecked(form)
                     form.Show()
                     Ui.Pump()
                     Dim escaloes = ProgramForms.Control(Of DataGridView)(form, "New_Transform_LNDataGridView")
