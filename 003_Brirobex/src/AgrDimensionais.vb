@@ -107,6 +107,7 @@ Public Class AgrDimensionais
     End Sub
 
     Private Sub AgrDimensionais_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        BoundControls.Track(Me)
         Me.WindowState = FormWindowState.Normal
         Principal.Refresh()
         Me.CATEGORIASTableAdapter.Fill(Me.BrirobexDataSet.CATEGORIAS)

@@ -58,6 +58,7 @@ Public Class AgrFormas
     End Sub
 
     Private Sub AgrFormas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        BoundControls.Track(Me)
 
         Me.WindowState = System.Windows.Forms.FormWindowState.Normal
         Principal.Refresh()

@@ -42,6 +42,7 @@ Partial Public Class Configuracoes
     ''' </summary>
     Private Sub Configuracoes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
+        BoundControls.Track(Me)
         GRUPOS_CLIENTESTableAdapter.Fill(BrirobexDataSet.GRUPOS_CLIENTES)
 
         TIPO_MOEDATableAdapter.Fill(BrirobexDataSet.TIPO_MOEDA)

@@ -13,6 +13,7 @@ Public Class Contactos
         CodInicial = Cod_Inicial
         Abertura = TAbertura
         InitializeComponent()
+        BoundControls.Track(Me)
     End Sub
 
     Private Sub CONTACTOSBindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CONTACTOSBindingNavigatorSaveItem.Click

@@ -310,10 +310,10 @@ Partial Public Class Documentos
 
         btnIsencaoIva.Enabled = True
 
-        Data_PedidoDateTimePicker.Text = Date.Now.Date.ToString
-        Data_EntregaDateTimePicker.Text = Date.Now.Date.ToString
-        DataEmissaoDateTimePicker.Text = Date.Now.Date.ToString
-        Data_CargaDateTimePicker.Text = Date.Now.Date.ToString
+        Data_PedidoDateTimePicker.Value = Date.Now.Date
+        Data_EntregaDateTimePicker.Value = Date.Now.Date
+        DataEmissaoDateTimePicker.Value = Date.Now.Date
+        Data_CargaDateTimePicker.Value = Date.Now.Date
 
         cboEstOrcamento.Text = "Pendente"
 

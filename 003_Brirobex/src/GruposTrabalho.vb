@@ -25,6 +25,7 @@ Public Class GruposTrabalho
     End Sub
 
     Private Sub GruposTrabalho_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        BoundControls.Track(Me)
 
         Me.WindowState = FormWindowState.Normal
 

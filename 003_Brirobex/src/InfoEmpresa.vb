@@ -26,6 +26,7 @@ Public Class InfoEmpresa
     End Sub
 
     Private Sub InfoEmpresa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        BoundControls.Track(Me)
         WindowState = FormWindowState.Normal
         Principal.Refresh()
         ' Replaces existing rows, since ClearBeforeFill is set.

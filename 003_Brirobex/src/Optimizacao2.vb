@@ -37,6 +37,7 @@ Partial Class Optimizacao
         ' runs.
         Tipo_Optimize = Tipo_Optimizacao
         InitializeComponent()
+        BoundControls.Track(Me)
         ' The setting is read once per form instance; later database changes are seen only by a
         ' new form.
         _configuracoesHasDxf = GetConfiguracoesHasDxf()

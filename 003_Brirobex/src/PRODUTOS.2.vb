@@ -24,6 +24,7 @@ Partial Public Class Produtos
         Follow(Me, PRODUTOSBindingSource, PRODUTOS_FORNECEDORESBindingSource, "FK__PRODUTOS___CodPr__190BB0C3")
         Follow(Me, PRODUTOSBindingSource, PRODUTOS_CLIENTESBindingSource1, "PRODUTOS_CLIENTES_PRODUTOS")
         Follow(Me, PRODUTOSBindingSource, STOCKLOTESBindingSource, "PRODUTOS_STOCKLOTES")
+        BoundControls.Track(Me)
     End Sub
 
     'Form overrides dispose to clean up the component list.

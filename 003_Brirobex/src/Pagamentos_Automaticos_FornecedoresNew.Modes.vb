@@ -365,7 +365,8 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
         ' column order of LETRAS_CBDataGridView.
         If docseletion.ShowDialog() = DialogResult.OK Then
             TxtPagamentoDocumentoCodigo.Text = docseletion.LETRAS_CBDataGridView.CurrentRow.Cells(1).Value.ToString
-            DtpPagamentoDocumentoData.Text = docseletion.LETRAS_CBDataGridView.CurrentRow.Cells(3).Value.ToString
+            Dim vencimento As Object = docseletion.LETRAS_CBDataGridView.CurrentRow.Cells(3).Value
+            DtpPagamentoDocumentoData.Value = If(IsDBNull(vencimento), Date.Now, CDate(vencimento))
             CmbPagamentoDocumentoBanco.Text = docseletion.BancoComboBox.Text
         End If
 

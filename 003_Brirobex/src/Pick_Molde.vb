@@ -28,6 +28,7 @@ Public Class Pick_Molde
     End Sub
 
     Private Sub Pick_Molde_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        BoundControls.Track(Me)
 
         Principal.Refresh()
 

@@ -84,7 +84,7 @@ Public Class Recibos_For
 
         Dim Codigo As String = CodigoTextBox.Text
 
-        ' The picker is disabled and its value is set through Text when the last payment settles
+        ' The picker is disabled and its value is set by the code when the last payment settles
         ' the receipt. WriteValue pushes that value into the row before EndEdit, so it gets saved.
         Data_PagoDateTimePicker.DataBindings(0).WriteValue()
 
@@ -208,7 +208,7 @@ Public Class Recibos_For
         If Me.PagoRadioButton.Checked = False Then
             Me.RECIBOS_FOR_LNDataGridView.Visible = False
             Me.RECIBOS_FOR_LNBindingSource.AddNew()
-            Me.Data_PagoDateTimePicker1.Text = DateTime.Now.Date.ToString
+            Me.Data_PagoDateTimePicker1.Value = DateTime.Now.Date
             Me.ToolStripButton3.Enabled = True
             Me.ToolStripButton4.Enabled = True
             Me.NewPagamento = True
@@ -266,7 +266,7 @@ Public Class Recibos_For
             ' the database when the navigator save button runs, not through the line Update above.
             PagoRadioButton.Checked = True
             PendenteRadioButton.Checked = False
-            Data_PagoDateTimePicker.Text = DateTime.Now.Date.ToString
+            Data_PagoDateTimePicker.Value = DateTime.Now.Date
         End If
 
         ValorTextBox.BackColor = Color.White

@@ -15,6 +15,7 @@ Partial Public Class Tabela_Formas
         InitializeComponent()
         ' Lists bound to a relation of another list (parents first): see RelatedBindingSources.
         Follow(Me, MOLDES_CBBindingSource, MOLDES_LNBindingSource, "FK__MOLDES_LN__Codig__0DC4E6A0")
+        BoundControls.Track(Me)
         CMolde = TipoMolde
     End Sub
 

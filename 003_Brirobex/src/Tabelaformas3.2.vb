@@ -47,6 +47,7 @@ Partial Public Class Tabelaformas3
         End If
         ' This call is required by the designer.
         InitializeComponent()
+        BoundControls.Track(Me)
 
     End Sub
 

@@ -6,6 +6,7 @@ Partial Class Tabelas_Precos
         Follow(Me, TBPRECOS_CBBindingSource, TBPRECOS_LNBindingSource, "FK_TBPRECOS_LN_TBPRECOS_CB")
         Follow(Me, TBPRECOS_CBBindingSource, NEW_TRANSFORM_CBBindingSource, "TBPRECOS_CB_NEW_TRANSFORM_CB")
         Follow(Me, NEW_TRANSFORM_CBBindingSource, NEW_TRANSFORM_LNBindingSource, "NEW_TRANSFORM_CB_NEW_TRANSFORM_LN")
+        BoundControls.Track(Me)
     End Sub
 
 End Class

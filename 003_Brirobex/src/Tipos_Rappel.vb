@@ -93,6 +93,7 @@ Public Class Tipos_Rappel
     End Sub
 
     Private Sub Tipos_Rappel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        BoundControls.Track(Me)
 
         Me.WindowState = FormWindowState.Normal
         Principal.Refresh()

@@ -66,6 +66,7 @@ Public Class Tipos_Transformacoes
     End Sub
 
     Private Sub Tipos_Transformacoes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        BoundControls.Track(Me)
 
         Me.WindowState = FormWindowState.Normal
 
