@@ -500,7 +500,12 @@ public sealed class Translator
                     BinaryQueryExpressionType.Except => " EXCEPT ",
                     _ => " INTERSECT ",
                 };
-                string first = Member(b.FirstQueryExpression, outer), second = Member(b.SecondQueryExpression, false);
+                string first = Member(b.FirstQueryExpression, outer);
+                var firstElements = Elements;
+                string second = Member(b.SecondQueryExpression, outer);
+                // each result column has the type that holds the values of both queries
+                if (outer) Elements = firstElements == null || Elements == null || Elements.Count != firstElements.Count ? firstElements
+                    : firstElements.Zip(Elements, (f, s) => (f.name, Wider(f.type, s.type))).ToList();
                 string sql = first + op + second;
                 if (b.OrderByClause != null) sql += " " + OrderByUnion(b);
                 return sql;
