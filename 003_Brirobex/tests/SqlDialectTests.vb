@@ -1,5 +1,6 @@
 ' Forms whose queries use T-SQL that SQL Server runs and the stand-in must run alike: a UNION
-' whose first query gives an empty text (FrmSecurityAppAccess).
+' whose first query gives an empty text (FrmSecurityAppAccess), an aggregate of an outer query's
+' column inside a subquery (FrmStock's running stock).
 Public Class SqlDialectTests
 
     Public Sub New()
@@ -21,6 +22,26 @@ Public Class SqlDialectTests
                     Assert.Equal("", categories(0))
                     Assert.Contains("Documentos", categories)
                     Assert.Contains("Stocks", categories)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FrmStockListsTheStockNotes()
+        ProgramForms.RunSta(
+            Sub()
+                StockAndTaxTests.StockNoteSetup()
+                StockAndTaxTests.SubmitStockLine("+", 5D)
+                StockAndTaxTests.SubmitStockLine("-", 3D)
+                Using dialogs As New Dialogs(), form As New Brirobex.FrmStock()
+                    form.Show()
+                    Ui.Pump()
+
+                    Dim rows = CType(ProgramForms.Control(Of Object)(form, "SgcStockHeader").PrimaryGrid.DataSource, DataTable).Rows.Cast(Of DataRow)()
+                    Assert.Empty(dialogs.Messages)
+                    Assert.Equal({"NS A/1", "NS A/2"}, rows.Select(Function(r) CStr(r("Code"))).OrderBy(Function(c) c))
+                    ' the running stock after the second note: 10 at the start, 5 in, 3 out
+                    Assert.Equal(12D, Convert.ToDecimal(rows.Single(Function(r) CStr(r("Code")) = "NS A/2")("StockBodyStock1")))
                 End Using
             End Sub)
     End Sub

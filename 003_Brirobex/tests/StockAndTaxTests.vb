@@ -7,7 +7,7 @@ Public Class StockAndTaxTests
     End Sub
 
     ' The stock-note document type's series (type 33, NotaStock, from the seed), and an article with 10 in stock.
-    Private Shared Sub StockNoteSetup()
+    Friend Shared Sub StockNoteSetup()
         TestDatabase.Execute("INSERT INTO Serial (Code, Description, Type, BeginDate, EndDate, ATCode, IsDefault, IsActive, IsDeleted) VALUES ('A', 'Série A', 1, '2000-01-01', '2099-12-31', 'AT1', 1, 1, 0)")
         TestDatabase.Execute("INSERT INTO SerialDocType (Code, SerialID, SerialCode, DocTypeID, DocTypeCode, Start, Counter, IsDefault, IsActive, IsDeleted) VALUES ('NS A', 1, 'A', 33, 'NS', 1, 1, 1, 1, 0)")
         TestDatabase.Execute("INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Unidade', 'UN')")
@@ -16,7 +16,7 @@ Public Class StockAndTaxTests
     End Sub
 
     ' Opens the manual stock note, picks the warehouse and fills one line as the user would.
-    Private Shared Function SubmitStockLine(operation As String, quantity As Decimal) As List(Of String)
+    Friend Shared Function SubmitStockLine(operation As String, quantity As Decimal) As List(Of String)
         ProgramForms.LoggedIn()
         Using form = ProgramForms.Create("FrmStockManual")
             Return ProgramForms.Answering({DialogResult.Yes, DialogResult.OK},

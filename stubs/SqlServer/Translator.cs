@@ -110,18 +110,36 @@ public sealed class Translator
         return cols;
     }
 
-    SqlType ColType(ColumnReferenceExpression c)
+    SqlType ColType(ColumnReferenceExpression c) => Resolve(c).type;
+
+    // The scope (index in _scopes, -1: not known) and type of a column.
+    (int scope, SqlType type) Resolve(ColumnReferenceExpression c)
     {
         var ids = c.MultiPartIdentifier?.Identifiers;
-        if (ids == null || ids.Count == 0) return null;
+        if (ids == null || ids.Count == 0) return (-1, null);
         string col = ids[^1].Value, qual = ids.Count > 1 ? ids[^2].Value : null;
         for (int i = _scopes.Count - 1; i >= 0; i--)
             foreach (var (alias, table, cols) in _scopes[i])
             {
                 if (qual != null && !qual.Equals(alias, StringComparison.OrdinalIgnoreCase) && !qual.Equals(table, StringComparison.OrdinalIgnoreCase)) continue;
-                if (cols.TryGetValue(col, out var t)) return t;
+                if (cols.TryGetValue(col, out var t)) return (i, t);
             }
-        return null;
+        return (-1, null);
+    }
+
+    // An aggregate whose argument names only columns of enclosing queries belongs to the enclosing
+    // query (as in SQL Server); SQLite takes it so only as the value of a subquery of its own.
+    string Aggregate(FunctionCall f, string sql)
+    {
+        var refs = new ColumnRefs();
+        f.Parameters[0].Accept(refs);
+        return f.OverClause == null && refs.Found.Count > 0 && refs.Found.All(c => Resolve(c).scope is >= 0 and var s && s < _scopes.Count - 1) ? "(SELECT " + sql + ")" : sql;
+    }
+
+    sealed class ColumnRefs : TSqlFragmentVisitor
+    {
+        public readonly List<ColumnReferenceExpression> Found = new();
+        public override void Visit(ColumnReferenceExpression node) => Found.Add(node);
     }
 
     static int Rank(SqlType t) => t?.Name switch
@@ -386,8 +404,8 @@ public sealed class Translator
                 return $"{name}({All()})";
             case "ascii": case "unicode": return $"unicode({A(0)})";
             case "count": case "count_big":
-                return ps.Count == 1 && ps[0] is ColumnReferenceExpression { ColumnType: ColumnType.Wildcard } ? "count(*)" + over : $"count({distinct}{A(0)}){over}";
-            case "sum": case "avg": case "min": case "max": return $"{name}({distinct}{A(0)}){over}";
+                return ps.Count == 1 && ps[0] is ColumnReferenceExpression { ColumnType: ColumnType.Wildcard } ? "count(*)" + over : Aggregate(f, $"count({distinct}{A(0)}){over}");
+            case "sum": case "avg": case "min": case "max": return Aggregate(f, $"{name}({distinct}{A(0)}){over}");
             case "row_number": case "rank": case "dense_rank": return $"{name}(){over}";
         }
         throw new SqlError($"The SQL Server stand-in does not support the function {f.FunctionName.Value}.", 195, 15);
