@@ -1,6 +1,7 @@
 ' Forms whose queries use T-SQL that SQL Server runs and the stand-in must run alike: a UNION
 ' whose first query gives an empty text (FrmSecurityAppAccess), an aggregate of an outer query's
-' column inside a subquery (FrmStock's running stock).
+' column inside a subquery (FrmStock's running stock), a recursive common table expression
+' (Documentos' export status).
 Public Class SqlDialectTests
 
     Public Sub New()
@@ -42,6 +43,22 @@ Public Class SqlDialectTests
                     Assert.Equal({"NS A/1", "NS A/2"}, rows.Select(Function(r) CStr(r("Code"))).OrderBy(Function(c) c))
                     ' the running stock after the second note: 10 at the start, 5 in, 3 out
                     Assert.Equal(12D, Convert.ToDecimal(rows.Single(Function(r) CStr(r("Code")) = "NS A/2")("StockBodyStock1")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DocumentosOpensWithItsExportStatus()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                ProgramForms.Principal().TipoDocumento = "1"
+                Using dialogs As New Dialogs(), form = ProgramForms.Create("Documentos")
+                    form.Show()
+                    Ui.Pump()
+
+                    Assert.Empty(dialogs.Messages)
+                    Assert.NotNull(ProgramForms.Member(form, "_documentExportedStatusDataTable"))
                 End Using
             End Sub)
     End Sub

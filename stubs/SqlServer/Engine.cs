@@ -429,12 +429,15 @@ public sealed partial class Engine : IDisposable
             }
         }
         catch (SqliteException ex) { throw Map(ex); }
-        var schema = r.GetSchemaTable();
+        // Microsoft.Data.Sqlite reads each column's base table; a column of a recursive common table
+        // expression names the expression, which is no table: then the select list gives the types.
+        DataTable schema;
+        try { schema = r.GetSchemaTable(); } catch (SqliteException) { schema = null; }
         var cols = new List<(string, SqlType)>();
         for (int i = 0; i < n; i++)
         {
-            var srow = schema.Rows[i];
-            string baseTable = srow["BaseTableName"] as string, baseCol = srow["BaseColumnName"] as string;
+            var srow = schema?.Rows[i];
+            string baseTable = srow?["BaseTableName"] as string, baseCol = srow?["BaseColumnName"] as string;
             SqlType type = null;
             string name = r.GetName(i);
             var hint = hints != null && hints.Count == n ? hints[i] : default;
