@@ -4,11 +4,14 @@
 -- and module check runs as it does on any database that was never licensed.
 
 -- One settings row. The updater reads the BD_update* columns as strings, so they hold '' (no
--- update server configured). Reports are looked for in the folder named by LocReports.
+-- update server configured); so do the notification e-mail settings (SMTP, FROMEMAIL, USERNAME,
+-- USERPASS, BccEmail), which the payment forms read as strings. Reports are looked for in the
+-- folder named by LocReports.
 INSERT INTO CONFIGURACOES (LocReports, LocReportsExpress, Actualiza_Automatico, Actualiza_Cambio_Auto,
     BD_updateServer, BD_updateFileName, BD_changesFileName, BD_updateUserName, BD_updatePassword,
-    BD_updateFileNameOptiview, BD_changesFileNameOptiview, Actualiza_Optiview, SimbMoeda)
-VALUES ('Reports', 'Reports', 0, 0, '', '', '', '', '', '', '', 0, 'EUR');
+    BD_updateFileNameOptiview, BD_changesFileNameOptiview, Actualiza_Optiview, SimbMoeda,
+    SMTP, FROMEMAIL, USERNAME, USERPASS, BccEmail)
+VALUES ('Reports', 'Reports', 0, 0, '', '', '', '', '', '', '', 0, 'EUR', '', '', '', '', '');
 GO
 
 -- The modules row that login lists (Id 1). Every module flag is off and Hash is empty.
@@ -76,4 +79,161 @@ INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopia
 INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopias, Descricao, TmpAbrv) VALUES (33, 33, 'NS', 1, 1, 'Nota de Stock', 'TNS');
 INSERT INTO TIPOS_DOCUMENTOS (Codigo_Auto, Codigo, Abreviatura, Contador, NCopias, Descricao, TmpAbrv) VALUES (45, 45, 'FR', 1, 1, 'Fatura-Recibo', 'TFR');
 SET IDENTITY_INSERT TIPOS_DOCUMENTOS OFF;
+GO
+
+-- The permission sections: one per key the program checks with SecurityAppAccess (MNU ribbon tabs,
+-- FRM forms, RPT reports, PID processes, BTN buttons), named from the key and grouped by its area.
+-- The first user's department has every right on each; FrmSecurityAppAccess adds the rows of other
+-- departments and changes them.
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('MNU.AJUDA', 'Ajuda', 'Menus');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('MNU.COMPRAS', 'Compras', 'Menus');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('MNU.CONTAS_CORRENTES', 'Contas Correntes', 'Menus');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('MNU.GESTAO', 'Gestao', 'Menus');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('MNU.MAPAS', 'Mapas', 'Menus');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('MNU.OUTROS', 'Outros', 'Menus');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('MNU.PRODUCAO', 'Producao', 'Menus');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('MNU.TABELAS', 'Tabelas', 'Menus');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('MNU.VENDAS', 'Vendas', 'Menus');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.AJUDA.ABOUTBOX1', 'Aboutbox1', 'Ajuda');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.AJUDA.AJUDA', 'Ajuda', 'Ajuda');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.DOCUMENTOS.ENCOMENDAS', 'Documentos - Encomendas', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.DOCUMENTOS.FATURAS', 'Documentos - Faturas', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.DOCUMENTOS.FATURAS_SIMPLIFICADAS', 'Documentos - Faturas Simplificadas', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.DOCUMENTOS.GUIAS', 'Documentos - Guias', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.DOCUMENTOS.GUIAS.DEVOLUCAO', 'Documentos - Guias - Devolucao', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.DOCUMENTOS.GUIAS.EMPRESTIMO', 'Documentos - Guias - Emprestimo', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.DOCUMENTOS.GUIAS.MOVIMENTACAO_ACTIVOS_PROPRIOS', 'Documentos - Guias - Movimentacao Activos Proprios', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.DOCUMENTOS.GUIAS.REMESSA', 'Documentos - Guias - Remessa', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.DOCUMENTOS.GUIAS.TRANSPORTE', 'Documentos - Guias - Transporte', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.DOCUMENTOS.NAO_CONFORMIDADE', 'Documentos - Nao Conformidade', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.DOCUMENTOS.NOTAS_CREDITO', 'Documentos - Notas Credito', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.DOCUMENTOS.NOTAS_DEBITO', 'Documentos - Notas Debito', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.PAGAMENTOS_AUTOMATICOS_FORNECEDORESNEW', 'Pagamentos Automaticos Fornecedoresnew', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.COMPRAS.RECIBOS_FOR', 'Recibos For', 'Compras');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.CONFIGURACOES', 'Configuracoes', 'Configuracoes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.CONTAS_CORRENTES.BALANCETE', 'Balancete', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.CONTAS_CORRENTES.BALANCETE_FOR', 'Balancete For', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.CONTAS_CORRENTES.CONTACORRENTE_CLIENTESNEW', 'Contacorrente Clientesnew', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.CONTAS_CORRENTES.CONTACORRENTE_FORNECEDORESNEW', 'Contacorrente Fornecedoresnew', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.CONTAS_CORRENTES.CONTROLO_DEB_CLIENTES', 'Controlo Deb Clientes', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.CONTAS_CORRENTES.CONTROLO_DEB_FORNECEDORES', 'Controlo Deb Fornecedores', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.CONTAS_CORRENTES.LETRAS', 'Letras', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.CONTAS_CORRENTES.LETRAS_FOR', 'Letras For', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.CONTAS_CORRENTES.RESPAGAMENTOS', 'Respagamentos', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.CONTAS_CORRENTES.RESPAGAMENTOS_FOR', 'Respagamentos For', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('RPT.CONTAS_CORRENTES.MAPADEBITOSMENSAL', 'Mapadebitosmensal (listagem)', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('RPT.CONTAS_CORRENTES.MAPADEBITOSMENSAL_FOR', 'Mapadebitosmensal For (listagem)', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('RPT.CONTAS_CORRENTES.MAPAGERALDEBITOS', 'Mapageraldebitos (listagem)', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('RPT.CONTAS_CORRENTES.MAPAGERALDEBITOSFORNECEDORES', 'Mapageraldebitosfornecedores (listagem)', 'Contas Correntes');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.EMPRESA.ARMAZENS', 'Armazens', 'Empresa');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.EMPRESA.CAVALETES', 'Cavaletes', 'Empresa');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.EMPRESA.DEPARTAMENTOS', 'Departamentos', 'Empresa');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.EMPRESA.FABRICANTES_MAQUINAS', 'Fabricantes Maquinas', 'Empresa');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.EMPRESA.INFOEMPRESA', 'Infoempresa', 'Empresa');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.EMPRESA.LINHAS_MAQUINAS', 'Linhas Maquinas', 'Empresa');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.EMPRESA.MAQUINAS', 'Maquinas', 'Empresa');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.EMPRESA.OBRAS', 'Obras', 'Empresa');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.EMPRESA.VENDEDORES', 'Vendedores', 'Empresa');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.GESTAO.CHECKINGACCOUNTPRODUCT', 'Checkingaccountproduct', 'Gestao');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('BTN.IDIOMA.ESPANHOL', 'Espanhol', 'Idioma');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('BTN.IDIOMA.FRANCES', 'Frances', 'Idioma');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('BTN.IDIOMA.INGLES', 'Ingles', 'Idioma');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('BTN.IDIOMA.ITALIANO', 'Italiano', 'Idioma');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('BTN.IDIOMA.PORTUGUES', 'Portugues', 'Idioma');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.IMPORTAR_EXPORTAR.COMUNICASTOCKS', 'Comunicastocks', 'Importar Exportar');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.IMPORTAR_EXPORTAR.EXPORTA_INFOLOGIANEW', 'Exporta Infologianew', 'Importar Exportar');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.IMPORTAR_EXPORTAR.FRMSAFT10401', 'Frmsaft10401', 'Importar Exportar');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('PID.IMPORTAR_EXPORTAR.COPIA_SEGURANCA', 'Copia Seguranca (processo)', 'Importar Exportar');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.ACTUALIZA_STOCK', 'Actualiza Stock', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.ANALISECLIENTES', 'Analiseclientes', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.COMISSOES_VENDEDOR', 'Comissoes Vendedor', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.COMPRASARTIGOS', 'Comprasartigos', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.INTRASTAT', 'Intrastat', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.INVENTARIO', 'Inventario', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.LISTESTORCAMENTOS', 'Listestorcamentos', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.MAPADESPESAS', 'Mapadespesas', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.MAPASCENTROSCUSTOS', 'Mapascentroscustos', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.RECAPITULATIVO', 'Recapitulativo', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.RECAPITULATIVOFOR', 'Recapitulativofor', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.RESUMO_COMPRAS', 'Resumo Compras', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.RESUMO_VENDAS', 'Resumo Vendas', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.RETENCOES_CLIENTES', 'Retencoes Clientes', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.RETENCOES_FORNECEDORES', 'Retencoes Fornecedores', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.TOP10CLIENTES', 'Top10clientes', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.VENDASARTIGOS', 'Vendasartigos', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.VENDASPORGRUPOCLIENTES', 'Vendasporgrupoclientes', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.VENDAS_POR_CLIENTE', 'Vendas Por Cliente', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('RPT.MAPAS.LISTAGEM_ARTIGOS', 'Listagem Artigos (listagem)', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('RPT.MAPAS.STOCK_ENCOMENDADO', 'Stock Encomendado (listagem)', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('RPT.MAPAS.STOCK_MINIMO', 'Stock Minimo (listagem)', 'Mapas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.AGRDIMENSIONAIS', 'Agrdimensionais', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.AGRFORMAS', 'Agrformas', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.BANCOS', 'Bancos', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.COND_PAGAMENTO', 'Cond Pagamento', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.CORES', 'Cores', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.FRMAUDITARDOCS', 'Frmauditardocs', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.FRMSAFT10401', 'Frmsaft10401', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.FRMVERIFYDATABASE', 'Frmverifydatabase', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.GRUPOSTRABALHO', 'Grupostrabalho', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.MODOS_CALCULO', 'Modos Calculo', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.PAISES', 'Paises', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.SMSS', 'Smss', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.STOCKMANUAL', 'Stockmanual', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.STOCKZERO', 'Stockzero', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.TIPOS_DESCONTOS', 'Tipos Descontos', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.TIPOS_DE_CLIENTES', 'Tipos De Clientes', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.TIPOS_IVA', 'Tipos Iva', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.TIPOS_MOEDA', 'Tipos Moeda', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.TIPOS_TRANSFORMACOES', 'Tipos Transformacoes', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.UMEDIDA', 'Umedida', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.VERCHANGES', 'Verchanges', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.VIATURAS', 'Viaturas', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.OUTROS.ZONAS', 'Zonas', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('PID.OUTROS.PELVALIX', 'Pelvalix (processo)', 'Outros');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.PRODUCAO.CONFATORDERS', 'Confatorders', 'Producao');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.PRODUCAO.CONFIRMATRABALHOS', 'Confirmatrabalhos', 'Producao');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.PRODUCAO.CONTROLO_PRODUCAO', 'Controlo Producao', 'Producao');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.PRODUCAO.DRAW_PERFIL', 'Draw Perfil', 'Producao');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.PRODUCAO.FILTRA_OPTIMIZACAO', 'Filtra Optimizacao', 'Producao');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.PRODUCAO.FRMCAPACITY', 'Frmcapacity', 'Producao');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.PRODUCAO.LOTES_OPS', 'Lotes Ops', 'Producao');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.PRODUCAO.LOTES_TEMPERA', 'Lotes Tempera', 'Producao');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.PRODUCAO.LOTES_TEMPERA_VW', 'Lotes Tempera Vw', 'Producao');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.PRODUCAO.MAPA_TRABALHOS', 'Mapa Trabalhos', 'Producao');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.PRODUCAO.PRODUTOS', 'Produtos', 'Producao');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.TABELAS.CATEGORIAS', 'Categorias', 'Tabelas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.TABELAS.CENTROSCUSTOS', 'Centroscustos', 'Tabelas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.TABELAS.CLIENTES', 'Clientes', 'Tabelas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.TABELAS.FORNECEDORES', 'Fornecedores', 'Tabelas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.TABELAS.FRMCOMPOSITEWORK', 'Frmcompositework', 'Tabelas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.TABELAS.FRMGROUPEDPRODUCT', 'Frmgroupedproduct', 'Tabelas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.TABELAS.GRUPOS_CLIENTES', 'Grupos Clientes', 'Tabelas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.TABELAS.PRODUTOS', 'Produtos', 'Tabelas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.TABELAS.STOCK', 'Stock', 'Tabelas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.TABELAS.TABELA_PRECOS', 'Tabela Precos', 'Tabelas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.TABELAS.TIPOS_RAPPEL', 'Tipos Rappel', 'Tabelas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.UTILIZADORES.ALT_LOGIN', 'Alt Login', 'Utilizadores');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.UTILIZADORES.UTILIZADORES', 'Utilizadores', 'Utilizadores');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.CONTROLO_LINHAS', 'Controlo Linhas', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.FATURAS', 'Documentos - Faturas', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.FATURAS_RECIBO', 'Documentos - Faturas Recibo', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.FATURAS_SIMPLIFICADAS', 'Documentos - Faturas Simplificadas', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.GUIAS', 'Documentos - Guias', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.GUIAS.DEVOLUCAO', 'Documentos - Guias - Devolucao', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.GUIAS.OBRAS', 'Documentos - Guias - Obras', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.GUIAS.REMESSA', 'Documentos - Guias - Remessa', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.GUIAS.TRANSPORTE', 'Documentos - Guias - Transporte', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.NOTAS_CREDITO', 'Documentos - Notas Credito', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.NOTAS_DEBITO', 'Documentos - Notas Debito', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.ORCAMENTOS', 'Documentos - Orcamentos', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.ORDENS_PRODUCAO', 'Documentos - Ordens Producao', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.ORDENS_PRODUCAO.AUTOMATICA', 'Documentos - Ordens Producao - Automatica', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.ORDENS_PRODUCAO.MANUAL', 'Documentos - Ordens Producao - Manual', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.ORDENS_PRODUCAO.NAO_CONFORME', 'Documentos - Ordens Producao - Nao Conforme', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.DOCUMENTOS.ORDENS_PRODUCAO_MONTAGEM', 'Documentos - Ordens Producao Montagem', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.FRMDOWNPAYMENTS', 'Frmdownpayments', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.PAGAMENTOS_AUTOMATICOS_CLIENTESNEW', 'Pagamentos Automaticos Clientesnew', 'Vendas');
+INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.VENDAS.TALAODEPOSITO', 'Talaodeposito', 'Vendas');
+GO
+INSERT INTO SecurityAppAccess (RoleID, SectionID, C, R, U, D, L, A) SELECT 'ADM', ID, 1, 1, 1, 1, 1, 1 FROM SecurityAppSection;
 GO

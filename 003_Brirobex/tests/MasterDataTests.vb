@@ -129,8 +129,7 @@ Public Class MasterDataTests
                 TestDatabase.Execute("INSERT INTO CATEGORIAS (Cod_Categoria, Descricao) VALUES (1, 'Vidro'); " &
                                      "INSERT INTO PRODUTOS (Codigo, Descricao, Categoria, Activo) VALUES ('VD4', 'Float 4mm', 'Vidro', 1); " &
                                      "INSERT INTO TBPRECOS_CB (Descricao) VALUES ('Geral'); " &
-                                     "INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco) VALUES (1, 'VD4', 12.5); " &
-                                     "INSERT INTO SecurityAppAccess (RoleID, SectionID, C) VALUES ('ADM', 'FRM.TABELAS.TABELA_PRECOS', 1)")
+                                     "INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco) VALUES (1, 'VD4', 12.5)")
                 ' The percentage is typed into the program's InputBox.
                 Dim percentage = Function(f As Form)
                                      If f.Text <> "Percentagem" Then Return False

@@ -7,8 +7,7 @@ Public Class SharedModuleTests
     <Fact>
     Public Sub SecurityAppAccessRefusesARightTheUsersDepartmentLacks()
         TestDatabase.Create()
-        TestDatabase.Execute("INSERT INTO SecurityAppSection (ID, Name, Category) VALUES ('FRM.MAPAS.TOP10CLIENTES', 'Top 10', 'Mapas')")
-        TestDatabase.Execute("INSERT INTO SecurityAppAccess (RoleID, SectionID, C, R, U, D, L, A) VALUES ('ADM', 'FRM.MAPAS.TOP10CLIENTES', 1, 1, 1, 1, 1, 0)")
+        TestDatabase.Execute("UPDATE SecurityAppAccess SET A = 0 WHERE RoleID = 'ADM' AND SectionID = 'FRM.MAPAS.TOP10CLIENTES'")
         Dim granted As New List(Of Boolean)
 
         ProgramForms.RunSta(Sub()
