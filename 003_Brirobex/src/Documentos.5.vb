@@ -123,7 +123,14 @@ Partial Public Class Documentos
     End Function
 
     Private Sub Documentos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        ' The notification mail settings that Envia_Documento_Email uses, read once per form load.
+        _emailNotifySmtp = Get_Notify_SMTP()
+        _emailNotifyPort = Get_Notify_PORT()
+        _emailNotifySsl = Get_Notify_SSL()
+        _emailNotifyFrom = Get_Notify_FROMEMAIL()
+        _emailNotifyBcc = Get_Notify_BccEMAIL()
+        _emailNotifyUsername = Get_Notify_USERNAME()
+        _emailNotifyPassword = Get_Notify_USERPASS()
     End Sub
 
 End Class

@@ -1493,6 +1493,7 @@ Partial Class Documentos
         '
         Me.CodDoc.Name = "CodDoc"
         Me.CodDoc.HeaderText = "Cod Doc"
+        Me.CodDoc.DataPropertyName = "Codigo"
         '
         'CodDocFor
         '
@@ -4525,7 +4526,6 @@ Partial Class Documentos
         Me.DOCUMENTO_LNDataGridView.Columns.Add(Me.QuantidadeDataGridViewTextBoxColumn)
         Me.DOCUMENTO_LNDataGridView.Columns.Add(Me.LarguraDataGridViewTextBoxColumn)
         Me.DOCUMENTO_LNDataGridView.Columns.Add(Me.AlturaDataGridViewTextBoxColumn)
-        Me.DGWorks.Columns.Add(Me.CodDoc)
         Me.DGWorks.Columns.Add(Me.DataGridViewTextBoxColumn1)
         Me.DGWorks.Columns.Add(Me.DataGridViewTextBoxColumn4)
         Me.DGWorks.Columns.Add(Me.DataGridViewTextBoxColumn5)
@@ -4571,6 +4571,7 @@ Partial Class Documentos
         Me.DOCUMENTO_CBDataGridView.Columns.Add(Me.Emitir)
         Me.DOCUMENTO_CBDataGridView.Columns.Add(Me.IMG)
         Me.DOCUMENTO_CBDataGridView.Columns.Add(Me.CodigoAutoDataGridViewTextBoxColumn)
+        Me.DOCUMENTO_CBDataGridView.Columns.Add(Me.CodDoc)
         Me.DOCUMENTO_CBDataGridView.Columns.Add(Me.CodDocFor)
         Me.DOCUMENTO_CBDataGridView.Columns.Add(Me.Serie)
         Me.DOCUMENTO_CBDataGridView.Columns.Add(Me.Cod_Cliente)

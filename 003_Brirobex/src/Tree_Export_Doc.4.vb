@@ -36,6 +36,8 @@ Partial Public Class Tree_Export_Doc
 
         _newCodINT = newCodINT
         _novoDocumento = newDocCode
+        ' The destination type's counter holds the next number (Actualiza_Contador_Documento).
+        _contadorDocumento = (newCodINT + 1).ToString
 
         'Add new doc to dataExported
         _dataExported.Add(_novoDocumento)

@@ -280,13 +280,16 @@ Partial Public Class DocumentoCbTable
     End Function
 
     ''' <summary>
-    ''' The latest issue date of this document's type, so a new document is not dated before it.
+    ''' The latest issue date of this document's type, so a new document is not dated before it;
+    ''' Date.MinValue when none of the type has been issued yet, Nothing when it cannot be read.
     ''' </summary>
     Public Function GetLastDataEmissao() As Date?
         Dim parameters As New Dictionary(Of SqlParameter, Object)
         parameters.Add(New SqlParameter("@Tipo_Doc", SqlDbType.Int), If(Me.Tipo_Doc, 0))
-        Dim value As Object = MyBase.ModelContext.ExecuteScalar("SELECT MAX(DataEmissao) FROM documento_cb WHERE Tipo_Doc = @Tipo_Doc AND Emitir = 1", parameters)
-        If IsNothing(value) OrElse IsDBNull(value) Then Return Nothing
+        Dim isSuccess As Boolean
+        Dim value As Object = MyBase.ModelContext.ExecuteScalar("SELECT MAX(DataEmissao) FROM documento_cb WHERE Tipo_Doc = @Tipo_Doc AND Emitir = 1", parameters, isSuccess)
+        If Not isSuccess Then Return Nothing
+        If IsNothing(value) OrElse IsDBNull(value) Then Return Date.MinValue
         Return CDate(value)
     End Function
 
