@@ -659,7 +659,7 @@ CREATE TABLE [dbo].[CORES] (
 GO
 
 CREATE TABLE [dbo].[Cut] (
-    [ID_Cut] int NOT NULL PRIMARY KEY,
+    [ID_Cut] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Num] int NULL,
     [ID_Lote] varchar(50) NULL,
     [Sheet] int NULL,
@@ -2442,7 +2442,7 @@ CREATE TABLE [dbo].[PERFIL_VD_DOCUMENTO] (
 GO
 
 CREATE TABLE [dbo].[Piece] (
-    [ID_Piece] int NOT NULL PRIMARY KEY,
+    [ID_Piece] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Id_SheetInfo] int NULL,
     [Num] int NULL,
     [TopX] int NULL,

@@ -93,11 +93,12 @@ WHERE p.Codigo_Auto IN (SELECT MAX(Codigo_Auto) FROM PAGAMENTO_AUTO_CLI_CB GROUP
     AND p.Credito > 0 AND ISNULL(p.PaymentStatus, 'N') <> 'A';
 GO
 
--- Sales documents per customer (document types the stock code counts as goods out).
+-- Sales per customer: invoices (1, 13, 45) less credit notes (11).
 CREATE VIEW [dbo].[RECAPITULATIVO_CLI] AS
-SELECT cb.Cod_Cliente, cb.Nome_Cliente, cb.GrandTotal, cb.DataEmissao, cb.Tipo_Doc, cb.Codigo
+SELECT cb.Cod_Cliente, cb.Nome_Cliente, CASE cb.Tipo_Doc WHEN 11 THEN -cb.GrandTotal ELSE cb.GrandTotal END AS GrandTotal,
+    cb.DataEmissao, cb.Tipo_Doc, cb.Codigo
 FROM DOCUMENTO_CB cb
-WHERE cb.Tipo_Doc IN (1, 7, 8, 9, 13, 45) AND ISNULL(cb.InvoiceStatus, 'N') <> 'A';
+WHERE cb.Tipo_Doc IN (1, 11, 13, 45) AND ISNULL(cb.InvoiceStatus, 'N') <> 'A';
 GO
 
 -- Current account of a customer: sales documents in Credito and payments in Debito, the columns

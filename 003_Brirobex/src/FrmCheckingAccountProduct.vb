@@ -277,7 +277,7 @@ Public Class FrmCheckingAccountProduct
         Dim frm As PickProduto = New PickProduto
         If (frm.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             ' Fills the box from the first two columns of the product picker's current row.
-            TxtProduct1.Text = frm.PRODUTOSDataGridView.CurrentRow.Cells(0).Value.ToString & " .: " & frm.PRODUTOSDataGridView.CurrentRow.Cells(1).Value.ToString
+            TxtProduct1.Text = frm.PRODUTOSDataGridView.CurrentRow.Cells(0).Value.ToString & " .:[produto] " & frm.PRODUTOSDataGridView.CurrentRow.Cells(1).Value.ToString
 
         End If
 
@@ -285,7 +285,7 @@ Public Class FrmCheckingAccountProduct
     Private Sub BtnProduct2_Click(sender As Object, e As EventArgs) Handles BtnProduct2.Click
         Dim frm As PickProduto = New PickProduto
         If (frm.ShowDialog() = Windows.Forms.DialogResult.OK) Then
-            TxtProduct2.Text = frm.PRODUTOSDataGridView.CurrentRow.Cells(0).Value.ToString & " .: " & frm.PRODUTOSDataGridView.CurrentRow.Cells(1).Value.ToString
+            TxtProduct2.Text = frm.PRODUTOSDataGridView.CurrentRow.Cells(0).Value.ToString & " .:[produto] " & frm.PRODUTOSDataGridView.CurrentRow.Cells(1).Value.ToString
 
         End If
 
@@ -293,7 +293,7 @@ Public Class FrmCheckingAccountProduct
     Private Sub BtnProduct3_Click(sender As Object, e As EventArgs) Handles BtnProduct3.Click
         Dim frm As PickProduto = New PickProduto
         If (frm.ShowDialog() = Windows.Forms.DialogResult.OK) Then
-            TxtProduct3.Text = frm.PRODUTOSDataGridView.CurrentRow.Cells(0).Value.ToString & " .: " & frm.PRODUTOSDataGridView.CurrentRow.Cells(1).Value.ToString
+            TxtProduct3.Text = frm.PRODUTOSDataGridView.CurrentRow.Cells(0).Value.ToString & " .:[produto] " & frm.PRODUTOSDataGridView.CurrentRow.Cells(1).Value.ToString
 
         End If
 
@@ -301,7 +301,7 @@ Public Class FrmCheckingAccountProduct
     Private Sub BtnProduct4_Click(sender As Object, e As EventArgs) Handles BtnProduct4.Click
         Dim frm As PickProduto = New PickProduto
         If (frm.ShowDialog() = Windows.Forms.DialogResult.OK) Then
-            TxtProduct4.Text = frm.PRODUTOSDataGridView.CurrentRow.Cells(0).Value.ToString & " .: " & frm.PRODUTOSDataGridView.CurrentRow.Cells(1).Value.ToString
+            TxtProduct4.Text = frm.PRODUTOSDataGridView.CurrentRow.Cells(0).Value.ToString & " .:[produto] " & frm.PRODUTOSDataGridView.CurrentRow.Cells(1).Value.ToString
 
         End If
 
@@ -310,7 +310,7 @@ Public Class FrmCheckingAccountProduct
 
         Dim frm As PickProduto = New PickProduto
         If (frm.ShowDialog() = Windows.Forms.DialogResult.OK) Then
-            TxtProduct5.Text = frm.PRODUTOSDataGridView.CurrentRow.Cells(0).Value.ToString & " .: " & frm.PRODUTOSDataGridView.CurrentRow.Cells(1).Value.ToString
+            TxtProduct5.Text = frm.PRODUTOSDataGridView.CurrentRow.Cells(0).Value.ToString & " .:[produto] " & frm.PRODUTOSDataGridView.CurrentRow.Cells(1).Value.ToString
 
         End If
 

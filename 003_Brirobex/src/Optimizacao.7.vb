@@ -338,6 +338,8 @@ Partial Friend Class Optimizacao
         cmdSaveImage.Visible = True
         ToolStripButton1.Enabled = True
         txtTotalChapas.Text = Optimization2DX1.TotalNumberOfUtilizedRepositoryPieces
+        ' The first sheet is the one drawn; the machine exports read the label as "n/total".
+        lblChapa.Text = (curentSheet + 1).ToString & "/" & txtTotalChapas.Text
         txtTotalVidros.Text = Optimization2DX1.TotalNumberOfUtilizedDemandPieces
 
         txtVD.Text = Optimization2DX1.NumberOfDemandPieces

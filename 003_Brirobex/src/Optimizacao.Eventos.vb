@@ -1,5 +1,5 @@
 ' Form events of the optimisation that no piece held: opening (data context, machines, the lot's
-' panes and its sheets), resizing (redraw of the current sheet) and closing.
+' panes and its sheets), resizing (redraw of the current sheet), saving the result and closing.
 Partial Class Optimizacao
 
     ''' <summary>
@@ -38,6 +38,27 @@ Partial Class Optimizacao
             End If
         Catch
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Saves the batch's optimisation (Gravar_Opt) in one transaction, committed only when every
+    ''' sheet was stored.
+    ''' </summary>
+    Private Sub ToolStripButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        If Not _modelContext.BeginTransaction Then
+            BrirobexComponents.MessageBox.Show("Erro ao iniciar Transação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
+        Dim message As String = String.Empty
+        If Not Gravar_Opt(_modelContext, message) Then
+            _modelContext.RollbackTransaction()
+            BrirobexComponents.MessageBox.Show(message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
+        If Not _modelContext.CommitTransaction Then
+            _modelContext.RollbackTransaction()
+            BrirobexComponents.MessageBox.Show("Erro ao submeter Transação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End If
     End Sub
 
     ''' <summary>

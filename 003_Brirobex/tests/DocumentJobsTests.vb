@@ -274,3 +274,203 @@ Friend NotInheritable Class SmtpListener
         _listener.Stop()
     End Sub
 End Class
+
+' A batch of two glass lines optimised (Optimizacao, on the optimal2dx stand-in), saved, opened in
+' the cutting view (fmOptiview) and exported to the cutting table's file (Optima).
+Public Class OptimisationJobsTests
+    Implements IDisposable
+
+    Private ReadOnly _folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "opt" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        TestDatabase.Create()
+        IO.Directory.CreateDirectory(_folder)
+        ' An Optima cutting line, the sheet glass in the sheet warehouse and a batch of two glass
+        ' lines: 2 of 1000 x 800 and 1 of 500 x 400 (mm), which fit on one sheet.
+        TestDatabase.Execute("INSERT INTO FABRICANTES_MAQUINAS (Descricao) VALUES ('Optima')")
+        TestDatabase.Execute("INSERT INTO MAQUINAS (Codigo_Fabricante, Modelo, Max_Chapa_X, Max_Chapa_Y, N_Niveis, Corte_Maximo) VALUES (1, 'Optima', 6000, 3210, 4, 0)")
+        TestDatabase.Execute("INSERT INTO LINHA_MAQUINAS (Descricao, Fabricante, Maquina, Pasta_OPT, Predefinicao, Posicao_Chapa) VALUES ('Linha 1', 1, 1, '" & _folder & "', 1, '0')")
+        TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Armazem, Med_X, Med_Y, Existencias, Espessura, Recorte_X1, Recorte_Y1, Recorte_X2, Recorte_Y2, Distancia_Min, Tipo_Prod_3, Prioritario) " &
+                             "VALUES ('FL4', 'Float 4mm', 'Armazém Chapa', 3210, 2250, 2, 4, 0, 0, 0, 0, 10, 0, 0)")
+        TestDatabase.Execute("INSERT INTO LOTES_CB (Data, Optz, Cod_Produto) VALUES ('2026-01-05', 0, 'FL4')")
+        TestDatabase.Execute("INSERT INTO LOTES_LN (Cod_Lote, Cod_OP, Cod_Linha, Med_X, Med_Y, Quantidade, Quant_Seguranca, CodForma) VALUES (1, 'OP A/25', '1', 1000, 800, 2, 0, '0')")
+        TestDatabase.Execute("INSERT INTO LOTES_LN (Cod_Lote, Cod_OP, Cod_Linha, Med_X, Med_Y, Quantidade, Quant_Seguranca, CodForma) VALUES (1, 'OP A/25', '2', 500, 400, 1, 0, '0')")
+    End Sub
+
+    ''' <summary>Optimizacao opened on the batch, as Lotes_Ops opens it, with the batch optimised.</summary>
+    Private Shared Function OptimisedBatch() As Form
+        ProgramForms.LoggedIn()
+        ProgramForms.Principal().CodLoteOptz = "1"
+        ProgramForms.Principal().CodProdOptz = "FL4"
+        Dim form = ProgramForms.Create("Optimizacao", "Optimizacao")
+        form.Show()
+        Application.DoEvents()
+        ProgramForms.Click(form, "cbStart")
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub ASavedOptimisationOpensInTheCuttingView()
+        ProgramForms.RunSta(
+            Sub()
+                Using form = OptimisedBatch()
+                    Dim messages = ProgramForms.Answering(DialogResult.OK, Sub() ProgramForms.Click(form, "ToolStripButton1"))
+                    Assert.Empty(messages)
+                End Using
+                Assert.True(CBool(TestDatabase.Scalar("SELECT Optz FROM LOTES_CB WHERE Cod_Lote = 1")))
+                Assert.Equal(3, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM Piece WHERE ID_Lote = '1'")))
+
+                ' Lotes_Ops opens the cutting view of an optimised batch so.
+                Using view = New Brirobex.fmOptiview("1")
+                    Dim opening = ProgramForms.Answering(DialogResult.OK, Sub()
+                                                                             view.Show()
+                                                                             Ui.Pump()
+                                                                         End Sub)
+                    Assert.Empty(opening)
+                    Dim sheets = CType(ProgramForms.Member(view, "SheetInfo_Array"), FensaRia.SheetInfo())
+                    Assert.Equal(1, CInt(ProgramForms.Member(view, "NoUsedSheets")))
+                    Assert.Equal(3, sheets(0).getNoPieces())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AOneSheetOptimisationIsExportedToAnOptimaFile()
+        ProgramForms.RunSta(
+            Sub()
+                Using form = OptimisedBatch()
+                    ' The stock question is answered Yes, and the file dialog saves under the line's folder.
+                    Using replies As New Replies(Function(text) "Yes",
+                                                 Function(f)
+                                                     Dim button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Save")
+                                                     If button Is Nothing Then Return False
+                                                     button.PerformClick()
+                                                     Return True
+                                                 End Function)
+                        ProgramForms.Click(form, "ToolStripButton2")
+                        Assert.DoesNotContain("Erro ao exportar optimização!", replies.Messages)
+                    End Using
+                End Using
+                Dim file = IO.File.ReadAllText(IO.Path.Combine(_folder, "1.OPT"))
+                Assert.StartsWith("[OPT_Header]", file)
+                Assert.Equal(1, Text.RegularExpressions.Regex.Matches(file, "\[OPT_Pattern\]").Count)
+            End Sub)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        IO.Directory.Delete(_folder, True)
+    End Sub
+
+    Private Shared Iterator Function AllControls(parent As Control) As IEnumerable(Of Control)
+        For Each c As Control In parent.Controls
+            Yield c
+            For Each child In AllControls(c)
+                Yield child
+            Next
+        Next
+    End Function
+End Class
+
+' The product ledger (FrmCheckingAccountProduct, "Conta Corrente de Artigos"): the document lines
+' of the product picked in PickProduto.
+Public Class ProductLedgerTests
+
+    Public Sub New()
+        TestDatabase.Create()
+        TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tipo_Cliente, Activo) VALUES ('C1', 'Cliente Um', 1, 1)")
+        TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo) VALUES ('FL4', 'Float 4mm', 1)")
+        TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo) VALUES ('FL6', 'Float 6mm', 1)")
+        ' An issued invoice with a line of each glass.
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, Emitir, InvoiceStatus) " &
+                             "VALUES ('FT " & Date.Today.Year & "/1', 1, 'C1', 'Cliente Um', '" & Date.Today.ToString("yyyy-MM-dd") & "', 1, 'N')")
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Preco_Total, Tipo_Doc) VALUES (1, 1, 'FL4', 'Float 4mm', 'VS', 2, 1000, 500, 20, 1)")
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Preco_Total, Tipo_Doc) VALUES (1, 2, 'FL6', 'Float 6mm', 'VS', 1, 800, 600, 15, 1)")
+    End Sub
+
+    <Fact>
+    Public Sub APickedProductListsItsDocumentLines()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Using form = ProgramForms.Create("FrmCheckingAccountProduct")
+                    form.Show()
+                    Ui.Pump()
+                    Dim product = ProgramForms.Control(Of TextBox)(form, "TxtProduct1")
+                    Using replies As New Replies(Function(text) Nothing,
+                                                 Function(f)
+                                                     If TypeOf f IsNot Brirobex.PickProduto Then Return False
+                                                     Ui.Pump()
+                                                     Dim list = ProgramForms.Control(Of DataGridView)(f, "PRODUTOSDataGridView")
+                                                     Dim row = list.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value) = "FL4")
+                                                     list.CurrentCell = row.Cells(0)
+                                                     ProgramForms.Invoke(f, "PRODUTOSDataGridView_CellDoubleClick", list, New DataGridViewCellEventArgs(0, row.Index))
+                                                     Return True
+                                                 End Function)
+                        ProgramForms.Click(form, "BtnProduct1")
+                        ' Enter in the box moves on, which checks the product and loads its lines.
+                        product.Focus()
+                        ProgramForms.Invoke(form, "TxtProduct1_KeyDown", product, New KeyEventArgs(Keys.Enter))
+                        Ui.Pump()
+                        Assert.Empty(replies.Messages)
+                    End Using
+
+                    Assert.Equal("FL4 .:[produto] Float 4mm", product.Text)
+                    Dim lines = ProgramForms.Control(Of DataGridView)(form, "DgvData")
+                    Assert.Equal({"Float 4mm"}, lines.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Description"))))
+                End Using
+            End Sub)
+    End Sub
+End Class
+
+' The recapitulative maps (Principal's "Recapitulativo" of customers and of suppliers): per entity,
+' its invoices less its credit notes over the chosen days.
+Public Class RecapitulativeMapsTests
+
+    Public Sub New()
+        TestDatabase.Create()
+    End Sub
+
+    Private Shared Sub Documents(ParamArray typesAndTotals As Object())
+        Dim today = Date.Today.ToString("yyyy-MM-dd")
+        For i = 0 To typesAndTotals.Length - 1 Step 2
+            TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, GrandTotal, Emitir, InvoiceStatus) " &
+                                 "VALUES ('D" & i & "', " & typesAndTotals(i).ToString() & ", '102', 'Entidade 102', '" & today & "', " & typesAndTotals(i + 1).ToString() & ", 1, 'N')")
+        Next
+    End Sub
+
+    Private Shared Function Totals(grid As DataGridView) As Decimal()
+        Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) Convert.ToDecimal(CType(r.DataBoundItem, DataRowView)("GrandTotal"))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub TheCustomersMapGivesInvoicesLessCreditNotes()
+        ' An invoice of 369, its remittance guide and a credit note of 123.
+        Documents(1, 369, 7, 369, 11, 123)
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Using form = ProgramForms.Create("Recapitulativo")
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "Button1")
+                    Assert.Equal({246D}, Totals(ProgramForms.Control(Of DataGridView)(form, "DataGridView1")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheSuppliersMapGivesInvoicesLessCreditNotes()
+        ' Two invoices of 123 and a credit note of 123.
+        Documents(14, 123, 14, 123, 18, 123)
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Using form = ProgramForms.Create("RecapitulativoFor")
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "BtnFiltrar")
+                    Assert.Equal({123D}, Totals(ProgramForms.Control(Of DataGridView)(form, "DataGridView1")))
+                End Using
+            End Sub)
+    End Sub
+End Class
