@@ -1,0 +1,476 @@
+Imports System.Reflection
+
+' Jobs of the sales documents that end in a result: a quote exported to a production order and
+' to an invoice, the first invoice closed with its final number, printed, listed and e-mailed.
+Public Class DocumentJobsTests
+
+    Private ReadOnly _year As String = Date.Today.Year.ToString()
+
+    Public Sub New()
+        TestDatabase.Create()
+        TestDatabase.Execute("UPDATE CONFIGURACOES SET StockManagementV2 = 1")
+        TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tipo_Cliente, Activo, Email) VALUES ('C1', 'Cliente Um', 1, 1, 'cliente@example.test')")
+        TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Med_X, Med_Y, Existencias, Move_Stock) VALUES ('FL4', 'Float 4mm', 1, 3210, 2250, 10, 0)")
+        TestDatabase.Execute("INSERT INTO TIPOS_IVA (Codigo, Descricao, Taxa, Tipo, Activo, TaxCountryRegion, TaxTableEntry) VALUES ('NOR', 'Taxa Normal', 23, 'NOR', 1, 'PT', '1000-8999')")
+        ' A saved quote of this year for a customer in Lisbon: 2 x (1000 x 500) of FL4 at 20.00/m2 with 23% VAT.
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, Pais, Cod_Postal, Emitir, BLOQUEIA_EXPORTACOES, InvoiceStatus, N_Linhas, Area_Total, Valor_Base, Descontos, ValorTotal, ValorIva, GrandTotal, Taxa_Iva, Moeda, Cambio) " &
+                             "VALUES ('ORC " & _year & "/1', 12, 'C1', 'Cliente Um', '" & Date.Today.ToString("yyyy-MM-dd") & "', 'Portugal', '1000-001', 1, 0, 'N', 1, 1, 20, 0, 20, 4.6, 24.6, '23', 'EUR', 1)")
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Area_Unit, Area, Preco_M2, Preco_Unit, Preco_Total, Taxa_Iva, Valor_Iva, BLOQUEIA_EXPORTACOES, Tipo_Doc) " &
+                             "VALUES (1, 1, 'FL4', 'Float 4mm', 'VS', 2, 1000, 500, 0.5, 1, 20, 10, 20, 23, 4.6, 0, 12)")
+    End Sub
+
+    ''' <summary>Exports the quote to the destination type as Documentos' export items open Tree_Export_Doc.</summary>
+    Private Sub ExportQuote(destination As Integer)
+        ProgramForms.Principal().TpDocOrigem = 12
+        ProgramForms.Principal().TpDocDestino = destination
+        Using form = ProgramForms.Create("Tree_Export_Doc", "EXPORTA", "ORC " & _year & "/1")
+            ProgramForms.Answering({DialogResult.Yes, DialogResult.OK},
+                Sub()
+                    form.Show()
+                    Application.DoEvents()
+                    Dim tree = ProgramForms.Member(form, "TreeListView")
+                    Dim nodes = tree.GetType().GetProperty("Nodes").GetValue(tree)
+                    Dim header = nodes.GetType().GetProperty("Item", {GetType(Integer)}).GetValue(nodes, {0})
+                    header.GetType().GetProperty("Selected").SetValue(header, True)
+                    ProgramForms.Click(form, "btnOK")
+                End Sub)
+        End Using
+    End Sub
+
+    ''' <summary>The quote exported to an invoice, and the invoices' editor open on its list.</summary>
+    Private Function InvoicesEditor() As Form
+        ProgramForms.LoggedIn()
+        ExportQuote(1)
+        ProgramForms.Principal().TipoDocumento = "1"
+        Dim form = ProgramForms.Create("Documentos")
+        form.Show()
+        Ui.Pump()
+        Return form
+    End Function
+
+    ''' <summary>The rows of one data source in the FastReport stand-in's preview window.</summary>
+    Private Shared Function PreviewRows(preview As Form, source As String) As List(Of DataRow)
+        Dim tabs = preview.Controls.OfType(Of TabControl)().Single()
+        Dim grid = tabs.TabPages.Cast(Of TabPage)().Single(Function(t) t.Text = source).Controls.OfType(Of DataGridView)().Single()
+        Return CType(grid.DataSource, DataTable).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    <Fact>
+    Public Sub AQuoteExportedToAProductionOrderMovesTheOrdersCounter()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                ExportQuote(4)
+
+                Assert.Equal(1, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM DOCUMENTO_CB WHERE Tipo_Doc = 4")))
+                ' The order took number 1; the counter holds the next one.
+                Assert.Equal(2L, Convert.ToInt64(TestDatabase.Scalar("SELECT Contador FROM TIPOS_DOCUMENTOS WHERE Codigo = 4")))
+            End Sub)
+    End Sub
+
+    ' Closing (issuing) a document sits behind the licence-validity check of the save button and
+    ' of DocumentosController.EmitirDocumento; behind it comes EmitirDocumentoLoad, which reads
+    ' the document and gives its final number.
+    <Fact>
+    Public Sub TheFirstInvoiceOfTheYearIsClosedWithNumberOne()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                ExportQuote(1)
+                Dim invoiceId = CLng(TestDatabase.Scalar("SELECT Codigo_Auto FROM DOCUMENTO_CB WHERE Tipo_Doc = 1"))
+
+                Dim controller As New Brirobex.DocumentosController(TestDatabase.ConnectionString, "admin")
+                Dim args As Object() = {invoiceId, 0L, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 0D, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
+                                        Date.MinValue, Date.MinValue, Date.MinValue, Nothing, 0, Nothing, True}
+                Dim loaded As Boolean
+                Dim messages = ProgramForms.Answering(DialogResult.OK, Sub() loaded = CBool(ProgramForms.Invoke(controller, "EmitirDocumentoLoad", args)))
+
+                Assert.True(loaded, String.Join(" | ", messages))
+                Assert.Equal("FT " & _year & "/1", args(20))
+                Assert.Equal(1, args(21))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnInvoicePrintedWithoutLogoShowsItsLines()
+        ProgramForms.RunSta(
+            Sub()
+                Using form = InvoicesEditor()
+                    Dim header As New List(Of DataRow), lines As New List(Of DataRow)
+                    Using replies As New Replies(Function(text) If(text.StartsWith("Deseja imprimir"), "No", Nothing),
+                                                 Function(f)
+                                                     If f.Text <> "Factura_A_SL" Then Return False
+                                                     header = PreviewRows(f, "DOCUMENTO_CB")
+                                                     lines = PreviewRows(f, "DOCUMENTO_LN")
+                                                     f.Close()
+                                                     Return True
+                                                 End Function)
+                        ProgramForms.Click(form, "SemLogotipoToolStripMenuItem")
+                    End Using
+
+                    Assert.Equal({"TFT " & _year & "/1"}, header.Select(Function(r) CStr(r("Codigo"))))
+                    Assert.Equal({20D}, lines.Select(Function(r) Convert.ToDecimal(r("Preco_Total"))))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheDocumentListReportListsTheDocumentsShown()
+        ProgramForms.RunSta(
+            Sub()
+                Using form = InvoicesEditor()
+                    Dim listed As New List(Of DataRow)
+                    Using replies As New Replies(Function(text) "Yes",
+                                                 Function(f)
+                                                     If f.Text <> "ListaDocumentos" Then Return False
+                                                     listed = PreviewRows(f, "ADOQuery1")
+                                                     f.Close()
+                                                     Return True
+                                                 End Function)
+                        ProgramForms.Click(form, "ListagemDeDocumentosToolStripMenuItem")
+                    End Using
+
+                    Assert.Equal({"TFT " & _year & "/1"}, listed.Select(Function(r) CStr(r("Codigo"))))
+                End Using
+            End Sub)
+    End Sub
+
+    ' Sending by e-mail (BtnSendEmail) sits behind the licence-validity check; behind it,
+    ' Envia_Documento_Email makes the PDF, asks for the addresses and sends to the SMTP server of
+    ' the settings (here a listener of the test).
+    <Fact>
+    Public Sub AnInvoiceIsEMailedWithItsPdfToTheCustomer()
+        Using smtp As New SmtpListener()
+            TestDatabase.Execute("UPDATE CONFIGURACOES SET SMTP = '127.0.0.1', SmtpPort = " & smtp.Port & ", SmtpSsl = 0, FROMEMAIL = 'vidros@example.test'")
+            ProgramForms.RunSta(
+                Sub()
+                    Using form = InvoicesEditor()
+                        Dim messages As List(Of String)
+                        Using replies As New Replies(Function(text) Nothing,
+                                                     Function(f)
+                                                         If TypeOf f IsNot Brirobex.EnderecosEmail Then Return False
+                                                         f.Controls.OfType(Of FlowLayoutPanel)().Single().Controls.OfType(Of Button)().Single(Function(b) b.Text = "OK").PerformClick()
+                                                         Return True
+                                                     End Function)
+                            ProgramForms.Invoke(form, "Envia_Documento_Email", "TFT " & _year & "/1", "Documento em anexo.", "1")
+                            messages = replies.Messages
+                        End Using
+
+                        Assert.Equal({"email enviado com sucesso!"}, messages)
+                    End Using
+                End Sub)
+            Dim mail = smtp.Messages.Single()
+            Assert.Contains("RCPT TO:<cliente@example.test>", mail)
+            Assert.Contains("TFT_" & _year & "-1.pdf", mail)
+        End Using
+    End Sub
+End Class
+
+''' <summary>
+''' Answers the message boxes a job opens (the button named by answer for the box's text, its
+''' first button when answer gives Nothing) and hands any other modal window to other, which
+''' returns True once it has dealt with it.
+''' </summary>
+Friend NotInheritable Class Replies
+    Implements IDisposable
+
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly _done As New HashSet(Of Form)
+    Private ReadOnly _timer As New Timer With {.Interval = 100}
+
+    Public Sub New(answer As Func(Of String, String), Optional other As Func(Of Form, Boolean) = Nothing)
+        AddHandler _timer.Tick,
+            Sub()
+                For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not _done.Contains(x)).ToArray()
+                    Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                    If text IsNot Nothing Then
+                        _done.Add(f)
+                        Messages.Add(CStr(text.GetValue(f)))
+                        Dim name = answer(CStr(text.GetValue(f)))
+                        Dim buttons = f.Controls.OfType(Of Button)()
+                        Dim button = If(buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = name), buttons.First())
+                        button.PerformClick()
+                    ElseIf f.Modal AndAlso other IsNot Nothing AndAlso other(f) Then
+                        _done.Add(f)
+                    End If
+                Next
+            End Sub
+        _timer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Dispose()
+    End Sub
+End Class
+
+''' <summary>
+''' A listener on a free local port (below 32768: the settings hold the port as a smallint) that
+''' takes mail as an SMTP server does and keeps each conversation.
+''' </summary>
+Friend NotInheritable Class SmtpListener
+    Implements IDisposable
+
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly _listener As Net.Sockets.TcpListener
+
+    Public Sub New()
+        Dim random As New Random()
+        Do
+            _listener = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, random.Next(20000, 32000))
+            Try
+                _listener.Start()
+                Exit Do
+            Catch ex As Net.Sockets.SocketException
+            End Try
+        Loop
+        Dim thread As New Threading.Thread(AddressOf Serve) With {.IsBackground = True}
+        thread.Start()
+    End Sub
+
+    Public ReadOnly Property Port As Integer
+        Get
+            Return CType(_listener.LocalEndpoint, Net.IPEndPoint).Port
+        End Get
+    End Property
+
+    Private Sub Serve()
+        Try
+            While True
+                Using client = _listener.AcceptTcpClient(), stream = client.GetStream(),
+                      reader As New IO.StreamReader(stream), writer As New IO.StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
+                    Dim talk As New Text.StringBuilder()
+                    writer.WriteLine("220 localhost")
+                    Dim line = reader.ReadLine()
+                    While line IsNot Nothing
+                        talk.AppendLine(line)
+                        Dim verb = line.Split(" "c)(0).ToUpperInvariant()
+                        If verb = "DATA" Then
+                            writer.WriteLine("354 go on")
+                            line = reader.ReadLine()
+                            While line IsNot Nothing AndAlso line <> "."
+                                talk.AppendLine(line)
+                                line = reader.ReadLine()
+                            End While
+                            writer.WriteLine("250 ok")
+                        ElseIf verb = "QUIT" Then
+                            writer.WriteLine("221 bye")
+                            Exit While
+                        Else
+                            writer.WriteLine("250 ok")
+                        End If
+                        line = reader.ReadLine()
+                    End While
+                    SyncLock Messages
+                        Messages.Add(talk.ToString())
+                    End SyncLock
+                End Using
+            End While
+        Catch ex As Net.Sockets.SocketException
+        Catch ex As ObjectDisposedException
+        End Try
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _listener.Stop()
+    End Sub
+End Class
+
+' A batch of two glass lines optimised (Optimizacao, on the optimal2dx stand-in), saved, opened in
+' the cutting view (fmOptiview) and exported to the cutting table's file (Optima).
+Public Class OptimisationJobsTests
+    Implements IDisposable
+
+    Private ReadOnly _folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "opt" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        TestDatabase.Create()
+        IO.Directory.CreateDirectory(_folder)
+        ' An Optima cutting line, the sheet glass in the sheet warehouse and a batch of two glass
+        ' lines: 2 of 1000 x 800 and 1 of 500 x 400 (mm), which fit on one sheet.
+        TestDatabase.Execute("INSERT INTO FABRICANTES_MAQUINAS (Descricao) VALUES ('Optima')")
+        TestDatabase.Execute("INSERT INTO MAQUINAS (Codigo_Fabricante, Modelo, Max_Chapa_X, Max_Chapa_Y, N_Niveis, Corte_Maximo) VALUES (1, 'Optima', 6000, 3210, 4, 0)")
+        TestDatabase.Execute("INSERT INTO LINHA_MAQUINAS (Descricao, Fabricante, Maquina, Pasta_OPT, Predefinicao, Posicao_Chapa) VALUES ('Linha 1', 1, 1, '" & _folder & "', 1, '0')")
+        TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Armazem, Med_X, Med_Y, Existencias, Espessura, Recorte_X1, Recorte_Y1, Recorte_X2, Recorte_Y2, Distancia_Min, Tipo_Prod_3, Prioritario) " &
+                             "VALUES ('FL4', 'Float 4mm', 'Armazém Chapa', 3210, 2250, 2, 4, 0, 0, 0, 0, 10, 0, 0)")
+        TestDatabase.Execute("INSERT INTO LOTES_CB (Data, Optz, Cod_Produto) VALUES ('2026-01-05', 0, 'FL4')")
+        TestDatabase.Execute("INSERT INTO LOTES_LN (Cod_Lote, Cod_OP, Cod_Linha, Med_X, Med_Y, Quantidade, Quant_Seguranca, CodForma) VALUES (1, 'OP A/25', '1', 1000, 800, 2, 0, '0')")
+        TestDatabase.Execute("INSERT INTO LOTES_LN (Cod_Lote, Cod_OP, Cod_Linha, Med_X, Med_Y, Quantidade, Quant_Seguranca, CodForma) VALUES (1, 'OP A/25', '2', 500, 400, 1, 0, '0')")
+    End Sub
+
+    ''' <summary>Optimizacao opened on the batch, as Lotes_Ops opens it, with the batch optimised.</summary>
+    Private Shared Function OptimisedBatch() As Form
+        ProgramForms.LoggedIn()
+        ProgramForms.Principal().CodLoteOptz = "1"
+        ProgramForms.Principal().CodProdOptz = "FL4"
+        Dim form = ProgramForms.Create("Optimizacao", "Optimizacao")
+        form.Show()
+        Application.DoEvents()
+        ProgramForms.Click(form, "cbStart")
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub ASavedOptimisationOpensInTheCuttingView()
+        ProgramForms.RunSta(
+            Sub()
+                Using form = OptimisedBatch()
+                    Dim messages = ProgramForms.Answering(DialogResult.OK, Sub() ProgramForms.Click(form, "ToolStripButton1"))
+                    Assert.Empty(messages)
+                End Using
+                Assert.True(CBool(TestDatabase.Scalar("SELECT Optz FROM LOTES_CB WHERE Cod_Lote = 1")))
+                Assert.Equal(3, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM Piece WHERE ID_Lote = '1'")))
+
+                ' Lotes_Ops opens the cutting view of an optimised batch so.
+                Using view = New Brirobex.fmOptiview("1")
+                    Dim opening = ProgramForms.Answering(DialogResult.OK, Sub()
+                                                                             view.Show()
+                                                                             Ui.Pump()
+                                                                         End Sub)
+                    Assert.Empty(opening)
+                    Dim sheets = CType(ProgramForms.Member(view, "SheetInfo_Array"), FensaRia.SheetInfo())
+                    Assert.Equal(1, CInt(ProgramForms.Member(view, "NoUsedSheets")))
+                    Assert.Equal(3, sheets(0).getNoPieces())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AOneSheetOptimisationIsExportedToAnOptimaFile()
+        ProgramForms.RunSta(
+            Sub()
+                Using form = OptimisedBatch()
+                    ' The stock question is answered Yes, and the file dialog saves under the line's folder.
+                    Using replies As New Replies(Function(text) "Yes",
+                                                 Function(f)
+                                                     Dim button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Save")
+                                                     If button Is Nothing Then Return False
+                                                     button.PerformClick()
+                                                     Return True
+                                                 End Function)
+                        ProgramForms.Click(form, "ToolStripButton2")
+                        Assert.DoesNotContain("Erro ao exportar optimização!", replies.Messages)
+                    End Using
+                End Using
+                Dim file = IO.File.ReadAllText(IO.Path.Combine(_folder, "1.OPT"))
+                Assert.StartsWith("[OPT_Header]", file)
+                Assert.Equal(1, Text.RegularExpressions.Regex.Matches(file, "\[OPT_Pattern\]").Count)
+            End Sub)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        IO.Directory.Delete(_folder, True)
+    End Sub
+
+    Private Shared Iterator Function AllControls(parent As Control) As IEnumerable(Of Control)
+        For Each c As Control In parent.Controls
+            Yield c
+            For Each child In AllControls(c)
+                Yield child
+            Next
+        Next
+    End Function
+End Class
+
+' The product ledger (FrmCheckingAccountProduct, "Conta Corrente de Artigos"): the document lines
+' of the product picked in PickProduto.
+Public Class ProductLedgerTests
+
+    Public Sub New()
+        TestDatabase.Create()
+        TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tipo_Cliente, Activo) VALUES ('C1', 'Cliente Um', 1, 1)")
+        TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo) VALUES ('FL4', 'Float 4mm', 1)")
+        TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo) VALUES ('FL6', 'Float 6mm', 1)")
+        ' An issued invoice with a line of each glass.
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, Emitir, InvoiceStatus) " &
+                             "VALUES ('FT " & Date.Today.Year & "/1', 1, 'C1', 'Cliente Um', '" & Date.Today.ToString("yyyy-MM-dd") & "', 1, 'N')")
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Preco_Total, Tipo_Doc) VALUES (1, 1, 'FL4', 'Float 4mm', 'VS', 2, 1000, 500, 20, 1)")
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Preco_Total, Tipo_Doc) VALUES (1, 2, 'FL6', 'Float 6mm', 'VS', 1, 800, 600, 15, 1)")
+    End Sub
+
+    <Fact>
+    Public Sub APickedProductListsItsDocumentLines()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Using form = ProgramForms.Create("FrmCheckingAccountProduct")
+                    form.Show()
+                    Ui.Pump()
+                    Dim product = ProgramForms.Control(Of TextBox)(form, "TxtProduct1")
+                    Using replies As New Replies(Function(text) Nothing,
+                                                 Function(f)
+                                                     If TypeOf f IsNot Brirobex.PickProduto Then Return False
+                                                     Ui.Pump()
+                                                     Dim list = ProgramForms.Control(Of DataGridView)(f, "PRODUTOSDataGridView")
+                                                     Dim row = list.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value) = "FL4")
+                                                     list.CurrentCell = row.Cells(0)
+                                                     ProgramForms.Invoke(f, "PRODUTOSDataGridView_CellDoubleClick", list, New DataGridViewCellEventArgs(0, row.Index))
+                                                     Return True
+                                                 End Function)
+                        ProgramForms.Click(form, "BtnProduct1")
+                        ' Enter in the box moves on, which checks the product and loads its lines.
+                        product.Focus()
+                        ProgramForms.Invoke(form, "TxtProduct1_KeyDown", product, New KeyEventArgs(Keys.Enter))
+                        Ui.Pump()
+                        Assert.Empty(replies.Messages)
+                    End Using
+
+                    Assert.Equal("FL4 .:[produto] Float 4mm", product.Text)
+                    Dim lines = ProgramForms.Control(Of DataGridView)(form, "DgvData")
+                    Assert.Equal({"Float 4mm"}, lines.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Description"))))
+                End Using
+            End Sub)
+    End Sub
+End Class
+
+' The recapitulative maps (Principal's "Recapitulativo" of customers and of suppliers): per entity,
+' its invoices less its credit notes over the chosen days.
+Public Class RecapitulativeMapsTests
+
+    Public Sub New()
+        TestDatabase.Create()
+    End Sub
+
+    Private Shared Sub Documents(ParamArray typesAndTotals As Object())
+        Dim today = Date.Today.ToString("yyyy-MM-dd")
+        For i = 0 To typesAndTotals.Length - 1 Step 2
+            TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, GrandTotal, Emitir, InvoiceStatus) " &
+                                 "VALUES ('D" & i & "', " & typesAndTotals(i).ToString() & ", '102', 'Entidade 102', '" & today & "', " & typesAndTotals(i + 1).ToString() & ", 1, 'N')")
+        Next
+    End Sub
+
+    Private Shared Function Totals(grid As DataGridView) As Decimal()
+        Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) Convert.ToDecimal(CType(r.DataBoundItem, DataRowView)("GrandTotal"))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub TheCustomersMapGivesInvoicesLessCreditNotes()
+        ' An invoice of 369, its remittance guide and a credit note of 123.
+        Documents(1, 369, 7, 369, 11, 123)
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Using form = ProgramForms.Create("Recapitulativo")
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "Button1")
+                    Assert.Equal({246D}, Totals(ProgramForms.Control(Of DataGridView)(form, "DataGridView1")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheSuppliersMapGivesInvoicesLessCreditNotes()
+        ' Two invoices of 123 and a credit note of 123.
+        Documents(14, 123, 14, 123, 18, 123)
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Using form = ProgramForms.Create("RecapitulativoFor")
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "BtnFiltrar")
+                    Assert.Equal({123D}, Totals(ProgramForms.Control(Of DataGridView)(form, "DataGridView1")))
+                End Using
+            End Sub)
+    End Sub
+End Class
