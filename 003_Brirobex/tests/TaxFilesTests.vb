@@ -25,7 +25,6 @@ Public Class TaxFilesTests
                 Sub()
                     Dim form = CType(GetType(CommonDialog).GetField("form", members).GetValue(dialog), Form)
                     If form Is Nothing OrElse Not form.Visible Then Return
-                    timer.Stop()
                     CType(GetType(FileDialog).GetField("fileNameComboBox", members).GetValue(dialog), ComboBox).Text = fileName
                     CType(GetType(FileDialog).GetField("openSaveButton", members).GetValue(dialog), Button).PerformClick()
                 End Sub
