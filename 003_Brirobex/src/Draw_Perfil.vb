@@ -102,6 +102,7 @@ Partial Public Class Draw_Perfil
         Simulacao = Simula
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
+        CaptionedClientSize.Keep(Me)
 
         ' Add any initialization after the InitializeComponent() call.
 

@@ -35,6 +35,7 @@ Public Class FrmGroupedExternalCodes
         _formMode = FormModeEnum.Master
 
         InitializeComponent()
+        CaptionedClientSize.Keep(Me)
     End Sub
 
     ''' <summary>

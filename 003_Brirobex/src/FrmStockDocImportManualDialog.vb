@@ -18,6 +18,7 @@ Public Class FrmStockDocImportManualDialog
 
         ' This call is required by the designer.
         Me.InitializeComponent()
+        CaptionedClientSize.Keep(Me)
 
         ' Add any initialization after the InitializeComponent() call.
         _productCode = productCode

@@ -811,7 +811,7 @@ Partial Class fmOptiview
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Picture1.BackColor = System.Drawing.Color.White
         Me.Picture1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Picture1.Location = New System.Drawing.Point(0, -1)
+        Me.Picture1.Location = New System.Drawing.Point(0, 0)
         Me.Picture1.Name = "Picture1"
         Me.Picture1.Size = New System.Drawing.Size(1064, 606)
         Me.Picture1.TabIndex = 6

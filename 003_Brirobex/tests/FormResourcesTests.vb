@@ -11,20 +11,36 @@ Public Class FormResourcesTests
 
     <Fact>
     Public Sub EveryFormFindsItsResources()
-        Dim connectionString = TestDatabase.Create()
-        Dim forms = GetType(Brirobex.Funcoes_Partilhadas).Assembly.GetTypes().
-            Where(Function(t) GetType(Form).IsAssignableFrom(t) AndAlso Not t.IsAbstract AndAlso Not t.ContainsGenericParameters).
-            Select(Function(t) t.FullName).ToArray()
-        Dim failures As New Concurrent.ConcurrentBag(Of String)
+        Dim failures = Shown.Value.
+            Select(Function(form) New With {form.Key, .Missing = form.Value.FirstOrDefault(AddressOf IsMissingResource)}).
+            Where(Function(form) form.Missing IsNot Nothing).Select(Function(form) form.Key & ": " & form.Missing)
 
-        Threading.Tasks.Parallel.ForEach(forms, New Threading.Tasks.ParallelOptions With {.MaxDegreeOfParallelism = Environment.ProcessorCount},
-            Sub(name)
-                Dim missing = ShowInChildProcess(name, connectionString).FirstOrDefault(AddressOf IsMissingResource)
-                If missing IsNot Nothing Then failures.Add(name & ": " & missing)
-            End Sub)
-
-        Assert.True(failures.IsEmpty, "Forms missing a resource:" & vbLf & String.Join(vbLf, failures.OrderBy(Function(f) f)))
+        Assert.True(Not failures.Any(), "Forms missing a resource:" & vbLf & String.Join(vbLf, failures.OrderBy(Function(f) f)))
     End Sub
+
+    ''' <summary>
+    ''' The lines of every form of the program shown in its child process, by form, once for this test and
+    ''' FormLayoutTests: on a 1280x900 screen (an Xvfb of their own) and a database of their own.
+    ''' </summary>
+    Friend Shared ReadOnly Shown As New Lazy(Of Dictionary(Of String, String()))(
+        Function()
+            Dim connectionString = TestDatabase.Create()
+            Dim forms = GetType(Brirobex.Funcoes_Partilhadas).Assembly.GetTypes().
+                Where(Function(t) GetType(Form).IsAssignableFrom(t) AndAlso Not t.IsAbstract AndAlso Not t.ContainsGenericParameters).
+                Select(Function(t) t.FullName).ToArray()
+            Dim lines As New Concurrent.ConcurrentDictionary(Of String, String())
+            Using screen = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("Xvfb", "-displayfd 1 -screen 0 1280x900x24 -nolisten tcp") With {
+                .UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim display = ":" & screen.StandardOutput.ReadLine()
+                Try
+                    Threading.Tasks.Parallel.ForEach(forms, New Threading.Tasks.ParallelOptions With {.MaxDegreeOfParallelism = Environment.ProcessorCount},
+                        Sub(name) lines(name) = ShowInChildProcess(name, connectionString, display))
+                Finally
+                    screen.Kill()
+                End Try
+            End Using
+            Return lines.ToDictionary(Function(form) form.Key, Function(form) form.Value)
+        End Function)
 
     Private Shared Function IsMissingResource(line As String) As Boolean
         If line.Contains("MissingManifestResourceException") OrElse line.Contains("MissingSatelliteAssemblyException") Then Return True
@@ -33,11 +49,12 @@ Public Class FormResourcesTests
             If(line.Split({" | "}, StringSplitOptions.None).Skip(1).FirstOrDefault(), "").Contains(".InitializeComponent")
     End Function
 
-    ''' <summary>The exceptions and message boxes of one form shown in a child process, one a line.</summary>
-    Private Shared Function ShowInChildProcess(typeName As String, connectionString As String) As String()
+    ''' <summary>The exceptions, message boxes and controls out of sight of one form shown in a child process, one a line.</summary>
+    Private Shared Function ShowInChildProcess(typeName As String, connectionString As String, display As String) As String()
         Dim psi As New Diagnostics.ProcessStartInfo("csharp", "-r:""" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Brirobex.Tests.dll") & """ -e ""Brirobex.Tests.FormResourcesTests.ShowInChild(\""" &
                                         typeName & "\"", \""" & connectionString & "\"");""") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        psi.EnvironmentVariables("DISPLAY") = display
         Using child = Diagnostics.Process.Start(psi)
             Dim errors = child.StandardError.ReadToEndAsync()
             Dim output = child.StandardOutput.ReadToEndAsync()
@@ -91,6 +108,7 @@ Public Class FormResourcesTests
             Dim form = CType(constructor.Invoke(constructor.GetParameters().Select(Function(p) Argument(p, connectionString)).ToArray()), Form)
             form.Show()
             Ui.Pump()
+            FormLayoutTests.ReportOutside(form)
             form.Close()
         End Using
     End Sub
