@@ -19,6 +19,7 @@ Public Class FrmDownPayments
 
     Public Sub New()
         InitializeComponent()
+        TransparentToolStrips.Fill(Me)
 
         _modelContext = Nothing
         _configuracao = Nothing

@@ -22,6 +22,7 @@ Public Class FrmStockDetail
 
         ' This call is required by the designer.
         InitializeComponent()
+        TransparentToolStrips.Fill(Me)
 
         ' Initializations.
         _modelContext = Nothing

@@ -46,6 +46,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        TransparentToolStrips.Fill(Me)
     End Sub
 
 #End Region

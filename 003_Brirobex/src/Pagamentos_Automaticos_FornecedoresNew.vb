@@ -150,6 +150,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        TransparentToolStrips.Fill(Me)
     End Sub
 
     'Formulário substituiu o Dispose para limpar a lista de componentes.
