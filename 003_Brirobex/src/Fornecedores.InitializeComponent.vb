@@ -276,7 +276,7 @@ Partial Class Fornecedores
         '
         'BindingNavigatorAddNewItem
         '
-        Me.BindingNavigatorAddNewItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BindingNavigatorAddNewItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
         Me.BindingNavigatorAddNewItem.Image = My.Resources.Resources.add
         Me.BindingNavigatorAddNewItem.Name = "BindingNavigatorAddNewItem"
         Me.BindingNavigatorAddNewItem.Size = New System.Drawing.Size(36, 36)
@@ -284,7 +284,7 @@ Partial Class Fornecedores
         '
         'BindingNavigatorDeleteItem
         '
-        Me.BindingNavigatorDeleteItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.BindingNavigatorDeleteItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
         Me.BindingNavigatorDeleteItem.Image = My.Resources.Resources.delete
         Me.BindingNavigatorDeleteItem.Name = "BindingNavigatorDeleteItem"
         Me.BindingNavigatorDeleteItem.Size = New System.Drawing.Size(36, 36)
@@ -292,7 +292,7 @@ Partial Class Fornecedores
         '
         'FORNECEDORESBindingNavigatorSaveItem
         '
-        Me.FORNECEDORESBindingNavigatorSaveItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.FORNECEDORESBindingNavigatorSaveItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
         Me.FORNECEDORESBindingNavigatorSaveItem.Image = My.Resources.Resources.save
         Me.FORNECEDORESBindingNavigatorSaveItem.Name = "FORNECEDORESBindingNavigatorSaveItem"
         Me.FORNECEDORESBindingNavigatorSaveItem.Size = New System.Drawing.Size(36, 36)
@@ -300,7 +300,7 @@ Partial Class Fornecedores
         '
         'ToolStripDropDownButton1
         '
-        Me.ToolStripDropDownButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripDropDownButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
         Me.ToolStripDropDownButton1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GeralToolStripMenuItem, Me.SeleccionadosToolStripMenuItem, Me.ToolStripMenuItem2, Me.EtiquetasToolStripMenuItem, Me.CartasTipoToolStripMenuItem})
         Me.ToolStripDropDownButton1.Image = My.Resources.Resources.printer1
         Me.ToolStripDropDownButton1.Name = "ToolStripDropDownButton1"
@@ -338,7 +338,7 @@ Partial Class Fornecedores
         '
         'ToolStripButton4
         '
-        Me.ToolStripButton4.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton4.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
         Me.ToolStripButton4.Image = My.Resources.Resources.internet
         Me.ToolStripButton4.Name = "ToolStripButton4"
         Me.ToolStripButton4.Size = New System.Drawing.Size(36, 36)
@@ -346,7 +346,7 @@ Partial Class Fornecedores
         '
         'ToolStripButton3
         '
-        Me.ToolStripButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
         Me.ToolStripButton3.Image = My.Resources.Resources.agt_family2
         Me.ToolStripButton3.Name = "ToolStripButton3"
         Me.ToolStripButton3.Size = New System.Drawing.Size(36, 36)
@@ -359,7 +359,7 @@ Partial Class Fornecedores
         '
         'ToolStripButton1
         '
-        Me.ToolStripButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
         Me.ToolStripButton1.Image = My.Resources.Resources.reload
         Me.ToolStripButton1.Name = "ToolStripButton1"
         Me.ToolStripButton1.Size = New System.Drawing.Size(36, 36)
@@ -372,7 +372,7 @@ Partial Class Fornecedores
         '
         'ToolStripButton2
         '
-        Me.ToolStripButton2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
         Me.ToolStripButton2.Image = My.Resources.Resources.cancel
         Me.ToolStripButton2.Name = "ToolStripButton2"
         Me.ToolStripButton2.Size = New System.Drawing.Size(36, 36)

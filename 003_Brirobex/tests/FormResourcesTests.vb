@@ -114,11 +114,13 @@ Public Class FormResourcesTests
     End Sub
 
     ''' <summary>
-    ''' A plain value for a constructor parameter: the test database for a connection string, "C"
-    ''' for other text, 0, today, an empty array, a new table, or a model row on the database.
+    ''' A plain value for a constructor parameter: the test database for a connection string, an
+    ''' optional parameter's default, "C" for other text, 0, today, an empty array, a new table, or a
+    ''' model row on the database.
     ''' </summary>
     Private Shared Function Argument(parameter As ParameterInfo, connectionString As String) As Object
         Dim kind = parameter.ParameterType
+        If kind Is GetType(String) AndAlso parameter.HasDefaultValue Then Return parameter.DefaultValue
         If kind Is GetType(String) Then Return If(parameter.Name.ToLower().Contains("connection"), connectionString, "C")
         If kind Is GetType(Object) Then Return "C"
         If kind Is GetType(Date) Then Return Today
