@@ -919,7 +919,7 @@ Partial Class Documentos
         'btnAdicionaDesconto
         '
         Me.btnAdicionaDesconto.Name = "btnAdicionaDesconto"
-        Me.btnAdicionaDesconto.Text = "btn Adiciona Desconto"
+        Me.btnAdicionaDesconto.Text = "Adicionar desconto"
         '
         'DesbloquearDocumentoAbertoToolStripMenuItem
         '
@@ -939,7 +939,7 @@ Partial Class Documentos
         'btnVZeroLinhas
         '
         Me.btnVZeroLinhas.Name = "btnVZeroLinhas"
-        Me.btnVZeroLinhas.Text = "btn VZero Linhas"
+        Me.btnVZeroLinhas.Text = "Valor zero nas linhas"
         '
         'Cod_LoteLabel
         '
@@ -1018,7 +1018,7 @@ Partial Class Documentos
         'btnGuiasATCode
         '
         Me.btnGuiasATCode.Name = "btnGuiasATCode"
-        Me.btnGuiasATCode.Text = "btn Guias ATCode"
+        Me.btnGuiasATCode.Text = "Código AT"
         '
         'ReenviarGuiaÀATToolStripMenuItem
         '
@@ -1042,7 +1042,7 @@ Partial Class Documentos
         'btnIsencaoIva
         '
         Me.btnIsencaoIva.Name = "btnIsencaoIva"
-        Me.btnIsencaoIva.Text = "btn Isencao Iva"
+        Me.btnIsencaoIva.Text = "Isenção de IVA"
         '
         'cboCondPagamento
         '
@@ -1081,7 +1081,7 @@ Partial Class Documentos
         '
         Me.lblEstOrcamento.Name = "lblEstOrcamento"
         Me.lblEstOrcamento.AutoSize = True
-        Me.lblEstOrcamento.Text = "lbl Est Orcamento"
+        Me.lblEstOrcamento.Text = "Estado do orçamento"
         '
         'ESTORCAMENTOSBindingSource
         '
@@ -1271,7 +1271,7 @@ Partial Class Documentos
         'btnOutroDestino
         '
         Me.btnOutroDestino.Name = "btnOutroDestino"
-        Me.btnOutroDestino.Text = "btn Outro Destino"
+        Me.btnOutroDestino.Text = "Outro destino"
         '
         'CENTROSCUSTOSBindingSource
         '
@@ -1303,7 +1303,7 @@ Partial Class Documentos
         '
         Me.lblZona.Name = "lblZona"
         Me.lblZona.AutoSize = True
-        Me.lblZona.Text = "lbl Zona"
+        Me.lblZona.Text = "Zona"
         '
         'ToolStripSeparator6
         '
@@ -1361,7 +1361,7 @@ Partial Class Documentos
         'btnCodExterno
         '
         Me.btnCodExterno.Name = "btnCodExterno"
-        Me.btnCodExterno.Text = "btn Cod Externo"
+        Me.btnCodExterno.Text = "Código externo"
         '
         'ToolStripButton11
         '
@@ -1371,12 +1371,12 @@ Partial Class Documentos
         'BtnSendEmail
         '
         Me.BtnSendEmail.Name = "BtnSendEmail"
-        Me.BtnSendEmail.Text = "Btn Send Email"
+        Me.BtnSendEmail.Text = "Enviar e-mail"
         '
         'BtnDxf
         '
         Me.BtnDxf.Name = "BtnDxf"
-        Me.BtnDxf.Text = "Btn Dxf"
+        Me.BtnDxf.Text = "DXF"
         '
         'ColumnHeader15
         '
@@ -1387,7 +1387,7 @@ Partial Class Documentos
         'BtnEntityForm
         '
         Me.BtnEntityForm.Name = "BtnEntityForm"
-        Me.BtnEntityForm.Text = "Btn Entity Form"
+        Me.BtnEntityForm.Text = "Ficha"
         '
         'TxtContactsCliente
         '
@@ -1424,7 +1424,7 @@ Partial Class Documentos
         'BtnRIsencaoUnlock
         '
         Me.BtnRIsencaoUnlock.Name = "BtnRIsencaoUnlock"
-        Me.BtnRIsencaoUnlock.Text = "Btn RIsencao Unlock"
+        Me.BtnRIsencaoUnlock.Text = "Desbloquear isenção"
         '
         'AdicionarTrabalhoCompostoToolStripMenuItem
         '
@@ -1439,7 +1439,7 @@ Partial Class Documentos
         '
         Me.LblDownPaymentProcess.Name = "LblDownPaymentProcess"
         Me.LblDownPaymentProcess.AutoSize = True
-        Me.LblDownPaymentProcess.Text = "Lbl Down Payment Process"
+        Me.LblDownPaymentProcess.Text = "Adiantamento"
         '
         'PicDownPaymentProcess
         '
@@ -1448,7 +1448,7 @@ Partial Class Documentos
         'btnGroupedExternalCode
         '
         Me.btnGroupedExternalCode.Name = "btnGroupedExternalCode"
-        Me.btnGroupedExternalCode.Text = "btn Grouped External Code"
+        Me.btnGroupedExternalCode.Text = "Códigos externos agrupados"
         '
         'ColumnHeader16
         '
@@ -1966,7 +1966,7 @@ Partial Class Documentos
         'BtnGroupedProducts
         '
         Me.BtnGroupedProducts.Name = "BtnGroupedProducts"
-        Me.BtnGroupedProducts.Text = "Btn Grouped Products"
+        Me.BtnGroupedProducts.Text = "Produtos compostos"
         '
         'TssGroupedProducts
         '
@@ -1975,7 +1975,7 @@ Partial Class Documentos
         'LblGroupedProducts
         '
         Me.LblGroupedProducts.Name = "LblGroupedProducts"
-        Me.LblGroupedProducts.Text = "Lbl Grouped Products"
+        Me.LblGroupedProducts.Text = "Produtos compostos"
         '
         'PgbGroupedProducts
         '
@@ -2022,12 +2022,12 @@ Partial Class Documentos
         'BtnDocumentClose
         '
         Me.BtnDocumentClose.Name = "BtnDocumentClose"
-        Me.BtnDocumentClose.Text = "Btn Document Close"
+        Me.BtnDocumentClose.Text = "Fechar documento"
         '
         'TsmiLiquidarDoc
         '
         Me.TsmiLiquidarDoc.Name = "TsmiLiquidarDoc"
-        Me.TsmiLiquidarDoc.Text = "Tsmi Liquidar Doc"
+        Me.TsmiLiquidarDoc.Text = "Liquidar documento"
         '
         'ToolStripSeparator10
         '
@@ -2068,7 +2068,7 @@ Partial Class Documentos
         'TabPage1
         '
         Me.TabPage1.Name = "TabPage1"
-        Me.TabPage1.Text = "Tab Page"
+        Me.TabPage1.Text = "Documento"
         Me.TabPage1.UseVisualStyleBackColor = True
         '
         'ModificadoTextBox
@@ -2259,7 +2259,7 @@ Partial Class Documentos
         'TabPage2
         '
         Me.TabPage2.Name = "TabPage2"
-        Me.TabPage2.Text = "Tab Page"
+        Me.TabPage2.Text = "Linhas"
         Me.TabPage2.UseVisualStyleBackColor = True
         '
         'PRODUTOSBindingSource
@@ -2463,7 +2463,7 @@ Partial Class Documentos
         'Descricao
         '
         Me.Descricao.Name = "Descricao"
-        Me.Descricao.HeaderText = "Descricao"
+        Me.Descricao.HeaderText = "Descrição"
         Me.Descricao.DataPropertyName = "Descricao"
         '
         'TRANSFORM_CBBindingSource
@@ -2513,32 +2513,32 @@ Partial Class Documentos
         'DataGridViewTextBoxColumn1
         '
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
-        Me.DataGridViewTextBoxColumn1.HeaderText = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.HeaderText = ""
         '
         'DataGridViewTextBoxColumn4
         '
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
-        Me.DataGridViewTextBoxColumn4.HeaderText = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.HeaderText = ""
         '
         'DataGridViewTextBoxColumn5
         '
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
-        Me.DataGridViewTextBoxColumn5.HeaderText = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.HeaderText = ""
         '
         'DataGridViewTextBoxColumn6
         '
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
-        Me.DataGridViewTextBoxColumn6.HeaderText = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.HeaderText = ""
         '
         'DataGridViewTextBoxColumn7
         '
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
-        Me.DataGridViewTextBoxColumn7.HeaderText = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.HeaderText = ""
         '
         'DataGridViewTextBoxColumn8
         '
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
-        Me.DataGridViewTextBoxColumn8.HeaderText = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.HeaderText = ""
         '
         'DOCUMENTO_LNBindingSource
         '
@@ -2551,22 +2551,22 @@ Partial Class Documentos
         'BindingNavigatorAddNewItem
         '
         Me.BindingNavigatorAddNewItem.Name = "BindingNavigatorAddNewItem"
-        Me.BindingNavigatorAddNewItem.Text = "Binding Navigator Add New Item"
+        Me.BindingNavigatorAddNewItem.Text = "Novo"
         '
         'btnDeleteFactura
         '
         Me.btnDeleteFactura.Name = "btnDeleteFactura"
-        Me.btnDeleteFactura.Text = "btn Delete Factura"
+        Me.btnDeleteFactura.Text = "Apagar"
         '
         'DOCUMENTO_CBBindingNavigatorSaveItem
         '
         Me.DOCUMENTO_CBBindingNavigatorSaveItem.Name = "DOCUMENTO_CBBindingNavigatorSaveItem"
-        Me.DOCUMENTO_CBBindingNavigatorSaveItem.Text = "DOCUMENTO CBBinding Navigator Save Item"
+        Me.DOCUMENTO_CBBindingNavigatorSaveItem.Text = "Gravar"
         '
         'ToolStripDropDownButton2
         '
         Me.ToolStripDropDownButton2.Name = "ToolStripDropDownButton2"
-        Me.ToolStripDropDownButton2.Text = ""
+        Me.ToolStripDropDownButton2.Text = "Etiquetas"
         '
         'OrçamentoAToolStripMenuItem
         '
@@ -2590,7 +2590,7 @@ Partial Class Documentos
         'ToolStripButton1
         '
         Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = ""
+        Me.ToolStripButton1.Text = "Calcular totais"
         '
         'ToolStripSeparator1
         '
@@ -2599,7 +2599,7 @@ Partial Class Documentos
         'ToolStripDropDownButton1
         '
         Me.ToolStripDropDownButton1.Name = "ToolStripDropDownButton1"
-        Me.ToolStripDropDownButton1.Text = ""
+        Me.ToolStripDropDownButton1.Text = "Imprimir"
         '
         'FacturaToolStripMenuItem
         '
@@ -2654,7 +2654,7 @@ Partial Class Documentos
         'ToolStripButton2
         '
         Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Text = ""
+        Me.ToolStripButton2.Text = "Actualizar"
         '
         'ToolStripSeparator2
         '
@@ -2663,7 +2663,7 @@ Partial Class Documentos
         'ToolStripButton3
         '
         Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Text = ""
+        Me.ToolStripButton3.Text = "Cancelar"
         '
         'DOCUMENTO_CBBindingNavigator
         '
@@ -2793,7 +2793,7 @@ Partial Class Documentos
         'grpViatura
         '
         Me.grpViatura.Name = "grpViatura"
-        Me.grpViatura.Text = "grp Viatura"
+        Me.grpViatura.Text = "Viatura"
         '
         'Hora_CargaMaskedTextBox
         '
@@ -2860,162 +2860,162 @@ Partial Class Documentos
         'DataGridViewTextBoxColumn10
         '
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
-        Me.DataGridViewTextBoxColumn10.HeaderText = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.HeaderText = ""
         '
         'DataGridViewTextBoxColumn11
         '
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
-        Me.DataGridViewTextBoxColumn11.HeaderText = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.HeaderText = ""
         '
         'DataGridViewTextBoxColumn13
         '
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
-        Me.DataGridViewTextBoxColumn13.HeaderText = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.HeaderText = ""
         '
         'DataGridViewTextBoxColumn14
         '
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
-        Me.DataGridViewTextBoxColumn14.HeaderText = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.HeaderText = ""
         '
         'DataGridViewTextBoxColumn15
         '
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
-        Me.DataGridViewTextBoxColumn15.HeaderText = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.HeaderText = ""
         '
         'DataGridViewTextBoxColumn16
         '
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
-        Me.DataGridViewTextBoxColumn16.HeaderText = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.HeaderText = ""
         '
         'DataGridViewTextBoxColumn17
         '
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
-        Me.DataGridViewTextBoxColumn17.HeaderText = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.HeaderText = ""
         '
         'DataGridViewTextBoxColumn18
         '
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
-        Me.DataGridViewTextBoxColumn18.HeaderText = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.HeaderText = ""
         '
         'DataGridViewTextBoxColumn19
         '
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
-        Me.DataGridViewTextBoxColumn19.HeaderText = "DataGridViewTextBoxColumn19"
+        Me.DataGridViewTextBoxColumn19.HeaderText = ""
         '
         'DataGridViewTextBoxColumn20
         '
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
-        Me.DataGridViewTextBoxColumn20.HeaderText = "DataGridViewTextBoxColumn20"
+        Me.DataGridViewTextBoxColumn20.HeaderText = ""
         '
         'DataGridViewTextBoxColumn21
         '
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
-        Me.DataGridViewTextBoxColumn21.HeaderText = "DataGridViewTextBoxColumn21"
+        Me.DataGridViewTextBoxColumn21.HeaderText = ""
         '
         'DataGridViewTextBoxColumn22
         '
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
-        Me.DataGridViewTextBoxColumn22.HeaderText = "DataGridViewTextBoxColumn22"
+        Me.DataGridViewTextBoxColumn22.HeaderText = ""
         '
         'DataGridViewTextBoxColumn23
         '
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
-        Me.DataGridViewTextBoxColumn23.HeaderText = "DataGridViewTextBoxColumn23"
+        Me.DataGridViewTextBoxColumn23.HeaderText = ""
         '
         'DataGridViewTextBoxColumn24
         '
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
-        Me.DataGridViewTextBoxColumn24.HeaderText = "DataGridViewTextBoxColumn24"
+        Me.DataGridViewTextBoxColumn24.HeaderText = ""
         '
         'DataGridViewTextBoxColumn26
         '
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
-        Me.DataGridViewTextBoxColumn26.HeaderText = "DataGridViewTextBoxColumn26"
+        Me.DataGridViewTextBoxColumn26.HeaderText = ""
         '
         'DataGridViewTextBoxColumn27
         '
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
-        Me.DataGridViewTextBoxColumn27.HeaderText = "DataGridViewTextBoxColumn27"
+        Me.DataGridViewTextBoxColumn27.HeaderText = ""
         '
         'DataGridViewTextBoxColumn28
         '
         Me.DataGridViewTextBoxColumn28.Name = "DataGridViewTextBoxColumn28"
-        Me.DataGridViewTextBoxColumn28.HeaderText = "DataGridViewTextBoxColumn28"
+        Me.DataGridViewTextBoxColumn28.HeaderText = ""
         '
         'DataGridViewTextBoxColumn29
         '
         Me.DataGridViewTextBoxColumn29.Name = "DataGridViewTextBoxColumn29"
-        Me.DataGridViewTextBoxColumn29.HeaderText = "DataGridViewTextBoxColumn29"
+        Me.DataGridViewTextBoxColumn29.HeaderText = ""
         '
         'DataGridViewTextBoxColumn30
         '
         Me.DataGridViewTextBoxColumn30.Name = "DataGridViewTextBoxColumn30"
-        Me.DataGridViewTextBoxColumn30.HeaderText = "DataGridViewTextBoxColumn30"
+        Me.DataGridViewTextBoxColumn30.HeaderText = ""
         '
         'DataGridViewTextBoxColumn31
         '
         Me.DataGridViewTextBoxColumn31.Name = "DataGridViewTextBoxColumn31"
-        Me.DataGridViewTextBoxColumn31.HeaderText = "DataGridViewTextBoxColumn31"
+        Me.DataGridViewTextBoxColumn31.HeaderText = ""
         '
         'DataGridViewTextBoxColumn32
         '
         Me.DataGridViewTextBoxColumn32.Name = "DataGridViewTextBoxColumn32"
-        Me.DataGridViewTextBoxColumn32.HeaderText = "DataGridViewTextBoxColumn32"
+        Me.DataGridViewTextBoxColumn32.HeaderText = ""
         '
         'DataGridViewTextBoxColumn33
         '
         Me.DataGridViewTextBoxColumn33.Name = "DataGridViewTextBoxColumn33"
-        Me.DataGridViewTextBoxColumn33.HeaderText = "DataGridViewTextBoxColumn33"
+        Me.DataGridViewTextBoxColumn33.HeaderText = ""
         '
         'DataGridViewTextBoxColumn34
         '
         Me.DataGridViewTextBoxColumn34.Name = "DataGridViewTextBoxColumn34"
-        Me.DataGridViewTextBoxColumn34.HeaderText = "DataGridViewTextBoxColumn34"
+        Me.DataGridViewTextBoxColumn34.HeaderText = ""
         '
         'DataGridViewTextBoxColumn35
         '
         Me.DataGridViewTextBoxColumn35.Name = "DataGridViewTextBoxColumn35"
-        Me.DataGridViewTextBoxColumn35.HeaderText = "DataGridViewTextBoxColumn35"
+        Me.DataGridViewTextBoxColumn35.HeaderText = ""
         '
         'DataGridViewTextBoxColumn36
         '
         Me.DataGridViewTextBoxColumn36.Name = "DataGridViewTextBoxColumn36"
-        Me.DataGridViewTextBoxColumn36.HeaderText = "DataGridViewTextBoxColumn36"
+        Me.DataGridViewTextBoxColumn36.HeaderText = ""
         '
         'DataGridViewTextBoxColumn37
         '
         Me.DataGridViewTextBoxColumn37.Name = "DataGridViewTextBoxColumn37"
-        Me.DataGridViewTextBoxColumn37.HeaderText = "DataGridViewTextBoxColumn37"
+        Me.DataGridViewTextBoxColumn37.HeaderText = ""
         '
         'DataGridViewTextBoxColumn39
         '
         Me.DataGridViewTextBoxColumn39.Name = "DataGridViewTextBoxColumn39"
-        Me.DataGridViewTextBoxColumn39.HeaderText = "DataGridViewTextBoxColumn39"
+        Me.DataGridViewTextBoxColumn39.HeaderText = ""
         '
         'DataGridViewTextBoxColumn40
         '
         Me.DataGridViewTextBoxColumn40.Name = "DataGridViewTextBoxColumn40"
-        Me.DataGridViewTextBoxColumn40.HeaderText = "DataGridViewTextBoxColumn40"
+        Me.DataGridViewTextBoxColumn40.HeaderText = ""
         '
         'DataGridViewTextBoxColumn41
         '
         Me.DataGridViewTextBoxColumn41.Name = "DataGridViewTextBoxColumn41"
-        Me.DataGridViewTextBoxColumn41.HeaderText = "DataGridViewTextBoxColumn41"
+        Me.DataGridViewTextBoxColumn41.HeaderText = ""
         '
         'DataGridViewTextBoxColumn42
         '
         Me.DataGridViewTextBoxColumn42.Name = "DataGridViewTextBoxColumn42"
-        Me.DataGridViewTextBoxColumn42.HeaderText = "DataGridViewTextBoxColumn42"
+        Me.DataGridViewTextBoxColumn42.HeaderText = ""
         '
         'DataGridViewTextBoxColumn43
         '
         Me.DataGridViewTextBoxColumn43.Name = "DataGridViewTextBoxColumn43"
-        Me.DataGridViewTextBoxColumn43.HeaderText = "DataGridViewTextBoxColumn43"
+        Me.DataGridViewTextBoxColumn43.HeaderText = ""
         '
         'DataGridViewTextBoxColumn44
         '
         Me.DataGridViewTextBoxColumn44.Name = "DataGridViewTextBoxColumn44"
-        Me.DataGridViewTextBoxColumn44.HeaderText = "DataGridViewTextBoxColumn44"
+        Me.DataGridViewTextBoxColumn44.HeaderText = ""
         '
         'NotasDeDébitoToolStripMenuItem
         '
@@ -3377,7 +3377,7 @@ Partial Class Documentos
         'ToolStripButton6
         '
         Me.ToolStripButton6.Name = "ToolStripButton6"
-        Me.ToolStripButton6.Text = ""
+        Me.ToolStripButton6.Text = "Etiqueta"
         '
         'ImprimirEtiquetasToolStripMenuItem
         '
@@ -3522,22 +3522,22 @@ Partial Class Documentos
         'btnPerfilDec
         '
         Me.btnPerfilDec.Name = "btnPerfilDec"
-        Me.btnPerfilDec.Text = "btn Perfil Dec"
+        Me.btnPerfilDec.Text = "Perfil decorativo"
         '
         'AGDescricao
         '
         Me.AGDescricao.Name = "AGDescricao"
-        Me.AGDescricao.HeaderText = "AGDescricao"
+        Me.AGDescricao.HeaderText = "Descrição"
         '
         'AGValor
         '
         Me.AGValor.Name = "AGValor"
-        Me.AGValor.HeaderText = "AGValor"
+        Me.AGValor.HeaderText = "Valor"
         '
         'AGMetodo
         '
         Me.AGMetodo.Name = "AGMetodo"
-        Me.AGMetodo.HeaderText = "AGMetodo"
+        Me.AGMetodo.HeaderText = "Método"
         '
         'Label41
         '
@@ -3822,12 +3822,12 @@ Partial Class Documentos
         'chkRecto
         '
         Me.chkRecto.Name = "chkRecto"
-        Me.chkRecto.Text = "chk Recto"
+        Me.chkRecto.Text = "Recto"
         '
         'chkInclinado
         '
         Me.chkInclinado.Name = "chkInclinado"
-        Me.chkInclinado.Text = "chk Inclinado"
+        Me.chkInclinado.Text = "Inclinado"
         '
         'Export_NCCheckBox
         '
@@ -4074,7 +4074,7 @@ Partial Class Documentos
         'btnCalculaLinhas
         '
         Me.btnCalculaLinhas.Name = "btnCalculaLinhas"
-        Me.btnCalculaLinhas.Text = "btn Calcula Linhas"
+        Me.btnCalculaLinhas.Text = "Calcular linhas"
         '
         'MarcaDocumentoEmContenciosoToolStripMenuItem
         '
@@ -4141,7 +4141,7 @@ Partial Class Documentos
         'TabPage3
         '
         Me.TabPage3.Name = "TabPage3"
-        Me.TabPage3.Text = "Tab Page"
+        Me.TabPage3.Text = "Trabalhos"
         Me.TabPage3.UseVisualStyleBackColor = True
         '
         'Label22
@@ -4176,17 +4176,17 @@ Partial Class Documentos
         'btnNovoOrc_B
         '
         Me.btnNovoOrc_B.Name = "btnNovoOrc_B"
-        Me.btnNovoOrc_B.Text = "btn Novo Orc B"
+        Me.btnNovoOrc_B.Text = "Novo"
         '
         'btnApagaOrc_B
         '
         Me.btnApagaOrc_B.Name = "btnApagaOrc_B"
-        Me.btnApagaOrc_B.Text = "btn Apaga Orc B"
+        Me.btnApagaOrc_B.Text = "Apagar"
         '
         'btnGravaOrc_B
         '
         Me.btnGravaOrc_B.Name = "btnGravaOrc_B"
-        Me.btnGravaOrc_B.Text = "btn Grava Orc B"
+        Me.btnGravaOrc_B.Text = "Gravar"
         '
         'Codigo_AutoTextBox4
         '
@@ -4287,7 +4287,7 @@ Partial Class Documentos
         'btnDeleteLinha
         '
         Me.btnDeleteLinha.Name = "btnDeleteLinha"
-        Me.btnDeleteLinha.Text = "btn Delete Linha"
+        Me.btnDeleteLinha.Text = "Apagar linha"
         '
         'ToolStripSeparator3
         '
@@ -4326,12 +4326,12 @@ Partial Class Documentos
         'btnNovo
         '
         Me.btnNovo.Name = "btnNovo"
-        Me.btnNovo.Text = "btn Novo"
+        Me.btnNovo.Text = "Novo"
         '
         'BindingNavigatorAddNewItem2
         '
         Me.BindingNavigatorAddNewItem2.Name = "BindingNavigatorAddNewItem2"
-        Me.BindingNavigatorAddNewItem2.Text = "Binding Navigator Add New Item"
+        Me.BindingNavigatorAddNewItem2.Text = "Novo"
         '
         'ToolStripButton8
         '
@@ -4428,19 +4428,19 @@ Partial Class Documentos
         'ChkUniqueProduct
         '
         Me.ChkUniqueProduct.Name = "ChkUniqueProduct"
-        Me.ChkUniqueProduct.Text = "Chk Unique Product"
+        Me.ChkUniqueProduct.Text = "Produto único"
         '
         'LblUniqueProductCode
         '
         Me.LblUniqueProductCode.Name = "LblUniqueProductCode"
         Me.LblUniqueProductCode.AutoSize = True
-        Me.LblUniqueProductCode.Text = "Lbl Unique Product Code"
+        Me.LblUniqueProductCode.Text = ""
         '
         'LblUniqueProductID
         '
         Me.LblUniqueProductID.Name = "LblUniqueProductID"
         Me.LblUniqueProductID.AutoSize = True
-        Me.LblUniqueProductID.Text = "Lbl Unique Product ID"
+        Me.LblUniqueProductID.Text = ""
         '
         'RastrearLinhaToolStripMenuItem1
         '
@@ -4463,13 +4463,13 @@ Partial Class Documentos
         'TapAddressToInvoiceAddress
         '
         Me.TapAddressToInvoiceAddress.Name = "TapAddressToInvoiceAddress"
-        Me.TapAddressToInvoiceAddress.Text = "Tap Address To Invoice Address"
+        Me.TapAddressToInvoiceAddress.Text = "Morada de facturação"
         Me.TapAddressToInvoiceAddress.UseVisualStyleBackColor = True
         '
         'TapAddressToSendAddress
         '
         Me.TapAddressToSendAddress.Name = "TapAddressToSendAddress"
-        Me.TapAddressToSendAddress.Text = "Tap Address To Send Address"
+        Me.TapAddressToSendAddress.Text = "Morada de envio"
         Me.TapAddressToSendAddress.UseVisualStyleBackColor = True
         '
         'CmbAddressTo_Country
