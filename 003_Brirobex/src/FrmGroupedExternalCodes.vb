@@ -35,6 +35,7 @@ Public Class FrmGroupedExternalCodes
         _formMode = FormModeEnum.Master
 
         InitializeComponent()
+        CaptionedClientSize.Keep(Me)
         ' Pick mode makes the grid editable: see ReadOnlyGridColumns.
         Editable(DgvMain)
     End Sub
