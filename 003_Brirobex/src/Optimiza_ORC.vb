@@ -367,10 +367,10 @@ Public Class Optimiza_ORC
 
                     ' Edge allowance is added to the cut size. ArestaMM 2 with NArestasLarg 2 and
                     ' LargOpti_1 1000 gives Med_X 1004. Val yields 0 for a blank or non-numeric
-                    ' text, so missing edge data adds nothing. The Double result is rounded into
-                    ' the Integer cantox.
-                    cantox = Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("ArestaMM").Value) * Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("NArestasLarg").Value)
-                    cantoy = Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("ArestaMM").Value) * Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("NArestasAlt").Value)
+                    ' text or a NULL (read as blank), so missing edge data adds nothing. The Double
+                    ' result is rounded into the Integer cantox.
+                    cantox = Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("ArestaMM").Value & "") * Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("NArestasLarg").Value & "")
+                    cantoy = Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("ArestaMM").Value & "") * Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("NArestasAlt").Value & "")
 
                     Med_X = (Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("LargOpti_1").Value) + cantox).ToString
                     Med_Y = (Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("AltOpti_1").Value) + cantoy).ToString
@@ -407,8 +407,8 @@ Public Class Optimiza_ORC
 
                     ' The second glass uses its own edge thickness ArestaMM_2 but the same edge
                     ' counts as the first glass.
-                    cantox = Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("ArestaMM_2").Value) * Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("NArestasLarg").Value)
-                    cantoy = Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("ArestaMM_2").Value) * Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("NArestasAlt").Value)
+                    cantox = Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("ArestaMM_2").Value & "") * Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("NArestasLarg").Value & "")
+                    cantoy = Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("ArestaMM_2").Value & "") * Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("NArestasAlt").Value & "")
 
                     Med_X = (Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("LargOpti_2").Value) + cantox).ToString
                     Med_Y = (Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("AltOpti_2").Value) + cantoy).ToString
@@ -443,8 +443,8 @@ Public Class Optimiza_ORC
                     Cod_Linha = DOCUMENTO_LNDataGridView.Rows(W).Cells("Linha").Value.ToString
 
                     ' The third glass uses ArestaMM_3 with the same shared edge counts.
-                    cantox = Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("ArestaMM_3").Value) * Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("NArestasLarg").Value)
-                    cantoy = Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("ArestaMM_3").Value) * Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("NArestasAlt").Value)
+                    cantox = Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("ArestaMM_3").Value & "") * Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("NArestasLarg").Value & "")
+                    cantoy = Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("ArestaMM_3").Value & "") * Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("NArestasAlt").Value & "")
 
                     Med_X = (Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("LargOpti_3").Value) + cantox).ToString
                     Med_Y = (Val(DOCUMENTO_LNDataGridView.Rows(W).Cells("AltOpti_3").Value) + cantoy).ToString

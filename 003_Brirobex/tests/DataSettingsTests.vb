@@ -292,11 +292,12 @@ Public Class DataSettingsTests
         ProgramForms.RunSta(
             Sub()
                 ProgramForms.LoggedIn()
-                ' A quote with two lines of FL4 still to produce; its Optimizar (behind the licence check) opens
-                ' Optimiza_ORC with the quote's code.
+                ' A quote with two lines of FL4 still to produce, without edges (left NULL, as Documentos stores
+                ' a line typed without them); its Optimizar (behind the licence check) opens Optimiza_ORC with
+                ' the quote's code.
                 TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente) VALUES ('ORC 2026/1', 12, 'C1')")
-                TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Quantidade, QuantProduzir, QuantProduzido, LargOpti_1, AltOpti_1, ArestaMM, NArestasLarg, NArestasAlt, Optimizado, Optimizado2, Optimizado3, Tipo_Doc) " &
-                                     "VALUES (1, 1, 'FL4', 2, 2, 0, 1000, 500, 0, 0, 0, 0, 0, 0, 12), (1, 2, 'FL4', 1, 1, 0, 800, 600, 0, 0, 0, 0, 0, 0, 12)")
+                TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Quantidade, QuantProduzir, QuantProduzido, LargOpti_1, AltOpti_1, Optimizado, Optimizado2, Optimizado3, Tipo_Doc) " &
+                                     "VALUES (1, 1, 'FL4', 2, 2, 0, 1000, 500, 0, 0, 0, 12), (1, 2, 'FL4', 1, 1, 0, 800, 600, 0, 0, 0, 12)")
                 Using dialogs As New Dialogs(), form = ProgramForms.Create("Optimiza_ORC", "ORC 2026/1")
                     form.Show()
                     Ui.Pump()
