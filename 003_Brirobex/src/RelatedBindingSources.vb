@@ -25,19 +25,8 @@ Friend Module RelatedBindingSources
                                           Regrid(form, child)
                                       End Sub
         bind()
-        ' A control bound to the lists may refuse a row's value under Mono (a bit in a CheckState, a NULL in a
-        ' NumericUpDown or DateTimePicker) once the list is set; the lists after it are bound all the same.
-        ' Such a refusal also ends the parent's change before it reaches this list: it is bound again when
-        ' the form is shown (after its Load) as well.
-        Dim follow = Sub()
-                         Try
-                             bind()
-                         Catch ex As InvalidCastException
-                         Catch ex As ArgumentException
-                         End Try
-                     End Sub
-        AddHandler parent.ListChanged, Sub() follow()
-        AddHandler form.VisibleChanged, Sub() follow()
+        AddHandler parent.ListChanged, Sub() bind()
+        AddHandler form.VisibleChanged, Sub() bind()
     End Sub
 
     ''' <summary>Binds the grids of owner that show list again, so that their columns are the list's.</summary>

@@ -88,11 +88,6 @@ Public Class RelatedGridTests
                                          "VALUES (" & code & ", 1, 1000, 800, 1000, 800, 0, 0, 0, 0, 0)")
                 Next
                 Using form = ProgramForms.Create("Codigos_Externos_Cliente", "Edit", "C1")
-                    ' Mono pushes a bit into a CheckState binding as it is (a Boolean it cannot cast): the
-                    ' box is given the CheckState the bit stands for, as Windows shows it.
-                    For Each b As Binding In ProgramForms.Control(Of BindingSource)(form, "CODIGOS_EXTERNOS_CLIENTE_CBBindingSource").CurrencyManager.Bindings
-                        If b.PropertyName = "CheckState" Then AddHandler b.Format, Sub(sender, e) e.Value = If(TypeOf e.Value Is Boolean AndAlso CBool(e.Value), CheckState.Checked, CheckState.Unchecked)
-                    Next
                     form.Show()
                     Ui.Pump()
 
