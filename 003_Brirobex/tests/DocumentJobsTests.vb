@@ -339,27 +339,40 @@ Public Class OptimisationJobsTests
         ProgramForms.RunSta(
             Sub()
                 Using form = OptimisedBatch()
-                    ' The stock question is answered Yes, and the file dialog saves under the line's folder.
-                    Using replies As New Replies(Function(text) "Yes",
-                                                 Function(f)
-                                                     Dim button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Save")
-                                                     If button Is Nothing Then Return False
-                                                     button.PerformClick()
-                                                     Return True
-                                                 End Function)
+                    ' Saved, then exported: the stock question is answered Yes, and the file dialog saves under the line's folder.
+                    Using replies As New Replies(Function(text) "Yes", AddressOf SaveDialog)
+                        ProgramForms.Click(form, "ToolStripButton1")
                         ProgramForms.Click(form, "ToolStripButton2")
-                        Assert.DoesNotContain("Erro ao exportar optimização!", replies.Messages)
+                        Assert.Contains("Optimização exportada: " & IO.Path.Combine(_folder, "1.OPT"), replies.Messages)
                     End Using
                 End Using
                 Dim file = IO.File.ReadAllText(IO.Path.Combine(_folder, "1.OPT"))
                 Assert.StartsWith("[OPT_Header]", file)
                 Assert.Equal(1, Text.RegularExpressions.Regex.Matches(file, "\[OPT_Pattern\]").Count)
+
+                ' The cutting view exports the stored file again.
+                IO.File.Delete(IO.Path.Combine(_folder, "1.OPT"))
+                Using view = New Brirobex.fmOptiview("1"), replies As New Replies(Function(text) "OK", AddressOf SaveDialog)
+                    view.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(view, "BtnExportOpt")
+                    Assert.True(replies.Messages.Count = 0, String.Join(" | ", replies.Messages))
+                End Using
+                Assert.Equal(file, IO.File.ReadAllText(IO.Path.Combine(_folder, "1.OPT")))
             End Sub)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         IO.Directory.Delete(_folder, True)
     End Sub
+
+    ''' <summary>Clicks Save in a file dialog.</summary>
+    Private Shared Function SaveDialog(f As Form) As Boolean
+        Dim button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Save")
+        If button Is Nothing Then Return False
+        button.PerformClick()
+        Return True
+    End Function
 
     Private Shared Iterator Function AllControls(parent As Control) As IEnumerable(Of Control)
         For Each c As Control In parent.Controls
