@@ -21,25 +21,12 @@ Public Class DataSettingsTests
         Return rows.ToArray()
     End Function
 
-    ''' <summary>
-    ''' Runs body and puts the test host's user settings files back as they were: the program's saves
-    ''' write them for every later run, and under Mono a save blanks the text settings it did not set.
-    ''' </summary>
-    Private Shared Sub KeepingSettingsFiles(body As Action)
-        Dim folder = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
-        Dim files = Function() IO.Directory.GetFiles(folder, "user.config", IO.SearchOption.AllDirectories).Where(Function(f) f.Contains("Brirobex.Tests")).ToArray()
-        Dim before = files().ToDictionary(Function(f) f, Function(f) IO.File.ReadAllBytes(f))
+    ''' <summary>Runs body, then deletes the test host's user settings files, which the program's saves write for every later run.</summary>
+    Private Shared Sub DeletingSettingsFiles(body As Action)
         Try
             body()
         Finally
-            For Each f In files()
-                If before.ContainsKey(f) Then
-                    IO.File.WriteAllBytes(f, before(f))
-                Else
-                    IO.File.Delete(f)
-                    If Not IO.Directory.EnumerateFileSystemEntries(IO.Path.GetDirectoryName(f)).Any() Then IO.Directory.Delete(IO.Path.GetDirectoryName(f))
-                End If
-            Next
+            SettingsSaveTests.DeleteSettingsFiles()
         End Try
     End Sub
 
@@ -183,7 +170,7 @@ Public Class DataSettingsTests
                 ' The connection Login chose, as it shows it on the main form.
                 ProgramForms.Control(Of Object)(ProgramForms.Principal(), "stsBDados").Text = "Brirobex - Servidor"
                 TestDatabase.Execute("UPDATE CONFIGURACOES SET SMTP = 'mail.antigo.pt'")
-                KeepingSettingsFiles(
+                DeletingSettingsFiles(
                     Sub()
                         Using dialogs As New Dialogs(), form As New Brirobex.Configuracoes()
                             form.Show()
