@@ -6,6 +6,7 @@ Imports System.Xml
 ' export of a month (FrmSaft10401, opened by the main form with the connection string) and the
 ' stock file (ComunicaStocks). Neither sits behind a licence or module check.
 Public Class TaxFilesTests
+    Implements IDisposable
 
     Private ReadOnly _folder As String = Path.Combine(Path.GetTempPath(), "TaxFilesTests" & Guid.NewGuid().ToString("N"))
 
@@ -14,12 +15,20 @@ Public Class TaxFilesTests
         Directory.CreateDirectory(_folder)
     End Sub
 
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(_folder, True)
+    End Sub
+
     ''' <summary>
     ''' Answers the save dialog that action opens as the user would: types the file's full name and
-    ''' presses Save (the dialog is Mono's own form here, reached through its fields).
+    ''' presses Save (the dialog is Mono's own form here, reached through its fields). It opens in
+    ''' the file's folder: Mono's dialog opens in the last folder used in any run (~/.mono/mwf_config),
+    ''' or in the desktop folder once that one is gone, and refuses every name while the folder it
+    ''' shows does not exist.
     ''' </summary>
     Private Shared Sub SavingAs(dialog As SaveFileDialog, fileName As String, action As Action)
         Const members As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+        dialog.InitialDirectory = Path.GetDirectoryName(fileName)
         Using timer As New Timer With {.Interval = 100}
             AddHandler timer.Tick,
                 Sub()
