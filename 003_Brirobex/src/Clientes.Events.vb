@@ -10,6 +10,7 @@ Partial Public Class Clientes
 
     Private Sub Clientes_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         BoundControls.Track(Me)
+        ToolStripTextBoxes.Widen(Me)
         Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "INICIO")
         _modelContext = New ModelContext(My.Settings.BrirobexConnectionString)
         _modelContext.Open()

@@ -112,7 +112,7 @@ Partial Class Controlo_Linhas
         Me.AdvTree1.NodesConnector = Me.NodeConnector1
         Me.AdvTree1.NodeStyle = Me.ElementStyle1
         Me.AdvTree1.PathSeparator = ";"
-        Me.AdvTree1.Size = New System.Drawing.Size(1151, 390)
+        Me.AdvTree1.Size = New System.Drawing.Size(1056, 390)
         Me.AdvTree1.Styles.Add(Me.ElementStyle1)
         Me.AdvTree1.TabIndex = 5
         Me.AdvTree1.Text = "AdvTree1"
@@ -205,9 +205,9 @@ Partial Class Controlo_Linhas
         Me.GroupBox1.Controls.Add(Me.RadioButton1)
         Me.GroupBox1.Controls.Add(Me.RadioButton3)
         Me.GroupBox1.Controls.Add(Me.RadioButton2)
-        Me.GroupBox1.Location = New System.Drawing.Point(504, 5)
+        Me.GroupBox1.Location = New System.Drawing.Point(470, 5)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(596, 42)
+        Me.GroupBox1.Size = New System.Drawing.Size(586, 42)
         Me.GroupBox1.TabIndex = 10
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Origem"
@@ -216,7 +216,7 @@ Partial Class Controlo_Linhas
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1155, 445)
+        Me.ClientSize = New System.Drawing.Size(1060, 445)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.AdvTree1)
         Me.Controls.Add(Me.Button1)

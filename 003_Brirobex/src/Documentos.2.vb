@@ -66,6 +66,7 @@ Partial Public Class Documentos
         If System.Threading.Thread.CurrentThread.GetApartmentState() <> System.Threading.ApartmentState.STA Then System.Threading.Thread.CurrentThread.SetApartmentState(System.Threading.ApartmentState.STA)
         InitializeComponent()
         BoundControls.Track(Me)
+        ToolStripTextBoxes.Widen(Me)
         ' Until another filter replaces this one, the bound list shows only rows whose Codigo_Auto
         ' is 0.
         DOCUMENTO_CBBindingSource.Filter = "Codigo_Auto = 0"

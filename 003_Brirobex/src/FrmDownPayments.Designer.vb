@@ -153,7 +153,7 @@ Partial Class FrmDownPayments
         Me.TrvDownPayments.Font = New System.Drawing.Font("Consolas", 8.25!)
         Me.TrvDownPayments.Location = New System.Drawing.Point(40, 25)
         Me.TrvDownPayments.Name = "TrvDownPayments"
-        Me.TrvDownPayments.Size = New System.Drawing.Size(1277, 506)
+        Me.TrvDownPayments.Size = New System.Drawing.Size(1008, 506)
         Me.TrvDownPayments.TabIndex = 18
         '
         'CtxDownPaymentProcess
@@ -178,7 +178,7 @@ Partial Class FrmDownPayments
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1329, 561)
+        Me.ClientSize = New System.Drawing.Size(1060, 561)
         Me.Controls.Add(Me.MnuDownPayments)
         Me.Controls.Add(Me.StaDownPayments)
         Me.Controls.Add(Me.TstDownPayments)

@@ -146,7 +146,7 @@ Partial Class FrmSerials
         Me.TrvSerials.Font = New System.Drawing.Font("Consolas", 8.25!)
         Me.TrvSerials.Location = New System.Drawing.Point(40, 25)
         Me.TrvSerials.Name = "TrvSerials"
-        Me.TrvSerials.Size = New System.Drawing.Size(1277, 506)
+        Me.TrvSerials.Size = New System.Drawing.Size(1008, 506)
         Me.TrvSerials.TabIndex = 26
         '
         'CtxDownPaymentProcess
@@ -171,7 +171,7 @@ Partial Class FrmSerials
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1329, 561)
+        Me.ClientSize = New System.Drawing.Size(1060, 561)
         Me.Controls.Add(Me.TstSerials)
         Me.Controls.Add(Me.StaSerials)
         Me.Controls.Add(Me.MnuSerials)

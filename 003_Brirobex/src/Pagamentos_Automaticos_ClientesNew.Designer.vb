@@ -813,6 +813,7 @@ Partial Class Pagamentos_Automaticos_ClientesNew
         Me.MnuClientes.ResumeLayout(False)
         Me.MnuClientes.PerformLayout()
         Me.GrpDocumentos.ResumeLayout(False)
+        Me.GrpDocumentos.PerformLayout()
         CType(Me.DgvClienteDocumentos, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DgvPagamentos, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MnuPagamentosContext.ResumeLayout(False)

@@ -47,6 +47,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
     Public Sub New()
         InitializeComponent()
         TransparentToolStrips.Fill(Me)
+        ToolStripTextBoxes.Widen(Me)
     End Sub
 
 #End Region

@@ -807,6 +807,7 @@ Partial Class Pagamentos_Automaticos_FornecedoresNew
         Me.MnuFornecedores.ResumeLayout(False)
         Me.MnuFornecedores.PerformLayout()
         Me.GrpDocumentos.ResumeLayout(False)
+        Me.GrpDocumentos.PerformLayout()
         CType(Me.DgvFornecedorDocumentos, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DgvPagamentos, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MnuPagamentosContext.ResumeLayout(False)

@@ -151,6 +151,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
     Public Sub New()
         InitializeComponent()
         TransparentToolStrips.Fill(Me)
+        ToolStripTextBoxes.Widen(Me)
     End Sub
 
     'Formulário substituiu o Dispose para limpar a lista de componentes.

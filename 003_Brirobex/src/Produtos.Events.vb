@@ -11,6 +11,7 @@ Partial Public Class Produtos
     Private _campoPesquisa As String = "Descricao"
 
     Private Sub Produtos_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
         Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "INICIO")
         _modelContext = New Model.ModelContext(My.Settings.BrirobexConnectionString)
         _modelContext.Open()

@@ -7,6 +7,7 @@ Partial Class Tabelas_Precos
         Follow(Me, TBPRECOS_CBBindingSource, NEW_TRANSFORM_CBBindingSource, "TBPRECOS_CB_NEW_TRANSFORM_CB")
         Follow(Me, NEW_TRANSFORM_CBBindingSource, NEW_TRANSFORM_LNBindingSource, "NEW_TRANSFORM_CB_NEW_TRANSFORM_LN")
         BoundControls.Track(Me)
+        ToolStripTextBoxes.Widen(Me)
     End Sub
 
 End Class

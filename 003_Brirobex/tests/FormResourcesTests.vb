@@ -106,9 +106,10 @@ Public Class FormResourcesTests
             closer.Start()
             Dim constructor = type.GetConstructors(Members).OrderBy(Function(c) c.GetParameters().Length).Last()
             Dim form = CType(constructor.Invoke(constructor.GetParameters().Select(Function(p) Argument(p, connectionString)).ToArray()), Form)
+            Dim maximized = form.WindowState = FormWindowState.Maximized
             form.Show()
             Ui.Pump()
-            FormLayoutTests.ReportOutside(form)
+            FormLayoutTests.ReportOutside(form, maximized)
             form.Close()
         End Using
     End Sub
