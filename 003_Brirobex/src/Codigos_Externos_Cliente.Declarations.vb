@@ -36,6 +36,7 @@ Partial Public Class Codigos_Externos_Cliente
     ''' Loads the customer's external codes (header and composition) and marks which have a DXF drawing.
     ''' </summary>
     Private Sub Codigos_Externos_Cliente_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+        ToolStripTextBoxes.Widen(Me)
         BoundControls.Track(Me)
         _modelContext = New ModelContext(My.Settings.BrirobexConnectionString)
         Me.CODIGOS_EXTERNOS_CLIENTE_CBTableAdapter.Fill(Me.BrirobexDataset.CODIGOS_EXTERNOS_CLIENTE_CB)

@@ -10,6 +10,7 @@ Public Class ContaCorrente_Clientes
 
     End Sub
     Private Sub ContaCorrente_Clientes_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ToolStripTextBoxes.Widen(Me)
         BoundControls.Track(Me)
         Principal.Refresh()
         SimbMoeda = Get_Simbolo_Moeda()

@@ -10,6 +10,7 @@ Public Class ContaCorrente_Fornecedores
 
 
     Private Sub ContaCorrente_Fornecedores_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
         BoundControls.Track(Me)
         Principal.Refresh()
         ' The currency symbol is read once, when the form loads, and is used to format the totals.

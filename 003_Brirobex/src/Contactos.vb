@@ -90,6 +90,7 @@ Public Class Contactos
     End Sub
 
     Private Sub Contactos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
         Me.WindowState = FormWindowState.Normal
         Principal.Refresh()
 

@@ -14,6 +14,7 @@ Partial Public Class Controlo_Deb_Clientes
     End Sub
 
     Private Sub Controlo_Deb_ClientesNEW_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
 
         Principal.Refresh()
         ' Setting the index fires GbConsulta_SelectedIndexChanged right away, so that handler runs

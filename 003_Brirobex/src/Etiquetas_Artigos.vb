@@ -9,6 +9,7 @@ Public Class Etiquetas_Artigos
     End Sub
 
     Private Sub Etiquetas_Artigos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        ToolStripTextBoxes.Widen(Me)
         Me.WindowState = FormWindowState.Normal
         Principal.Refresh()
 

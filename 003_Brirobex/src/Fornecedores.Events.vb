@@ -8,6 +8,7 @@ Partial Public Class Fornecedores
     Private _campoPesquisa As String = "Nome"
 
     Private Sub Fornecedores_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
         BoundControls.Track(Me)
         Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "INICIO")
         _modelContext = New Model.ModelContext(My.Settings.BrirobexConnectionString)

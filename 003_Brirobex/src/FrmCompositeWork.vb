@@ -43,6 +43,7 @@ Public Class FrmCompositeWork
 
     '### METHODS ############################################
     Private Sub FrmCompositeWork_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
 
         ' ## OPEN DATABASE ##
         _modelContext = New Model.ModelContext(My.Settings.BrirobexConnectionString)

@@ -30,6 +30,7 @@ Public Class FrmDownPayments
     ' -------------------------------------------------------------------------------------------------------------------------------------------------
 
     Private Sub FrmDownPayments_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
         ' The context is created here, opened in Shown and closed in FormClosed.
         _modelContext = New ModelContext(My.Settings.BrirobexConnectionString)
 

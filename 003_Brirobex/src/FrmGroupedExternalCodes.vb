@@ -44,6 +44,7 @@ Public Class FrmGroupedExternalCodes
     ''' The context is only created here. It is opened in Shown and closed in FormClosed.
     ''' </summary>
     Private Sub FrmGroupedExternalCodes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
         _modelContext = New ModelContext(My.Settings.BrirobexConnectionString)
     End Sub
 

@@ -26,6 +26,7 @@ Public Class FrmReturnPayments
     ''' from node properties.
     ''' </summary>
     Private Sub FrmReturnPayments_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
         'Criar contexto
         _modelContext = New ModelContext(My.Settings.BrirobexConnectionString)
 

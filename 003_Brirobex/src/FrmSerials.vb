@@ -25,6 +25,7 @@ Public Class FrmSerials
 
     ' Load do Form - Executa  código de inicialização.
     Private Sub FrmSerials_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
 
         ' Instanciar DbContext
         _modelContext = New Model.ModelContext(My.Settings.BrirobexConnectionString)

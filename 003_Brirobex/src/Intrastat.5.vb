@@ -21,6 +21,7 @@ Partial Public Class Intrastat
 
 
     Private Sub Resumo_Vendas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
 
         Me.WindowState = FormWindowState.Normal
         Principal.Refresh()

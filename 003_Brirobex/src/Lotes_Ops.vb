@@ -31,6 +31,7 @@ Public Class Lotes_Ops
     End Sub
 
     Private Sub Lotes_Ops_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
 
         Me.WindowState = FormWindowState.Normal
         Principal.Refresh()

@@ -8,6 +8,7 @@ Partial Class Optimizacao
     ''' (Principal.CodLoteOptz).
     ''' </summary>
     Private Sub Optimizacao_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ToolStripTextBoxes.Widen(Me)
         Principal.Refresh()
         _modelContext = New Model.ModelContext(My.Settings.BrirobexConnectionString)
         If Not _modelContext.Open() Then

@@ -26,6 +26,7 @@ Public Class PickCliente
     ''' txtPesqCliente_TextChanged runs the same query, so the two must stay in step.
     ''' </summary>
     Private Sub PickCliente_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ToolStripTextBoxes.Widen(Me)
         txtPesqCliente.Clear()
         txtPesqCliente.Focus()
 

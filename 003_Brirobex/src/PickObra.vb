@@ -9,6 +9,7 @@ Imports System.Data.SqlClient
 Public Class PickObra
 
     Private Sub PickObra_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
 
         ToolStripTextBox3.Clear()
         ToolStripTextBox3.Focus()

@@ -7,6 +7,7 @@ Imports System.Data.SqlClient
 Public Class PickProduto
 
     Private Sub PickProduto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
         txtPesqProduto.Clear()
         txtPesqProduto.Focus()
 

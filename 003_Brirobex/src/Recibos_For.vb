@@ -136,6 +136,7 @@ Public Class Recibos_For
     ''' unfiltered; the relation shows only those of the current header.
     ''' </summary>
     Private Sub Recibos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
         MyBase.WindowState = FormWindowState.Normal
         Principal.Refresh()
         Preenche_cbo_Anos_Meses()

@@ -6,6 +6,7 @@ Public Class TabelaFormas_TipoMolde
     End Sub
 
     Private Sub TabelaFormas_TipoMolde_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
         Principal.Refresh()
         ' This must run before the loop, because the buttons are built from the grid rows it
         ' fills. With user-added rows turned off, RowCount has no blank new row to skip.

@@ -1,8 +1,7 @@
 ' Mono's tool strips lay a text box out at the width its TextBox prefers, which Mono gives as 0 whatever
 ' the box's Size, so a search box in a tool strip takes no room: it can be neither seen nor clicked.
 ' .NET lays it out at its Size (100 wide unless the Designer gives another). The forms with such a
-' box (Clientes, Produtos, Documentos, Tabelas_Precos, Pagamentos_Automaticos_ClientesNew and ..FornecedoresNew)
-' call Widen before they show (after InitializeComponent, or in Load); under .NET nothing changes.
+' box call Widen before they show (in Load); under .NET nothing changes.
 Friend Module ToolStripTextBoxes
 
     ''' <summary>Gives each text box of the form's tool strips the width .NET lays it out at.</summary>

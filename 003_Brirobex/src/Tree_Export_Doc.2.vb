@@ -8,6 +8,7 @@ Partial Public Class Tree_Export_Doc
 #Region "Events"
 
     Private Sub Tree_Export_Doc_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
 
         ' Both flags start False so that assigning the search text below does not run a query
         ' before Shown has opened the database context.

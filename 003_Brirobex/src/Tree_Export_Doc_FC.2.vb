@@ -19,6 +19,7 @@ Partial Public Class Tree_Export_Doc_FC
     End Sub
 
     Private Sub Tree_Export_Doc_FC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
         Principal.Refresh()
 
         Me.Button2.Text = "&Cancelar"

@@ -619,6 +619,7 @@ Public Partial Class FrmSimpleMasterDetail
 #Region "Form event handlers"
 
     Private Sub FrmSimpleMasterDetail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ToolStripTextBoxes.Widen(Me)
         ' Setting the index raises SelectedIndexChanged while _isFormLoaded is still False, so the
         ' first query waits for Shown. Index 2 needs at least three items in CmbRows.
         Me.CmbRows.SelectedIndex = 2
