@@ -513,11 +513,11 @@ Partial Public Class Documentos
         Call Actualiza_Preco_Especial(Cod_ClienteTextBox.Text, cdp, Preco_M2TextBox.Text)
         Call Actualiza_Linhas()
         Calcula_Totais_Documento(Codigo_AutoTextBox.Text, Cod_ClienteTextBox.Text)
-        ' Matches cell 11 against the work code read before the save. The last matching node is
-        ' selected.
+        ' Matches cell 11 against the line just saved (a new line's id, an edited line's work code).
+        ' The last matching node is selected.
         For Each node As DevComponents.AdvTree.Node In AdvTree1.Nodes
 
-            If node.Cells.Item(11).Text = strCodigoWork Then
+            If node.Cells.Item(11).Text = strLastLine Then
                 AdvTree1.SelectedNode = node
             End If
         Next

@@ -196,12 +196,25 @@ Partial Public Class Documentos
         Apenas_Numero(e)
     End Sub
 
+    ''' <summary>
+    ''' While a line being edited is not offset, its panes are cut at the height typed (the second
+    ''' and third only where the line has them, else 0), as a line added from an external code.
+    ''' </summary>
     Private Sub AlturaTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlturaTextBox.TextChanged
         Principal.Vidro_Altura = AlturaTextBox.Text
+        If Not EditReg OrElse DecaladoCheckBox.Checked Then Exit Sub
+        AltOpti_1TextBox.Text = AlturaTextBox.Text
+        AltOpti_2TextBox.Text = If(TpProdTextBox.Text = "VD" OrElse TpProdTextBox.Text = "VT", AlturaTextBox.Text, "0")
+        AltOpti_3TextBox.Text = If(TpProdTextBox.Text = "VT", AlturaTextBox.Text, "0")
     End Sub
 
+    ''' <summary>The panes of a line not offset follow the width typed, as they follow the height.</summary>
     Private Sub LarguraTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LarguraTextBox.TextChanged
         Principal.Vidro_Largura = LarguraTextBox.Text
+        If Not EditReg OrElse DecaladoCheckBox.Checked Then Exit Sub
+        LargOpti_1TextBox.Text = LarguraTextBox.Text
+        LargOpti_2TextBox.Text = If(TpProdTextBox.Text = "VD" OrElse TpProdTextBox.Text = "VT", LarguraTextBox.Text, "0")
+        LargOpti_3TextBox.Text = If(TpProdTextBox.Text = "VT", LarguraTextBox.Text, "0")
     End Sub
 
     ''' <summary>

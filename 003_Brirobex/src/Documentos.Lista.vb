@@ -119,6 +119,11 @@ Partial Public Class Documentos
 
         DOCUMENTO_LNBindingSource.Filter = Nothing
         DOCUMENTO_LNBindingSource.AddNew()
+        ' A new line is not optimised yet, as one added from a customer's external code
+        ' (DocumentosController.AdicionarCodigoExternoCliente).
+        DOCUMENTO_LNBindingSource.Current("Optimizado") = False
+        DOCUMENTO_LNBindingSource.Current("Optimizado2") = False
+        DOCUMENTO_LNBindingSource.Current("Optimizado3") = False
         NovoPedido = True
         EditReg = True
         TProd = Tipo

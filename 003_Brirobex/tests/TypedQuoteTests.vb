@@ -1,0 +1,110 @@
+' A quote typed in Documentos as the user types it, then optimised (Optimiza_ORC, which the
+' optimise item opens with the document's code behind its licence check).
+Public Class TypedQuoteTests
+
+    Public Sub New()
+        TestDatabase.Create()
+    End Sub
+
+    ''' <summary>
+    ''' Documentos for quotes as MonoTypingTests opens it (customer C1, glass FL4 at 20.00 per m²),
+    ''' with a second glass FL6 and spacer CX12, New and the customer typed, on the lines tab.
+    ''' </summary>
+    Private Shared Function StartQuote() As Form
+        ProgramForms.LoggedIn()
+        ProgramForms.Principal().TipoDocumento = "12"
+        ProgramForms.Control(Of Object)(ProgramForms.Principal(), "LblDeviceID").Text = "PC1"
+        TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tipo_Cliente, Activo, Pais, Tb_Precos) VALUES ('C1', 'Cliente Um', 1, 1, 'Portugal', 1); " &
+                             "INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Med_X, Med_Y, Existencias, Move_Stock, Tipo_Prod_1) VALUES ('FL4', 'Float 4mm', 1, 3210, 2250, 10, 0, 1); " &
+                             "INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Med_X, Med_Y, Existencias, Move_Stock, Tipo_Prod_1) VALUES ('FL6', 'Float 6mm', 1, 3210, 2250, 10, 0, 1); " &
+                             "INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Existencias, Move_Stock) VALUES ('CX12', 'Caixa 12mm', 1, 10, 0); " &
+                             "INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Peso', 'kg'); INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Unidade', 'un'); " &
+                             "INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Área', 'm2'); " &
+                             "INSERT INTO TBPRECOS_CB (Descricao) VALUES ('Geral'); INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco, MdCalculo) VALUES (1, 'FL4', 20, 3)")
+        Dim form = ProgramForms.Create("Documentos")
+        form.Show()
+        Ui.Pump()
+        ProgramForms.Invoke(form, "Novo_Documento")
+        Type(form, "Cod_ClienteTextBox", "C1")
+        ProgramForms.Control(Of TabControl)(form, "TabControl1").SelectedIndex = 1
+        Ui.Pump()
+        Return form
+    End Function
+
+    Private Shared Sub Type(form As Form, name As String, text As String)
+        Dim box = ProgramForms.Control(Of Control)(form, name)
+        box.Focus()
+        box.Text = text
+    End Sub
+
+    ''' <summary>
+    ''' A new line of the type (behind Nova_Linha's licence check): its glasses and spacer, area
+    ''' calculation, quantity 1, the sizes, the edges (mm and how many along each side); offset
+    ''' panes typed after ticking Decalado; then Save.
+    ''' </summary>
+    Private Shared Sub TypeLine(form As Form, tipo As String, codes As String(), largura As String, altura As String, aresta As Integer, arestas As Integer, Optional panes As String() = Nothing)
+        ProgramForms.Invoke(form, "Abre_Linha", tipo)
+        For i = 0 To codes.Length - 1
+            ProgramForms.Control(Of ComboBox)(form, {"Vd1", "Cx1", "Vd2"}(i)).SelectedValue = codes(i)
+        Next
+        ProgramForms.Control(Of ComboBox)(form, "MdCalcComboBox").SelectedValue = 3
+        Type(form, "LarguraTextBox", largura)
+        Type(form, "AlturaTextBox", altura)
+        For Each edge In {"ArestaMMNumericUpDown", "ArestaMM_2NumericUpDown", "NArestasLargNumericUpDown", "NArestasAltNumericUpDown"}
+            ProgramForms.Control(Of NumericUpDown)(form, edge).Value = If(edge.StartsWith("N"), arestas, aresta)
+        Next
+        If panes IsNot Nothing Then
+            ProgramForms.Invoke(ProgramForms.Control(Of CheckBox)(form, "DecaladoCheckBox"), "OnClick", EventArgs.Empty)
+            For i = 0 To panes.Length - 1
+                Type(form, {"LargOpti_1TextBox", "AltOpti_1TextBox", "LargOpti_2TextBox", "AltOpti_2TextBox"}(i), panes(i))
+            Next
+        End If
+        ProgramForms.Invoke(form, "Grava_Linha")
+        Assert.Equal(largura, ProgramForms.Control(Of TextBox)(form, "LarguraTextBox").Text)
+    End Sub
+
+    ''' <summary>
+    ''' A single glass of 1000 x 500 and a double glass of 800 x 600 typed, then an offset double
+    ''' glass whose second pane is typed 690 x 390: optimising the quote makes a batch per glass
+    ''' whose lines measure the sizes typed plus their edges. After each Save the line boxes
+    ''' show the line just saved, also when the first line was looked at in the list before.
+    ''' </summary>
+    <Fact>
+    Public Sub ATypedQuoteIsOptimisedWithItsTypedSizes()
+        ProgramForms.RunSta(
+            Sub()
+                Using dialogs As New Dialogs(), form = StartQuote()
+                    TypeLine(form, "VS", {"FL4"}, "1000", "500", 2, 2)
+                    TypeLine(form, "VD", {"FL4", "CX12", "FL6"}, "800", "600", 3, 1)
+                    Dim lines = ProgramForms.Control(Of DevComponents.AdvTree.AdvTree)(form, "AdvTree1")
+                    lines.SelectedNode = lines.Nodes(0)
+                    TypeLine(form, "VD", {"FL4", "CX12", "FL6"}, "700", "400", 4, 1, {"700", "400", "690", "390"})
+
+                    Using optimiser = ProgramForms.Create("Optimiza_ORC", ProgramForms.Control(Of TextBox)(form, "CodigoTextBox2").Text)
+                        optimiser.Show()
+                        Ui.Pump()
+                    End Using
+
+                    Assert.Empty(dialogs.Messages)
+                    Assert.Equal({"FL4 1 1004 504", "FL4 2 803 603", "FL4 3 704 404", "FL6 2 803 603", "FL6 3 694 394"}, Batches())
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>Each batch line as glass, line, width and height, for the glasses of the quote.</summary>
+    Private Shared Function Batches() As String()
+        Dim lines As New List(Of String)
+        Using conn As New Data.SqlClient.SqlConnection(TestDatabase.ConnectionString),
+              cmd As New Data.SqlClient.SqlCommand("SELECT cb.Cod_Produto, ln.Cod_Linha, ln.Med_X, ln.Med_Y FROM LOTES_TEMP_LN ln JOIN LOTES_TEMP_CB cb ON cb.Cod_Lote = ln.Cod_Lote " &
+                                                   "WHERE cb.Cod_Produto IN ('FL4', 'FL6') ORDER BY cb.Cod_Produto, ln.Cod_Linha", conn)
+            conn.Open()
+            Using reader = cmd.ExecuteReader()
+                While reader.Read()
+                    lines.Add(reader(0) & " " & reader(1) & " " & CInt(reader(2)) & " " & CInt(reader(3)))
+                End While
+            End Using
+        End Using
+        Return lines.ToArray()
+    End Function
+
+End Class
