@@ -504,7 +504,7 @@ Public Class Lotes_Ops
                         End If
 
                         If iCnt > 0 AndAlso Not StockDocs(Cod_Linha).Contains(3) Then
-                            Sqlcmnd = "UPDATE Documento_Ln SET Optimizado3 = 0, QuantProduzir_3 = ISNULL(QuantProduzir_3, 0) + " & Quantidade & ", QuantProduzido_2 = ISNULL(QuantProduzido_2, 0) - " & Quantidade & " WHERE Codigo = (SELECT TOP 1 Codigo_Auto FROM Documento_Cb WHERE Codigo = @P0) AND Linha = " & Cod_Linha & " AND Cod_Prod_Trp = @P1"
+                            Sqlcmnd = "UPDATE Documento_Ln SET Optimizado3 = 0, QuantProduzir_3 = ISNULL(QuantProduzir_3, 0) + " & Quantidade & ", QuantProduzido_3 = ISNULL(QuantProduzido_3, 0) - " & Quantidade & " WHERE Codigo = (SELECT TOP 1 Codigo_Auto FROM Documento_Cb WHERE Codigo = @P0) AND Linha = " & Cod_Linha & " AND Cod_Prod_Trp = @P1"
 
                             ret_number = _modelContext.ExecuteNonQuery(Sqlcmnd, Parametros_Texto(Cod_Op, Cod_Produto), ret_boolean)
                             If Not ret_boolean Then

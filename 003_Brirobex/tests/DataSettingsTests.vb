@@ -163,6 +163,29 @@ Public Class DataSettingsTests
     End Sub
 
     <Fact>
+    Public Sub DeletingABatchOfTheThirdGlassGivesItsQuantityBackToThatGlassOnly()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                ' A triple-glass line FL4 + FL6 + FL8, two of each produced; the FL8 pieces are in a batch.
+                TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente) VALUES ('OP A/25', 12, 'C1'); " &
+                                     "INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Cod_Prod_Dp, Cod_Prod_Trp, Quantidade, QuantProduzir, QuantProduzido, QuantProduzir_2, QuantProduzido_2, QuantProduzir_3, QuantProduzido_3, Tipo_Doc) " &
+                                     "VALUES (1, 1, 'FL4', 'FL6', 'FL8', 2, 0, 2, 0, 2, 0, 2, 12); " &
+                                     "INSERT INTO LOTES_CB (Data, Optz, Cod_Produto) VALUES ('2026-01-05', 0, 'FL8'); " &
+                                     "INSERT INTO LOTES_LN (Cod_Lote, Cod_OP, Cod_Linha, Med_X, Med_Y, Quantidade, Quant_Seguranca, CodForma) VALUES (1, 'OP A/25', '1', 1000, 800, 2, 0, '0')")
+                Using dialogs As New Dialogs(replies:={"Yes"}), form As New Brirobex.Lotes_Ops()
+                    form.Show()
+                    Ui.Pump()
+                    ClickRow(ProgramForms.Control(Of DataGridView)(form, "LOTES_CBDataGridView"), "Cod_Lote", "1")
+                    ProgramForms.Click(form, "ToolStripButton3")
+
+                    Assert.Empty(Column("SELECT Cod_Lote FROM LOTES_CB"))
+                    Assert.Equal({"0:2:0:2:2:0"}, Column("SELECT CAST(QuantProduzir AS varchar(9)) + ':' + CAST(QuantProduzido AS varchar(9)) + ':' + CAST(QuantProduzir_2 AS varchar(9)) + ':' + CAST(QuantProduzido_2 AS varchar(9)) + ':' + CAST(QuantProduzir_3 AS varchar(9)) + ':' + CAST(QuantProduzido_3 AS varchar(9)) FROM DOCUMENTO_LN"))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ConfiguracoesOpensWithTheStoredSettingsAndSavesAChangedSmtpServer()
         ProgramForms.RunSta(
             Sub()
