@@ -87,4 +87,26 @@ Public Class ViewLayoutTests
                 Next
             End Sub)
     End Sub
+
+    ''' <summary>
+    ''' The About window shows each of its texts, none over another, the description (licence lines and
+    ''' validity) several lines high, and OK below them all.
+    ''' </summary>
+    <Fact>
+    Public Sub TheAboutBoxShowsEachTextAndOkBelowThem()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Using dialogs As New Dialogs(), about As New Brirobex.AboutBox1()
+                    about.Show()
+                    Ui.Pump()
+                    Dim description = ProgramForms.Control(Of TextBox)(about, "TextBoxDescription")
+                    Dim ok = ProgramForms.Control(Of Button)(about, "OKButton")
+
+                    Assert.Equal(New String() {}, Overlapping(about).ToArray())
+                    Assert.True(description.Height > 4 * description.Font.Height, "The description is not several lines high")
+                    Assert.True(about.Controls.Cast(Of Control)().All(Function(c) c Is ok OrElse c.Bottom <= ok.Top), "OK is not below the texts")
+                End Using
+            End Sub)
+    End Sub
 End Class
