@@ -16,7 +16,13 @@ public sealed class TriggerContext
 
 public sealed partial class Engine : IDisposable
 {
-    readonly SqliteConnection _db;
+    // SQLite lets one connection write at a time, while SQL Server lets another connection write
+    // the rows an open transaction has not locked: while a connection's transaction is open, the
+    // other connections to its database run their requests on its SQLite connection.
+    static readonly Dictionary<string, Engine> InTranByFile = new();
+    readonly SqliteConnection _own;
+    SqliteConnection _db;
+    readonly string _file;
     readonly string _dataDir;
     public string Catalog { get; }
     Dictionary<string, Var> _vars = new(StringComparer.OrdinalIgnoreCase);
@@ -38,8 +44,8 @@ public sealed partial class Engine : IDisposable
     {
         _dataDir = dataDir;
         Catalog = catalog;
-        string file = Path.Combine(dataDir, string.Concat(catalog.Split(Path.GetInvalidFileNameChars())) + ".db");
-        _db = new SqliteConnection(new SqliteConnectionStringBuilder { DataSource = file, Pooling = false }.ToString());
+        _file = Path.Combine(dataDir, string.Concat(catalog.Split(Path.GetInvalidFileNameChars())) + ".db");
+        _db = _own = new SqliteConnection(new SqliteConnectionStringBuilder { DataSource = _file, Pooling = false }.ToString());
         _db.Open();
         // double-quoted text is an identifier only, as with QUOTED_IDENTIFIER ON
         SQLitePCL.raw.sqlite3_db_config(_db.Handle, 1013, 0, out int _);
@@ -65,14 +71,37 @@ public sealed partial class Engine : IDisposable
 
     public void Dispose()
     {
-        try { if (InTran) Run("ROLLBACK"); } catch { }
-        _db.Dispose();
+        lock (_own)
+        {
+            try { if (InTran) Rollback(); } catch { }
+            _own.Dispose();
+        }
     }
 
     public void Reset(bool keepTran)
     {
-        if (InTran && !keepTran) { try { Run("ROLLBACK"); } catch { } TranId = 0; }
+        if (InTran && !keepTran) { try { Rollback(); } catch { } TranId = 0; }
         _prepared.Clear();
+    }
+
+    // Runs a request on this connection's SQLite connection, or on that of the open transaction
+    // on the same database.
+    public void Locked(Action request)
+    {
+        while (true)
+        {
+            SqliteConnection db;
+            lock (InTranByFile) db = InTranByFile.TryGetValue(_file, out var owner) ? owner._own : _own;
+            lock (db)
+            {
+                lock (InTranByFile)
+                    if (db != _own && !(InTranByFile.TryGetValue(_file, out var owner) && owner._own == db)) continue;   // that transaction ended
+                _db = db;
+                try { request(); }
+                finally { _db = _own; }
+                return;
+            }
+        }
     }
 
     void Run(string sql)
@@ -87,23 +116,35 @@ public sealed partial class Engine : IDisposable
     public void BeginTran()
     {
         if (InTran) throw new SqlError("The stand-in does not nest transactions.", 3902);
-        Run("BEGIN IMMEDIATE");
-        TranId = Interlocked.Increment(ref _tranCounter);
+        lock (_own)
+        {
+            Run("BEGIN IMMEDIATE");
+            TranId = Interlocked.Increment(ref _tranCounter);
+            lock (InTranByFile) InTranByFile[_file] = this;
+        }
+    }
+
+    void EndTran(string sql)
+    {
+        lock (_own)
+        {
+            Run(sql);
+            TranId = 0;
+            lock (InTranByFile) InTranByFile.Remove(_file);
+        }
     }
 
     public bool Commit()
     {
         if (!InTran) throw new SqlError("The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.", 3902);
-        Run("COMMIT");
-        TranId = 0;
+        EndTran("COMMIT");
         return true;
     }
 
     public bool Rollback()
     {
         if (!InTran) throw new SqlError("The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.", 3903);
-        Run("ROLLBACK");
-        TranId = 0;
+        EndTran("ROLLBACK");
         return true;
     }
 

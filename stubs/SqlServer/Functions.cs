@@ -106,6 +106,8 @@ public static class Functions
         if (Null(a, b)) return null;
         if (a is string sa && b is string sb) return sa + sb;
         if (a is string da && IsDateText(da) && b is long or double) return Tds.DateText(Date(da).AddDays(Num(b)));
+        if (a is string ea && ea.Trim().Length == 0) a = 0L;   // '' and blanks add as 0, as SQL Server converts them to int
+        if (b is string eb && eb.Trim().Length == 0) b = 0L;
         if (a is long la && b is long lb) return la + lb;
         try { return Num(a) + Num(b); }
         catch (FormatException) { throw new SqliteException($"Conversion failed when converting the varchar value '{(a is string ? a : b)}' to data type int.", 1); }

@@ -129,6 +129,7 @@ public sealed class SqlType
             {
                 case "bit": return v is string s0 ? (s0.Trim().ToLowerInvariant() is "1" or "true") : Convert.ToDouble(v, CultureInfo.InvariantCulture) != 0;
                 case "tinyint": case "smallint": case "int": case "bigint":
+                    if (v is string blank && blank.Trim().Length == 0) return 0L;   // '' and blanks are 0, as SQL Server converts them
                     return v is double dd ? (long)Math.Truncate(dd) : Convert.ToInt64(v is string s1 ? decimal.Parse(s1, CultureInfo.InvariantCulture) : v, CultureInfo.InvariantCulture);
                 case "decimal": case "numeric": case "money": case "smallmoney":
                     var m = v is string s2 ? decimal.Parse(s2, NumberStyles.Float, CultureInfo.InvariantCulture) : Convert.ToDecimal(v, CultureInfo.InvariantCulture);

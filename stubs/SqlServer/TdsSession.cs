@@ -141,7 +141,7 @@ public sealed class TdsSession
     {
         int p = SkipHeaders(d);
         string sql = Encoding.Unicode.GetString(d, p, d.Length - p);
-        Guard(false, () => _engine.Execute(sql, new Dictionary<string, Var>(StringComparer.OrdinalIgnoreCase), _out, false));
+        Guard(false, () => _engine.Locked(() => _engine.Execute(sql, new Dictionary<string, Var>(StringComparer.OrdinalIgnoreCase), _out, false)));
         _out.Done(0xFD, 0, 0, 0);
     }
 
@@ -179,7 +179,7 @@ public sealed class TdsSession
             }
             var outputs = new List<Var>();
             int ret = 0;
-            bool ok = Guard(true, () => ret = _engine.Rpc(procId, proc, args, outputs, _out));
+            bool ok = Guard(true, () => _engine.Locked(() => ret = _engine.Rpc(procId, proc, args, outputs, _out)));
             if (ok)
             {
                 _out.ReturnStatus(ret);
