@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Jobs that stopped in the SQL Server stand-in where SQL Server lets the program's SQL through: a
 ' supplier order accepted into a supplier invoice (its stock helper writes PRODUTOS on a connection
 ' of its own while the export's transaction is open) and the customers' debt control (blank text
