@@ -39,6 +39,24 @@ Partial Public Class Codigos_Externos_Cliente
         ToolStripTextBoxes.Widen(Me)
         BoundControls.Track(Me)
         _modelContext = New ModelContext(My.Settings.BrirobexConnectionString)
+        ' The glass and spacer boxes list the articles, the composition's work box the works of the
+        ' customer's price table (as Documentos looks them up); each box its own view.
+        Using produtos As New BrirobexDatasetTableAdapters.PRODUTOSTableAdapter()
+            produtos.Fill(Me.BrirobexDataset.PRODUTOS)
+        End Using
+        For Each combo As ComboBox In New ComboBox() {Cod_ProdComboBox, CX1ComboBox, Cod_Prod_2ComboBox, CX2ComboBox, Cod_Prod_3ComboBox}
+            combo.DataSource = New DataView(Me.BrirobexDataset.PRODUTOS)
+            combo.DisplayMember = "Codigo"
+            combo.ValueMember = "Codigo"
+        Next
+        Dim trabalhos As New DataTable
+        Using adapter As New SqlClient.SqlDataAdapter("SELECT DISTINCT Codigo FROM NEW_TRANSFORM_CB WHERE ID_TB_Precos = (SELECT Tb_Precos FROM CLIENTES WHERE Codigo_Manual = @Cliente) ORDER BY Codigo", My.Settings.BrirobexConnectionString)
+            adapter.SelectCommand.Parameters.AddWithValue("@Cliente", If(CodCliente, ""))
+            adapter.Fill(trabalhos)
+        End Using
+        Cod_WorkComboBox.DataSource = trabalhos
+        Cod_WorkComboBox.DisplayMember = "Codigo"
+        Cod_WorkComboBox.ValueMember = "Codigo"
         Me.CODIGOS_EXTERNOS_CLIENTE_CBTableAdapter.Fill(Me.BrirobexDataset.CODIGOS_EXTERNOS_CLIENTE_CB)
         Me.CODIGOS_EXTERNOS_CLIENTE_LNTableAdapter.Fill(Me.BrirobexDataset.CODIGOS_EXTERNOS_CLIENTE_LN)
         Me.MODO_CALCULOTableAdapter.Fill(Me.BrirobexDataset.MODO_CALCULO)
@@ -46,15 +64,23 @@ Partial Public Class Codigos_Externos_Cliente
         LoadGridDxfStates(dgvCodigos.Rows, "DataGridViewTextBoxColumn1", "ColHasDxf", GetDxfStateIds(dgvCodigos.Rows, "DataGridViewTextBoxColumn1"))
     End Sub
 
-    ''' <summary>In pick mode a double-clicked code is the one chosen.</summary>
+    ''' <summary>In pick mode a double-clicked code is the one chosen; otherwise it is edited.</summary>
     Private Sub dgvCodigos_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvCodigos.CellDoubleClick
         If Modo = "Pick" AndAlso e.RowIndex >= 0 Then
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        ElseIf e.RowIndex >= 0 Then
+            Edita(True)
         End If
     End Sub
 
+    ''' <summary>Cancelar drops what was typed since the last Gravar: codes and composition lines.</summary>
     Private Sub btnCancel_Click(sender As Object, e As System.EventArgs) Handles btnCancel.Click
         Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingSource.CancelEdit()
+        Me.CODIGOS_EXTERNOS_CLIENTE_LNBindingSource.CancelEdit()
+        Me.BrirobexDataset.CODIGOS_EXTERNOS_CLIENTE_LN.RejectChanges()
+        Me.BrirobexDataset.CODIGOS_EXTERNOS_CLIENTE_CB.RejectChanges()
+        MostraLista()
+        Edita(False)
         If Modo = "Pick" Then Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
     End Sub
 

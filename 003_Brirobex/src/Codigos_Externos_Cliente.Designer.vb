@@ -334,7 +334,7 @@ Partial Class Codigos_Externos_Cliente
         Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigator.MovePreviousItem = Nothing
         Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigator.Name = "CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigator"
         Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigator.PositionItem = Nothing
-        Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigator.Size = New System.Drawing.Size(37, 601)
+        Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigator.Size = New System.Drawing.Size(37, 791)
         Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigator.TabIndex = 0
         Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigator.Text = "BindingNavigator1"
         'CODIGOS_EXTERNOS_CLIENTE_CBBindingSource
@@ -447,10 +447,10 @@ Partial Class Codigos_Externos_Cliente
         DataGridViewCellStyle22.SelectionForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle22.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.dgvCodigos.DefaultCellStyle = DataGridViewCellStyle22
-        Me.dgvCodigos.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.dgvCodigos.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.dgvCodigos.EnableHeadersVisualStyles = False
         Me.dgvCodigos.GridColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(215, Byte), Integer), CType(CType(229, Byte), Integer))
-        Me.dgvCodigos.Location = New System.Drawing.Point(37, 0)
+        Me.dgvCodigos.Location = New System.Drawing.Point(37, 579)
         Me.dgvCodigos.MultiSelect = False
         Me.dgvCodigos.Name = "dgvCodigos"
         DataGridViewCellStyle23.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -463,7 +463,7 @@ Partial Class Codigos_Externos_Cliente
         Me.dgvCodigos.RowHeadersDefaultCellStyle = DataGridViewCellStyle23
         Me.dgvCodigos.RowHeadersVisible = False
         Me.dgvCodigos.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dgvCodigos.Size = New System.Drawing.Size(1027, 574)
+        Me.dgvCodigos.Size = New System.Drawing.Size(1027, 185)
         Me.dgvCodigos.TabIndex = 19
         'CodExternoDataGridViewTextBoxColumn
         Me.CodExternoDataGridViewTextBoxColumn.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
@@ -629,7 +629,7 @@ Partial Class Codigos_Externos_Cliente
         Me.dgvComposicoes.DefaultCellStyle = DataGridViewCellStyle4
         Me.dgvComposicoes.EnableHeadersVisualStyles = False
         Me.dgvComposicoes.GridColor = System.Drawing.Color.FromArgb(CType(CType(208, Byte), Integer), CType(CType(215, Byte), Integer), CType(CType(229, Byte), Integer))
-        Me.dgvComposicoes.Location = New System.Drawing.Point(3, 28)
+        Me.dgvComposicoes.Location = New System.Drawing.Point(410, 28)
         Me.dgvComposicoes.Name = "dgvComposicoes"
         Me.dgvComposicoes.ReadOnly = True
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -642,7 +642,7 @@ Partial Class Codigos_Externos_Cliente
         Me.dgvComposicoes.RowHeadersDefaultCellStyle = DataGridViewCellStyle5
         Me.dgvComposicoes.RowHeadersVisible = False
         Me.dgvComposicoes.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dgvComposicoes.Size = New System.Drawing.Size(928, 217)
+        Me.dgvComposicoes.Size = New System.Drawing.Size(521, 217)
         Me.dgvComposicoes.TabIndex = 20
         'CodWorkDataGridViewTextBoxColumn
         Me.CodWorkDataGridViewTextBoxColumn.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
@@ -926,7 +926,7 @@ Partial Class Codigos_Externos_Cliente
         'MenuStrip1
         Me.MenuStrip1.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.txtFind, Me.BtnOperations, Me.BtnReports})
-        Me.MenuStrip1.Location = New System.Drawing.Point(37, 574)
+        Me.MenuStrip1.Location = New System.Drawing.Point(37, 764)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1027, 27)
         Me.MenuStrip1.TabIndex = 0
@@ -1116,7 +1116,7 @@ Partial Class Codigos_Externos_Cliente
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoValidate = System.Windows.Forms.AutoValidate.EnableAllowFocusChange
-        Me.ClientSize = New System.Drawing.Size(1064, 601)
+        Me.ClientSize = New System.Drawing.Size(1064, 791)
         Me.Controls.Add(Me.dgvCodigos)
         Me.Controls.Add(Me.GrpVirtual)
         Me.Controls.Add(Me.BtnDxf)

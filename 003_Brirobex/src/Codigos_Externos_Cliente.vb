@@ -58,6 +58,134 @@ Partial Public Class Codigos_Externos_Cliente
         Return result
     End Function
 
+    ''' <summary>
+    ''' While a code is edited (New, a double-click on a code in edit mode) Gravar and Cancelar are
+    ''' on and its price is typed; the list, New and Apagar wait until it is saved or cancelled.
+    ''' </summary>
+    Private Sub Edita(ByVal editar As Boolean)
+        CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigatorSaveItem.Enabled = editar
+        btnCancel.Enabled = editar
+        BindingNavigatorAddNewItem.Enabled = Not editar
+        btnApagaCodExterno.Enabled = Not editar
+        dgvCodigos.Enabled = Not editar
+        GrpPrecoManual.Enabled = editar
+    End Sub
+
+    ''' <summary>
+    ''' The list shown again, with its DXF marks, once a row that New added is kept or dropped:
+    ''' Mono's grid keeps a line of its own for it besides the row (no change under .NET).
+    ''' </summary>
+    Private Sub MostraLista()
+        Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingSource.ResetBindings(False)
+        LoadGridDxfStates(dgvCodigos.Rows, "DataGridViewTextBoxColumn1", "ColHasDxf", GetDxfStateIds(dgvCodigos.Rows, "DataGridViewTextBoxColumn1"))
+    End Sub
+
+    ''' <summary>
+    ''' New: a code of this customer. Documents take no discount or aggravation from a code (their
+    ''' boxes stay off), so it has none rather than NULL, which documents refuse.
+    ''' </summary>
+    Private Sub BindingNavigatorAddNewItem_Click(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click
+        With Me.BrirobexDataset.CODIGOS_EXTERNOS_CLIENTE_CB
+            .Cod_ClienteColumn.DefaultValue = CodCliente
+            .Desconto_1Column.DefaultValue = 0D
+            .Desconto_2Column.DefaultValue = 0D
+            .Desconto_3Column.DefaultValue = 0D
+            .AgravamentosColumn.DefaultValue = False
+        End With
+        Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingSource.AddNew()
+        Edita(True)
+        Cod_ExternoTextBox.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Apagar: the current code and its composition leave the database at once, unless document
+    ''' lines use the code (GetExternalCodeInUse counts them).
+    ''' </summary>
+    Private Sub btnApagaCodExterno_Click(sender As Object, e As EventArgs) Handles btnApagaCodExterno.Click
+        Dim linha As DataRowView = TryCast(Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingSource.Current, DataRowView)
+        If linha Is Nothing Then Exit Sub
+        Dim emUso As Long = GetExternalCodeInUse()
+        If emUso < 0 Then
+            BrirobexComponents.MessageBox.Show("Erro ao verificar se o código externo está em uso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        ElseIf emUso > 0 Then
+            BrirobexComponents.MessageBox.Show("O código externo " & Cod_ExternoTextBox.Text & " é usado em linhas de documentos e não pode ser apagado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+        If BrirobexComponents.MessageBox.Show("Pretende apagar o código externo " & Cod_ExternoTextBox.Text & "?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> System.Windows.Forms.DialogResult.Yes Then Exit Sub
+        Try
+            For Each composto As DataRow In linha.Row.GetChildRows("CODIGOS_EXTERNOS_CLIENTE_CB_CODIGOS_EXTERNOS_CLIENTE_LN")
+                composto.Delete()
+            Next
+            Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingSource.RemoveCurrent()
+            Me.CODIGOS_EXTERNOS_CLIENTE_LNTableAdapter.Update(Me.BrirobexDataset.CODIGOS_EXTERNOS_CLIENTE_LN)
+            Me.CODIGOS_EXTERNOS_CLIENTE_CBTableAdapter.Update(Me.BrirobexDataset.CODIGOS_EXTERNOS_CLIENTE_CB)
+        Catch ex As Exception
+            BrirobexComponents.MessageBox.Show("Erro ao apagar o código externo!" & vbNewLine & ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+        MostraLista()
+    End Sub
+
+    ''' <summary>
+    ''' Gravar: the code and its composition lines; the lines of a new code take the number that
+    ''' the database gives the code.
+    ''' </summary>
+    Private Sub CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigatorSaveItem.Click
+        Me.Validate()
+        Me.CODIGOS_EXTERNOS_CLIENTE_LNBindingSource.EndEdit()
+        Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingSource.EndEdit()
+        Dim novos = Me.BrirobexDataset.CODIGOS_EXTERNOS_CLIENTE_CB.Where(Function(r) r.RowState = DataRowState.Added).ToDictionary(Function(r) r, Function(r) r.GetChildRows("CODIGOS_EXTERNOS_CLIENTE_CB_CODIGOS_EXTERNOS_CLIENTE_LN"))
+        Try
+            Me.CODIGOS_EXTERNOS_CLIENTE_CBTableAdapter.Update(Me.BrirobexDataset.CODIGOS_EXTERNOS_CLIENTE_CB)
+            For Each novo In novos
+                For Each composto In novo.Value
+                    composto("Codigo_CB") = novo.Key("Cod_Auto")
+                Next
+            Next
+            Me.CODIGOS_EXTERNOS_CLIENTE_LNTableAdapter.Update(Me.BrirobexDataset.CODIGOS_EXTERNOS_CLIENTE_LN)
+        Catch ex As Exception
+            BrirobexComponents.MessageBox.Show("Erro ao gravar o código externo!" & vbNewLine & ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End Try
+        MostraLista()
+        Edita(False)
+    End Sub
+
+    ''' <summary>
+    ''' The composition's buttons edit the lines of the current code (a new code joins its list
+    ''' first, so that its lines follow it); Gravar of the navigator stores them with the code.
+    ''' </summary>
+    Private Sub btnAdicionarComposto_Click(sender As Object, e As EventArgs) Handles btnAdicionarComposto.Click
+        If Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingSource.Current Is Nothing Then Exit Sub
+        Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingSource.EndEdit()
+        MostraLista()
+        Dim composto As DataRowView = CType(Me.CODIGOS_EXTERNOS_CLIENTE_LNBindingSource.AddNew(), DataRowView)
+        composto("NVidro") = 1
+        Edita(True)
+        btnGravarComposto.Enabled = True
+        btnCancelarComposto.Enabled = True
+        Cod_WorkComboBox.Focus()
+    End Sub
+
+    Private Sub btnGravarComposto_Click(sender As Object, e As EventArgs) Handles btnGravarComposto.Click
+        Me.Validate()
+        Me.CODIGOS_EXTERNOS_CLIENTE_LNBindingSource.EndEdit()
+        btnGravarComposto.Enabled = False
+        btnCancelarComposto.Enabled = False
+    End Sub
+
+    Private Sub btnCancelarComposto_Click(sender As Object, e As EventArgs) Handles btnCancelarComposto.Click
+        Me.CODIGOS_EXTERNOS_CLIENTE_LNBindingSource.CancelEdit()
+        btnGravarComposto.Enabled = False
+        btnCancelarComposto.Enabled = False
+    End Sub
+
+    Private Sub btnApagarComposto_Click(sender As Object, e As EventArgs) Handles btnApagarComposto.Click
+        If Me.CODIGOS_EXTERNOS_CLIENTE_LNBindingSource.Current Is Nothing Then Exit Sub
+        Me.CODIGOS_EXTERNOS_CLIENTE_LNBindingSource.RemoveCurrent()
+        Edita(True)
+    End Sub
+
     Private Sub BtnPriceAdjustmentByGlassType_Click(sender As Object, e As EventArgs) Handles BtnPriceAdjustmentByGlassType.Click
 
         Dim form As Brirobex.FrmExternalCodesPriceAdjustment

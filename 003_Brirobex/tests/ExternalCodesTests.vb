@@ -1,0 +1,123 @@
+' A customer's external codes (Codigos_Externos_Cliente, Clientes' "Códigos Externos"), typed as the
+' user types them: New, the code's boxes, its composition lines, Gravar, a change, Apagar; and the
+' pick a document makes of one.
+Public Class ExternalCodesTests
+
+    Public Sub New()
+        TestDatabase.Create()
+    End Sub
+
+    Private Shared Sub Type(form As Form, name As String, text As String)
+        Dim box = ProgramForms.Control(Of Control)(form, name)
+        box.Focus()
+        box.Text = text
+        Ui.Pump()
+    End Sub
+
+    Private Shared Sub Pick(form As Form, name As String, text As String)
+        Dim box = ProgramForms.Control(Of ComboBox)(form, name)
+        box.Focus()
+        box.SelectedIndex = box.FindStringExact(text)
+        Ui.Pump()
+    End Sub
+
+    Private Shared Sub Click(form As Form, name As String)
+        ProgramForms.Click(form, name)
+        Ui.Pump()
+    End Sub
+
+    ''' <summary>Clicks the code's row in the list, or double-clicks it.</summary>
+    Private Shared Sub ClickCode(form As Form, code As String, Optional twice As Boolean = False)
+        Dim grid = ProgramForms.Control(Of DataGridView)(form, "dgvCodigos")
+        Dim row = grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("CodExternoDataGridViewTextBoxColumn").Value) = code)
+        grid.Focus()
+        grid.CurrentCell = row.Cells("CodExternoDataGridViewTextBoxColumn")
+        If twice Then ProgramForms.Invoke(form, "dgvCodigos_CellDoubleClick", grid, New DataGridViewCellEventArgs(0, row.Index))
+        Ui.Pump()
+    End Sub
+
+    ''' <summary>New, the code's boxes, one composition line per work, Gravar.</summary>
+    Private Shared Sub NewCode(form As Form, code As String, ParamArray works() As String)
+        Click(form, "BindingNavigatorAddNewItem")
+        Type(form, "Cod_ExternoTextBox", code)
+        Type(form, "QuantTextBox", "1")
+        Type(form, "Med_XTextBox", "1000")
+        Type(form, "Med_YTextBox", "800")
+        Pick(form, "TipoComboBox", "VS")
+        Pick(form, "Cod_ProdComboBox", "FL4")
+        Type(form, "TxtPrecoManual", "12,5")
+        For Each work In works
+            Click(form, "btnAdicionarComposto")
+            Pick(form, "Cod_WorkComboBox", work)
+            Type(form, "QuantTextBox1", "2")
+            Click(form, "btnGravarComposto")
+        Next
+        Click(form, "CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigatorSaveItem")
+    End Sub
+
+    ''' <summary>The first column of a query's rows, as text.</summary>
+    Private Shared Function Column(sql As String) As String()
+        Dim rows As New List(Of String)
+        Using conn As New SqlConnection(TestDatabase.ConnectionString), cmd As New SqlCommand(sql, conn)
+            conn.Open()
+            Using reader = cmd.ExecuteReader()
+                While reader.Read()
+                    rows.Add(Convert.ToString(reader(0)))
+                End While
+            End Using
+        End Using
+        Return rows.ToArray()
+    End Function
+
+    ''' <summary>The works of the stored composition of the customer's code.</summary>
+    Private Shared Function Lines(code As String) As String()
+        Return Column("SELECT ln.Cod_Work FROM CODIGOS_EXTERNOS_CLIENTE_LN ln JOIN CODIGOS_EXTERNOS_CLIENTE_CB cb ON cb.Cod_Auto = ln.Codigo_CB WHERE cb.Cod_Externo = '" & code & "' AND cb.Cod_Cliente = 'C1' ORDER BY ln.Cod_Work")
+    End Function
+
+    <Fact>
+    Public Sub CodesTypedForACustomerAreStoredChangedRemovedAndPicked()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tb_Precos) VALUES ('C1', 'Vidraria', 1)")
+                TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao) VALUES ('FL4', 'Float 4')")
+                TestDatabase.Execute("INSERT INTO NEW_TRANSFORM_CB (Codigo, Descricao, ID_TB_Precos) VALUES ('BIS', 'Bisel', 1), ('FURO', 'Furo', 1)")
+                Using dialogs As New Dialogs(replies:={"OK", "Yes"}), form = ProgramForms.Create("Codigos_Externos_Cliente", "Edit", "C1")
+                    form.Show()
+                    Ui.Pump()
+
+                    NewCode(form, "J1", "BIS", "FURO")
+                    NewCode(form, "J2", "FURO")
+                    Assert.Equal({"BIS", "FURO"}, Lines("J1"))
+                    Assert.Equal({"FURO"}, Lines("J2"))
+                    Assert.Equal(12.5, CDbl(TestDatabase.Scalar("SELECT Preco_Manual FROM CODIGOS_EXTERNOS_CLIENTE_CB WHERE Cod_Externo = 'J2'")))
+
+                    ClickCode(form, "J1", twice:=True)
+                    Type(form, "Cod_ExternoTextBox", "J1A")
+                    Click(form, "CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigatorSaveItem")
+                    Assert.Equal({"BIS", "FURO"}, Lines("J1A"))
+
+                    ' A document line uses J2: it stays; J1A, unused, goes with its lines.
+                    Dim j2 = CLng(TestDatabase.Scalar("SELECT Cod_Auto FROM CODIGOS_EXTERNOS_CLIENTE_CB WHERE Cod_Externo = 'J2'"))
+                    TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Cod_Prod, CodigoExternoClienteCbId) VALUES ('FL4', " & j2 & ")")
+                    ClickCode(form, "J2")
+                    Click(form, "btnApagaCodExterno")
+                    ClickCode(form, "J1A")
+                    Click(form, "btnApagaCodExterno")
+                    Assert.Equal({"O código externo J2 é usado em linhas de documentos e não pode ser apagado!", "Pretende apagar o código externo J1A?"}, dialogs.Messages)
+                    Assert.Equal({"J2"}, Column("SELECT Cod_Externo FROM CODIGOS_EXTERNOS_CLIENTE_CB WHERE Cod_Cliente = 'C1'"))
+                    Assert.Equal(1L, CLng(TestDatabase.Scalar("SELECT COUNT(*) FROM CODIGOS_EXTERNOS_CLIENTE_LN")))
+                End Using
+
+                ' A document picks J2 from the customer's codes.
+                Using form = ProgramForms.Create("Codigos_Externos_Cliente", "Pick", "C1")
+                    form.Show()
+                    Ui.Pump()
+                    ClickCode(form, "J2", twice:=True)
+                    Assert.Equal(DialogResult.OK, form.DialogResult)
+                    Assert.Equal(CStr(TestDatabase.Scalar("SELECT Cod_Auto FROM CODIGOS_EXTERNOS_CLIENTE_CB WHERE Cod_Externo = 'J2'")), ProgramForms.Control(Of Control)(form, "Cod_AutoTextBox").Text)
+                End Using
+            End Sub)
+    End Sub
+
+End Class
