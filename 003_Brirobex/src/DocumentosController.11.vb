@@ -379,7 +379,7 @@ Partial Public Class DocumentosController
             MessageBox.Show("Não existe Regime de Isenção de IVA definida para o cliente!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False
         End If
-        If tipoIva.Taxa = 0 And cliente.RIsencao.Trim = "" Then
+        If tipoIva.Taxa = 0 AndAlso cliente.RIsencao.Trim = "" Then
             MessageBox.Show("O Regime de Isenção de IVA definido para o cliente não pode ser vazio!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False
         End If
@@ -387,7 +387,7 @@ Partial Public Class DocumentosController
             MessageBox.Show("Não existe Código de Regime de Isenção de IVA definida para o cliente!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False
         End If
-        If tipoIva.Taxa = 0 And (cliente.RIsencaoCode.Trim = "" Or cliente.RIsencaoCode.Trim = "M17") Then
+        If tipoIva.Taxa = 0 AndAlso (cliente.RIsencaoCode.Trim = "" Or cliente.RIsencaoCode.Trim = "M17") Then
             MessageBox.Show("O Código de Regime de Isenção de IVA definido para o cliente não pode ser vazio!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False
         End If
@@ -1241,7 +1241,7 @@ Partial Public Class DocumentosController
                 ' The barcode wraps the line id, for example id 1234 gives "*L-1234*".
                 documentoLn.CBarras = "*L-" & documentoLn.EntityId & "*"
             End If
-            documentoLn.CodWork = documentoWorkCb.EntityId
+            documentoLn.CodWork = CInt(documentoWorkCb.EntityId)
             documentoLn.Preco_Unit = CalculaPrecoUnit(configuracao, cliente, documentoCb, documentoLn)
             ' Example with 2 pieces at 16.67 and a VAT rate of 23: the total is 33.34 and the VAT
             ' is 33.34 * 23 / 100 = 7.6682, rounded to 7.67.

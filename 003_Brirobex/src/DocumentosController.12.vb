@@ -138,7 +138,7 @@ Partial Public Class DocumentosController
                         ' Criar Linha de Trabalho
                         Dim documentoWorkLn As New Model.DocumentoWorkLnTable(_modelContext, Nothing, Nothing)
                         documentoWorkLn.Init()
-                        documentoWorkLn.CodigoCB = documentoWorkCb.EntityId
+                        documentoWorkLn.CodigoCB = CInt(documentoWorkCb.EntityId)
                         documentoWorkLn.Codwork = itemTrabalho
                         documentoWorkLn.Quantidade = qantidadeFinal
                         documentoWorkLn.CodLinhaDocumento = documentoLn.EntityId

@@ -93,7 +93,7 @@ Partial Public Class DocumentosController
                 Case 2
                     documentoWorkLn2 = New DocumentoWorkLn2Table(_modelContext)
                     documentoWorkLn2.Init()
-                    documentoWorkLn2.CodigoCB = documentoWorkCb.EntityId
+                    documentoWorkLn2.CodigoCB = CInt(documentoWorkCb.EntityId)
                     documentoWorkLn2.Codwork = codigoExternoClienteLn.Cod_Work
                     documentoWorkLn2.Quantidade = codigoExternoClienteLn.Quant
                     documentoWorkLn2.Valor = 0
@@ -136,7 +136,7 @@ Partial Public Class DocumentosController
                 Case 3
                     documentoWorkLn3 = New DocumentoWorkLn3Table(_modelContext)
                     documentoWorkLn3.Init()
-                    documentoWorkLn3.CodigoCB = documentoWorkCb.EntityId
+                    documentoWorkLn3.CodigoCB = CInt(documentoWorkCb.EntityId)
                     documentoWorkLn3.Codwork = codigoExternoClienteLn.Cod_Work
                     documentoWorkLn3.Quantidade = codigoExternoClienteLn.Quant
                     documentoWorkLn3.Valor = 0
@@ -169,7 +169,7 @@ Partial Public Class DocumentosController
                 Case Else
                     documentoWorkLn = New DocumentoWorkLnTable(_modelContext)
                     documentoWorkLn.Init()
-                    documentoWorkLn.CodigoCB = documentoWorkCb.EntityId
+                    documentoWorkLn.CodigoCB = CInt(documentoWorkCb.EntityId)
                     documentoWorkLn.Codwork = codigoExternoClienteLn.Cod_Work
                     documentoWorkLn.Quantidade = codigoExternoClienteLn.Quant
                     documentoWorkLn.Valor = 0
