@@ -10,7 +10,10 @@ Imports System.ComponentModel
 '   code puts into a box, never reach the row; and a box that loses the focus writes its value even
 '   when nobody changed it, which edits rows only browsed. Here the row takes each value the user or
 '   the code gives a box (not the values the binding itself shows), as .NET's EndEdit would take it;
-' - its BindingSource.AddNew (also a BindingNavigator's AddNewItem) leaves Position on the row shown;
+' - its BindingSource.AddNew (also a BindingNavigator's AddNewItem) leaves Position on the row shown,
+'   and its DataGridView shows that row twice once it is ended;
+' - its boxes do not show a change to the row they show (the key a save gives a new row), which
+'   .NET's show: here each box reads its column again when the row's value changes;
 ' - it raises a TabControl's Selected before it shows the page, whose boxes are then not yet bound;
 ' - its Close validates every box of the form, where .NET's validates the one with the focus.
 ' The forms that bind boxes to a list call Track after InitializeComponent (or first in their Load);
@@ -30,7 +33,11 @@ Friend Module BoundControls
                 Dim list = TryCast(b.DataSource, BindingSource)
                 If list Is Nothing Then Continue For
                 RowTakes(b, list)
-                If lists.Add(list) Then AddHandler list.ListChanged, Sub(s, e) ShowAdded(list, e)
+                AddHandler list.ListChanged, Sub(s, e) If e.ListChangedType = ListChangedType.ItemChanged AndAlso e.NewIndex = list.Position AndAlso (e.PropertyDescriptor Is Nothing OrElse e.PropertyDescriptor.Name = b.BindingMemberInfo.BindingField) Then b.ReadValue()
+                If lists.Add(list) Then
+                    Dim adding As DataRow = Nothing
+                    AddHandler list.ListChanged, Sub(s, e) ShowAdded(list, e, adding)
+                End If
             Next
             Dim tabs = TryCast(box, TabControl)
             If tabs IsNot Nothing Then AddHandler tabs.Selecting, Sub(s, e) If e.TabPage IsNot Nothing Then Bind(e.TabPage)
@@ -63,11 +70,21 @@ Friend Module BoundControls
             End Sub))
     End Sub
 
-    ''' <summary>A row added by AddNew becomes the current one.</summary>
-    Private Sub ShowAdded(ByVal list As BindingSource, ByVal e As ListChangedEventArgs)
-        If e.ListChangedType <> ListChangedType.ItemAdded OrElse e.NewIndex = list.Position OrElse e.NewIndex >= list.Count Then Exit Sub
+    ''' <summary>
+    ''' A row added by AddNew becomes the current one; once it is ended, the grids drop the line that
+    ''' Mono's adds for it again (.NET's knows the row as the one added).
+    ''' </summary>
+    Private Sub ShowAdded(ByVal list As BindingSource, ByVal e As ListChangedEventArgs, ByRef adding As DataRow)
+        If e.ListChangedType <> ListChangedType.ItemAdded OrElse e.NewIndex >= list.Count Then Exit Sub
         Dim row = TryCast(list(e.NewIndex), DataRowView)
-        If row IsNot Nothing AndAlso row.IsNew Then list.Position = e.NewIndex
+        If row Is Nothing Then Exit Sub
+        If row.IsNew Then
+            adding = row.Row
+            If e.NewIndex <> list.Position Then list.Position = e.NewIndex
+        ElseIf row.Row Is adding Then
+            adding = Nothing
+            list.ResetBindings(False)
+        End If
     End Sub
 
     ''' <summary>Creates the bound boxes of a page about to be shown, which binds them.</summary>

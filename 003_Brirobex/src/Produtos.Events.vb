@@ -98,6 +98,8 @@ Partial Public Class Produtos
         UM_CompraComboBox.Enabled = True
         UM_VendaComboBox.Enabled = True
         Move_StockCheckBox.Enabled = True
+        ModoCalculoComboBox.Enabled = True
+        chkActivo.Enabled = True
         GrpConsumosVidroDuplo.Enabled = Tipo_Prod_4CheckBox.Checked
         Me.PRODUTOSBindingNavigatorSaveItem.Enabled = True
     End Sub

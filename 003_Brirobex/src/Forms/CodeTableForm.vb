@@ -96,8 +96,8 @@ Public Class CodeTableForm
     End Sub
 
     ''' <summary>
-    ''' Writes the added, changed and removed rows; the key of a changed or removed row is its
-    ''' value as loaded.
+    ''' Writes the added, changed and removed rows, all or none; the key of a changed or removed
+    ''' row is its value as loaded.
     ''' </summary>
     Protected Function Gravar() As Boolean
         Grid.EndEdit()
@@ -108,8 +108,9 @@ Public Class CodeTableForm
         Try
             Using cn As New SqlConnection(My.Settings.BrirobexConnectionString)
                 cn.Open()
+                Dim transaccao As SqlTransaction = cn.BeginTransaction()
                 For Each linha As DataRow In alteracoes.Rows
-                    Using cmd As New SqlCommand(String.Empty, cn)
+                    Using cmd As New SqlCommand(String.Empty, cn, transaccao)
                         If linha.RowState = DataRowState.Deleted Then
                             cmd.CommandText = "DELETE FROM [" & _tabela & "] WHERE [" & _chave & "] = @Chave"
                             cmd.Parameters.AddWithValue("@Chave", linha(_chave, DataRowVersion.Original))
@@ -136,6 +137,7 @@ Public Class CodeTableForm
                         cmd.ExecuteNonQuery()
                     End Using
                 Next
+                transaccao.Commit()
             End Using
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Erro ao gravar dados!" & vbCrLf & ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -165,6 +167,28 @@ Public Class CodeTableForm
         If Grid.CurrentRow Is Nothing Then Exit Sub
         DialogResult = DialogResult.OK
         Close()
+    End Sub
+
+    Private Sub Grid_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles Grid.EditingControlShowing
+        If Not _mono Then Exit Sub
+        RemoveHandler e.Control.KeyDown, AddressOf Celula_KeyDown
+        AddHandler e.Control.KeyDown, AddressOf Celula_KeyDown
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono, Enter and Tab typed into a cell stay in it (the row takes nothing): here they end
+    ''' the edit and go on as .NET's grid does, Enter to the line below, Tab to the next cell.
+    ''' </summary>
+    Private Sub Celula_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode <> Keys.Enter AndAlso e.KeyCode <> Keys.Tab Then Exit Sub
+        e.Handled = True
+        Grid.EndEdit()
+        Dim celula As DataGridViewCell = Grid.CurrentCell
+        If e.KeyCode = Keys.Tab AndAlso celula.ColumnIndex < Grid.ColumnCount - 1 Then
+            Grid.CurrentCell = Grid(celula.ColumnIndex + 1, celula.RowIndex)
+        ElseIf celula.RowIndex < Grid.RowCount - 1 Then
+            Grid.CurrentCell = Grid(If(e.KeyCode = Keys.Tab, 0, celula.ColumnIndex), celula.RowIndex + 1)
+        End If
     End Sub
 
     Private Sub Grid_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
