@@ -105,7 +105,7 @@ Partial Public Class FrmSerial
             End If
 
             'CALCULO DO DocType da AT
-            If Brirobex.Model.DocumentoCbTable.TipoDocumentosEmissao.Contains(DocTypeID) Then
+            If Brirobex.Model.DocumentoCbTable.TipoDocumentosEmissao.Contains(DocTypeID) OrElse DocTypeID = Brirobex.Model.DocumentoCbTable.TipoDocumento.PagamentoCliente Then
 
                 'ATENÇÃO TIPOS DE DOCUMENTOS DESCONTINUADOS
                 If New Integer() {9, 19}.Contains(DocTypeID) Then

@@ -524,12 +524,13 @@ public sealed partial class Engine : IDisposable
         return NonQuery(sql, tr);
     }
 
-    // A value stored into a date column is converted as SQL Server would, so dates stay comparable.
+    // A value stored into a date column is converted as SQL Server would, so dates stay comparable;
+    // a smalldatetime keeps the nearest minute.
     static string Coerce(Translator tr, ScalarExpression e, SqlType target)
     {
         if (target != null && target.IsDate && e is StringLiteral s)
-            return Tds.TryDate(s.Value, out var d) ? Translator.Lit(Tds.DateText(d)) : throw new SqlError($"Conversion failed when converting date and/or time from character string '{s.Value}'.", 241);
-        if (target != null && target.IsDate && e is not NullLiteral && tr.TypeOf(e)?.IsDate != true)
+            return Tds.TryDate(s.Value, out var d) ? Translator.Lit(Tds.DateText(target.Name == "smalldatetime" ? d.Date.AddMinutes(Math.Round(d.TimeOfDay.TotalMinutes, MidpointRounding.AwayFromZero)) : d)) : throw new SqlError($"Conversion failed when converting date and/or time from character string '{s.Value}'.", 241);
+        if (target != null && target.IsDate && e is not NullLiteral && (tr.TypeOf(e)?.IsDate != true || target.Name == "smalldatetime"))
             return $"tsql_convert({Translator.Lit(target.ToString())}, {tr.Expr(e)}, NULL, '')";
         return tr.Expr(e);
     }

@@ -229,7 +229,7 @@ public static class Functions
                 }
                 else d = Date(v);
                 if (t.Name == "date") d = d.Date;
-                if (t.Name == "smalldatetime") d = d.Date.AddMinutes(Math.Round(d.TimeOfDay.TotalMinutes));
+                if (t.Name == "smalldatetime") d = d.Date.AddMinutes(Math.Round(d.TimeOfDay.TotalMinutes, MidpointRounding.AwayFromZero));
                 return Tds.DateText(d);
             }
             if (t.IsString)

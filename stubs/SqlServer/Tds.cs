@@ -136,7 +136,7 @@ public sealed class SqlType
                 case "float": case "real": return v is string s3 ? double.Parse(s3, CultureInfo.InvariantCulture) : Convert.ToDouble(v, CultureInfo.InvariantCulture);
                 case "datetime": case "smalldatetime": case "date": case "datetime2":
                     if (!Tds.TryDate(v, out var d)) throw new SqlError($"Conversion failed when converting date and/or time from character string '{v}'.", 241);
-                    return Name == "date" ? d.Date : Name == "smalldatetime" ? d.Date.AddMinutes(Math.Round(d.TimeOfDay.TotalMinutes)) : d;
+                    return Name == "date" ? d.Date : Name == "smalldatetime" ? d.Date.AddMinutes(Math.Round(d.TimeOfDay.TotalMinutes, MidpointRounding.AwayFromZero)) : d;
                 case "uniqueidentifier": return v is byte[] g ? new Guid(g) : Guid.Parse(v.ToString());
                 case "image": case "varbinary": case "binary": return v is byte[] b ? b : Tds.Ansi.GetBytes(Convert.ToString(v, CultureInfo.InvariantCulture));
                 default:

@@ -58,7 +58,8 @@ Partial Public Class DocumentoCbTable
         {TipoDocumento.GuiaTransporteCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.GT}, {TipoDocumento.GuiaTransporteInternacionalCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.FO},
         {TipoDocumento.GuiaDevolucaoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.GD}, {TipoDocumento.GuiaDevolucaoFornecedor, BrirobexAT.SeriesWSProxy.TipoDocEnum.GD},
         {TipoDocumento.GuiaMovimentacaoAtivosPropriosFornecedor, BrirobexAT.SeriesWSProxy.TipoDocEnum.GA}, {TipoDocumento.OrcamentoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.[OR]},
-        {TipoDocumento.OrdemProducaoManualCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.NE}, {TipoDocumento.OrdemProducaoAutomaticaCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.NE}}
+        {TipoDocumento.OrdemProducaoManualCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.NE}, {TipoDocumento.OrdemProducaoAutomaticaCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.NE},
+        {TipoDocumento.PagamentoCliente, BrirobexAT.SeriesWSProxy.TipoDocEnum.RC}}
 #End Region
 
 #Region "Linked entities"
@@ -309,13 +310,15 @@ Partial Public Class DocumentoCbTable
 
 #Region "ATCUD and hash"
     ''' <summary>
-    ''' ATCUD: the validation code that the tax authority gave the series, "-", and the number.
+    ''' ATCUD: the validation code that the tax authority gave the series' line for the document's
+    ''' type ("0" while it has none), "-", and the number.
     ''' </summary>
     Public Function BuildATCUD(ByVal number As Integer) As String
         Dim parameters As New Dictionary(Of SqlParameter, Object)
         parameters.Add(New SqlParameter("@Serie", SqlDbType.VarChar, 50), If(Me.Serie, ""))
-        Dim validation As Object = MyBase.ModelContext.ExecuteScalar("SELECT ATCode FROM Serial WHERE Code = @Serie", parameters)
-        Return Me.BuildATCUD(If(IsNothing(validation) OrElse IsDBNull(validation), "0", validation.ToString), number)
+        parameters.Add(New SqlParameter("@Tipo_Doc", SqlDbType.Int), If(Me.Tipo_Doc, 0))
+        Dim validation As Object = MyBase.ModelContext.ExecuteScalar("SELECT ATCode FROM SerialDocType WHERE SerialCode = @Serie AND DocTypeID = @Tipo_Doc", parameters)
+        Return Me.BuildATCUD(If(IsNothing(validation) OrElse IsDBNull(validation) OrElse validation.ToString.Trim = "", "0", validation.ToString), number)
     End Function
 
     Public Function BuildATCUD(ByVal validationCode As String, ByVal number As Integer) As String

@@ -32,6 +32,7 @@ Partial Public Class DocumentoCbTable
         NotaCreditoAdiantamentoCliente = 32
         FaturaReciboCliente = 45
         NotaStock = 33
+        PagamentoCliente = 26
     End Enum
 
     ''' <summary>

@@ -121,10 +121,16 @@ Namespace Model
         End Function
 
         ''' <summary>
-        ''' ATCUD of the payment: the series' validation code, "-", and the number.
+        ''' ATCUD of the payment: the validation code of the series' receipt (PGC) line, "-", and the
+        ''' number; Nothing while that line has no code.
         ''' </summary>
-        Public Function BuildATCUD(ByVal validationCode As String, ByVal number As Integer) As String
-            Return validationCode & "-" & number.ToString
+        Public Function BuildATCUD(ByVal serialCode As String, ByVal number As Integer) As String
+            Dim parameters As New Dictionary(Of SqlClient.SqlParameter, Object)
+            parameters.Add(New SqlClient.SqlParameter("@SerialCode", SqlDbType.VarChar, 8), If(serialCode, ""))
+            parameters.Add(New SqlClient.SqlParameter("@DocTypeCode", SqlDbType.VarChar, 4), "PGC")
+            Dim validation As Object = Me.ModelContext.ExecuteScalar("SELECT ATCode FROM SerialDocType WHERE SerialCode = @SerialCode AND DocTypeCode = @DocTypeCode", parameters)
+            If IsNothing(validation) OrElse IsDBNull(validation) OrElse validation.ToString.Trim = "" Then Return Nothing
+            Return validation.ToString & "-" & number.ToString
         End Function
 
 
