@@ -129,6 +129,7 @@ public sealed class SqlType
             {
                 case "bit": return v is string s0 ? (s0.Trim().ToLowerInvariant() is "1" or "true") : Convert.ToDouble(v, CultureInfo.InvariantCulture) != 0;
                 case "tinyint": case "smallint": case "int": case "bigint":
+                    if (v is string blank && blank.Trim().Length == 0) return 0L;   // '' and blanks are 0, as SQL Server converts them
                     return v is double dd ? (long)Math.Truncate(dd) : Convert.ToInt64(v is string s1 ? decimal.Parse(s1, CultureInfo.InvariantCulture) : v, CultureInfo.InvariantCulture);
                 case "decimal": case "numeric": case "money": case "smallmoney":
                     var m = v is string s2 ? decimal.Parse(s2, NumberStyles.Float, CultureInfo.InvariantCulture) : Convert.ToDecimal(v, CultureInfo.InvariantCulture);
@@ -136,7 +137,7 @@ public sealed class SqlType
                 case "float": case "real": return v is string s3 ? double.Parse(s3, CultureInfo.InvariantCulture) : Convert.ToDouble(v, CultureInfo.InvariantCulture);
                 case "datetime": case "smalldatetime": case "date": case "datetime2":
                     if (!Tds.TryDate(v, out var d)) throw new SqlError($"Conversion failed when converting date and/or time from character string '{v}'.", 241);
-                    return Name == "date" ? d.Date : Name == "smalldatetime" ? d.Date.AddMinutes(Math.Round(d.TimeOfDay.TotalMinutes)) : d;
+                    return Name == "date" ? d.Date : Name == "smalldatetime" ? d.Date.AddMinutes(Math.Round(d.TimeOfDay.TotalMinutes, MidpointRounding.AwayFromZero)) : d;
                 case "uniqueidentifier": return v is byte[] g ? new Guid(g) : Guid.Parse(v.ToString());
                 case "image": case "varbinary": case "binary": return v is byte[] b ? b : Tds.Ansi.GetBytes(Convert.ToString(v, CultureInfo.InvariantCulture));
                 default:
