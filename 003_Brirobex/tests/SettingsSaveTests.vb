@@ -17,7 +17,8 @@ Public Class SettingsSaveTests
     ''' </summary>
     Friend Shared Sub DeleteSettingsFiles()
         Dim folder = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
-        For Each f In IO.Directory.GetFiles(folder, "user.config", IO.SearchOption.AllDirectories).Where(Function(x) x.Contains("Brirobex.Tests"))
+        Dim files = If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder, "user.config", IO.SearchOption.AllDirectories), {})
+        For Each f In files.Where(Function(x) x.Contains("Brirobex.Tests"))
             IO.File.Delete(f)
             If Not IO.Directory.EnumerateFileSystemEntries(IO.Path.GetDirectoryName(f)).Any() Then IO.Directory.Delete(IO.Path.GetDirectoryName(f))
         Next
