@@ -7,13 +7,18 @@
 -- 21); its password is kept as the program keeps it (SimpleCrypt of 'brirobex'). The updater reads the
 -- BD_update* columns as strings, so the Optiview ones hold ''; so do the notification e-mail settings
 -- (SMTP, FROMEMAIL, USERNAME, USERPASS, BccEmail), which the payment forms read as strings. Reports are
--- looked for in the folder named by LocReports.
+-- looked for in the folder named by LocReports. The minimum billing areas, aggravations and multiples
+-- that a line added from an external code checks are 0 (none).
 INSERT INTO CONFIGURACOES (LocReports, LocReportsExpress, Actualiza_Automatico, Actualiza_Cambio_Auto,
     BD_updateServer, BD_updateFileName, BD_changesFileName, BD_updateUserName, BD_updatePassword,
     BD_updateFileNameOptiview, BD_changesFileNameOptiview, Actualiza_Optiview, SimbMoeda,
-    SMTP, FROMEMAIL, USERNAME, USERPASS, BccEmail)
+    SMTP, FROMEMAIL, USERNAME, USERPASS, BccEmail,
+    AgrDimensionaisMin, AreaVSmin, AreaVTmin, AreaVImin, AreaVLmin, MinTemperado, AgrAMVS, AgrAMVD, AgrAMVT, AgrAMVTMP,
+    AgrAMVI, AgrAMVL, LimAgrAMVS, LimAgrAMVD, LimAgrAMVT, LimAgrAMVTMP, LimAgrAMVI, LimAgrAMVL, Multiplo_Simples,
+    Multiplo_Duplo, Multiplo_Triplo, Multiplo_Temperado, Multiplo_Impresso, Multiplo_Laminado)
 VALUES ('Reports', 'Reports', 0, 0, '127.0.0.1', 'ftp://127.0.0.1/public_html/UPDATES/INO/update.txt',
-    'ftp://127.0.0.1/public_html/UPDATES/INO/Changes.log', 'brirobex', 'âòéòïâåø', '', '', 0, 'EUR', '', '', '', '', '');
+    'ftp://127.0.0.1/public_html/UPDATES/INO/Changes.log', 'brirobex', 'âòéòïâåø', '', '', 0, 'EUR', '', '', '', '', '',
+    0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0);
 GO
 
 -- The modules row that login lists (Id 1). Every module flag is off and Hash is empty.

@@ -34,11 +34,8 @@ Public Class ExternalCodePickTests
                 ProgramForms.LoggedIn()
                 ProgramForms.Principal().TipoDocumento = "12"
                 ProgramForms.Control(Of Object)(ProgramForms.Principal(), "LblDeviceID").Text = "PC1"
-                ' Setup rows as their forms store them: the settings' minimum areas, multiples and
-                ' aggravations (all 0), the VAT rate, price table, calculation modes, article and works.
-                TestDatabase.Execute("UPDATE CONFIGURACOES SET AgrDimensionaisMin = 0, AreaVSmin = 0, AreaVTmin = 0, AreaVImin = 0, AreaVLmin = 0, MinTemperado = 0, " &
-                                     "AgrAMVS = 0, AgrAMVD = 0, AgrAMVT = 0, AgrAMVTMP = 0, AgrAMVI = 0, AgrAMVL = 0, LimAgrAMVS = 0, LimAgrAMVD = 0, LimAgrAMVT = 0, LimAgrAMVTMP = 0, LimAgrAMVI = 0, LimAgrAMVL = 0, " &
-                                     "Multiplo_Simples = 0, Multiplo_Duplo = 0, Multiplo_Triplo = 0, Multiplo_Temperado = 0, Multiplo_Impresso = 0, Multiplo_Laminado = 0")
+                ' Setup rows as their forms store them: the VAT rate, price table, calculation modes,
+                ' article and works.
                 TestDatabase.Execute("INSERT INTO TIPOS_IVA (Codigo, Descricao, Taxa, Activo) VALUES ('NOR', 'Normal', 23, 1); " &
                                      "INSERT INTO TBPRECOS_CB (Descricao) VALUES ('Geral'); " &
                                      "INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Peso', 'kg'), ('Unidade', 'un'), ('Área', 'm2'); " &
