@@ -46,10 +46,11 @@ Friend Module BoundControls
 
     ''' <summary>
     ''' The row takes each value the user or the code gives the box, not those the binding shows (a
-    ''' CheckState on CheckedChanged: Mono's Checked raises no CheckStateChanged).
+    ''' CheckState on CheckedChanged: Mono's Checked raises no CheckStateChanged; a SelectedItem on
+    ''' SelectedIndexChanged).
     ''' </summary>
     Private Sub RowTakes(ByVal b As Binding, ByVal list As BindingSource)
-        Dim changed = b.Control.GetType().GetEvent(If(b.PropertyName = "CheckState", "Checked", b.PropertyName) & "Changed")
+        Dim changed = b.Control.GetType().GetEvent(If(b.PropertyName = "CheckState", "Checked", If(b.PropertyName = "SelectedItem", "SelectedIndex", b.PropertyName)) & "Changed")
         If b.DataSourceUpdateMode <> DataSourceUpdateMode.OnValidation OrElse changed Is Nothing OrElse changed.EventHandlerType IsNot GetType(EventHandler) Then Exit Sub
         ' Leaving the box no longer writes it: the row already has what was changed.
         b.DataSourceUpdateMode = DataSourceUpdateMode.Never
@@ -58,7 +59,8 @@ Friend Module BoundControls
         AddHandler b.BindingComplete, Sub(s, e) If e.BindingCompleteContext = BindingCompleteContext.ControlUpdate Then showing = False
         changed.AddEventHandler(b.Control, New EventHandler(
             Sub()
-                If showing Then Exit Sub
+                ' A list box without a list has no SelectedValue (in .NET too): its SelectedItem gives the value.
+                If showing OrElse (b.PropertyName = "SelectedValue" AndAlso TypeOf b.Control Is ListControl AndAlso CType(b.Control, ListControl).DataSource Is Nothing) Then Exit Sub
                 ' In an edit of the row, as .NET's, which EndEdit ends and CancelEdit drops; quietly,
                 ' so the boxes are not shown the row again while the user types.
                 Dim row = TryCast(list.Current, IEditableObject)

@@ -39,6 +39,7 @@ Partial Public Class Codigos_Externos_Cliente
         ToolStripTextBoxes.Widen(Me)
         BoundControls.Track(Me)
         _modelContext = New ModelContext(My.Settings.BrirobexConnectionString)
+        _modelContext.Open()
         ' The glass and spacer boxes list the articles, the composition's work box the works of the
         ' customer's price table (as Documentos looks them up); each box its own view.
         Using produtos As New BrirobexDatasetTableAdapters.PRODUTOSTableAdapter()

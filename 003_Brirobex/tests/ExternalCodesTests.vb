@@ -43,7 +43,7 @@ Public Class ExternalCodesTests
         Type(form, "QuantTextBox", "1")
         Type(form, "Med_XTextBox", "1000")
         Type(form, "Med_YTextBox", "800")
-        Pick(form, "TipoComboBox", "VS")
+        Pick(form, "TipoComboBox", If(code = "J1", "VS", "VD"))
         Pick(form, "Cod_ProdComboBox", "FL4")
         Type(form, "TxtPrecoManual", "12,5")
         For Each work In works
@@ -96,6 +96,7 @@ Public Class ExternalCodesTests
                     Type(form, "Cod_ExternoTextBox", "J1A")
                     Click(form, "CODIGOS_EXTERNOS_CLIENTE_CBBindingNavigatorSaveItem")
                     Assert.Equal({"BIS", "FURO"}, Lines("J1A"))
+                    Assert.Equal("VS", TestDatabase.Scalar("SELECT Tipo FROM CODIGOS_EXTERNOS_CLIENTE_CB WHERE Cod_Externo = 'J1A'"))
 
                     ' A document line uses J2: it stays; J1A, unused, goes with its lines.
                     Dim j2 = CLng(TestDatabase.Scalar("SELECT Cod_Auto FROM CODIGOS_EXTERNOS_CLIENTE_CB WHERE Cod_Externo = 'J2'"))
