@@ -15,7 +15,9 @@ Imports System.ComponentModel
 ' - its boxes do not show a change to the row they show (the key a save gives a new row), which
 '   .NET's show: here each box reads its column again when the row's value changes;
 ' - it raises a TabControl's Selected before it shows the page, whose boxes are then not yet bound;
-' - its Close validates every box of the form, where .NET's validates the one with the focus.
+' - its Close validates every box of the form, where .NET's validates the one with the focus;
+' - its NumericUpDown takes the first edit after it showed a value unchanged as its own, and leaving
+'   it keeps the number typed out of Value, which .NET's takes.
 ' The forms that bind boxes to a list call Track after InitializeComponent (or first in their Load);
 ' under .NET nothing changes.
 Friend Module BoundControls
@@ -41,6 +43,7 @@ Friend Module BoundControls
             Next
             Dim tabs = TryCast(box, TabControl)
             If tabs IsNot Nothing Then AddHandler tabs.Selecting, Sub(s, e) If e.TabPage IsNot Nothing Then Bind(e.TabPage)
+            If TypeOf box Is NumericUpDown Then AddHandler box.Leave, AddressOf TakeTyped
         Next
     End Sub
 
@@ -85,6 +88,13 @@ Friend Module BoundControls
             adding = Nothing
             list.ResetBindings(False)
         End If
+    End Sub
+
+    ''' <summary>The number typed in an up-down box, as .NET's takes it when the box is left.</summary>
+    Private Sub TakeTyped(ByVal sender As Object, ByVal e As EventArgs)
+        Dim upDown = CType(sender, NumericUpDown)
+        Dim typed As Decimal
+        If Decimal.TryParse(upDown.Text, typed) Then upDown.Value = Math.Min(upDown.Maximum, Math.Max(upDown.Minimum, typed))
     End Sub
 
     ''' <summary>Creates the bound boxes of a page about to be shown, which binds them.</summary>

@@ -39,7 +39,7 @@ Public Class TypedQuoteTests
 
     ''' <summary>
     ''' A new line of the type (behind Nova_Linha's licence check): its glasses and spacer, area
-    ''' calculation, quantity 1, the sizes, the edges (mm and how many along each side); offset
+    ''' calculation, quantity 1, the edges typed (mm and how many along each side), the sizes; offset
     ''' panes typed after ticking Decalado; then Save.
     ''' </summary>
     Private Shared Sub TypeLine(form As Form, tipo As String, codes As String(), largura As String, altura As String, aresta As Integer, arestas As Integer, Optional panes As String() = Nothing)
@@ -48,11 +48,11 @@ Public Class TypedQuoteTests
             ProgramForms.Control(Of ComboBox)(form, {"Vd1", "Cx1", "Vd2"}(i)).SelectedValue = codes(i)
         Next
         ProgramForms.Control(Of ComboBox)(form, "MdCalcComboBox").SelectedValue = 3
+        For Each edge In {"ArestaMMNumericUpDown", "ArestaMM_2NumericUpDown", "NArestasLargNumericUpDown", "NArestasAltNumericUpDown"}
+            Type(form, edge, CStr(If(edge.StartsWith("N"), arestas, aresta)))
+        Next
         Type(form, "LarguraTextBox", largura)
         Type(form, "AlturaTextBox", altura)
-        For Each edge In {"ArestaMMNumericUpDown", "ArestaMM_2NumericUpDown", "NArestasLargNumericUpDown", "NArestasAltNumericUpDown"}
-            ProgramForms.Control(Of NumericUpDown)(form, edge).Value = If(edge.StartsWith("N"), arestas, aresta)
-        Next
         If panes IsNot Nothing Then
             ProgramForms.Invoke(ProgramForms.Control(Of CheckBox)(form, "DecaladoCheckBox"), "OnClick", EventArgs.Empty)
             For i = 0 To panes.Length - 1
