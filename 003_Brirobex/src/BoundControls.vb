@@ -49,10 +49,11 @@ Friend Module BoundControls
 
     ''' <summary>
     ''' The row takes each value the user or the code gives the box, not those the binding shows (a
-    ''' CheckState on CheckedChanged: Mono's Checked raises no CheckStateChanged).
+    ''' CheckState on CheckedChanged: Mono's Checked raises no CheckStateChanged; a SelectedItem on
+    ''' SelectedIndexChanged, a list box having no SelectedItemChanged).
     ''' </summary>
     Private Sub RowTakes(ByVal b As Binding, ByVal list As BindingSource)
-        Dim changed = b.Control.GetType().GetEvent(If(b.PropertyName = "CheckState", "Checked", b.PropertyName) & "Changed")
+        Dim changed = b.Control.GetType().GetEvent(If(b.PropertyName = "CheckState", "Checked", If(b.PropertyName = "SelectedItem", "SelectedIndex", b.PropertyName)) & "Changed")
         If b.DataSourceUpdateMode <> DataSourceUpdateMode.OnValidation OrElse changed Is Nothing OrElse changed.EventHandlerType IsNot GetType(EventHandler) Then Exit Sub
         ' Leaving the box no longer writes it: the row already has what was changed.
         b.DataSourceUpdateMode = DataSourceUpdateMode.Never
@@ -62,6 +63,9 @@ Friend Module BoundControls
         changed.AddEventHandler(b.Control, New EventHandler(
             Sub()
                 If showing Then Exit Sub
+                ' Nor the SelectedValue of a list box with no data source, which has none (.NET's box
+                ' ignores it and writes the item bound beside it).
+                If b.PropertyName = "SelectedValue" AndAlso TypeOf b.Control Is ListControl AndAlso CType(b.Control, ListControl).DataSource Is Nothing Then Exit Sub
                 ' In an edit of the row, as .NET's, which EndEdit ends and CancelEdit drops; quietly,
                 ' so the boxes are not shown the row again while the user types.
                 Dim row = TryCast(list.Current, IEditableObject)

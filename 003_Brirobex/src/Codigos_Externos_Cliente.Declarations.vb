@@ -57,9 +57,10 @@ Partial Public Class Codigos_Externos_Cliente
         Cod_WorkComboBox.DataSource = trabalhos
         Cod_WorkComboBox.DisplayMember = "Codigo"
         Cod_WorkComboBox.ValueMember = "Codigo"
+        ' The calculation modes before the codes, so the box shows each code's mode.
+        Me.MODO_CALCULOTableAdapter.Fill(Me.BrirobexDataset.MODO_CALCULO)
         Me.CODIGOS_EXTERNOS_CLIENTE_CBTableAdapter.Fill(Me.BrirobexDataset.CODIGOS_EXTERNOS_CLIENTE_CB)
         Me.CODIGOS_EXTERNOS_CLIENTE_LNTableAdapter.Fill(Me.BrirobexDataset.CODIGOS_EXTERNOS_CLIENTE_LN)
-        Me.MODO_CALCULOTableAdapter.Fill(Me.BrirobexDataset.MODO_CALCULO)
         Me.CODIGOS_EXTERNOS_CLIENTE_CBBindingSource.Filter = "Cod_Cliente = '" & Replace(If(CodCliente, ""), "'", "''") & "'"
         LoadGridDxfStates(dgvCodigos.Rows, "DataGridViewTextBoxColumn1", "ColHasDxf", GetDxfStateIds(dgvCodigos.Rows, "DataGridViewTextBoxColumn1"))
     End Sub

@@ -114,6 +114,7 @@ Public Class ExternalCodesTests
                     form.Show()
                     Ui.Pump()
                     ClickCode(form, "J2", twice:=True)
+                    Assert.Equal("VS", ProgramForms.Control(Of ComboBox)(form, "TipoComboBox").Text)
                     Assert.Equal(DialogResult.OK, form.DialogResult)
                     Assert.Equal(CStr(TestDatabase.Scalar("SELECT Cod_Auto FROM CODIGOS_EXTERNOS_CLIENTE_CB WHERE Cod_Externo = 'J2'")), ProgramForms.Control(Of Control)(form, "Cod_AutoTextBox").Text)
                 End Using
