@@ -72,6 +72,9 @@ Partial Public Class FrmSerial
 
     ''' <summary>Refreshes the document counters while the form is open.</summary>
     Private Sub TmrCounters_Tick(sender As Object, e As System.EventArgs) Handles TmrCounters.Tick
+        ' Not while the series' boxes hold what the user typed and has not saved: the reload would clear it.
+        If TxtSerialCode.Text <> _serial.Code OrElse TxtSerialDescription.Text <> _serial.Description OrElse DtpSerialBeginDate.Value <> _serial.BeginDate OrElse _
+           DtpSerialEndDate.Value <> _serial.EndDate OrElse ChkSerialIsActive.Checked <> _serial.IsActive OrElse ChkSerialIsDefault.Checked <> If(_serial.IsDefault, False) Then Return
         TmrCounters.Enabled = False
         If _LoadData() Then TmrCounters.Enabled = True
     End Sub

@@ -40,6 +40,7 @@ Public Class SeriesDatesTests
                        ProgramForms.Control(Of ComboBox)(f, "CmbPeriods").SelectedIndex = 1
                        ProgramForms.Control(Of DateTimePicker)(f, "DtpSerialBeginDate").Value = Date.Today
                        ProgramForms.Control(Of CheckBox)(f, "ChkSerialIsDefault").Checked = True
+                       ProgramForms.Invoke(f, "TmrCounters_Tick", Nothing, EventArgs.Empty) ' the counters' refresh keeps what was typed
                        ProgramForms.Control(Of ToolStripItem)(f, "BtnSave").PerformClick()
                        Return True
                    End Function

@@ -130,6 +130,7 @@ Public Class StandInJobsTests
                     Assert.Equal({"FT 2026/1", "Crédito C. Corrente"}, Listed(form, "Controlo_DEbitos_Dentro_ValidadeDataGridView"))
                     Assert.Equal({"FT 2026/2"}, Listed(form, "Controlo_DEbitos_Fora_ValidadeDataGridView"))
                     Assert.Equal({"FT 2026/1", "FT 2026/2", "Crédito C. Corrente"}, printed.Select(Function(r) CStr(r("Documento"))))
+                    Assert.Equal(ProgramForms.Control(Of GroupBox)(form, "GroupBox3").DisplayRectangle, ProgramForms.Control(Of DataGridView)(form, "Controlo_DEbitos_Fora_ValidadeDataGridView").Bounds)
                 End Using
             End Sub)
     End Sub
