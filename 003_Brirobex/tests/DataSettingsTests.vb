@@ -186,6 +186,56 @@ Public Class DataSettingsTests
     End Sub
 
     <Fact>
+    Public Sub CriarLoteBatchesEachPaneOfTheGlassAndDeletingTheBatchGivesTheCountsBack()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                ' A production order with FL4 as a single glass, as the second pane of FL6 + FL4 and as
+                ' the third of FL6 + FL8 + FL4 (one of its four already produced).
+                TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, DataEmissao, Tipo_Doc, Cod_Cliente) VALUES ('OP 2026/1', '2026-03-10', 3, 'C1'); " &
+                                     "INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Cod_Prod_Dp, Cod_Prod_Trp, Quantidade, QuantProduzir, QuantProduzido, QuantProduzir_2, QuantProduzido_2, QuantProduzir_3, QuantProduzido_3, " &
+                                     "LargOpti_1, AltOpti_1, LargOpti_2, AltOpti_2, LargOpti_3, AltOpti_3, ArestaMM, ArestaMM_2, ArestaMM_3, NArestasLarg, NArestasAlt, Tipo_Doc) VALUES " &
+                                     "(1, 1, 'FL4', NULL, NULL, 2, 2, 0, 0, 0, 0, 0, 1000, 500, 0, 0, 0, 0, 2, 0, 0, 2, 1, 3), " &
+                                     "(1, 2, 'FL6', 'FL4', NULL, 3, 3, 0, 3, 0, 0, 0, 810, 610, 800, 600, 0, 0, 1, 1, 0, 2, 2, 3), " &
+                                     "(1, 3, 'FL6', 'FL8', 'FL4', 4, 4, 0, 4, 0, 3, 1, 700, 400, 700, 400, 700, 400, 0, 0, 0, 0, 0, 3)")
+                Dim counts = "SELECT CAST(Linha AS varchar(9)) + ':' + CAST(QuantProduzir AS varchar(9)) + ':' + CAST(QuantProduzido AS varchar(9)) + ':' + CAST(QuantProduzir_2 AS varchar(9)) + ':' + CAST(QuantProduzido_2 AS varchar(9)) + ':' + " &
+                             "CAST(QuantProduzir_3 AS varchar(9)) + ':' + CAST(QuantProduzido_3 AS varchar(9)) + ':' + CAST(ISNULL(Optimizado, 0) + 2 * ISNULL(Optimizado2, 0) + 4 * ISNULL(Optimizado3, 0) AS varchar(9)) FROM DOCUMENTO_LN ORDER BY Linha"
+                Using dialogs As New Dialogs(), form As New Brirobex.Filtra_Optimizacao()
+                    form.Show()
+                    ProgramForms.Control(Of DateTimePicker)(form, "DataInicial").Value = New Date(2026, 3, 1)
+                    ProgramForms.Control(Of DateTimePicker)(form, "DataFinal").Value = New Date(2026, 3, 31)
+                    Type(form, "TxtFiltro", "FL4")
+                    ProgramForms.Click(form, "BtnFiltrar")
+                    Assert.Empty(dialogs.Messages)
+                    Assert.Equal(3, CType(ProgramForms.Control(Of DataGridView)(form, "DataGridView1").DataSource, DataTable).Rows.Count)
+                    ProgramForms.Click(form, "BtnCriarLote")
+                    Ui.Pump()
+
+                    ' One batch line per pane: its cut size with the edges and what is still to produce.
+                    Assert.Equal({"FL4"}, Column("SELECT Cod_Produto FROM LOTES_CB"))
+                    Assert.Equal({"OP 2026/1:1:1004:502:2", "OP 2026/1:2:802:602:3", "OP 2026/1:3:700:400:3"},
+                                 Column("SELECT Cod_OP + ':' + Cod_Linha + ':' + CAST(CAST(Med_X AS int) AS varchar(9)) + ':' + CAST(CAST(Med_Y AS int) AS varchar(9)) + ':' + CAST(Quantidade AS varchar(9)) FROM LOTES_LN ORDER BY Cod_Auto"))
+                    Assert.Equal({"1:0:2:0:0:0:0:1", "2:3:0:0:3:0:0:2", "3:4:0:4:0:0:4:4"}, Column(counts))
+
+                    ' The panes batched are not offered again.
+                    ProgramForms.Click(form, "BtnFiltrar")
+                    Assert.Equal(0, CType(ProgramForms.Control(Of DataGridView)(form, "DataGridView1").DataSource, DataTable).Rows.Count)
+                    Assert.Equal({"Lote 1 criado com sucesso!"}, dialogs.Messages)
+                End Using
+
+                Using dialogs As New Dialogs(replies:={"Yes"}), form As New Brirobex.Lotes_Ops()
+                    form.Show()
+                    Ui.Pump()
+                    ClickRow(ProgramForms.Control(Of DataGridView)(form, "LOTES_CBDataGridView"), "Cod_Lote", "1")
+                    ProgramForms.Click(form, "ToolStripButton3")
+
+                    Assert.Empty(Column("SELECT Cod_Lote FROM LOTES_LN"))
+                    Assert.Equal({"1:2:0:0:0:0:0:0", "2:3:0:3:0:0:0:0", "3:4:0:4:0:3:1:0"}, Column(counts))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ConfiguracoesOpensWithTheStoredSettingsAndSavesAChangedSmtpServer()
         ProgramForms.RunSta(
             Sub()
