@@ -124,6 +124,14 @@ Partial Public Class Documentos
         DOCUMENTO_LNBindingSource.Current("Optimizado") = False
         DOCUMENTO_LNBindingSource.Current("Optimizado2") = False
         DOCUMENTO_LNBindingSource.Current("Optimizado3") = False
+        ' Nor shaped, and its edges start at 0 like its other numbers (its boxes shown them again).
+        DOCUMENTO_LNBindingSource.Current("Forma") = "0"
+        DOCUMENTO_LNBindingSource.Current("ArestaMM") = 0
+        DOCUMENTO_LNBindingSource.Current("ArestaMM_2") = 0
+        DOCUMENTO_LNBindingSource.Current("ArestaMM_3") = 0
+        DOCUMENTO_LNBindingSource.Current("NArestasLarg") = 0
+        DOCUMENTO_LNBindingSource.Current("NArestasAlt") = 0
+        DOCUMENTO_LNBindingSource.ResetCurrentItem()
         NovoPedido = True
         EditReg = True
         TProd = Tipo

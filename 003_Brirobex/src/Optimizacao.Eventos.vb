@@ -22,6 +22,11 @@ Partial Class Optimizacao
         Try
             View_MaquinasTableAdapter.Fill(BrirobexDataSet.View_Maquinas)
             LOTES_LNTableAdapter.FillByCodigoLote(BrirobexDataSet.LOTES_LN, CInt(Val(CodLote)))
+            ' A quote's batch (Optimiza_ORC) is read from its temporary lines.
+            If Tipo_Optimize <> "Optimizacao" Then
+                LOTES_TEMP_LNTableAdapter.Fill(BrirobexDataSet.LOTES_TEMP_LN)
+                LOTES_TEMP_LNBindingSource.Filter = "Cod_Lote = " & CInt(Val(CodLote))
+            End If
         Catch ex As Exception
             LogException(ex)
             BrirobexComponents.MessageBox.Show("Erro ao carregar dados do lote!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -91,6 +91,54 @@ Public Class TypedQuoteTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A single glass FL6 of 1200 x 700 and a double glass FL4/CX12/FL6 of 450 x 300 typed with the
+    ''' same edges (2 mm, one along each side): the FL6 batch double-clicked in Optimiza_ORC opens
+    ''' Optimizacao, whose Start lays both panes, their typed sizes plus edges, on one sheet.
+    ''' </summary>
+    <Fact>
+    Public Sub AQuoteBatchIsLaidOnSheets()
+        ProgramForms.RunSta(
+            Sub()
+                Using dialogs As New Dialogs(), form = StartQuote()
+                    TestDatabase.Execute("INSERT INTO FABRICANTES_MAQUINAS (Descricao) VALUES ('Bottero'); " &
+                                         "INSERT INTO MAQUINAS (Codigo_Fabricante, Modelo, Max_Chapa_X, Max_Chapa_Y, N_Niveis, Corte_Maximo) VALUES (1, 'VSX', 6000, 3210, 4, 0); " &
+                                         "INSERT INTO LINHA_MAQUINAS (Descricao, Fabricante, Maquina, Pasta_OPT, Predefinicao, Posicao_Chapa) VALUES ('Linha 1', 1, 1, '" & IO.Path.GetTempPath() & "', 1, 'Horizontal'); " &
+                                         "UPDATE PRODUTOS SET Armazem = 'Armazém Chapa', Espessura = 6, Recorte_X1 = 0, Recorte_Y1 = 0, Recorte_X2 = 0, Recorte_Y2 = 0, Distancia_Min = 10, Tipo_Prod_3 = 0, Prioritario = 0 WHERE Codigo = 'FL6'")
+                    TypeLine(form, "VS", {"FL6"}, "1200", "700", 2, 1)
+                    TypeLine(form, "VD", {"FL4", "CX12", "FL6"}, "450", "300", 2, 1)
+
+                    Using batches = ProgramForms.Create("Optimiza_ORC", ProgramForms.Control(Of TextBox)(form, "CodigoTextBox2").Text)
+                        batches.Show()
+                        Ui.Pump()
+                        Dim lots = ProgramForms.Control(Of DataGridView)(batches, "LOTES_TEMP_CBDataGridView")
+                        lots.CurrentCell = lots.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "FL6").Cells(0)
+                        ProgramForms.Invoke(batches, "LOTES_TEMP_CBDataGridView_CellDoubleClick", lots, New DataGridViewCellEventArgs(0, lots.CurrentCell.RowIndex))
+                        Ui.Pump()
+                    End Using
+                    ' It opened Optimizacao as a child of the main window, which is not shown (see MenuFormsTests): shown on its own.
+                    ProgramForms.Principal().MdiChildren.Single(Function(f) f.GetType().Name = "Optimizacao").Dispose()
+                    Using optimiser = ProgramForms.Create("Optimizacao", "Optimize_orc")
+                        optimiser.Show()
+                        Ui.Pump()
+                        ProgramForms.Click(optimiser, "cbStart")
+                        Ui.Pump()
+
+                        Assert.Empty(dialogs.Messages)
+                        Assert.Equal("2", ProgramForms.Control(Of Control)(optimiser, "txtVD").Text)
+                        Assert.Equal("2", ProgramForms.Control(Of Control)(optimiser, "txtTotalVidros").Text)
+                        Assert.Equal("1", ProgramForms.Control(Of Control)(optimiser, "txtTotalChapas").Text)
+                        Dim drawing = CType(ProgramForms.Member(optimiser, "draw_Dll"), FensaRia.FensaRia)
+                        Dim sheet = drawing.infoSheet(drawing.indexListaDeChapas(0))
+                        ' Each pane's longer and shorter side, whichever way it was laid.
+                        Dim panes = Enumerable.Range(0, sheet.getNoPieces()).Select(Function(i) {sheet.getUsed(i).getL(), sheet.getUsed(i).getW()})
+                        Assert.Equal({"1202 702", "452 302"}, panes.Select(Function(p) p.Max() & " " & p.Min()).OrderBy(Function(x) x).ToArray())
+                        Assert.NotNull(ProgramForms.Control(Of PictureBox)(optimiser, "Picture1").Image)
+                    End Using
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>Each batch line as glass, line, width and height, for the glasses of the quote.</summary>
     Private Shared Function Batches() As String()
         Dim lines As New List(Of String)
