@@ -25,6 +25,9 @@ Friend Module RelatedBindingSources
                                           Regrid(form, child)
                                       End Sub
         bind()
+        ' Mono's list keeps its position when the parent's row changes, and a grid on it then looks for
+        ' that row in the new row's list: it goes to its first row before, as .NET's list does.
+        AddHandler parent.CurrentChanged, Sub() child.Position = 0
         AddHandler parent.ListChanged, Sub() bind()
         AddHandler form.VisibleChanged, Sub() bind()
     End Sub

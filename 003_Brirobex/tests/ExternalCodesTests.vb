@@ -36,6 +36,19 @@ Public Class ExternalCodesTests
         Ui.Pump()
     End Sub
 
+    ''' <summary>Clicks a line of a grid with the mouse, through the message loop as the window system gives it (Mono's queue).</summary>
+    Private Shared Sub ClickLine(form As Form, name As String, row As Integer)
+        Dim grid = ProgramForms.Control(Of DataGridView)(form, name)
+        Dim cell = grid.GetCellDisplayRectangle(grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index, row, False)
+        Dim post = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethods(Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).
+            First(Function(m) m.Name = "PostMessage" AndAlso m.GetParameters().Length = 4)
+        Dim at = New IntPtr((cell.Y + cell.Height \ 2) << 16 Or (cell.X + cell.Width \ 2))
+        For Each message In {&H201, &H202}
+            post.Invoke(Nothing, {grid.Handle, [Enum].ToObject(post.GetParameters()(1).ParameterType, message), New IntPtr(If(message = &H201, 1, 0)), at})
+        Next
+        Ui.Pump()
+    End Sub
+
     ''' <summary>New, the code's boxes, one composition line per work, Gravar.</summary>
     Private Shared Sub NewCode(form As Form, code As String, ParamArray works() As String)
         Click(form, "BindingNavigatorAddNewItem")
@@ -117,6 +130,40 @@ Public Class ExternalCodesTests
                     Assert.Equal("VS", ProgramForms.Control(Of ComboBox)(form, "TipoComboBox").Text)
                     Assert.Equal(DialogResult.OK, form.DialogResult)
                     Assert.Equal(CStr(TestDatabase.Scalar("SELECT Cod_Auto FROM CODIGOS_EXTERNOS_CLIENTE_CB WHERE Cod_Externo = 'J2'")), ProgramForms.Control(Of Control)(form, "Cod_AutoTextBox").Text)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A code clicked after the second work line of another code is the one shown and the one Apagar
+    ''' checks: J2, used by a document line, is refused and both codes stay.
+    ''' </summary>
+    <Fact>
+    Public Sub ACodeClickedAfterAnotherCodesSecondWorkIsTheOneShownAndChecked()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tb_Precos) VALUES ('C1', 'Vidraria', 1)")
+                TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao) VALUES ('FL4', 'Float 4')")
+                TestDatabase.Execute("INSERT INTO NEW_TRANSFORM_CB (Codigo, Descricao, ID_TB_Precos) VALUES ('BIS', 'Bisel', 1), ('FURO', 'Furo', 1)")
+                Using dialogs As New Dialogs(), form = ProgramForms.Create("Codigos_Externos_Cliente", "Edit", "C1")
+                    form.Show()
+                    Ui.Pump()
+                    NewCode(form, "J1", "BIS", "FURO")
+                    NewCode(form, "J2", "FURO")
+                    TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Cod_Prod, CodigoExternoClienteCbId) VALUES ('FL4', " & CLng(TestDatabase.Scalar("SELECT Cod_Auto FROM CODIGOS_EXTERNOS_CLIENTE_CB WHERE Cod_Externo = 'J2'")) & ")")
+
+                    ClickLine(form, "dgvCodigos", 0)
+                    ClickLine(form, "dgvComposicoes", 1)
+                    ClickLine(form, "dgvCodigos", 1)
+                    Assert.Empty(dialogs.Messages)
+                    Assert.Equal("J2", ProgramForms.Control(Of Control)(form, "Cod_ExternoTextBox").Text)
+                    Assert.Equal("J2", CStr(ProgramForms.Control(Of DataGridView)(form, "dgvCodigos").CurrentRow.Cells("CodExternoDataGridViewTextBoxColumn").Value))
+                    Assert.Equal({"FURO"}, ProgramForms.Control(Of DataGridView)(form, "dgvComposicoes").Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("CodWorkDataGridViewTextBoxColumn").Value)).ToArray())
+
+                    Click(form, "btnApagaCodExterno")
+                    Assert.Equal({"O código externo J2 é usado em linhas de documentos e não pode ser apagado!"}, dialogs.Messages)
+                    Assert.Equal({"J1", "J2"}, Column("SELECT Cod_Externo FROM CODIGOS_EXTERNOS_CLIENTE_CB ORDER BY Cod_Externo"))
                 End Using
             End Sub)
     End Sub
