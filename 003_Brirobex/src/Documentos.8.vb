@@ -276,6 +276,7 @@ Partial Public Class Documentos
         Application.DoEvents()
 
         DOCUMENTO_CBBindingSource.AddNew()
+        DOCUMENTO_CBBindingSource.Current("InvoiceStatus") = "N"
 
         Application.DoEvents()
 

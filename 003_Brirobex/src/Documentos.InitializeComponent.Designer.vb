@@ -1240,6 +1240,7 @@ Partial Class Documentos
         'PaisComboBox
         '
         Me.PaisComboBox.Name = "PaisComboBox"
+        Me.PaisComboBox.DataBindings.Add(New System.Windows.Forms.Binding("SelectedValue", Me.DOCUMENTO_CBBindingSource, "Pais", True))
         Me.PaisComboBox.Location = New System.Drawing.Point(86, 98)
         Me.PaisComboBox.Size = New System.Drawing.Size(150, 21)
         '

@@ -119,6 +119,7 @@ Partial Public Class Documentos
 
         DOCUMENTO_LNBindingSource.Filter = Nothing
         DOCUMENTO_LNBindingSource.AddNew()
+        DOCUMENTO_LNBindingSource.Current("BLOQUEIA_EXPORTACOES") = False
         ' A new line is not optimised yet, as one added from a customer's external code
         ' (DocumentosController.AdicionarCodigoExternoCliente).
         DOCUMENTO_LNBindingSource.Current("Optimizado") = False

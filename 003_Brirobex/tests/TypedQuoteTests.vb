@@ -12,20 +12,25 @@ Public Class TypedQuoteTests
     ''' </summary>
     Private Shared Function StartQuote() As Form
         ProgramForms.LoggedIn()
-        ProgramForms.Principal().TipoDocumento = "12"
         ProgramForms.Control(Of Object)(ProgramForms.Principal(), "LblDeviceID").Text = "PC1"
-        TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tipo_Cliente, Activo, Pais, Tb_Precos) VALUES ('C1', 'Cliente Um', 1, 1, 'Portugal', 1); " &
+        TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tipo_Cliente, Activo, Pais, Cod_Postal, Tb_Precos) VALUES ('C1', 'Cliente Um', 1, 1, 'Portugal', '1000-001', 1); " &
                              "INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Med_X, Med_Y, Existencias, Move_Stock, Tipo_Prod_1) VALUES ('FL4', 'Float 4mm', 1, 3210, 2250, 10, 0, 1); " &
                              "INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Med_X, Med_Y, Existencias, Move_Stock, Tipo_Prod_1) VALUES ('FL6', 'Float 6mm', 1, 3210, 2250, 10, 0, 1); " &
                              "INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Existencias, Move_Stock) VALUES ('CX12', 'Caixa 12mm', 1, 10, 0); " &
                              "INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Peso', 'kg'); INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Unidade', 'un'); " &
                              "INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Área', 'm2'); " &
                              "INSERT INTO TBPRECOS_CB (Descricao) VALUES ('Geral'); INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco, MdCalculo) VALUES (1, 'FL4', 20, 3)")
+        Return Start("12", "C1")
+    End Function
+
+    ''' <summary>Documentos for the document type, New and the customer's or supplier's code typed, on the lines tab.</summary>
+    Private Shared Function Start(tipoDocumento As String, entidade As String) As Form
+        ProgramForms.Principal().TipoDocumento = tipoDocumento
         Dim form = ProgramForms.Create("Documentos")
         form.Show()
         Ui.Pump()
         ProgramForms.Invoke(form, "Novo_Documento")
-        Type(form, "Cod_ClienteTextBox", "C1")
+        Type(form, "Cod_ClienteTextBox", entidade)
         ProgramForms.Control(Of TabControl)(form, "TabControl1").SelectedIndex = 1
         Ui.Pump()
         Return form
@@ -38,12 +43,13 @@ Public Class TypedQuoteTests
     End Sub
 
     ''' <summary>
-    ''' A new line of the type (behind Nova_Linha's licence check): its glasses and spacer, area
-    ''' calculation, quantity 1, the edges typed (mm and how many along each side), the sizes; offset
-    ''' panes typed after ticking Decalado; then Save.
+    ''' A new line of the type (behind Nova_Linha's licence check): its quantity (1 unless given),
+    ''' glasses and spacer, area calculation, the edges typed (mm and how many along each side), the
+    ''' sizes, VAT at 23%; offset panes typed after ticking Decalado; then Save.
     ''' </summary>
-    Private Shared Sub TypeLine(form As Form, tipo As String, codes As String(), largura As String, altura As String, aresta As Integer, arestas As Integer, Optional panes As String() = Nothing)
+    Private Shared Sub TypeLine(form As Form, tipo As String, codes As String(), largura As String, altura As String, aresta As Integer, arestas As Integer, Optional panes As String() = Nothing, Optional quantidade As String = "1")
         ProgramForms.Invoke(form, "Abre_Linha", tipo)
+        Type(form, "QuantidadeTextBox", quantidade)
         For i = 0 To codes.Length - 1
             ProgramForms.Control(Of ComboBox)(form, {"Vd1", "Cx1", "Vd2"}(i)).SelectedValue = codes(i)
         Next
@@ -53,6 +59,7 @@ Public Class TypedQuoteTests
         Next
         Type(form, "LarguraTextBox", largura)
         Type(form, "AlturaTextBox", altura)
+        Type(form, "Taxa_IvaTextBox", "23")
         If panes IsNot Nothing Then
             ProgramForms.Invoke(ProgramForms.Control(Of CheckBox)(form, "DecaladoCheckBox"), "OnClick", EventArgs.Empty)
             For i = 0 To panes.Length - 1
@@ -88,6 +95,88 @@ Public Class TypedQuoteTests
                     Assert.Empty(dialogs.Messages)
                     Assert.Equal({"FL4 1 1004 504", "FL4 2 803 603", "FL4 3 704 404", "FL6 2 803 603", "FL6 3 694 394"}, Batches())
                 End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Loads the issue of a document behind the licence and hash checks (DocumentosController.EmitirDocumentoLoad,
+    ''' as DocumentJobsTests does) and stores its code, ATCUD, date and Emitir as the issue stores them;
+    ''' returns the arguments it fills (the code is 20, the ATCUD 22).
+    ''' </summary>
+    Private Shared Function Issue(codigo As String) As Object()
+        Dim id = CLng(TestDatabase.Scalar("SELECT Codigo_Auto FROM DOCUMENTO_CB WHERE Codigo = '" & codigo & "'"))
+        Dim args As Object() = {id, 0L, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 0D, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
+                                Date.MinValue, Date.MinValue, Date.MinValue, Nothing, 0, Nothing, False}
+        Dim loaded As Boolean
+        Dim messages = ProgramForms.Answering(DialogResult.OK, Sub() loaded = CBool(ProgramForms.Invoke(New Brirobex.DocumentosController(TestDatabase.ConnectionString, "admin"), "EmitirDocumentoLoad", args)))
+        Assert.True(loaded, String.Join(" | ", messages))
+        Dim documento = CType(args(2), Brirobex.Model.DocumentoCbTable)
+        documento.Codigo = CStr(args(20))
+        documento.ATCUD = CStr(args(22))
+        documento.DataEmissao = CDate(args(18))
+        documento.Emitir = True
+        Assert.True(CBool(documento.Save("Codigo", "ATCUD", "DataEmissao", "Emitir")))
+        Return args
+    End Function
+
+    ''' <summary>
+    ''' Exports an issued document in Tree_Export_Doc as Documentos' export items open it, the
+    ''' supplier's document code asked in CodDataDocFor; returns the messages shown.
+    ''' </summary>
+    Private Shared Function Export(codigo As String, origem As Integer, destino As Integer) As List(Of String)
+        ProgramForms.Principal().TpDocOrigem = origem
+        ProgramForms.Principal().TpDocDestino = destino
+        Dim supplierDocument = Function(f As Form)
+                                   If f.GetType().Name <> "CodDataDocFor" Then Return False
+                                   ProgramForms.Control(Of TextBox)(f, "TextBox1").Text = "FTF 77"
+                                   ProgramForms.Click(f, "BtnOK")
+                                   Return True
+                               End Function
+        Using replies As New Replies(Function(text) "Yes", supplierDocument), form = ProgramForms.Create("Tree_Export_Doc", "EXPORTA", codigo)
+            form.Show()
+            Application.DoEvents()
+            Dim tree = ProgramForms.Member(form, "TreeListView")
+            Dim nodes = tree.GetType().GetProperty("Nodes").GetValue(tree)
+            Dim header = nodes.GetType().GetProperty("Item", {GetType(Integer)}).GetValue(nodes, {0})
+            header.GetType().GetProperty("Selected").SetValue(header, True)
+            ProgramForms.Click(form, "btnOK")
+            Return replies.Messages
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' A quote of two lines typed for C1, issued, is exported to an invoice draft with both lines,
+    ''' whose issue gets its number and ATCUD (the header keeps the country the customer gave it,
+    ''' by which the lines' tax is found); a supplier order of two lines typed for F1, issued, is
+    ''' exported to a supplier invoice with both lines, which puts the sheets into stock.
+    ''' </summary>
+    <Fact>
+    Public Sub TypedDocumentsAreIssuedAndExportedWithTheirLines()
+        ProgramForms.RunSta(
+            Sub()
+                Dim year = Date.Today.Year.ToString()
+                Using dialogs As New Dialogs(), form = StartQuote()
+                    TypeLine(form, "VS", {"FL6"}, "1200", "700", 0, 0, quantidade:="3")
+                    TypeLine(form, "VS", {"FL4"}, "450", "300", 0, 0, quantidade:="4")
+                    Assert.Empty(dialogs.Messages)
+                End Using
+                TestDatabase.Execute("INSERT INTO TIPOS_IVA (Codigo, Descricao, Taxa, Tipo, Activo, TaxCountryRegion, TaxTableEntry) VALUES ('NOR', 'Taxa Normal', 23, 'NOR', 1, 'PT', '1000-8999'); " &
+                                     "INSERT INTO FORNECEDORES (Codigo_Manual, Nome, NIF, Pais, Cod_Postal, Activo) VALUES ('F1', 'Fornecedor Um', '503504564', 'Portugal', '4000-001', 1); UPDATE PRODUTOS SET Move_Stock = 1")
+                Assert.DoesNotContain(Export(CStr(Issue("TOR " & year & "/1")(20)), 12, 1), Function(m) m.StartsWith("Erro") OrElse m.StartsWith("Sem"))
+                Dim draft = CStr(TestDatabase.Scalar("SELECT Codigo FROM DOCUMENTO_CB WHERE Tipo_Doc = 1"))
+                Assert.Equal(2, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM DOCUMENTO_LN ln JOIN DOCUMENTO_CB cb ON cb.Codigo_Auto = ln.Codigo WHERE cb.Tipo_Doc = 1")))
+                Dim invoice = Issue(draft)
+                Assert.Equal({"FT " & year & "/1", "0-1", "Portugal"}, {invoice(20), invoice(22), TestDatabase.Scalar("SELECT Pais FROM DOCUMENTO_CB WHERE Tipo_Doc = 1")})
+
+                Using dialogs As New Dialogs(), form = Start("23", "F1")
+                    TypeLine(form, "VS", {"FL4"}, "3210", "2250", 0, 0, quantidade:="2")
+                    TypeLine(form, "VS", {"FL6"}, "3210", "2250", 0, 0, quantidade:="3")
+                    Assert.Empty(dialogs.Messages)
+                End Using
+                Assert.Equal("ENC " & year & "/1", Issue("TENC " & year & "/1")(20))
+                Assert.DoesNotContain(Export("ENC " & year & "/1", 23, 14), Function(m) m.StartsWith("Erro") OrElse m.StartsWith("Sem"))
+                Assert.Equal(2, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM DOCUMENTO_LN ln JOIN DOCUMENTO_CB cb ON cb.Codigo_Auto = ln.Codigo WHERE cb.Tipo_Doc = 14 AND cb.CodDocFor = 'FTF 77'")))
+                Assert.Equal({12D, 13D}, {"FL4", "FL6"}.Select(Function(p) Convert.ToDecimal(TestDatabase.Scalar("SELECT Existencias FROM PRODUTOS WHERE Codigo = '" & p & "'"))))
             End Sub)
     End Sub
 
