@@ -125,7 +125,7 @@ Partial Public Class Documentos
         DOCUMENTO_LNBindingSource.Current("Optimizado") = False
         DOCUMENTO_LNBindingSource.Current("Optimizado2") = False
         DOCUMENTO_LNBindingSource.Current("Optimizado3") = False
-        ' Nor shaped, and its edges start at 0 like its other numbers (its boxes shown them again).
+        ' Nor shaped, and its edges start at 0 like its other numbers (its boxes show them).
         DOCUMENTO_LNBindingSource.Current("Forma") = "0"
         DOCUMENTO_LNBindingSource.Current("ArestaMM") = 0
         DOCUMENTO_LNBindingSource.Current("ArestaMM_2") = 0
