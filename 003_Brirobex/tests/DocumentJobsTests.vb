@@ -24,16 +24,7 @@ Public Class DocumentJobsTests
         ProgramForms.Principal().TpDocOrigem = 12
         ProgramForms.Principal().TpDocDestino = destination
         Using form = ProgramForms.Create("Tree_Export_Doc", "EXPORTA", "ORC " & _year & "/1")
-            ProgramForms.Answering({DialogResult.Yes, DialogResult.OK},
-                Sub()
-                    form.Show()
-                    Application.DoEvents()
-                    Dim tree = ProgramForms.Member(form, "TreeListView")
-                    Dim nodes = tree.GetType().GetProperty("Nodes").GetValue(tree)
-                    Dim header = nodes.GetType().GetProperty("Item", {GetType(Integer)}).GetValue(nodes, {0})
-                    header.GetType().GetProperty("Selected").SetValue(header, True)
-                    ProgramForms.Click(form, "btnOK")
-                End Sub)
+            ProgramForms.Answering({DialogResult.Yes, DialogResult.OK}, Sub() ProgramForms.ExportFirst(form))
         End Using
     End Sub
 
@@ -79,13 +70,7 @@ Public Class DocumentJobsTests
                 ExportQuote(1)
                 Dim invoiceId = CLng(TestDatabase.Scalar("SELECT Codigo_Auto FROM DOCUMENTO_CB WHERE Tipo_Doc = 1"))
 
-                Dim controller As New Brirobex.DocumentosController(TestDatabase.ConnectionString, "admin")
-                Dim args As Object() = {invoiceId, 0L, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 0D, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
-                                        Date.MinValue, Date.MinValue, Date.MinValue, Nothing, 0, Nothing, True}
-                Dim loaded As Boolean
-                Dim messages = ProgramForms.Answering(DialogResult.OK, Sub() loaded = CBool(ProgramForms.Invoke(controller, "EmitirDocumentoLoad", args)))
-
-                Assert.True(loaded, String.Join(" | ", messages))
+                Dim args = ProgramForms.IssueLoad(invoiceId, True)
                 Assert.Equal("FT " & _year & "/1", args(20))
                 Assert.Equal(1, args(21))
             End Sub)

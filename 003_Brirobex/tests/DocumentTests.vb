@@ -34,16 +34,7 @@ Public Class DocumentTests
 
                 Dim messages As List(Of String)
                 Using form = ProgramForms.Create("Tree_Export_Doc", "EXPORTA", "ORC " & Date.Today.Year & "/1")
-                    messages = ProgramForms.Answering({DialogResult.Yes, DialogResult.OK},
-                        Sub()
-                            form.Show()
-                            Application.DoEvents()
-                            Dim tree = ProgramForms.Member(form, "TreeListView")
-                            Dim nodes = tree.GetType().GetProperty("Nodes").GetValue(tree)
-                            Dim header = nodes.GetType().GetProperty("Item", {GetType(Integer)}).GetValue(nodes, {0})
-                            header.GetType().GetProperty("Selected").SetValue(header, True)
-                            ProgramForms.Click(form, "btnOK")
-                        End Sub)
+                    messages = ProgramForms.Answering({DialogResult.Yes, DialogResult.OK}, Sub() ProgramForms.ExportFirst(form))
                 End Using
 
                 Dim invoiceId = TestDatabase.Scalar("SELECT Codigo_Auto FROM DOCUMENTO_CB WHERE Tipo_Doc = 1")

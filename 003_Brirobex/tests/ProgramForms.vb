@@ -109,4 +109,30 @@ Friend NotInheritable Class ProgramForms
     Public Shared Function Answering(answer As DialogResult, action As Action) As List(Of String)
         Return Answering({answer}, action)
     End Function
+
+    ''' <summary>Tree_Export_Doc shown as Documentos' export items open it: its first document ticked, OK clicked.</summary>
+    Public Shared Sub ExportFirst(form As Form)
+        form.Show()
+        Application.DoEvents()
+        Dim tree = Member(form, "TreeListView")
+        Dim nodes = tree.GetType().GetProperty("Nodes").GetValue(tree)
+        Dim header = nodes.GetType().GetProperty("Item", {GetType(Integer)}).GetValue(nodes, {0})
+        header.GetType().GetProperty("Selected").SetValue(header, True)
+        Click(form, "btnOK")
+    End Sub
+
+    ''' <summary>
+    ''' Loads the issue of a document (DocumentosController.EmitirDocumentoLoad, behind the licence and
+    ''' hash checks of the issue) and fails on a refusal; returns the arguments it fills, among them the
+    ''' document (2), the server date (18), the last issue date of the type (19), the code (20), its
+    ''' number (21) and the ATCUD (22).
+    ''' </summary>
+    Public Shared Function IssueLoad(documentoCbId As Long, previewMode As Boolean) As Object()
+        Dim args As Object() = {documentoCbId, 0L, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 0D, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
+                                Date.MinValue, Date.MinValue, Date.MinValue, Nothing, 0, Nothing, previewMode}
+        Dim loaded As Boolean
+        Dim messages = Answering(DialogResult.OK, Sub() loaded = CBool(Invoke(New Brirobex.DocumentosController(TestDatabase.ConnectionString, "admin"), "EmitirDocumentoLoad", args)))
+        Assert.True(loaded, String.Join(" | ", messages))
+        Return args
+    End Function
 End Class

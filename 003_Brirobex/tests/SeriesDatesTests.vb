@@ -139,33 +139,16 @@ Public Class SeriesDatesTests
 
     ''' <summary>
     ''' Exports the quote to an invoice (Tree_Export_Doc) and loads its issue behind the licence
-    ''' and hash checks (DocumentosController.EmitirDocumentoLoad, as TheFirstInvoiceOfTheYearIsClosedWithNumberOne
-    ''' does): the arguments it fills, among them the code (20), the ATCUD (22), the server date (18)
-    ''' and the last issue date of the type (19).
+    ''' and hash checks (ProgramForms.IssueLoad): the arguments it fills.
     ''' </summary>
     Private Function Invoice(quote As String) As Object()
         ProgramForms.Principal().TpDocOrigem = 12
         ProgramForms.Principal().TpDocDestino = 1
         Using form = ProgramForms.Create("Tree_Export_Doc", "EXPORTA", quote)
-            ProgramForms.Answering({DialogResult.Yes, DialogResult.OK},
-                Sub()
-                    form.Show()
-                    Application.DoEvents()
-                    Dim tree = ProgramForms.Member(form, "TreeListView")
-                    Dim nodes = tree.GetType().GetProperty("Nodes").GetValue(tree)
-                    Dim header = nodes.GetType().GetProperty("Item", {GetType(Integer)}).GetValue(nodes, {0})
-                    header.GetType().GetProperty("Selected").SetValue(header, True)
-                    ProgramForms.Click(form, "btnOK")
-                End Sub)
+            ProgramForms.Answering({DialogResult.Yes, DialogResult.OK}, Sub() ProgramForms.ExportFirst(form))
         End Using
         Dim invoiceId = CLng(TestDatabase.Scalar("SELECT MAX(Codigo_Auto) FROM DOCUMENTO_CB WHERE Tipo_Doc = 1 AND Emitir = 0"))
-        Dim controller As New Brirobex.DocumentosController(TestDatabase.ConnectionString, "admin")
-        Dim args As Object() = {invoiceId, 0L, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 0D, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
-                                Date.MinValue, Date.MinValue, Date.MinValue, Nothing, 0, Nothing, True}
-        Dim loaded As Boolean
-        Dim messages = ProgramForms.Answering(DialogResult.OK, Sub() loaded = CBool(ProgramForms.Invoke(controller, "EmitirDocumentoLoad", args)))
-        Assert.True(loaded, String.Join(" | ", messages))
-        Return args
+        Return ProgramForms.IssueLoad(invoiceId, True)
     End Function
 
     <Fact>

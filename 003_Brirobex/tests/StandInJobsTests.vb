@@ -39,13 +39,7 @@ Public Class StandInJobsTests
                                    Return True
                                End Function
         Using replies As New Replies(Function(text) "Yes", supplierDocument), form = ProgramForms.Create("Tree_Export_Doc", "EXPORTA", "ENC 2026/1")
-            form.Show()
-            Application.DoEvents()
-            Dim tree = ProgramForms.Member(form, "TreeListView")
-            Dim nodes = tree.GetType().GetProperty("Nodes").GetValue(tree)
-            Dim header = nodes.GetType().GetProperty("Item", {GetType(Integer)}).GetValue(nodes, {0})
-            header.GetType().GetProperty("Selected").SetValue(header, True)
-            ProgramForms.Click(form, "btnOK")
+            ProgramForms.ExportFirst(form)
             Return replies.Messages
         End Using
     End Function

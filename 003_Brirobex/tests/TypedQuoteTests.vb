@@ -147,17 +147,12 @@ Public Class TypedQuoteTests
     End Sub
 
     ''' <summary>
-    ''' Loads the issue of a document behind the licence and hash checks (DocumentosController.EmitirDocumentoLoad,
-    ''' as DocumentJobsTests does) and stores its code, ATCUD, date and Emitir as the issue stores them;
-    ''' returns the arguments it fills (the code is 20, the ATCUD 22).
+    ''' Loads the issue of a document behind the licence and hash checks (ProgramForms.IssueLoad) and
+    ''' stores its code, ATCUD, date and Emitir as the issue stores them; returns the arguments it fills.
     ''' </summary>
     Private Shared Function Issue(codigo As String) As Object()
         Dim id = CLng(TestDatabase.Scalar("SELECT Codigo_Auto FROM DOCUMENTO_CB WHERE Codigo = '" & codigo & "'"))
-        Dim args As Object() = {id, 0L, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 0D, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
-                                Date.MinValue, Date.MinValue, Date.MinValue, Nothing, 0, Nothing, False}
-        Dim loaded As Boolean
-        Dim messages = ProgramForms.Answering(DialogResult.OK, Sub() loaded = CBool(ProgramForms.Invoke(New Brirobex.DocumentosController(TestDatabase.ConnectionString, "admin"), "EmitirDocumentoLoad", args)))
-        Assert.True(loaded, String.Join(" | ", messages))
+        Dim args = ProgramForms.IssueLoad(id, False)
         Dim documento = CType(args(2), Brirobex.Model.DocumentoCbTable)
         documento.Codigo = CStr(args(20))
         documento.ATCUD = CStr(args(22))
@@ -181,13 +176,7 @@ Public Class TypedQuoteTests
                                    Return True
                                End Function
         Using replies As New Replies(Function(text) "Yes", supplierDocument), form = ProgramForms.Create("Tree_Export_Doc", "EXPORTA", codigo)
-            form.Show()
-            Application.DoEvents()
-            Dim tree = ProgramForms.Member(form, "TreeListView")
-            Dim nodes = tree.GetType().GetProperty("Nodes").GetValue(tree)
-            Dim header = nodes.GetType().GetProperty("Item", {GetType(Integer)}).GetValue(nodes, {0})
-            header.GetType().GetProperty("Selected").SetValue(header, True)
-            ProgramForms.Click(form, "btnOK")
+            ProgramForms.ExportFirst(form)
             Return replies.Messages
         End Using
     End Function
