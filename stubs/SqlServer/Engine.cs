@@ -113,9 +113,31 @@ public sealed partial class Engine : IDisposable
 
     // ---------- transactions ----------
 
+    // SQL Server lets a second connection open a transaction beside another one, and only the rows
+    // that one has locked make it wait; SQLite's second BEGIN IMMEDIATE waits for the first to
+    // end, which never comes when one client thread holds both. A transaction begun while another
+    // is open on the same database is a savepoint in that one, as its requests already run there.
+    Engine _joined;
+    long _joinedTranId;
+
     public void BeginTran()
     {
         if (InTran) throw new SqlError("The stand-in does not nest transactions.", 3902);
+        while (true)
+        {
+            Engine owner;
+            lock (InTranByFile) InTranByFile.TryGetValue(_file, out owner);
+            if (owner == null) break;
+            lock (owner._own)
+            {
+                if (!owner.InTran) continue;   // that transaction ended
+                TranId = Interlocked.Increment(ref _tranCounter);
+                RunOn(owner, $"SAVEPOINT __tran{TranId}");
+                _joined = owner;
+                _joinedTranId = owner.TranId;
+                return;
+            }
+        }
         lock (_own)
         {
             Run("BEGIN IMMEDIATE");
@@ -124,8 +146,25 @@ public sealed partial class Engine : IDisposable
         }
     }
 
+    void RunOn(Engine owner, string sql)
+    {
+        using var cmd = owner._own.CreateCommand();
+        cmd.CommandText = sql;
+        cmd.ExecuteNonQuery();
+    }
+
     void EndTran(string sql)
     {
+        if (_joined != null)
+        {
+            // Once the transaction it joined has ended, that one's COMMIT or ROLLBACK took it along.
+            lock (_joined._own)
+                if (_joined.TranId == _joinedTranId)
+                    RunOn(_joined, (sql == "COMMIT" ? "" : $"ROLLBACK TO __tran{TranId}; ") + $"RELEASE __tran{TranId}");
+            _joined = null;
+            TranId = 0;
+            return;
+        }
         lock (_own)
         {
             Run(sql);
