@@ -104,9 +104,9 @@ public sealed partial class Engine : IDisposable
         }
     }
 
-    void Run(string sql)
+    void Run(string sql, SqliteConnection db = null)
     {
-        using var cmd = _db.CreateCommand();
+        using var cmd = (db ?? _db).CreateCommand();
         cmd.CommandText = sql;
         cmd.ExecuteNonQuery();
     }
@@ -132,7 +132,7 @@ public sealed partial class Engine : IDisposable
             {
                 if (!owner.InTran) continue;   // that transaction ended
                 TranId = Interlocked.Increment(ref _tranCounter);
-                RunOn(owner, $"SAVEPOINT __tran{TranId}");
+                Run($"SAVEPOINT __tran{TranId}", owner._own);
                 _joined = owner;
                 _joinedTranId = owner.TranId;
                 return;
@@ -146,13 +146,6 @@ public sealed partial class Engine : IDisposable
         }
     }
 
-    void RunOn(Engine owner, string sql)
-    {
-        using var cmd = owner._own.CreateCommand();
-        cmd.CommandText = sql;
-        cmd.ExecuteNonQuery();
-    }
-
     void EndTran(string sql)
     {
         if (_joined != null)
@@ -160,7 +153,7 @@ public sealed partial class Engine : IDisposable
             // Once the transaction it joined has ended, that one's COMMIT or ROLLBACK took it along.
             lock (_joined._own)
                 if (_joined.TranId == _joinedTranId)
-                    RunOn(_joined, (sql == "COMMIT" ? "" : $"ROLLBACK TO __tran{TranId}; ") + $"RELEASE __tran{TranId}");
+                    Run((sql == "COMMIT" ? "" : $"ROLLBACK TO __tran{TranId}; ") + $"RELEASE __tran{TranId}", _joined._own);
             _joined = null;
             TranId = 0;
             return;
