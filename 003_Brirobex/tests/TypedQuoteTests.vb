@@ -23,12 +23,18 @@ Public Class TypedQuoteTests
         Return Start("12", "C1")
     End Function
 
-    ''' <summary>Documentos for the document type, New and the customer's or supplier's code typed, on the lines tab.</summary>
-    Private Shared Function Start(tipoDocumento As String, entidade As String) As Form
+    ''' <summary>Documentos opened for the document type, as the menu opens it.</summary>
+    Private Shared Function Open(tipoDocumento As String) As Form
         ProgramForms.Principal().TipoDocumento = tipoDocumento
         Dim form = ProgramForms.Create("Documentos")
         form.Show()
         Ui.Pump()
+        Return form
+    End Function
+
+    ''' <summary>Documentos for the document type, New and the customer's or supplier's code typed, on the lines tab.</summary>
+    Private Shared Function Start(tipoDocumento As String, entidade As String) As Form
+        Dim form = Open(tipoDocumento)
         ProgramForms.Invoke(form, "Novo_Documento")
         Type(form, "Cod_ClienteTextBox", entidade)
         ProgramForms.Control(Of TabControl)(form, "TabControl1").SelectedIndex = 1
@@ -186,6 +192,8 @@ Public Class TypedQuoteTests
     ''' whose issue gets its number and ATCUD (the header keeps the country the customer gave it,
     ''' by which the lines' tax is found); a supplier order of two lines typed for F1, issued, is
     ''' exported to a supplier invoice with both lines, which puts the sheets into stock.
+    ''' Documentos opened again takes the issued order, which has no final copy, as issued without
+    ''' a message; the invoice, issued here without its final copy, still gives the message.
     ''' </summary>
     <Fact>
     Public Sub TypedDocumentsAreIssuedAndExportedWithTheirLines()
@@ -214,6 +222,13 @@ Public Class TypedQuoteTests
                 Assert.DoesNotContain(Export("ENC " & year & "/1", 23, 14), Function(m) m.StartsWith("Erro") OrElse m.StartsWith("Sem"))
                 Assert.Equal(2, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM DOCUMENTO_LN ln JOIN DOCUMENTO_CB cb ON cb.Codigo_Auto = ln.Codigo WHERE cb.Tipo_Doc = 14 AND cb.CodDocFor = 'FTF 77'")))
                 Assert.Equal({12D, 13D}, {"FL4", "FL6"}.Select(Function(p) Convert.ToDecimal(TestDatabase.Scalar("SELECT Existencias FROM PRODUTOS WHERE Codigo = '" & p & "'"))))
+                Using dialogs As New Dialogs(), form = Open("23")
+                    Assert.True(CBool(ProgramForms.Invoke(form, "isDocumentIssued", CLng(ProgramForms.Control(Of TextBox)(form, "Codigo_AutoTextBox").Text))))
+                    Assert.Empty(dialogs.Messages)
+                End Using
+                Using dialogs As New Dialogs(), form = Open("1")
+                    Assert.Contains("Erro ao ler documento final!", dialogs.Messages)
+                End Using
             End Sub)
     End Sub
 

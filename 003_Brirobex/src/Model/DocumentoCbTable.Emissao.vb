@@ -66,8 +66,9 @@ Partial Public Class DocumentoCbTable
     Public Function GetDocFinalCb() As DocFinalCbTable
         If IsNothing(Me.EntityId) Or IsNothing(Me.EntityLastDatabaseLoad) Or Me.EntityIsDeleted Then Return Nothing
         Dim myDocFinal As DocFinalCbTable = New DocFinalCbTable(MyBase.ModelContext, Me.EntityId, Nothing)
-        ' A document not yet issued has no final record: it gets an empty one (no id, not issued).
-        If myDocFinal.Refresh() = False Then Return If(Me.Emitir.GetValueOrDefault(), Nothing, New DocFinalCbTable(MyBase.ModelContext))
+        ' A document not yet issued, or of a type not copied to the final documents on issue, has no
+        ' final record: it gets an empty one (no id, not issued).
+        If myDocFinal.Refresh() = False Then Return If(Me.Emitir.GetValueOrDefault() AndAlso TipoDocumentosEmissao.Contains(Me.Tipo_Doc.GetValueOrDefault()), Nothing, New DocFinalCbTable(MyBase.ModelContext))
         Return myDocFinal
     End Function
 
