@@ -131,7 +131,7 @@ Partial Friend Class Optimizacao
 
 
         ' The global yield is the mean of the per-sheet covered surface, rounded to 3 decimals.
-        ' For example, 0.8, 0.75 and 0.9 give 2.45 / 3 = 0.81666..., shown as 0,817.
+        ' For example, 80, 75 and 90 % give 245 / 3 = 81.666..., shown as 81,667.
         RendimentoGlobal = Math.Round(RendimentoGlobal / Optimization2DX1.TotalNumberOfUtilizedRepositoryPieces, 3, MidpointRounding.AwayFromZero)
         ' The decimal point is replaced with a comma for display.
         txtRendGlobal.Text = RendimentoGlobal.ToString.Replace(".", ",")

@@ -140,6 +140,10 @@ Public Class TypedQuoteTests
                         ' Each pane's longer and shorter side, whichever way it was laid.
                         Dim panes = Enumerable.Range(0, sheet.getNoPieces()).Select(Function(i) {sheet.getUsed(i).getL(), sheet.getUsed(i).getW()})
                         Assert.Equal({"1202 702", "452 302"}, panes.Select(Function(p) p.Max() & " " & p.Min()).OrderBy(Function(x) x).ToArray())
+                        ' The panes' share of the sheet, as a percentage, in "Superfície utilizada" and "Rendimento global".
+                        Dim covered = 100 * panes.Sum(Function(p) p(0) * p(1)) / (sheet.getLength() * sheet.getWidth())
+                        Assert.InRange(CDbl(ProgramForms.Control(Of Control)(optimiser, "tbUtilizedSurface").Text.Replace(" %", "")), covered - 0.01, covered + 0.01)
+                        Assert.InRange(CDbl(ProgramForms.Control(Of Control)(optimiser, "txtRendGlobal").Text), covered - 0.01, covered + 0.01)
                         Assert.NotNull(ProgramForms.Control(Of PictureBox)(optimiser, "Picture1").Image)
                     End Using
                 End Using

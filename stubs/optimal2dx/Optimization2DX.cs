@@ -92,11 +92,12 @@ namespace optimal2dx
             repIndex = s.S.Index; repId = s.S.Id;
         }
 
+        // The share of the sheet's area covered by its pieces, as a percentage (0 to 100).
         public void SurfaceCovered(int sheet, ref double covered, ref int repIndex, ref int repId)
         {
             Sheet s = Use(sheet, ref repIndex, ref repId);
             double area = (double)s.S.Width * s.S.Height;
-            covered = area <= 0 ? 0 : s.Pieces.Sum(p => (double)(p.Bx - p.Tx) * (p.By - p.Ty)) / area;
+            covered = area <= 0 ? 0 : 100 * s.Pieces.Sum(p => (double)(p.Bx - p.Tx) * (p.By - p.Ty)) / area;
         }
 
         public void NumberOfCuttings(int sheet, ref int count, ref int repIndex, ref int repId)
