@@ -5,6 +5,26 @@ Public Class RotatingLabel
     Private _quadrantMode As Boolean
     Protected Overrides Sub OnPaintBackground(ByVal e As PaintEventArgs)
         'Remove background painting
+        ' Under Mono the label is an X window of its own, and hiding it does not bring back what
+        ' lies under it: its area keeps what the screen held before the controls under it were
+        ' painted, black. So there it paints its parent and the controls behind it itself.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Me.Parent IsNot Nothing Then
+            For i As Integer = Me.Parent.Controls.Count To Me.Parent.Controls.GetChildIndex(Me) + 1 Step -1
+                Dim c As Control = If(i = Me.Parent.Controls.Count, Me.Parent, Me.Parent.Controls(i))
+                If c Is Me.Parent OrElse (c.Visible AndAlso Not TypeOf c Is RotatingLabel AndAlso c.Bounds.IntersectsWith(Me.Bounds)) Then
+                    Dim origin As Point = c.PointToClient(Me.PointToScreen(Point.Empty))
+                    Dim clip As Rectangle = e.ClipRectangle
+                    clip.Offset(origin)
+                    clip.Intersect(c.ClientRectangle)
+                    Dim state As Drawing2D.GraphicsState = e.Graphics.Save()
+                    e.Graphics.TranslateTransform(-origin.X, -origin.Y)
+                    e.Graphics.IntersectClip(clip)
+                    InvokePaintBackground(c, New PaintEventArgs(e.Graphics, clip))
+                    InvokePaint(c, New PaintEventArgs(e.Graphics, clip))
+                    e.Graphics.Restore(state)
+                End If
+            Next
+        End If
     End Sub
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         ' Each repaint takes two passes. The first lets the parent repaint the area under the

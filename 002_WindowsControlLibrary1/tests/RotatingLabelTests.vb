@@ -44,6 +44,20 @@ Public Class RotatingLabelTests
 
             Assert.True(flat.Width > 2 * flat.Height, "horizontal text expected, ink " & flat.ToString())
             Assert.True(turned.Height > 2 * turned.Width, "vertical text expected, ink " & turned.ToString())
+
+            ' On screen, over a coloured control behind it, the label keeps that colour around its text.
+            parent.Controls.Add(New Panel With {.BackColor = Color.Khaki, .Bounds = label.Bounds})
+            parent.Show()
+            For i = 1 To 50
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Next
+            Using screen As New Bitmap(1, 1)
+                Using g As Graphics = Graphics.FromImage(screen)
+                    g.CopyFromScreen(label.PointToScreen(New Point(2, 2)), Point.Empty, screen.Size)
+                End Using
+                Assert.Equal(Color.Khaki.ToArgb(), screen.GetPixel(0, 0).ToArgb())
+            End Using
         End Using
     End Sub
 End Class
