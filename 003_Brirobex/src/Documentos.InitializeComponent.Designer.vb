@@ -5907,6 +5907,8 @@ Partial Class Documentos
         Me.GroupBox1.Controls.Add(Me.Nome_ClienteTextBox)
         Me.GroupBox1.Controls.Add(Me.Codigo_AutoLabel)
         Me.GroupBox1.Controls.Add(Me.Codigo_AutoTextBox)
+        ' The address boxes are bound before the code, whose change reads the document's name and Mesmo_Destino from them.
+        Me.TabPage1.Controls.Add(Me.TabAddressTo)
         Me.TabPage1.Controls.Add(Me.Cod_ClienteTextBox)
         Me.TabPage1.Controls.Add(Me.Data_PedidoDateTimePicker)
         Me.TabPage1.Controls.Add(Me.Data_EntregaDateTimePicker)
@@ -5990,7 +5992,6 @@ Partial Class Documentos
         Me.grpViatura.Controls.Add(Me.ViaturaTextBox)
         Me.GroupBox2.Controls.Add(Me.Total_MLLabel)
         Me.GroupBox2.Controls.Add(Me.Total_MLTextBox)
-        Me.TabPage1.Controls.Add(Me.TabAddressTo)
         Me.TabPage2.Controls.Add(Me.AdvTree1)
         Me.TabPage2.Controls.Add(Me.Quant_SegurancaTextBox)
         Me.TabPage2.Controls.Add(Me.Cod_LoteTextBox)

@@ -193,7 +193,8 @@ Public Class TypedQuoteTests
     ''' by which the lines' tax is found); a supplier order of two lines typed for F1, issued, is
     ''' exported to a supplier invoice with both lines, which puts the sheets into stock.
     ''' Documentos opened again takes the issued order, which has no final copy, as issued without
-    ''' a message; the invoice, issued here without its final copy, still gives the message.
+    ''' a message, names its supplier beside the code and opens its lines; the invoice, issued here
+    ''' without its final copy, still gives the message.
     ''' </summary>
     <Fact>
     Public Sub TypedDocumentsAreIssuedAndExportedWithTheirLines()
@@ -224,6 +225,9 @@ Public Class TypedQuoteTests
                 Assert.Equal({12D, 13D}, {"FL4", "FL6"}.Select(Function(p) Convert.ToDecimal(TestDatabase.Scalar("SELECT Existencias FROM PRODUTOS WHERE Codigo = '" & p & "'"))))
                 Using dialogs As New Dialogs(), form = Open("23")
                     Assert.True(CBool(ProgramForms.Invoke(form, "isDocumentIssued", CLng(ProgramForms.Control(Of TextBox)(form, "Codigo_AutoTextBox").Text))))
+                    Assert.Equal("Fornecedor Um", ProgramForms.Control(Of TextBox)(form, "txtNomeCliente").Text)
+                    ProgramForms.Control(Of TabControl)(form, "TabControl1").SelectedIndex = 1
+                    Assert.Equal(1, ProgramForms.Control(Of TabControl)(form, "TabControl1").SelectedIndex)
                     Assert.Empty(dialogs.Messages)
                 End Using
                 Using dialogs As New Dialogs(), form = Open("1")
