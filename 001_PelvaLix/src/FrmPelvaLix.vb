@@ -10,6 +10,8 @@ Public Class FrmPelvaLix
     ' update control variables
     Private cancelCount As Integer = 5
     Private retryCount As Integer = 6                   '3 tries on the main server + 3 tries on the backup server
+    Private useBackupServer As Boolean = False
+    Private backupCreated As Boolean = False
 
     ' main server variables
     Private updateServer As String
@@ -140,7 +142,7 @@ Public Class FrmPelvaLix
         Call LoadTitleAndVersion()
 
         ' verify updates
-        Dim useBackupServer As Boolean = False
+        Me.useBackupServer = False
         Dim gotErrors As Boolean = False
         Dim hasUpdates As Boolean = HasUpdate(useBackup:=useBackupServer, hasErrors:=gotErrors)
 
@@ -203,7 +205,7 @@ Public Class FrmPelvaLix
             BtnCancel.Text = "Updating..."
 
             Call DoBackup()             ' create backup
-            Call DoUpdate()             ' do update
+            If (Me.backupCreated = True) Then Call DoUpdate(useBackupServer) ' do update
         End If
     End Sub
 
@@ -236,7 +238,7 @@ Public Class FrmPelvaLix
 
             ' execute installer
             Try
-                installer = Process.Start(pathInstaller, "/passive /norestart /ChainingPackage ""PelvaLix"" /log " & pathInstallerLog)
+                installer = Process.Start(pathInstaller, "/passive /norestart /ChainingPackage ""PelvaLix"" /log """ & pathInstallerLog & """")
                 installer.WaitForExit()
             Catch ex As Exception
                 Call ShowMessage("A atualização foi interrompida!", ex, True, True, True)
@@ -421,7 +423,10 @@ Public Class FrmPelvaLix
             lblNewVersion.Text = Me.strUpdateFile.Split("|"c)(0).Trim()
 
             ' if updates are blocked, show message
-            If (lblNewVersion.Text = "UPDATES BLOQUEADOS") Then Call ShowMessage("updates temporariamente desactivados!", Nothing, False, True, False)
+            If (lblNewVersion.Text = "UPDATES BLOQUEADOS") Then
+                Call ShowMessage("updates temporariamente desactivados!", Nothing, False, True, False)
+                Return False
+            End If
 
             ' if updates are not blocked, check versions:
             '       return false if the app version == updater version
@@ -448,6 +453,7 @@ Public Class FrmPelvaLix
 
             ' copy back root folder of the program
             FileCopy(Path.Combine(Me.tempDirectory, "updata.bak.zip"), Path.Combine(Me.appDirectory, "updata.bak.zip"))
+            Me.backupCreated = True
         Catch ex As Exception
             Call ShowMessage("erro ao criar ponto de restauro...", ex, True, True, False)
         End Try
@@ -522,7 +528,7 @@ Public Class FrmPelvaLix
                 ' try 5 (2 lefts)  = force use backup server = True (retryCount < 3)
                 ' try 6 (3 lefts)  = force use backup server = True (retryCount < 3)
                 '
-                Call DoUpdate(If(retryCount < 3, True, False))
+                Call DoUpdate(If(retryCount < 3 OrElse useBackupServer, True, False))
                 Return 'if we are here we need to wait. dont let the updater countdown and do the backup stuff...
 
             Else
@@ -539,7 +545,7 @@ Public Class FrmPelvaLix
         Call ShowMessage(message:="a verificar integridade dos updates...")
 
         ' 3 - file checksum error
-        If Me.strChecksumFile <> GetFileChecksum(Path.Combine(Me.tempDirectory, "updata.zip")) Then
+        If abortUpdate = False AndAlso Me.strChecksumFile <> GetFileChecksum(Path.Combine(Me.tempDirectory, "updata.zip")) Then
             retryCount -= 1
 
             ' if retrycounter is > 0, we retry, otherwise we abort update
@@ -551,7 +557,7 @@ Public Class FrmPelvaLix
                 ' try 5 (2 lefts)  = force use backup server = True (retryCount < 3)
                 ' try 6 (3 lefts)  = force use backup server = True (retryCount < 3)
                 '
-                Call DoUpdate(If(retryCount < 3, True, False))
+                Call DoUpdate(If(retryCount < 3 OrElse useBackupServer, True, False))
                 Return 'if we are here we need to wait. dont let the updater countdown and do the backup stuff...
             Else
                 Call ShowMessage("integridade de updates verificada com erro!", New Exception("checksum comparation error [server: " & Me.strChecksumFile & " | client: " & GetFileChecksum(Path.Combine(Me.tempDirectory, "updata.zip")) & "]."), True, True, False)
@@ -568,6 +574,7 @@ Public Class FrmPelvaLix
                 Call Me.TerminateApp()
             Catch ex As System.Exception
                 Call ShowMessage("erro ao encerrar Aplicação. impossível atualizar!", ex, True, True, False)
+                Return
             End Try
 
             ' in case of update error, we do a rollback copy (apply updata.bak.zip)
@@ -594,13 +601,15 @@ Public Class FrmPelvaLix
                 Next
 
                 ' if necessary create missing app directories
-                For Each curDirectory In di.GetDirectories()
-                    If Not Directory.Exists(Path.Combine(Me.appDirectory, curDirectory.Name)) Then Directory.CreateDirectory(Path.Combine(Me.appDirectory, curDirectory.Name))
+                Dim updataRoot As String = di.FullName
+                For Each curDirectory In di.GetDirectories("*", SearchOption.AllDirectories)
+                    Dim relativeDirectory As String = curDirectory.FullName.Substring(updataRoot.Length).TrimStart(Path.DirectorySeparatorChar)
+                    If Not Directory.Exists(Path.Combine(Me.appDirectory, relativeDirectory)) Then Directory.CreateDirectory(Path.Combine(Me.appDirectory, relativeDirectory))
 
                     ' multiple files and subfolder files
-                    di = New DirectoryInfo(Path.Combine(tempUpdataDirectory, curDirectory.Name))
+                    di = New DirectoryInfo(curDirectory.FullName)
                     For Each curFile As FileInfo In di.GetFiles()
-                        curFile.CopyTo(Path.Combine(Path.Combine(Me.appDirectory, curDirectory.Name), curFile.Name), True)
+                        curFile.CopyTo(Path.Combine(Path.Combine(Me.appDirectory, relativeDirectory), curFile.Name), True)
                     Next
                 Next
             Catch ex As System.Exception
@@ -638,6 +647,18 @@ Public Class FrmPelvaLix
                         Catch ex As System.Exception
                             copyErrorList.Add(curFile.Name)
                         End Try
+                    Next
+
+                    For Each bakDirectory As DirectoryInfo In di.GetDirectories("*", SearchOption.AllDirectories)
+                        Dim bakRelativeDirectory As String = bakDirectory.FullName.Substring(di.FullName.Length).TrimStart(Path.DirectorySeparatorChar)
+                        For Each curFile As FileInfo In bakDirectory.GetFiles()
+                            Try
+                                Directory.CreateDirectory(Path.Combine(Me.appDirectory, bakRelativeDirectory))
+                                curFile.CopyTo(Path.Combine(Path.Combine(Me.appDirectory, bakRelativeDirectory), curFile.Name), True)
+                            Catch ex As System.Exception
+                                copyErrorList.Add(Path.Combine(bakRelativeDirectory, curFile.Name))
+                            End Try
+                        Next
                     Next
                 End If
 
@@ -860,7 +881,7 @@ Public Class FrmPelvaLix
         If (terminate = True) Then TmrCancel.Enabled = False
 
         ' write to log
-        Using w As StreamWriter = File.AppendText("PelvaLix.log")
+        Using w As StreamWriter = File.AppendText(Path.Combine(appDirectory, "PelvaLix.log"))
             w.WriteLine(vbCrLf & "-------------------- #: {0} {1} --------------------", DateTime.Now.ToShortDateString, DateTime.Now.ToLongTimeString())
             w.WriteLine("  message: {0}", message)
 
