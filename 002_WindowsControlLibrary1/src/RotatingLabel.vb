@@ -83,7 +83,7 @@ Public Class RotatingLabel
             e.Graphics.RotateTransform(_rotationAngle)
             e.Graphics.DrawString(Me.Text, Me.Font, drawBrush, 0, 0)
             e.Graphics.ResetTransform()
-            e.Graphics.Dispose()
+            drawBrush.Dispose()
         End If
     End Sub
 
