@@ -47,8 +47,8 @@ Public Class AgrDimensionais
             ToolStripButton1.Enabled = True
             ToolStripButton2.Enabled = True
             ToolStripDropDownButton1.Enabled = True
-            BindingNavigatorAddNewItem.Enabled = False
-            BindingNavigatorDeleteItem.Enabled = False
+            BindingNavigatorAddNewItem.Enabled = True
+            BindingNavigatorDeleteItem.Enabled = True
 
             edit2 = False
             ' The tree is built from its own queries, not from the bound table, so it is rebuilt
@@ -76,7 +76,7 @@ Public Class AgrDimensionais
         Tabela01.Fill(ds, "Categorias")
         Tabela02.Fill(ds, "Agdimensionais")
         ' Join da relaçao
-        Dim relCorProdutos As DataRelation = ds.Relations.Add("relCorProdutos", ds.Tables("Categorias").Columns("Descricao"), ds.Tables("Agdimensionais").Columns("Categ_Prod"))
+        Dim relCorProdutos As DataRelation = ds.Relations.Add("relCorProdutos", ds.Tables("Categorias").Columns("Descricao"), ds.Tables("Agdimensionais").Columns("Categ_Prod"), False)
         ' Utilizar a caixa de treeView para preencher os dados
         With TreeView1
             .BeginUpdate()
