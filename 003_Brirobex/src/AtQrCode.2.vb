@@ -700,12 +700,12 @@ Partial Public Class AtQrCode
             Return False
         End If
 
-        If Not IsNumeric(documentoCb.GrandTotal) Then
+        If Not IsNumeric(documentoCb.GrandTotal3D) Then
             errorMessage = "Invalid Document GrandTotal3D"
             Return False
         End If
 
-        If documentoCb.GrandTotal < 0 Then
+        If documentoCb.GrandTotal3D < 0 Then
             errorMessage = "Invalid Document GrandTotal3D (<0)"
             Return False
         End If
