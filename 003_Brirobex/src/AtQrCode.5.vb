@@ -553,6 +553,11 @@ Partial Public Class AtQrCode
                             End If
 
 
+                            If paymentoAutoCliln.Valor_Recibo = 0 Then
+                                errorMessage = "Invalid Payment Receipt Amount (=0)"
+                                Return Nothing
+                            End If
+
                             Dim factor As Integer = 1
                             ' ISE lines add only their prorated base, to i2Sum. RED, INT and NOR
                             ' lines add base and VAT to the pairs i3/i4, i5/i6 and i7/i8. An OUT
