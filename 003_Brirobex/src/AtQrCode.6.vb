@@ -198,7 +198,7 @@ Partial Public Class AtQrCode
                 data.I1 = TaxCountryRegionList.FirstOrDefault
             Else
                 data.I1 = String.Empty
-                _errorMessage = "Missing or too many Main Tax Country Region"
+                errorMessage = "Missing or too many Main Tax Country Region"
                 ' A priced document or a payment with no lines ends here.
                 Return False
             End If
@@ -323,7 +323,7 @@ Partial Public Class AtQrCode
                     Return False
                 End If
 
-                If Math.Abs(Math.Round(linesVATSum, 0, MidpointRounding.AwayFromZero) - (Math.Round(_documentoCb.ValorIva.Value, 0, MidpointRounding.AwayFromZero))) > 1 Then
+                If IsNothing(_documentoCb.ValorIva) OrElse Math.Abs(Math.Round(linesVATSum, 0, MidpointRounding.AwayFromZero) - (Math.Round(_documentoCb.ValorIva.Value, 0, MidpointRounding.AwayFromZero))) > 1 Then
                     errorMessage = "Invalid VAT Amount Sum (linesVATSum <> Document VAT Amount)"
                     Return False
                 End If
