@@ -504,8 +504,10 @@ Partial Public Class AtQrCode
         ' PNG is chosen explicitly here, so the bytes do not depend on the bitmap's own format.
         bitmap.Save(memoryStream, System.Drawing.Imaging.ImageFormat.Png)
 
-        Dim bytes As Byte() = memoryStream.GetBuffer()
+        Dim bytes As Byte() = memoryStream.ToArray()
         memoryStream.Dispose()
+        bitmap.Dispose()
+        qrCode.Dispose()
 
         Return bytes
 
@@ -576,6 +578,9 @@ Partial Public Class AtQrCode
             bitmap.Save(path)
         Catch ex As Exception
             Return False
+        Finally
+            bitmap.Dispose()
+            qrCode.Dispose()
         End Try
 
         Return True

@@ -164,7 +164,7 @@ Public Class Imagens_Doc
                 Select Case Extension
                     Case ".bmp", ".jpg", ".jpeg", ".gif", ".png", ".BMP", ".JPG", ".JPEG", ".GIF", ".PNG"
                         PictureBox1.BackgroundImage.Save(strm, PictureBox1.BackgroundImage.RawFormat)
-                        Dim buf As Byte() = strm.GetBuffer()
+                        Dim buf As Byte() = strm.ToArray()
                         strm.Close()
                         SqlCmd.Parameters.Add(New SqlClient.SqlParameter("@Imagem", SqlDbType.Image)).Value = buf
                     Case Else

@@ -192,7 +192,7 @@ Public Class Imagens_Recebimentos
             Select Case Extension
                 Case ".bmp", ".jpg", ".jpeg", ".gif", ".png", ".BMP", ".JPG", ".JPEG", ".GIF", ".PNG"
                     Me.PictureBox1.BackgroundImage.Save(stream, PictureBox1.BackgroundImage.RawFormat) ' e como byte 
-                    Dim buff() As Byte = stream.GetBuffer()
+                    Dim buff() As Byte = stream.ToArray()
                     stream.Close()
                     objCommand.Parameters.Add(New SqlParameter("@Imagem", SqlDbType.Image)).Value = buff
                 Case Else

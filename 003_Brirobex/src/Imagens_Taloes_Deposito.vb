@@ -249,7 +249,7 @@ Public Class Imagens_Taloes_Deposito
                     Case ".bmp", ".jpg", ".jpeg", ".gif", ".png", ".BMP", ".JPG", ".JPEG", ".GIF", ".PNG"
 
                         PictureBox1.BackgroundImage.Save(ms, PictureBox1.BackgroundImage.RawFormat)
-                        Dim ib() As Byte = ms.GetBuffer()
+                        Dim ib() As Byte = ms.ToArray()
                         ms.Close()
 
                         cmd5.Parameters.Add(New SqlParameter("@Imagem", SqlDbType.Image)).Value = ib
