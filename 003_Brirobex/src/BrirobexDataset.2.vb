@@ -23,8 +23,8 @@ Partial Public Class BrirobexDataset
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "17.0.0.0")>  _
         Public Overloads Function AddGRUPOS_CLIENTESRow(ByVal Descricao As String) As GRUPOS_CLIENTESRow
             Dim rowGRUPOS_CLIENTESRow As GRUPOS_CLIENTESRow = CType(Me.NewRow,GRUPOS_CLIENTESRow)
-            ' Codigo is passed as Nothing so the AutoIncrement column supplies the key. With the
-            ' default seed 0 and step 1, the first row gets 0, the next 1, and so on. A Descricao
+            ' Codigo is passed as Nothing so the AutoIncrement column supplies the key. With
+            ' seed -1 and step -1, the first row gets -1, the next -2, and so on. A Descricao
             ' longer than 20 characters is rejected by MaxLength when the row is filled.
             Dim columnValuesArray() As Object = New Object() {Nothing, Descricao}
             rowGRUPOS_CLIENTESRow.ItemArray = columnValuesArray
@@ -77,6 +77,8 @@ Partial Public Class BrirobexDataset
             ' AutoIncrement together with ReadOnly means callers never choose the key. Only the
             ' table assigns it.
             Me.columnCodigo.AutoIncrement = true
+            Me.columnCodigo.AutoIncrementSeed = -1
+            Me.columnCodigo.AutoIncrementStep = -1
             Me.columnCodigo.AllowDBNull = false
             Me.columnCodigo.ReadOnly = true
             Me.columnCodigo.Unique = true
