@@ -283,8 +283,8 @@ Partial Public Class Clientes
         If Codigo_ManualTextBox.Text.Trim.Length > 0 And _
            Codigo_ManualTextBox.Text.Trim.Length <= 10 Then
             If IsNumeric(Codigo_ManualTextBox.Text.Trim) Then
-                If CInt(Codigo_ManualTextBox.Text.Trim) > 0 And _
-                   CInt(Codigo_ManualTextBox.Text.Trim) <= 999999999 Then
+                If CLng(Codigo_ManualTextBox.Text.Trim) > 0 And _
+                   CLng(Codigo_ManualTextBox.Text.Trim) <= 999999999 Then
                     'Codigo_Manual do Cliente
                     codigoManual = Codigo_ManualTextBox.Text.Trim
                 End If
@@ -355,7 +355,7 @@ Partial Public Class Clientes
             'Antigo Cliente:
             For Each hItem As Object In RIsencaoComboBox.Items
                 Dim drv As DataRowView = CType(hItem, DataRowView)
-                If result.ToString.Equals(drv("Codigo") & " => " & drv("Mencao_Doc")) Then
+                If Not IsNothing(result) AndAlso result.ToString.Equals(drv("Codigo") & " => " & drv("Mencao_Doc")) Then
                     RIsencaoComboBox.SelectedItem = hItem
                     found = True
                     Exit For

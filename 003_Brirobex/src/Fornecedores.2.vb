@@ -9,7 +9,7 @@ Partial Public Class Fornecedores
         ' A valid number in the text box (1 to 10 characters, 1 to 999999999) replaces the
         ' codigoManual argument.
         If (Me.Codigo_ManualTextBox.Text.Trim.Length > 0 And Me.Codigo_ManualTextBox.Text.Trim.Length <= 10) _
-        AndAlso IsNumeric(Me.Codigo_ManualTextBox.Text.Trim) AndAlso (CInt(Me.Codigo_ManualTextBox.Text.Trim) > 0 And CInt(Me.Codigo_ManualTextBox.Text.Trim) <= 999999999) Then
+        AndAlso IsNumeric(Me.Codigo_ManualTextBox.Text.Trim) AndAlso (CLng(Me.Codigo_ManualTextBox.Text.Trim) > 0 And CLng(Me.Codigo_ManualTextBox.Text.Trim) <= 999999999) Then
             codigoManual = Me.Codigo_ManualTextBox.Text.Trim
         End If
         ' Neither the text box nor the argument gave a number, so there is no supplier to update.
@@ -61,7 +61,7 @@ Partial Public Class Fornecedores
                 Dim vt As DataRowView = CType(it, DataRowView)
                 ' Both Codigo and Mencao_Doc must match the stored pair; otherwise the selection
                 ' is left as it was.
-                If result.ToString.Equals(vt("Codigo") & " => " & vt("Mencao_Doc")) Then
+                If Not IsNothing(result) AndAlso result.ToString.Equals(vt("Codigo") & " => " & vt("Mencao_Doc")) Then
                     Me.RIsencaoComboBox.SelectedItem = it
                     tResult = True
                     Exit For
