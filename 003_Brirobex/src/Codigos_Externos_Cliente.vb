@@ -212,6 +212,7 @@ Partial Public Class Codigos_Externos_Cliente
             Next
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            report.Dispose()
             Exit Sub
         End Try
         ' This must run after Load, which would otherwise restore the query saved in the file; it
