@@ -212,6 +212,8 @@ Partial Public Class ComunicaStocks
 
         End With
 
+        Return True
+
     End Function
 
     Private Function _ExistsInDatabase(Optional ByRef message As String = "", Optional ByRef ex As Exception = Nothing) As Boolean?
