@@ -76,8 +76,8 @@ Partial Public Class ComunicaStocks
             End If
         End If
         ' Validar que é um valor numérico enquanto String
-        NewValue_Str = NewValue_Str.Replace(".", Thread.CurrentThread.CurrentUICulture.NumberFormat.NumberDecimalSeparator).Replace(",", Thread.CurrentThread.CurrentUICulture.NumberFormat.NumberDecimalSeparator)
-        ' Both "." and "," become the UI culture's decimal separator, so "1.5" and "1,5" are both
+        NewValue_Str = NewValue_Str.Replace(".", Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator).Replace(",", Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator)
+        ' Both "." and "," become the current culture's decimal separator, so "1.5" and "1,5" are both
         ' accepted. A value that uses a thousands separator, such as "1.234,5", ends up with two
         ' separators and is refused.
         If Not IsNumeric(NewValue_Str) Then
@@ -122,7 +122,7 @@ Partial Public Class ComunicaStocks
         DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockValue").Value = value
         ' When this differs, the row is flagged "11" and its operation log gets a new entry at the
         ' front.
-        If DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockData").Value.Equals(DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockDefaultValue").Value) = False Then
+        If DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockValue").Value.Equals(DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockDefaultValue").Value) = False Then
             ' ALTERAR VALOR E COMUNICAR ALTERAÇÃO
             DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockData").Value = "11"
             If DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockDataOperation").Value.ToString.Length > 0 Then
@@ -150,12 +150,12 @@ Partial Public Class ComunicaStocks
                 If DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockDataOperation").Value.ToString.Length > 0 Then
                     ' The entry reads "yyyyMMdd@user (qty x unit)", where unit is value / quantity
                     ' rounded to 3. For value 12.5 and quantity 4 it ends "(4 x 3.125)".
-                    DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockDataOperation").Value = serverDate.Value.ToString("yyyyMMdd") & "@" & Principal.lblUser.Text & " (" & DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value.ToString & " x " & Math.Round(value / DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value, 3) & ")" & " | " & DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockDataOperation").Value.ToString
+                    DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockDataOperation").Value = serverDate.Value.ToString("yyyyMMdd") & "@" & Principal.lblUser.Text & " (" & DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value.ToString & " x " & If(DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value = 0, value, Math.Round(value / DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value, 3)) & ")" & " | " & DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockDataOperation").Value.ToString
                 Else
-                    DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockDataOperation").Value = serverDate.Value.ToString("yyyyMMdd") & "@" & Principal.lblUser.Text & " (" & DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value.ToString & " x " & Math.Round(value / DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value, 3) & ")"
+                    DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockDataOperation").Value = serverDate.Value.ToString("yyyyMMdd") & "@" & Principal.lblUser.Text & " (" & DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value.ToString & " x " & If(DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value = 0, value, Math.Round(value / DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value, 3)) & ")"
                 End If
             Else
-                DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockDataOperation").Value = serverDate.Value.ToString("yyyyMMdd") & "@" & Principal.lblUser.Text & " (" & DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value.ToString & " x " & Math.Round(value / DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value, 3) & ")"
+                DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockDataOperation").Value = serverDate.Value.ToString("yyyyMMdd") & "@" & Principal.lblUser.Text & " (" & DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value.ToString & " x " & If(DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value = 0, value, Math.Round(value / DataGridViewX1.Rows.Item(rowIndex).Cells("ClosingStockQuantity").Value, 3)) & ")"
             End If
         End If
         Dim allIsOk As Boolean = True
