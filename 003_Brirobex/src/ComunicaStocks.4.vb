@@ -40,12 +40,12 @@ Partial Public Class ComunicaStocks
             Exit Sub
         End If
 
-        Dim serverDate As Date = header.GetDate()
-        If IsNothing(serverDate) Then
+        Dim serverDate As Date = If(header.GetDate(), Date.MinValue)
+        If serverDate = Date.MinValue Then
             Brirobex.BrirobexComponents.MessageBox.Show("Erro ao obter data de servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
-        If startDate > DateTime.Now Then
+        If startDate > serverDate Then
             Brirobex.BrirobexComponents.MessageBox.Show("A data não pode ser superior à data actual (servidor)!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
@@ -198,7 +198,7 @@ Partial Public Class ComunicaStocks
         sqlText += "    , MAX(scbd.CreatedAt) AS CreatedAt" & vbCrLf
         sqlText += "    , (SELECT TOP 1 scbd2.CreatedBy FROM StockComBodyDetail scbd2 WHERE scbd2.ProductCode = scbd.ProductCode) AS CreatedBy" & vbCrLf
         sqlText += "FROM StockComBodyDetail scbd" & vbCrLf
-        sqlText += "WHERE scbd.ProductHeight > 0 AND scbd.ProductWidth > 0 AND scbd.UnitOfMeasure = 'M2'" & vbCrLf
+        sqlText += "WHERE scbd.StockComHeaderID = @StockComHeaderID AND scbd.ProductHeight > 0 AND scbd.ProductWidth > 0 AND scbd.UnitOfMeasure = 'M2'" & vbCrLf
         sqlText += "GROUP BY" & vbCrLf
         sqlText += "    scbd.StockComHeaderID" & vbCrLf
         sqlText += "    , scbd.ProductCode" & vbCrLf
@@ -221,13 +221,15 @@ Partial Public Class ComunicaStocks
         ' This filter is the exact complement of the M2 branch's filter, so each detail row feeds
         ' only one of the two SELECTs. ISNULL sends rows with no height or width here. Their
         ' quantity is summed as counted, with no area conversion.
-        sqlText += "WHERE ISNULL(scbd.ProductHeight, 0) <= 0 OR ISNULL(scbd.ProductWidth, 0) <= 0 OR scbd.UnitOfMeasure NOT IN ('M2')" & vbCrLf
+        sqlText += "WHERE scbd.StockComHeaderID = @StockComHeaderID AND (ISNULL(scbd.ProductHeight, 0) <= 0 OR ISNULL(scbd.ProductWidth, 0) <= 0 OR scbd.UnitOfMeasure NOT IN ('M2'))" & vbCrLf
         sqlText += "GROUP BY" & vbCrLf
         sqlText += "    scbd.StockComHeaderID" & vbCrLf
         sqlText += "    , scbd.ProductCode" & vbCrLf
         sqlText += "HAVING" & vbCrLf
         sqlText += "    scbd.StockComHeaderID = MAX(scbd.StockComHeaderID)" & vbCrLf
-        _modelContext.ExecuteNonQuery(sqlText, Nothing, isOk)
+        sqlParameters = New Dictionary(Of SqlClient.SqlParameter, Object)
+        sqlParameters.Add(New SqlClient.SqlParameter("@StockComHeaderID", SqlDbType.Int), _headerID)
+        _modelContext.ExecuteNonQuery(sqlText, sqlParameters, isOk)
         If Not isOk Then
             _modelContext.LogException(_modelContext.LastException)
             Brirobex.BrirobexComponents.MessageBox.Show("Erro ao agrupar registos na base de dados!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -265,9 +267,10 @@ Partial Public Class ComunicaStocks
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             filePath = SaveFileDialog1.FileName
 
+            Dim xmlWriter As System.Xml.XmlTextWriter = Nothing
             Try
 
-                Dim xmlWriter As System.Xml.XmlTextWriter = New System.Xml.XmlTextWriter(filePath, Nothing)
+                xmlWriter = New System.Xml.XmlTextWriter(filePath, Nothing)
                 xmlWriter.WriteRaw("<?xml version= ""1.0"" encoding=""UTF-8""?>")
                 xmlWriter.Formatting = System.Xml.Formatting.Indented
                 xmlWriter.WriteString("")
@@ -358,6 +361,7 @@ Partial Public Class ComunicaStocks
                 xmlWriter.Close()
 
             Catch
+                If xmlWriter IsNot Nothing Then xmlWriter.Close()
                 Brirobex.BrirobexComponents.MessageBox.Show("Erro ao gerar ficheiro de stocks.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 hadError = True
             Finally
@@ -393,10 +397,11 @@ Partial Public Class ComunicaStocks
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             filePath = SaveFileDialog1.FileName
 
+            Dim aStreamWriter As IO.StreamWriter = Nothing
             Try
 
                 ' False means an existing file at this path is overwritten, not appended to.
-                Dim aStreamWriter As New IO.StreamWriter(filePath, False)
+                aStreamWriter = New IO.StreamWriter(filePath, False)
 
                 If CmbXSDVersion.Text = "1.03" Then
                     aStreamWriter.WriteLine("ProductCategory;ProductCode;ProductDescription;ProductNumberCode;ClosingStockQuantity;UnitOfMeasure;ClosingStockValue")
@@ -463,6 +468,7 @@ Partial Public Class ComunicaStocks
                 aStreamWriter.Close()
 
             Catch
+                If aStreamWriter IsNot Nothing Then aStreamWriter.Close()
                 Brirobex.BrirobexComponents.MessageBox.Show("Erro ao gerar ficheiro de stocks.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 hadError = True
             Finally
