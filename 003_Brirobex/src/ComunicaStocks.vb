@@ -134,7 +134,7 @@ Partial Public Class ComunicaStocks
         SQLString += "    , ISNULL(SUM(sb.StockOut), 0) AS StockOut" & vbNewLine
         ' Stock on hand is opening stock plus the sum of entries minus the sum of exits up to
         ' the date.
-        SQLString += "    , (SELECT sz.Stock FROM StockZero sz WHERE sz.ID = sb.ProductID) + ISNULL(SUM(sb.StockIn), 0) - ISNULL(SUM(sb.StockOut), 0) AS Stock" & vbNewLine
+        SQLString += "    , ISNULL((SELECT sz.Stock FROM StockZero sz WHERE sz.ID = sb.ProductID), 0) + ISNULL(SUM(sb.StockIn), 0) - ISNULL(SUM(sb.StockOut), 0) AS Stock" & vbNewLine
         SQLString += "FROM StockBody sb" & vbNewLine
         SQLString += "LEFT OUTER JOIN StockHeader sh ON sb.StockHeaderID = sh.ID" & vbNewLine
         SQLString += "LEFT OUTER JOIN Documento_Cb dcb ON sb.DocID = dcb.Codigo_Auto" & vbNewLine
@@ -281,27 +281,32 @@ Partial Public Class ComunicaStocks
         DData = DDataNew
 
         ' Substituir com resultados da comunição anterior
-        For Each vrec As KeyValuePair(Of Long, Short) In IsData
+        For Each vrec As KeyValuePair(Of Long, Short) In New Dictionary(Of Long, Short)(IsData)
 
             ' Only products with flag 0 (no stock on hand or no purchase invoice) look for a
             ' unit value in earlier reports.
             If vrec.Value = 0 Then
 
                 Sucesso = False
-                SQLString = "SELECT TOP 1 CAST(ROUND(ClosingStockValue / ClosingStockQuantity, 3) AS DECIMAL(18,3)) AS ClosingStockUnitValue FROM StockComBodyDetail WHERE ProductID = @ProductID ORDER BY ProductID DESC" & vbNewLine
+                SQLString = "SELECT TOP 1 CAST(ROUND(CASE WHEN ClosingStockQuantity <= 0 THEN 0 ELSE ClosingStockValue / ClosingStockQuantity END, 3) AS DECIMAL(18,3)) AS ClosingStockUnitValue, StockComHeaderID FROM StockComBodyDetail WHERE ProductID = @ProductID ORDER BY StockComHeaderID DESC" & vbNewLine
                 DBParams = New Dictionary(Of SqlParameter, Object)
                 DBParams.Add(New SqlParameter("@ProductID", SqlDbType.BigInt), vrec.Key)
-                Dim vStockComID As Object = _modelContext.ExecuteReader(SQLString, DBParams, Sucesso)
+                Dim DtStockCom As DataTable = _modelContext.ExecuteReader(SQLString, DBParams, Sucesso)
                 If Sucesso = False Then
                     BrirobexComponents.MessageBox.Show("Erro ao Verificar se Existe Valor na Tabela de Histórico (Comunicação Anterior)!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     _modelContext.LogException(_modelContext.LastException)
                     Return False
                 End If
+                Dim vStockComID As Object = If(DtStockCom.Rows.Count > 0, DtStockCom.Rows(0)("ClosingStockUnitValue"), Nothing)
 
-                ' Flag 10 marks a value taken from an earlier report.
-                If IsNumeric(vStockComID) = True Then
-                    DData(vrec.Key) = vStockComID
+                Dim LnStockQty As Decimal = DtStock.Select("ProductID = " & vrec.Key)(0)("Stock")
+
+                ' Flag 10 marks a value taken from an earlier report: its positive unit value
+                ' times the stock on hand, with that report's header ID as the operation.
+                If IsNumeric(vStockComID) = True AndAlso vStockComID > 0 AndAlso LnStockQty > 0 Then
+                    DData(vrec.Key) = Math.Round(LnStockQty * vStockComID, 3)
                     IsData(vrec.Key) = 10
+                    OpData(vrec.Key) = DtStockCom.Rows(0)("StockComHeaderID").ToString
                 End If
 
             End If
@@ -374,7 +379,7 @@ Partial Public Class ComunicaStocks
         ' This uses the same stock formula and product set as the stock query, so DData,
         ' IsData and OpData hold a key for every row here. A missing key would throw at the
         ' lookups below.
-        SQLString += "    , (SELECT sz.Stock FROM StockZero sz WHERE sz.ID = sb.ProductID) + ISNULL(SUM(sb.StockIn), 0) - ISNULL(SUM(sb.StockOut), 0) AS ClosingStockQuantity" & vbNewLine
+        SQLString += "    , ISNULL((SELECT sz.Stock FROM StockZero sz WHERE sz.ID = sb.ProductID), 0) + ISNULL(SUM(sb.StockIn), 0) - ISNULL(SUM(sb.StockOut), 0) AS ClosingStockQuantity" & vbNewLine
         SQLString += "    , (SELECT TOP 1 UPPER(um.Descricao) FROM UMedida um WHERE um.Cod_UM = (SELECT TOP 1 p.UM_Compra FROM Produtos p WHERE p.Cod_Auto = sb.ProductID)) AS UnitOfMeasure" & vbNewLine
         ' These are placeholders that the loop after the query overwrites; they give the table
         ' the columns to write into. Because of '-1' the data column is text, so the flags are
@@ -595,10 +600,12 @@ Partial Public Class ComunicaStocks
         Dim ProdN As Integer = 0
         Dim TotVal As Decimal = 0
 
-        ' Empty values, including the grid's new-row placeholder, are skipped. Exactly 0
-        ' counts as a product valued at zero; positive values go into the total.
+        ' The grid's new-row placeholder is skipped. An empty value or exactly 0 counts as a
+        ' product valued at zero; positive values go into the total.
         For Each DGRow As DataGridViewRow In DataGridViewX1.Rows
-            If IsNumeric(DGRow.Cells("ClosingStockValue").Value) = True Then
+            If DGRow.IsNewRow = False AndAlso IsDBNull(DGRow.Cells("ClosingStockValue").Value) Then
+                ProdN += 1
+            ElseIf IsNumeric(DGRow.Cells("ClosingStockValue").Value) = True Then
                 If DGRow.Cells("ClosingStockValue").Value = 0 Then
                     ProdN += 1
                 ElseIf DGRow.Cells("ClosingStockValue").Value > 0 Then
@@ -617,6 +624,8 @@ Partial Public Class ComunicaStocks
         ' Visibilidade do filtro
         GrpDataFilter.Visible = True
         ChkAmount.Visible = True
+
+        Return True
 
     End Function
 
