@@ -56,11 +56,11 @@ Partial Public Class Configuracoes
         'Path dos relatorios de impressão
         Dim PathRep As String = Principal.stsBDados.Text
         ' The status bar text chooses the folder. "VPN" and any connection other than "Local" use
-        ' the server folder; "Local" uses the local one. If the text is shorter than 13
-        ' characters, Substring throws.
+        ' the server folder; "Local" uses the local one. The prefix is removed before either
+        ' comparison.
         If Principal.stsBDados.Text.Replace("Brirobex - ", "") = "VPN" Then
             My.Settings.Reports = LocReportsTextBox.Text
-        ElseIf Principal.stsBDados.Text.Substring(8, 5) = "Local" Then
+        ElseIf Principal.stsBDados.Text.Replace("Brirobex - ", "").StartsWith("Local") Then
             My.Settings.Reports = LocReportsExpressTextBox.Text
         Else
             My.Settings.Reports = LocReportsTextBox.Text

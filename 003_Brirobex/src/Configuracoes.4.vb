@@ -106,7 +106,7 @@ Partial Public Class Configuracoes
         Dim tst As String = Principal.stsBDados.Text
         If Principal.stsBDados.Text.Replace("Brirobex - ", "") = "VPN" Then
             My.Settings.Reports = LocReportsTextBox.Text
-        ElseIf Principal.stsBDados.Text.Substring(8, 5) = "Local" Then
+        ElseIf Principal.stsBDados.Text.Replace("Brirobex - ", "").StartsWith("Local") Then
             My.Settings.Reports = LocReportsExpressTextBox.Text
         Else
             My.Settings.Reports = LocReportsTextBox.Text
@@ -277,7 +277,7 @@ Partial Public Class Configuracoes
         Dim tst As String = Principal.stsBDados.Text
         If Principal.stsBDados.Text.Replace("Brirobex - ", "") = "VPN" Then
             My.Settings.Reports = LocReportsTextBox.Text
-        ElseIf Principal.stsBDados.Text.Substring(8, 5) = "Local" Then
+        ElseIf Principal.stsBDados.Text.Replace("Brirobex - ", "").StartsWith("Local") Then
             My.Settings.Reports = LocReportsExpressTextBox.Text
         Else
             My.Settings.Reports = LocReportsTextBox.Text
