@@ -212,6 +212,7 @@ Public Class ContaCorrente_Clientes
                 End Select
 
 
+                Report.Dispose()
                 Exit Sub
 
             End Try
@@ -254,6 +255,7 @@ Public Class ContaCorrente_Clientes
                 End Select
 
 
+                Report.Dispose()
                 Exit Sub
 
             End Try
