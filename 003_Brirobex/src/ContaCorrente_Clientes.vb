@@ -25,6 +25,9 @@ Public Class ContaCorrente_Clientes
         Verifica_Conta()
     End Sub
     Private Sub Verifica_Conta()
+        If CLIENTESDataGridView.CurrentRow Is Nothing Then
+            Exit Sub
+        End If
 
         Panel1.Visible = False
 
@@ -185,7 +188,7 @@ Public Class ContaCorrente_Clientes
 
             'Corre as linhas da Datagrid
             For i As Integer = 0 To (DGConta.RowCount - 1)
-                Inserir_Linhas(DGConta.Rows(i).Cells("Descricao").Value.ToString, DGConta.Rows(i).Cells("Codigo").Value.ToString, DGConta.Rows(i).Cells("DataEmissao").Value.ToString, DGConta.Rows(i).Cells("Credito").Value.ToString, DGConta.Rows(i).Cells("Debito").Value.ToString, DGConta.Rows(i).Cells("Saldo").Value.ToString, id)
+                Inserir_Linhas(DGConta.Rows(i).Cells("Descricao").Value.ToString, DGConta.Rows(i).Cells("Codigo").Value.ToString, If(TypeOf DGConta.Rows(i).Cells("DataEmissao").Value Is Date, CDate(DGConta.Rows(i).Cells("DataEmissao").Value).ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), DGConta.Rows(i).Cells("DataEmissao").Value.ToString), DGConta.Rows(i).Cells("Credito").Value.ToString, DGConta.Rows(i).Cells("Debito").Value.ToString, DGConta.Rows(i).Cells("Saldo").Value.ToString, id)
             Next
 
 

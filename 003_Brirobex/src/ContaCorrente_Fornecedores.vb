@@ -30,6 +30,9 @@ Public Class ContaCorrente_Fornecedores
     End Sub
 
     Private Sub Verifica_Conta()
+        If Me.CLIENTESDataGridView.CurrentRow Is Nothing Then
+            Exit Sub
+        End If
         ' Panel1 is docked to fill the form and covers the statement controls, so hiding it shows
         ' the statement; the cancel button shows the list again.
         Me.Panel1.Visible = False
@@ -203,9 +206,9 @@ Public Class ContaCorrente_Fornecedores
         ' Se não estiver vazio
         ' Em vez de alterar o Resumo diário então imprimir apenas o que está em DGConta
         For i As Integer = 0 To Me.DGConta.RowCount - 1
-            ' Each value goes over as text in the current culture. The insert expects the date
-            ' day-first and the amounts with a comma or a dot as decimal separator.
-            Inserir_Linhas(Me.DGConta.Rows(i).Cells("Descricao").Value.ToString, Me.DGConta.Rows(i).Cells("Codigo").Value.ToString, Me.DGConta.Rows(i).Cells("DataEmissao").Value.ToString, Me.DGConta.Rows(i).Cells("Credito").Value.ToString, Me.DGConta.Rows(i).Cells("Debito").Value.ToString, Me.DGConta.Rows(i).Cells("Saldo").Value.ToString, Principal.lblUser.Text)
+            ' Each value goes over as text; the date is written day-first and the amounts in the
+            ' current culture. The insert expects the amounts with a comma or a dot as decimal separator.
+            Inserir_Linhas(Me.DGConta.Rows(i).Cells("Descricao").Value.ToString, Me.DGConta.Rows(i).Cells("Codigo").Value.ToString, If(TypeOf Me.DGConta.Rows(i).Cells("DataEmissao").Value Is Date, CDate(Me.DGConta.Rows(i).Cells("DataEmissao").Value).ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture), Me.DGConta.Rows(i).Cells("DataEmissao").Value.ToString), Me.DGConta.Rows(i).Cells("Credito").Value.ToString, Me.DGConta.Rows(i).Cells("Debito").Value.ToString, Me.DGConta.Rows(i).Cells("Saldo").Value.ToString, Principal.lblUser.Text)
         Next
 
       
@@ -236,6 +239,7 @@ Public Class ContaCorrente_Fornecedores
                     DevComponents.DotNetBar.MessageBoxEx.Show("Archivo no encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
             End Select
+            report.Dispose()
             Exit Sub
         End Try
 
@@ -272,6 +276,7 @@ Public Class ContaCorrente_Fornecedores
                     DevComponents.DotNetBar.MessageBoxEx.Show("Campos de archivo no encontrados!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
             End Select
+            report.Dispose()
             Exit Sub
         End Try
 
