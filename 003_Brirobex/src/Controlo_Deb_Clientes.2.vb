@@ -246,6 +246,11 @@ Partial Public Class Controlo_Deb_Clientes
                 End If
             Next
 
+            If validar_filtro = 0 Then
+                BrirobexComponents.MessageBox.Show("Filtro de clientes vazio!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+
             Dim DSControlo_Deb_Clientes_Por_Cliente As New DataSet
             If chkContencioso.Checked = True Then
                 ' With exactly one customer selected, the credit line comes from that customer's
@@ -386,7 +391,7 @@ Partial Public Class Controlo_Deb_Clientes
             da_por_cliente.Fill(DSControlo_Deb_Clientes_Por_Cliente, "CONTROLO_DEBITO_CLIENTES_NEW")
             Controlo_DEbitos_Dentro_ValidadeDataGridView.DataSource = DSControlo_Deb_Clientes_Por_Cliente.Tables("CONTROLO_DEBITO_CLIENTES_NEW")
 
-            If validar_filtro = 1 Then
+            If validar_filtro >= 1 Then
                 Controlo_DEbitos_Dentro_ValidadeDataGridView.Columns.Item("Dias").Visible = False
                 Controlo_DEbitos_Dentro_ValidadeDataGridView.Columns.Item("Contencioso").Visible = False
             End If
@@ -449,6 +454,11 @@ Partial Public Class Controlo_Deb_Clientes
                     End If
                 End If
             Next
+
+            If Filtro = "" Then
+                BrirobexComponents.MessageBox.Show("Filtro de vendedores vazio!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
 
             Dim DSControlo_Deb_Clientes_Por_Cliente As New DataSet
             If chkContencioso.Checked = True Then
@@ -591,7 +601,7 @@ Partial Public Class Controlo_Deb_Clientes
             Dim dacoFP As New SqlDataAdapter("SELECT Codigo as Documento, Cod_Cliente as Codigo,Cliente,Emissao,Pagamento,Credito,Debito,Pago,Divida,Tipo_doc" & _
                                       " FROM CONTROLO_DEBITO_CLIENTES_NEW" & _
                                       " WHERE (Emissao >= CONVERT(DATETIME, '" & Data_Ini & "', 105))and (Emissao <= CONVERT(DATETIME, '" & Data_Fim & "', 105)" & _
-                                      " and (Pagamento <= CONVERT(DATETIME, '" & Date.Today & "', 105))" & _
+                                      " and (Pagamento < CONVERT(DATETIME, '" & Date.Today & "', 105))" & _
                                       " and Contencioso = 1)" & _
                                       "   ORDER BY Cliente asc, Emissao  asc", conn)
 
