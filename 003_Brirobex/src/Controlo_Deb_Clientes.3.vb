@@ -127,7 +127,7 @@ Partial Public Class Controlo_Deb_Clientes
 
         End If
         ' This block runs after the ones above, so the Visible and Width it sets are the ones that
-        ' remain for every mode.
+        ' remain for every mode except by-date, which keeps the layout set in the first block.
         If (GbConsulta.Text = "Em Contencioso") Or (GbConsulta.Text = "On Litigious") Then
             chkContencioso.Enabled = False
 
@@ -135,7 +135,7 @@ Partial Public Class Controlo_Deb_Clientes
             GroupBox2.Visible = False
 
             Me.Width = 738
-        Else
+        ElseIf (GbConsulta.Text <> "Por Data") And (GbConsulta.Text <> "By Date") Then
             GroupBox2.Visible = True
 
             Me.Width = 1024
@@ -402,17 +402,19 @@ Partial Public Class Controlo_Deb_Clientes
                 End Select
 
                 Dim TipoRelatorio As TextObject = report.FindObject("mmTipo_Relatorio")
+                Dim NomeVendedor As String = ""
+                If Me.FiltroDataGridView.CurrentRow IsNot Nothing Then NomeVendedor = Me.FiltroDataGridView.CurrentRow.Cells(1).Value.ToString
                 Select Case My.Settings.idioma
                     Case "it-IT"
-                        ' Requires a current row in FiltroDataGridView. CurrentRow is Nothing when
-                        ' the grid has no rows.
-                        TipoRelatorio.Text = "Relatório Por Vendedor - " + Me.FiltroDataGridView.CurrentRow.Cells(1).Value.ToString
+                        ' The salesman name is left empty when FiltroDataGridView has no current
+                        ' row.
+                        TipoRelatorio.Text = "Relatório Por Vendedor - " + NomeVendedor
                     Case "fr-FR"
-                        TipoRelatorio.Text = "Relatório Por Vendedor - " + Me.FiltroDataGridView.CurrentRow.Cells(1).Value.ToString
+                        TipoRelatorio.Text = "Relatório Por Vendedor - " + NomeVendedor
                     Case "en-EN"
-                        TipoRelatorio.Text = "Report by salesman - " + Me.FiltroDataGridView.CurrentRow.Cells(1).Value.ToString
+                        TipoRelatorio.Text = "Report by salesman - " + NomeVendedor
                     Case "pt-PT"
-                        TipoRelatorio.Text = "Relatório Por Vendedor - " + Me.FiltroDataGridView.CurrentRow.Cells(1).Value.ToString
+                        TipoRelatorio.Text = "Relatório Por Vendedor - " + NomeVendedor
                 End Select
 
             Case "Em Contencioso", "On Litigious"
