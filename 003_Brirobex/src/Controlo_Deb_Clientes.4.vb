@@ -27,6 +27,10 @@ Partial Public Class Controlo_Deb_Clientes
             BrirobexComponents.MessageBox.Show("Seleccione apenas 1 cliente!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
+        If Selecionado = 0 And (Me.GbConsulta.Text = "Por Cliente" Or Me.GbConsulta.Text = "By Customer") Then
+            BrirobexComponents.MessageBox.Show("Seleccione 1 cliente!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
        
         ' Any exception from loading the file or setting its connections is reported as a missing
         ' report file, and nothing is shown.
