@@ -43,8 +43,8 @@ Partial Public Class Controlo_Deb_Clientes
         Dim Cod As String = String.Empty
         Dim Cliente_Des As String = String.Empty
         Dim Num_Select As Integer = 0
-        ' The loop keeps the values of the last selected row. Only more than one selected row is
-        ' rejected, so with no row selected Cod and Cliente_Des stay empty.
+        ' The loop keeps the values of the last selected row. Any count other than exactly one
+        ' selected row is rejected.
         For i As Integer = 0 To FiltroDataGridView.RowCount - 1 Step 1
             If FiltroDataGridView.Rows(i).Selected Then
                 Num_Select = Num_Select + 1
@@ -53,7 +53,7 @@ Partial Public Class Controlo_Deb_Clientes
             End If
         Next
 
-        If (Num_Select > 1) Then
+        If (Num_Select <> 1) Then
             MessageBox.Show("Seleccione apenas 1 cliente!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
@@ -199,13 +199,14 @@ Partial Public Class Controlo_Deb_Clientes
                 If _emailTo.Length = 0 Then
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email - Endereço de Email Vazio.")
                     MessageBox.Show("Endereço de Email Vazio!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Exit Sub
+                    Continue For
                 Else
 
                     If Not _ValidateEmail(_emailTo) Then
                         Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email - Endereço de Email inválido.")
                         MessageBox.Show("Endereço de Email inválido!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                        Exit Sub
+                        EnviadosErro.Add(_emailTo)
+                        Continue For
 
                     End If
                 End If
@@ -264,6 +265,10 @@ Partial Public Class Controlo_Deb_Clientes
                     MessageBox.Show("Erro ao enviar email para (" & _emailTo & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Continue For
 
+                Finally
+                    emailMessage.Attachments.Clear()
+                    emailMessage.Dispose()
+                    emailClient.Dispose()
                 End Try
             Next _emailTo
 
@@ -323,7 +328,7 @@ Partial Public Class Controlo_Deb_Clientes
         Dim Cod As String = String.Empty
         Dim Cliente_Des As String = String.Empty
         Dim Num_Select As Integer = 0
-        ' The last selected row wins. Only a count above one is rejected.
+        ' The last selected row wins. Any count other than exactly one is rejected.
         For i As Integer = 0 To FiltroDataGridView.RowCount - 1 Step 1
             If FiltroDataGridView.Rows(i).Selected Then
                 Num_Select = Num_Select + 1
@@ -331,7 +336,7 @@ Partial Public Class Controlo_Deb_Clientes
                 Cliente_Des = FiltroDataGridView.Rows(i).Cells(1).Value.ToString
             End If
         Next
-        If (Num_Select > 1) Then
+        If (Num_Select <> 1) Then
             MessageBox.Show("Seleccione apenas 1 cliente!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
@@ -438,17 +443,18 @@ Partial Public Class Controlo_Deb_Clientes
 
             For Each _emailTo In emailTo.Split(";")
                 _emailTo = _emailTo.Trim
-                ' An empty or invalid entry stops the remaining sends. Earlier addresses have
-                ' already been sent.
+                ' An empty entry is skipped and an invalid one is reported in the summary; the
+                ' remaining addresses are still sent.
                 If _emailTo.Length = 0 Then
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email - Endereço de Email Vazio.")
                     MessageBox.Show("Endereço de Email Vazio!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Exit Sub
+                    Continue For
                 Else
                     If Not _ValidateEmail(_emailTo) Then
                         Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email - Endereço de Email inválido.")
                         MessageBox.Show("Endereço de Email inválido!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                        Exit Sub
+                        EnviadosErro.Add(_emailTo)
+                        Continue For
                     End If
                 End If
 
@@ -495,6 +501,10 @@ Partial Public Class Controlo_Deb_Clientes
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email " & ex.Message)
                     MessageBox.Show("Erro ao enviar email para (" & _emailTo & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Continue For
+                Finally
+                    emailMessage.Attachments.Clear()
+                    emailMessage.Dispose()
+                    emailClient.Dispose()
                 End Try
             Next _emailTo
 
