@@ -408,7 +408,7 @@ Partial Public Class Configuracoes
 
         email.Address = Me.EMAILNOTIFICARTextBox.Text
         email.Subject = "Teste de notificações do Inovaglass"
-        email.MessageBody = "  " + vbLf + vbCr + "Email de teste para notificações do BrirobexGlass."
+        email.MessageBody = "  " + vbCrLf + "Email de teste para notificações do BrirobexGlass."
         email.Export = pdf
         Dim falha_envio As Boolean = False
         Try

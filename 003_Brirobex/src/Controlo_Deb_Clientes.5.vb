@@ -217,9 +217,17 @@ Partial Public Class Controlo_Deb_Clientes
 
                 subject = "Notificação de Emissão de Documento de Extrato de Valores"
 
-                body = " Estimado Cliente " & Cliente_Des & "  " & vbLf & vbCr & "Vimos por este meio informar que procedemos à emissão do documento de extrato de valores." & vbLf & vbCr & " Para mais informações consultar documento em anexo." & vbLf & vbCr & vbLf & vbCr & Verifica_Empresa().ToString & vbLf & vbCr & "(enviado pelo software BRIROBEX GLASS®)"
+                body = " Estimado Cliente " & Cliente_Des & "  " & vbCrLf & "Vimos por este meio informar que procedemos à emissão do documento de extrato de valores." & vbCrLf & " Para mais informações consultar documento em anexo." & vbCrLf & vbCrLf & Verifica_Empresa().ToString & vbCrLf & "(enviado pelo software BRIROBEX GLASS®)"
 
-                Dim emailMessage As New System.Net.Mail.MailMessage(_emailNotifyFrom, _emailTo)
+                Dim emailMessage As System.Net.Mail.MailMessage
+                Try
+                    emailMessage = New System.Net.Mail.MailMessage(_emailNotifyFrom, _emailTo)
+                Catch ex As Exception
+                    EnviadosErro.Add(_emailTo)
+                    Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email " & ex.Message)
+                    MessageBox.Show("Erro ao enviar email para (" & _emailTo & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Continue For
+                End Try
 
                 Dim emailClient As System.Net.Mail.SmtpClient
 
@@ -286,15 +294,15 @@ Partial Public Class Controlo_Deb_Clientes
 
             ' The summary depends on the counts. With no errors, it shows one of two success
             ' texts, and nothing when nothing was sent. With exactly one error, it shows a
-            ' combined box only when exactly one address succeeded. With two or more errors, it
-            ' lists every address with its result.
+            ' combined box when exactly one address succeeded. With two or more errors, or one
+            ' error and two or more successes, it lists every address with its result.
             If EnviadosErro.Count = 0 Then
                 If Enviados.Count = 1 Then
                     MessageBox.Show("email enviado com sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf Enviados.Count > 1 Then
                     MessageBox.Show("emails enviados com sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
-            ElseIf EnviadosErro.Count = 1 Then
+            ElseIf EnviadosErro.Count = 1 AndAlso Enviados.Count <= 1 Then
                 If Enviados.Count <> 0 Then
                     If Enviados.Count = 1 Then
                         MessageBox.Show(EnviadosErro.Item(0) & " - Erro!" & vbNewLine & Enviados.Item(0) & " - Sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -313,6 +321,12 @@ Partial Public Class Controlo_Deb_Clientes
             End If
 
 
+        Else
+            Try
+                File.Delete(full_path)
+            Catch
+
+            End Try
         End If
     End Sub
 
@@ -461,9 +475,17 @@ Partial Public Class Controlo_Deb_Clientes
                 Dim subject As String
                 Dim body As String
                 subject = "Notificação de Emissão de Documento de Extrato de Valores"
-                body = " Estimado Cliente " & Cliente_Des & "  " & vbLf & vbCr & "Vimos por este meio informar que procedemos à emissão do documento de extrato de valores." & vbLf & vbCr & " Para mais informações consultar documento em anexo." & vbLf & vbCr & vbLf & vbCr & Verifica_Empresa().ToString & vbLf & vbCr & "(enviado pelo software BRIROBEX GLASS®)"
+                body = " Estimado Cliente " & Cliente_Des & "  " & vbCrLf & "Vimos por este meio informar que procedemos à emissão do documento de extrato de valores." & vbCrLf & " Para mais informações consultar documento em anexo." & vbCrLf & vbCrLf & Verifica_Empresa().ToString & vbCrLf & "(enviado pelo software BRIROBEX GLASS®)"
 
-                Dim emailMessage As New System.Net.Mail.MailMessage(_emailNotifyFrom, _emailTo)
+                Dim emailMessage As System.Net.Mail.MailMessage
+                Try
+                    emailMessage = New System.Net.Mail.MailMessage(_emailNotifyFrom, _emailTo)
+                Catch ex As Exception
+                    EnviadosErro.Add(_emailTo)
+                    Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email " & ex.Message)
+                    MessageBox.Show("Erro ao enviar email para (" & _emailTo & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Continue For
+                End Try
 
                 Dim emailClient As System.Net.Mail.SmtpClient
 
@@ -518,15 +540,15 @@ Partial Public Class Controlo_Deb_Clientes
             End Try
 
             Dim feedback As String = ""
-            ' With one error and zero or two or more successes, no summary box is shown beyond the
-            ' per-address warning.
+            ' With one error and no success, no summary box is shown beyond the per-address
+            ' warning.
             If EnviadosErro.Count = 0 Then
                 If Enviados.Count = 1 Then
                     MessageBox.Show("email enviado com sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf Enviados.Count > 1 Then
                     MessageBox.Show("emails enviados com sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
-            ElseIf EnviadosErro.Count = 1 Then
+            ElseIf EnviadosErro.Count = 1 AndAlso Enviados.Count <= 1 Then
                 If Enviados.Count <> 0 Then
                     If Enviados.Count = 1 Then
                         MessageBox.Show(EnviadosErro.Item(0) & " - Erro!" & vbNewLine & Enviados.Item(0) & " - Sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -543,6 +565,12 @@ Partial Public Class Controlo_Deb_Clientes
                 Next
                 MessageBox.Show(feedback, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
+        Else
+            Try
+                File.Delete(full_path)
+            Catch
+
+            End Try
         End If
     End Sub
 

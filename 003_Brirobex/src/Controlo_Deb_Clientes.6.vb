@@ -14,8 +14,8 @@ Partial Public Class Controlo_Deb_Clientes 'Extrato de Valores
         Dim CodDoc As String = String.Empty
         Dim NomeCliente As String = String.Empty
         totLinhasSel = 0
-        ' With one row selected, CodDoc and NomeCliente come from it. With none selected they stay
-        ' empty, and the steps below still run.
+        ' With one row selected, CodDoc and NomeCliente come from it. With none selected the
+        ' handler stops below.
         For i As Integer = 0 To Me.FiltroDataGridView.RowCount - 1 Step +1
             If (Me.FiltroDataGridView.Rows(i).Selected = True) Then
                 totLinhasSel = totLinhasSel + 1
@@ -25,6 +25,10 @@ Partial Public Class Controlo_Deb_Clientes 'Extrato de Valores
         Next
         If (totLinhasSel > 1) Then
             MessageBox.Show("Seleccione apenas 1 cliente!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
+        If (totLinhasSel = 0) Then
+            MessageBox.Show("Seleccione 1 cliente!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
         Try
@@ -120,7 +124,7 @@ Partial Public Class Controlo_Deb_Clientes 'Extrato de Valores
             sTos = frmMail.TextBox1.Text
 
             ' One attachment object is shared by every message and is disposed only after the
-            ' loop. Do not dispose mailMsg inside the loop: disposing a MailMessage disposes its
+            ' loop or before an early exit. Do not dispose mailMsg inside the loop: disposing a MailMessage disposes its
             ' attachments, which would close this one before the next send.
             Dim pdfAttachment As Attachment = New Attachment(pdfFile, System.Net.Mime.MediaTypeNames.Application.Pdf)
             Dim disposition As System.Net.Mime.ContentDisposition = pdfAttachment.ContentDisposition
@@ -143,35 +147,44 @@ Partial Public Class Controlo_Deb_Clientes 'Extrato de Valores
                 bcc = New MailAddress(_emailNotifyBcc)
             End If
             ' A trailing ";" yields an empty last entry. That entry hits the empty-address check
-            ' and ends the run, after the recipients before it have already been sent.
+            ' and is skipped; the later recipients are still sent.
             Dim tosArray As String() = sTos.Split(";")
             Dim recipient As String
             For Each s As String In tosArray
                 recipient = s
                 recipient = recipient.Trim
 
-                ' Exit Sub here and at the validity check stops partway through the list. Earlier
-                ' sends stand, and no summary box follows.
+                ' An empty entry is skipped and an invalid one is reported in the summary; the
+                ' loop goes on with the next address.
                 If (recipient.Length = 0) Then
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Text & " - Erro ao Enviar Documento por Email - Endereço de Email Vazio.")
                     MessageBox.Show("Endereço de Email Vazio!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Exit Sub
+                    Continue For
                 End If
                 If (_ValidateEmail(recipient) = False) Then
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Text & " - Erro ao Enviar Documento por Email - Endereço de Email inválido.")
                     MessageBox.Show("Endereço de Email inválido!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Exit Sub
+                    failMails.Add(recipient)
+                    Continue For
                 End If
 
-                ' Lines are joined with LF then CR, the reverse order of ControlChars.CrLf.
-                Dim sBody As String = " Estimado Cliente " & NomeCliente & "  " & ControlChars.Lf & ControlChars.Cr & _
-                            "Vimos por este meio informar que procedemos à emissão do documento de extrato de valores." & ControlChars.Lf & ControlChars.Cr & _
-                            " Para mais informações consultar documento em anexo." & ControlChars.Lf & ControlChars.Cr & ControlChars.Lf & ControlChars.Cr & Verifica_Empresa.ToString & ControlChars.Lf & ControlChars.Cr & _
+                ' Lines are joined with ControlChars.CrLf.
+                Dim sBody As String = " Estimado Cliente " & NomeCliente & "  " & ControlChars.CrLf & _
+                            "Vimos por este meio informar que procedemos à emissão do documento de extrato de valores." & ControlChars.CrLf & _
+                            " Para mais informações consultar documento em anexo." & ControlChars.CrLf & ControlChars.CrLf & Verifica_Empresa.ToString & ControlChars.CrLf & _
                             "(enviado pelo software BRIROBEX GLASS®)"
 
                 ' Each recipient gets a separate message, so recipients don't see each other. With
                 ' n recipients the Bcc address receives n copies.
-                Dim mailMsg As MailMessage = New MailMessage(_emailNotifyFrom, recipient)
+                Dim mailMsg As MailMessage = Nothing
+                Try
+                    mailMsg = New MailMessage(_emailNotifyFrom, recipient)
+                Catch ex As Exception
+                    failMails.Add(recipient)
+                    Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Text & " - Erro ao Enviar Documento por Email " & ex.Message)
+                    MessageBox.Show("Erro ao enviar email para (" & recipient & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Continue For
+                End Try
                 With mailMsg
                     .Subject = "Notificação de Emissão de Documento de Extrato de Valores"
                     .Body = sBody
@@ -202,6 +215,8 @@ Partial Public Class Controlo_Deb_Clientes 'Extrato de Valores
                     failMails.Add(recipient)
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Text & " - Erro ao Enviar Documento por Email " & ex.Message)
                     MessageBox.Show("Erro ao enviar email para (" & recipient & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Finally
+                    c.Dispose()
                 End Try
             Next
 
@@ -217,7 +232,7 @@ Partial Public Class Controlo_Deb_Clientes 'Extrato de Valores
                 ElseIf (sentMails.Count > 1) Then
                     MessageBox.Show("emails enviados com sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
-            ElseIf (failMails.Count = 1) Then
+            ElseIf (failMails.Count = 1 AndAlso sentMails.Count <= 1) Then
                 ' A single failure has already had its own error box in the loop, so when nothing
                 ' was sent no summary follows.
                 If (sentMails.Count = 0) Then
@@ -226,8 +241,8 @@ Partial Public Class Controlo_Deb_Clientes 'Extrato de Valores
                     MessageBox.Show(failMails.Item(0) & " - Erro!" & ControlChars.CrLf & sentMails.Item(0) & " - Sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If
             Else
-                ' With two or more failures the summary lists every failure first, then every
-                ' success.
+                ' With two or more failures, or one failure and two or more successes, the summary
+                ' lists every failure first, then every success.
                 Dim sX As String = ""
                 For Each sFail As String In failMails
                     sX = sX & sFail & " - Erro!" & ControlChars.CrLf
@@ -237,6 +252,12 @@ Partial Public Class Controlo_Deb_Clientes 'Extrato de Valores
                 Next
                 MessageBox.Show(sX, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
+        Else
+            Try
+                System.IO.File.Delete(pdfFile)
+            Catch
+
+            End Try
         End If
 
     End Sub

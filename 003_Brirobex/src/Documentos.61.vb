@@ -413,7 +413,7 @@ Partial Public Class Documentos
         End If
 
         Dim cliente As String = " Estimado Cliente " & Me.Nome_ClienteTextBox.Text
-        Dim corpotexto As String = cliente & "  " & vbLf & vbCr & "Vimos por este meio informar que procedemos à emissão do documento N.º " & Me.CodigoTextBox2.Text & vbLf & vbCr & " Para mais informações consultar documento em anexo." & vbLf & vbCr & vbLf & vbCr & Verifica_Empresa().ToString & vbLf & vbCr & "(enviado pelo software BRIROBEX GLASS®)"
+        Dim corpotexto As String = cliente & "  " & vbCrLf & "Vimos por este meio informar que procedemos à emissão do documento N.º " & Me.CodigoTextBox2.Text & vbCrLf & " Para mais informações consultar documento em anexo." & vbCrLf & vbCrLf & Verifica_Empresa().ToString & vbCrLf & "(enviado pelo software BRIROBEX GLASS®)"
 
         Envia_Documento_Email(Me.CodigoTextBox2.Text, corpotexto, Me.Tipo_DocTextBox.Text)
 

@@ -286,10 +286,10 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                 'Envia o email
                 '---------------------------------
                 Dim _emailBody As String = " Estimado Cliente " & _clienteNome & _
-                                        "  " + vbLf & vbCr + "Vimos por este meio informar que procedemos à emissão do " + _
-                                            "documento de pagamento N.º " & _documentoCodigo + vbLf & vbCr + _
-                                            " Para mais informações consultar documento em anexo." + vbLf & vbCr + _
-                                            vbLf & vbCr & Funcoes_Partilhadas.Verifica_Empresa().ToString & vbLf & vbCr + "(enviado pelo software BRIROBEX GLASS®)"
+                                        "  " + vbCrLf + "Vimos por este meio informar que procedemos à emissão do " + _
+                                            "documento de pagamento N.º " & _documentoCodigo + vbCrLf + _
+                                            " Para mais informações consultar documento em anexo." + vbCrLf + _
+                                            vbCrLf & Funcoes_Partilhadas.Verifica_Empresa().ToString & vbCrLf + "(enviado pelo software BRIROBEX GLASS®)"
 
                 Dim mail As New MailMessage(_emailNotifyFrom, clienteEmail)
 
