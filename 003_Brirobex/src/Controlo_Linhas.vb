@@ -19,6 +19,7 @@ Public Class Controlo_Linhas
         ' This lets the cleared tree and the wait cursor paint before the queries below block the
         ' UI thread.
         Application.DoEvents()
+        Remove_Tree_Styles()
 
 
         '==================
@@ -104,6 +105,7 @@ Public Class Controlo_Linhas
             AdvTree1.Nodes.Clear()
             ' Repainting is held until EndUpdate, so the tree does not redraw for each node added.
             AdvTree1.BeginUpdate()
+            Try
             ' Documents appear in the parent query's order: by type and then by number for
             ' production orders, and by number for the other kinds.
             For Each Row1 As DataRow In DataSet1.Tables("DOCUMENTO_CB").Rows
@@ -136,9 +138,9 @@ Public Class Controlo_Linhas
                     ' the later steps add no further count.
                     If Row2("CodGT").ToString <> "" Then
                         CodFT = Get_FT_From_GT(Row2("Codigo_Auto").ToString)
-                        paperSubNode.Cells.Add(New DevComponents.AdvTree.Cell(CodFT))
 
                         If CodFT <> "" Then
+                            paperSubNode.Cells.Add(New DevComponents.AdvTree.Cell(CodFT))
                             paperSubNode.Style = NormalGreenStyle
                             J = J + 1
                             Flag = True
@@ -155,9 +157,9 @@ Public Class Controlo_Linhas
                     If Row2("CodGRM").ToString <> "" Then
                         If Flag = False Then
                             CodFT = Get_FT_From_GRM(Row2("Codigo_Auto").ToString)
-                            paperSubNode.Cells.Add(New DevComponents.AdvTree.Cell(CodFT))
 
                             If CodFT <> "" Then
+                                paperSubNode.Cells.Add(New DevComponents.AdvTree.Cell(CodFT))
                                 paperSubNode.Style = NormalGreenStyle
                                 J = J + 1
                                 Flag = True
@@ -165,8 +167,8 @@ Public Class Controlo_Linhas
                         End If
                     Else
                         If Flag = False Then
-                            paperSubNode.Cells.Add(New DevComponents.AdvTree.Cell(Row2("CodFT").ToString))
                             If Row2("CodFT").ToString <> "" Then
+                                paperSubNode.Cells.Add(New DevComponents.AdvTree.Cell(Row2("CodFT").ToString))
                                 paperSubNode.Style = NormalGreenStyle
                                 J = J + 1
                                 Flag = True
@@ -220,7 +222,9 @@ Public Class Controlo_Linhas
                     paperNode.Style = BoldYellowStyle
                 End If
             Next
-            AdvTree1.EndUpdate()
+            Finally
+                AdvTree1.EndUpdate()
+            End Try
         Catch ex As Exception
             MessageBox.Show("Erro ao preencher tabela de documentos!" + vbLf + vbCr + ex.Message.ToString, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
@@ -237,6 +241,7 @@ Public Class Controlo_Linhas
         Me.Cursor = Cursors.WaitCursor
         AdvTree1.Nodes.Clear()
         Application.DoEvents()
+        Remove_Tree_Styles()
 
 
         '==================
@@ -307,6 +312,7 @@ Public Class Controlo_Linhas
 
             AdvTree1.Nodes.Clear()
             AdvTree1.BeginUpdate()
+            Try
             For Each Row1 As DataRow In DataSet1.Tables("DOCUMENTO_CB").Rows
                 Dim paperNode As New DevComponents.AdvTree.Node(Row1("Codigo").ToString & vbTab & "          " & _
                     Row1("DataEmissao").ToString.Substring(0, 10).ToString & "          " & Row1("Nome_Cliente").ToString, BlackStyle)
@@ -360,7 +366,9 @@ Public Class Controlo_Linhas
                     paperNode.Style = BoldYellowStyle
                 End If
             Next
-            AdvTree1.EndUpdate()
+            Finally
+                AdvTree1.EndUpdate()
+            End Try
         Catch ex As Exception
             MessageBox.Show("Erro ao preencher tabela de documentos!" + vbLf + vbCr + ex.Message.ToString, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
@@ -377,6 +385,7 @@ Public Class Controlo_Linhas
         Me.Cursor = Cursors.WaitCursor
         AdvTree1.Nodes.Clear()
         Application.DoEvents()
+        Remove_Tree_Styles()
 
 
         '==================
@@ -447,6 +456,7 @@ Public Class Controlo_Linhas
 
             AdvTree1.Nodes.Clear()
             AdvTree1.BeginUpdate()
+            Try
             For Each Row1 As DataRow In DataSet1.Tables("DOCUMENTO_CB").Rows
                 Dim paperNode As New DevComponents.AdvTree.Node(Row1("Codigo").ToString & vbTab & "          " & _
                     Row1("DataEmissao").ToString.Substring(0, 10).ToString & "          " & Row1("Nome_Cliente").ToString, BlackStyle)
@@ -496,7 +506,9 @@ Public Class Controlo_Linhas
                     paperNode.Style = BoldYellowStyle
                 End If
             Next
-            AdvTree1.EndUpdate()
+            Finally
+                AdvTree1.EndUpdate()
+            End Try
         Catch ex As Exception
             MessageBox.Show("Erro ao preencher tabela de documentos!" + vbLf + vbCr + ex.Message.ToString, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
@@ -512,6 +524,7 @@ Public Class Controlo_Linhas
         Me.Cursor = Cursors.WaitCursor
         AdvTree1.Nodes.Clear()
         Application.DoEvents()
+        Remove_Tree_Styles()
 
 
         '==================
@@ -582,6 +595,7 @@ Public Class Controlo_Linhas
 
             AdvTree1.Nodes.Clear()
             AdvTree1.BeginUpdate()
+            Try
             For Each Row1 As DataRow In DataSet1.Tables("DOCUMENTO_CB").Rows
                 Dim paperNode As New DevComponents.AdvTree.Node(Row1("Codigo").ToString & vbTab & "          " & _
                     Row1("DataEmissao").ToString.Substring(0, 10).ToString & "          " & Row1("Nome_Cliente").ToString, BlackStyle)
@@ -631,13 +645,29 @@ Public Class Controlo_Linhas
                     paperNode.Style = BoldYellowStyle
                 End If
             Next
-            AdvTree1.EndUpdate()
+            Finally
+                AdvTree1.EndUpdate()
+            End Try
         Catch ex As Exception
             MessageBox.Show("Erro ao preencher tabela de documentos!" + vbLf + vbCr + ex.Message.ToString, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
         End Try
 
         Me.Cursor = Cursors.Arrow
+    End Sub
+
+    ''' <summary>
+    ''' This removes the styles added by an earlier fill and disposes their fonts.
+    ''' </summary>
+    Private Sub Remove_Tree_Styles()
+        For K As Integer = AdvTree1.Styles.Count - 1 To 0 Step -1
+            Dim OldStyle As DevComponents.DotNetBar.ElementStyle = AdvTree1.Styles(K)
+            Select Case OldStyle.Name
+                Case "BoldRedStyle", "NormalRedStyle", "Normal", "BoldGreenStyle", "NormalGreenStyle", "BoldYellowStyle"
+                    AdvTree1.Styles.Remove(OldStyle)
+                    If OldStyle.Font IsNot Nothing Then OldStyle.Font.Dispose()
+            End Select
+        Next
     End Sub
 
     ''' <summary>
@@ -702,7 +732,8 @@ Public Class Controlo_Linhas
             ' returns Nothing, which compares equal to "" in the caller, so the line counts as not
             ' invoiced. When several lines match, which one comes back is not fixed, since there
             ' is no ORDER BY.
-            Aux = cmd.ExecuteScalar
+            Dim Result As Object = cmd.ExecuteScalar
+            If Not IsDBNull(Result) Then Aux = Result
 
         Catch ex As Exception
             ' An error is shown and turned into "", so the caller marks the line as not invoiced.
@@ -752,7 +783,8 @@ Public Class Controlo_Linhas
 
             SQLConnection1.Open()
 
-            Aux = cmd.ExecuteScalar
+            Dim Result As Object = cmd.ExecuteScalar
+            If Not IsDBNull(Result) Then Aux = Result
 
         Catch ex As Exception
             ' An error gives "", which leaves the line red unless the CodGTO step finds an
@@ -801,7 +833,8 @@ Public Class Controlo_Linhas
 
             SQLConnection1.Open()
 
-            Aux = cmd.ExecuteScalar
+            Dim Result As Object = cmd.ExecuteScalar
+            If Not IsDBNull(Result) Then Aux = Result
 
         Catch ex As Exception
             ' An error gives "", and this is the last step, so the line stays red.
