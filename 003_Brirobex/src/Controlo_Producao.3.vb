@@ -46,6 +46,7 @@ Partial Public Class Controlo_Producao
         Dim data_Fim_date As Date = DtpData_Fim.Value
         Dim i As Integer = 0
         Dim alterna As Boolean = True
+        Dim emActualizacao As Boolean = False
 
         ' This call is outside the Try, so an exception from it reaches the caller and the list
         ' below is not refreshed.
@@ -203,7 +204,7 @@ Partial Public Class Controlo_Producao
 
                 Dim ligacao1 As String = My.Settings.BrirobexConnectionString
 
-                Dim ligacao_base1 As New SqlClient.SqlConnection(ligacao1)
+                Using ligacao_base1 As New SqlClient.SqlConnection(ligacao1)
                 ' One SqlCommand is reused for all five totals. Its parameters stay attached while
                 ' CommandText changes, which is why @DataInicio and @DataFim are added only once.
                 Dim query As New SqlClient.SqlCommand
@@ -289,6 +290,7 @@ Partial Public Class Controlo_Producao
                 lblVS.Text = lblTotalVS.Text
 
                 ligacao_base1.Close()
+                End Using
             End If
             If CmbFiltro.Text = "Ordens a Produzir" Then
                 ' "Ordens a Produzir" means Pronto 0 and Executing 0. "Ordens em Produção" below
@@ -314,7 +316,7 @@ Partial Public Class Controlo_Producao
 
                 Dim ligacao1 As String = My.Settings.BrirobexConnectionString
 
-                Dim ligacao_base1 As New SqlClient.SqlConnection(ligacao1)
+                Using ligacao_base1 As New SqlClient.SqlConnection(ligacao1)
                 Dim query As New SqlClient.SqlCommand
                 query.Parameters.AddWithValue("@DataInicio", DtpData_Inicio.Text)
                 query.Parameters.AddWithValue("@DataFim", DtpData_Fim.Text)
@@ -387,6 +389,7 @@ Partial Public Class Controlo_Producao
                 lblVS.Text = lblTotalVS.Text
 
                 ligacao_base1.Close()
+                End Using
             End If
 
 
@@ -413,7 +416,7 @@ Partial Public Class Controlo_Producao
                 Dim ligacao1 As String = My.Settings.BrirobexConnectionString
 
 
-                Dim ligacao_base1 As New SqlClient.SqlConnection(ligacao1)
+                Using ligacao_base1 As New SqlClient.SqlConnection(ligacao1)
                 Dim query As New SqlClient.SqlCommand
                 query.Parameters.AddWithValue("@DataInicio", DtpData_Inicio.Text)
                 query.Parameters.AddWithValue("@DataFim", DtpData_Fim.Text)
@@ -486,6 +489,7 @@ Partial Public Class Controlo_Producao
                 lblVS.Text = lblTotalVS.Text
 
                 ligacao_base1.Close()
+                End Using
             End If
             If CmbFiltro.Text = "Ordens Prontas Expedir" Then
 
@@ -511,7 +515,7 @@ Partial Public Class Controlo_Producao
                 Dim ligacao1 As String = My.Settings.BrirobexConnectionString
 
 
-                Dim ligacao_base1 As New SqlClient.SqlConnection(ligacao1)
+                Using ligacao_base1 As New SqlClient.SqlConnection(ligacao1)
                 Dim query As New SqlClient.SqlCommand
                 query.Parameters.AddWithValue("@DataInicio", DtpData_Inicio.Text)
                 query.Parameters.AddWithValue("@DataFim", DtpData_Fim.Text)
@@ -523,7 +527,7 @@ Partial Public Class Controlo_Producao
                         "FROM dbo.DOCUMENTO_LN " &
                         "WHERE (Codigo IN (SELECT Codigo_Auto " &
                                         "FROM dbo.DOCUMENTO_CB " &
-                                        "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Executing = 0))) GROUP BY TpProd, Quantidade HAVING (TpProd = 'PC')) AS derivedtbl_1"
+                                        "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Export_FT = 0))) GROUP BY TpProd, Quantidade HAVING (TpProd = 'PC')) AS derivedtbl_1"
                     .Connection = ligacao_base1
                 End With
 
@@ -537,7 +541,7 @@ Partial Public Class Controlo_Producao
                     "FROM dbo.DOCUMENTO_LN " &
                     "WHERE (Codigo IN (SELECT Codigo_Auto " &
                                      "FROM dbo.DOCUMENTO_CB " &
-                                     "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Executing = 0)))"
+                                     "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Export_FT = 0)))"
                     .Connection = ligacao_base1
                 End With
 
@@ -548,7 +552,7 @@ Partial Public Class Controlo_Producao
                     .CommandType = CommandType.Text
                     .CommandText = "SELECT ISNULL(SUM(Peso_TL),0) AS Peso_TL FROM dbo.DOCUMENTO_LN WHERE (Codigo IN (SELECT Codigo_Auto " &
                                                                                                         "FROM dbo.DOCUMENTO_CB " &
-                                                                                                        "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Executing = 0)))"
+                                                                                                        "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Export_FT = 0)))"
                     .Connection = ligacao_base1
                 End With
 
@@ -562,7 +566,7 @@ Partial Public Class Controlo_Producao
                "FROM dbo.DOCUMENTO_LN " &
                "WHERE (Codigo IN (SELECT Codigo_Auto " &
                                     "FROM dbo.DOCUMENTO_CB " &
-                                    "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Executing = 0))) GROUP BY TpProd, Quantidade HAVING (TpProd = 'VD')) AS derivedtbl_1"
+                                    "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Export_FT = 0))) GROUP BY TpProd, Quantidade HAVING (TpProd = 'VD')) AS derivedtbl_1"
                     .Connection = ligacao_base1
                 End With
 
@@ -576,7 +580,7 @@ Partial Public Class Controlo_Producao
                 "FROM dbo.DOCUMENTO_LN " &
                 "WHERE (Codigo IN (SELECT Codigo_Auto " &
                                 "FROM dbo.DOCUMENTO_CB " &
-                               "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Executing = 0))) GROUP BY TpProd, Quantidade HAVING (TpProd = 'VS')) AS derivedtbl_1"
+                               "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Export_FT = 0))) GROUP BY TpProd, Quantidade HAVING (TpProd = 'VS')) AS derivedtbl_1"
                     .Connection = ligacao_base1
                 End With
 
@@ -584,6 +588,7 @@ Partial Public Class Controlo_Producao
                 lblVS.Text = lblTotalVS.Text
 
                 ligacao_base1.Close()
+                End Using
             End If
 
             If CmbFiltro.Text = "Ordens Prontas Expedir Por Zona" Then
@@ -638,7 +643,7 @@ Partial Public Class Controlo_Producao
                 Dim ligacao1 As String = My.Settings.BrirobexConnectionString
 
 
-                Dim ligacao_base1 As New SqlClient.SqlConnection(ligacao1)
+                Using ligacao_base1 As New SqlClient.SqlConnection(ligacao1)
                 Dim query As New SqlClient.SqlCommand
                 query.Parameters.AddWithValue("@DataInicio", DtpData_Inicio.Text)
                 query.Parameters.AddWithValue("@DataFim", DtpData_Fim.Text)
@@ -655,7 +660,7 @@ Partial Public Class Controlo_Producao
                                      "FROM dbo.DOCUMENTO_LN " &
                                      "WHERE (Codigo IN (SELECT Codigo_Auto " &
                                                      "FROM dbo.DOCUMENTO_CB " &
-                                                     "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Executing = 0) AND (Zona_Cliente IN (" + filtroZonasParametros + ")))) GROUP BY TpProd, Quantidade HAVING (TpProd = 'PC')) AS derivedtbl_1"
+                                                     "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Export_FT = 0) AND (Zona_Cliente IN (" + filtroZonasParametros + ")))) GROUP BY TpProd, Quantidade HAVING (TpProd = 'PC')) AS derivedtbl_1"
                     .Connection = ligacao_base1
                 End With
 
@@ -669,7 +674,7 @@ Partial Public Class Controlo_Producao
                     "FROM dbo.DOCUMENTO_LN " &
                     "WHERE (Codigo IN (SELECT Codigo_Auto " &
                                      "FROM dbo.DOCUMENTO_CB " &
-                                     "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Executing = 0) AND (Zona_Cliente IN (" + filtroZonasParametros + "))))"
+                                     "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Export_FT = 0) AND (Zona_Cliente IN (" + filtroZonasParametros + "))))"
                     .Connection = ligacao_base1
                 End With
 
@@ -682,7 +687,7 @@ Partial Public Class Controlo_Producao
                             "FROM dbo.DOCUMENTO_LN " &
                             "WHERE (Codigo IN (SELECT Codigo_Auto " &
                                             "FROM dbo.DOCUMENTO_CB " &
-                                            "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Executing = 0) AND (Zona_Cliente IN (" + filtroZonasParametros + "))))"
+                                            "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Export_FT = 0) AND (Zona_Cliente IN (" + filtroZonasParametros + "))))"
                     .Connection = ligacao_base1
                 End With
 
@@ -696,7 +701,7 @@ Partial Public Class Controlo_Producao
                "FROM dbo.DOCUMENTO_LN " &
                "WHERE (Codigo IN (SELECT Codigo_Auto " &
                               "FROM dbo.DOCUMENTO_CB " &
-                             "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Executing = 0) AND (Zona_Cliente IN (" + filtroZonasParametros + ")))) GROUP BY TpProd, Quantidade HAVING (TpProd = 'VD')) AS derivedtbl_1"
+                             "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Export_FT = 0) AND (Zona_Cliente IN (" + filtroZonasParametros + ")))) GROUP BY TpProd, Quantidade HAVING (TpProd = 'VD')) AS derivedtbl_1"
                     .Connection = ligacao_base1
                 End With
 
@@ -710,13 +715,14 @@ Partial Public Class Controlo_Producao
                 "FROM dbo.DOCUMENTO_LN " &
                 "WHERE (Codigo IN (SELECT Codigo_Auto " &
                                 "FROM dbo.DOCUMENTO_CB " &
-                               "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Executing = 0) AND (Zona_Cliente IN (" + filtroZonasParametros + ")))) GROUP BY TpProd, Quantidade HAVING (TpProd = 'VS')) AS derivedtbl_1"
+                               "WHERE (Data_Entrega >= CONVERT(smalldatetime, @DataInicio, 105)) AND (Data_Entrega <= CONVERT(smalldatetime, @DataFim, 105)) AND (Tipo_Doc IN (3, 5, 6)) AND (Pronto = 1) AND (Export_FT = 0) AND (Zona_Cliente IN (" + filtroZonasParametros + ")))) GROUP BY TpProd, Quantidade HAVING (TpProd = 'VS')) AS derivedtbl_1"
                     .Connection = ligacao_base1
                 End With
 
                 lblTotalVS.Text = CInt(query.ExecuteScalar().ToString())
                 lblVS.Text = lblTotalVS.Text
                 ligacao_base1.Close()
+                End Using
             End If
 
             ' The five adapters share ligacao_base, which is never opened here; Fill opens a
@@ -787,6 +793,7 @@ Partial Public Class Controlo_Producao
             ' redrawn once per node.
             TreeListView.Nodes.Clear()
             TreeListView.BeginUpdate()
+            emActualizacao = True
             ' There is one progress step per order. With no orders, Maximum is 0 and the loop body
             ' never runs.
             Me.ProgressBar1.Maximum = ds.Tables("DOCUMENTO_CB").Rows.Count
@@ -992,7 +999,7 @@ Partial Public Class Controlo_Producao
 
                     'Verificar se tem Works
 
-                    If CmbFiltro.Text <> "Ordens a Faturar" And CmbFiltro.Text = "Ordens Faturadas" Then
+                    If CmbFiltro.Text <> "Ordens a Faturar" Or CmbFiltro.Text = "Ordens Faturadas" Then
 
                         ' This header is created for every line but attached only once a
                         ' first-stage step of a VD or VT line is found.
@@ -1329,6 +1336,7 @@ Partial Public Class Controlo_Producao
             ' Any exception from the queries, the relations or the tree build ends here. No
             ' message is shown and nothing is logged; the bar is hidden, and the tree keeps
             ' whatever it held or had received before the failure.
+            If emActualizacao Then TreeListView.EndUpdate()
             ProgressBar1.Value = ProgressBar1.Maximum
             ProgressBar1.Visible = False
         End Try
