@@ -8,11 +8,11 @@ Partial Public Class Controlo_Producao
     ''' no label is changed.
     ''' </summary>
     Private Sub Actualiza_Totais_Documento(ByVal Cod_Auto_Doc As String)
+        Dim Conn1 As SqlClient.SqlConnection = Nothing
         Try
             Dim StrConexao As String = My.Settings.BrirobexConnectionString
 
             Dim Conn As New SqlClient.SqlConnection(StrConexao)
-            Dim Conn1 As SqlClient.SqlConnection
             Dim Cmd As SqlClient.SqlCommand
 
             ' All orders: no condition on Pronto or Executing.
@@ -281,6 +281,7 @@ Partial Public Class Controlo_Producao
                         End If
                     End With
                 Next i
+                If Filtro_Zona = "" Then Filtro_Zona = "1 = 0"
 
                 Conn1 = Nothing
                 Dim StrConexao1 As String = My.Settings.BrirobexConnectionString
@@ -392,6 +393,8 @@ Partial Public Class Controlo_Producao
 
 
         Catch
+        Finally
+            If Conn1 IsNot Nothing Then Conn1.Close()
         End Try
 
     End Sub
