@@ -11,7 +11,7 @@ Partial Public Class Controlo_Producao
     ''' </summary>
     Private Sub Actualiza_Totais_Tempera()
 
-        ' The empty Catch below swallows every exception and shows no message. Labels assigned
+        ' The Catch below shows a message for any exception. Labels assigned
         ' before the failure keep their new values and the rest keep their old ones.
         Try
 
@@ -33,7 +33,7 @@ Partial Public Class Controlo_Producao
                 enderecosComando = New SqlCommand()
                 ' Dates are sent as the pickers' Text and parsed on the server with CONVERT style
                 ' 105 (dd-mm-yyyy). The pickers must display that form; any other form makes the
-                ' conversion fail, and the empty Catch hides the failure.
+                ' conversion fail, and the Catch below reports the failure.
                 enderecosComando.Parameters.AddWithValue("@Ini", DtpData_Inicio.Text)
                 enderecosComando.Parameters.AddWithValue("@Fim", DtpData_Fim.Text)
 
@@ -53,7 +53,7 @@ Partial Public Class Controlo_Producao
                     "SET @Data_Fim = @Fim " + _
                     "SET @Pronto = 0 " + _
                     "SET @Execut = 0 " + _
-                    "SELECT SUM(AREA) AS AREA FROM ( " + _
+                    "SELECT ISNULL(SUM(AREA),0) AS AREA FROM ( " + _
                     "SELECT AREA FROM DOCUMENTO_LN WHERE CODIGO_AUTO IN " + _
                     "(SELECT CODLINHADOCUMENTO FROM DOCUMENTO_WORK_LN WHERE CODLINHADOCUMENTO IN (SELECT CODIGO_AUTO FROM DOCUMENTO_LN WHERE CODIGO IN " + _
                     "(SELECT CODIGO_AUTO FROM DOCUMENTO_CB WHERE  (Data_Entrega >= CONVERT(smalldatetime,@Data_Ini, 105) and Data_Entrega <= CONVERT(smalldatetime,@Data_Fim, 105)) AND (Tipo_Doc IN (3, 5, 6)))) AND ((CODWORK = 'TEMPVS') OR (CODWORK = 'TEMPVD') OR (CODWORK = 'TEMPVT'))) " + _
@@ -68,6 +68,7 @@ Partial Public Class Controlo_Producao
                 End With
 
                 myCon.Open()
+                Try
 
                 lblM2_TG.Text = enderecosComando.ExecuteScalar()
 
@@ -112,7 +113,9 @@ Partial Public Class Controlo_Producao
 
                 lblVS_TG.Text = CInt(enderecosComando.ExecuteScalar().ToString)
 
-                myCon.Close()
+                Finally
+                    myCon.Close()
+                End Try
 
             End If
 
@@ -149,6 +152,7 @@ Partial Public Class Controlo_Producao
                 End With
 
                 myCon.Open()
+                Try
 
                 lblM2_TG.Text = enderecosComando.ExecuteScalar()
 
@@ -186,7 +190,9 @@ Partial Public Class Controlo_Producao
 
                 lblVS_TG.Text = CInt(enderecosComando.ExecuteScalar().ToString)
 
-                myCon.Close()
+                Finally
+                    myCon.Close()
+                End Try
 
             End If
 
@@ -221,6 +227,7 @@ Partial Public Class Controlo_Producao
                 End With
 
                 myCon.Open()
+                Try
 
                 lblM2_TG.Text = enderecosComando.ExecuteScalar()
 
@@ -258,7 +265,9 @@ Partial Public Class Controlo_Producao
 
                 lblVS_TG.Text = CInt(enderecosComando.ExecuteScalar().ToString)
 
-                myCon.Close()
+                Finally
+                    myCon.Close()
+                End Try
 
             End If
 
@@ -292,6 +301,7 @@ Partial Public Class Controlo_Producao
                 End With
 
                 myCon.Open()
+                Try
 
                 lblM2_TG.Text = enderecosComando.ExecuteScalar()
 
@@ -329,7 +339,9 @@ Partial Public Class Controlo_Producao
 
                 lblVS_TG.Text = CInt(enderecosComando.ExecuteScalar().ToString)
 
-                myCon.Close()
+                Finally
+                    myCon.Close()
+                End Try
 
             End If
 
@@ -376,6 +388,7 @@ Partial Public Class Controlo_Producao
                 End With
 
                 myCon.Open()
+                Try
 
                 lblM2_TG.Text = enderecosComando.ExecuteScalar()
 
@@ -411,11 +424,15 @@ Partial Public Class Controlo_Producao
 
                 lblVS_TG.Text = CInt(enderecosComando.ExecuteScalar().ToString)
 
-                myCon.Close()
+                Finally
+                    myCon.Close()
+                End Try
 
             End If
 
         Catch
+
+            BrirobexComponents.MessageBox.Show("Erro ao actualizar totais!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
         End Try
 
@@ -424,7 +441,7 @@ Partial Public Class Controlo_Producao
 
     ''' <summary>
     ''' Fills lblM2_TD, lblVD_TD and lblVS_TD for the single document whose CODIGO equals Cod_Doc.
-    ''' Errors are swallowed by an empty Catch, as in Actualiza_Totais_Tempera.
+    ''' Errors show a message, as in Actualiza_Totais_Tempera.
     ''' </summary>
     Private Sub Actualiza_Totais_Tempera_Documento(ByVal Cod_Doc As String)
 
@@ -486,6 +503,7 @@ Partial Public Class Controlo_Producao
             End With
 
             myCon.Open()
+            Try
 
             lblM2_TD.Text = enderecosComando.ExecuteScalar()
 
@@ -525,9 +543,13 @@ Partial Public Class Controlo_Producao
 
             lblVS_TD.Text = CInt(enderecosComando.ExecuteScalar().ToString)
 
-            myCon.Close()
+            Finally
+                myCon.Close()
+            End Try
 
         Catch
+
+            BrirobexComponents.MessageBox.Show("Erro ao actualizar totais do documento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
         End Try
 
@@ -567,7 +589,7 @@ Partial Public Class Controlo_Producao
             ' description. The caller gets the description on success and Nothing if no product
             ' matches. If the description lookup throws, the caller gets the code instead, and
             ' String.Empty if the first lookup throws.
-            Cod_Produto_Trp = enderecosComando.ExecuteScalar()
+            Cod_Produto_Trp = Convert.ToString(enderecosComando.ExecuteScalar())
 
             ' The product code is used as a LIKE pattern, so any % or _ in it acts as a wildcard.
             ' When several products match, TOP 1 without ORDER BY may return any one of them.
@@ -617,7 +639,7 @@ Partial Public Class Controlo_Producao
 
             ' As in GetCodProdutoVTLinha, this variable holds the code first and the description
             ' after the next query. On failure it keeps whichever value it held at that point.
-            Cod_Produto_Trp = enderecosComando.ExecuteScalar()
+            Cod_Produto_Trp = Convert.ToString(enderecosComando.ExecuteScalar())
 
             ' As in GetCodProdutoVTLinha, LIKE makes % and _ in the code act as wildcards, and TOP
             ' 1 picks one of several matches in no defined order.
