@@ -16,6 +16,8 @@ Public Class CopiarArtigo
     Dim MedX As Integer = 0
     Dim MedY As Integer = 0
 
+    Dim CopiaOk As Boolean = False
+
     Dim _modelContext As ModelContext
 
     Sub New(Optional ByVal CodigoProdAuto As String = "", Optional ByVal CodigoProd As String = "", Optional ByVal X As String = "", Optional ByVal Y As String = "")
@@ -96,7 +98,10 @@ Public Class CopiarArtigo
         ' The log line is written before the copy runs, whatever the outcome.
         Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Copiar Produto : " & CodProd)
 
+        CopiaOk = False
         Duplicar_Artigo()
+
+        If Not CopiaOk Then Return
 
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
@@ -238,7 +243,7 @@ Public Class CopiarArtigo
             "(Codigo,Descricao,Categoria,Tipo_Prod_1,Tipo_Prod_2,Tipo_Prod_3,Tipo_Prod_4,Tipo_Prod_5,Tipo_Prod_6,Peso,Cor,Espessura,Recorte_X1,Recorte_Y1,Recorte_X2,Recorte_Y2,Distancia_Min,Molatura,Transv_X,Transv_Y,Desperdicio_X,Desperdicio_Y,Rec_Aut_Form,Ang_Rec_Aut,Armazem,Cavalete,Med_X,Med_Y,Transv_XY,Desperdicio,Notas,UM_Compra,UM_Venda,ModoCalculo,IVA,Fornecedor,Ref_Forn,Pelicula,Espessura2,Camara,Pelicula2,Espessura3,Existencias,Existen_Dispon,Existen_Encom,Existen_Min,CBarras,Modificado,TpPeca,GrupoContab,Move_Stock,Prioritario,Tipo,Quant_Etiq_Print,TpTemperado,TipoProd,Cons_Silica,Activo, Lixo, CxButylKgM,CxMontagemKgM,CxSilicaKgM,DesperdicioRetCh_X,DesperdicioRetCh_Y) " & _
             " SELECT @Codigo AS Codigo,Descricao,Categoria,Tipo_Prod_1,Tipo_Prod_2,Tipo_Prod_3,Tipo_Prod_4,Tipo_Prod_5,Tipo_Prod_6,Peso,Cor,Espessura,Recorte_X1,Recorte_Y1,Recorte_X2,Recorte_Y2,Distancia_Min,Molatura,Transv_X,Transv_Y,Desperdicio_X,Desperdicio_Y,Rec_Aut_Form,Ang_Rec_Aut,Armazem,Cavalete," & _
             IIf(TxtMedX.Visible, TxtMedX.Text.Trim, 0) & " AS Med_X," & _
-            IIf(TxtMedY.Visible, TxtMedY.Text.Trim, 0) & " AS Med_Y,Transv_XY,Desperdicio,Notas,UM_Compra,UM_Venda,ModoCalculo,IVA,Fornecedor,Ref_Forn,Pelicula,Espessura2,Camara,Pelicula2,Espessura3,0 AS Existencias,0 AS Existen_Dispon,0 AS Existen_Encom,Existen_Min,CBarras,Modificado,TpPeca,GrupoContab,Move_Stock,Prioritario,Tipo,Quant_Etiq_Print,TpTemperado,TipoProd,Cons_Silica,Activo, Lixo, CxButylKgM,CxMontagemKgM,CxSilicaKgM,DesperdicioRetCh_X,DesperdicioRetCh_Y FROM PRODUTOS WHERE Cod_Auto = " & CodProdAuto & " SELECT IDENT_CURRENT('PRODUTOS') "
+            IIf(TxtMedY.Visible, TxtMedY.Text.Trim, 0) & " AS Med_Y,Transv_XY,Desperdicio,Notas,UM_Compra,UM_Venda,ModoCalculo,IVA,Fornecedor,Ref_Forn,Pelicula,Espessura2,Camara,Pelicula2,Espessura3,0 AS Existencias,0 AS Existen_Dispon,0 AS Existen_Encom,Existen_Min,CBarras,Modificado,TpPeca,GrupoContab,Move_Stock,Prioritario,Tipo,Quant_Etiq_Print,TpTemperado,TipoProd,Cons_Silica,Activo, Lixo, CxButylKgM,CxMontagemKgM,CxSilicaKgM,DesperdicioRetCh_X,DesperdicioRetCh_Y FROM PRODUTOS WHERE Cod_Auto = " & CodProdAuto & " SELECT SCOPE_IDENTITY() "
 
         Resultado = False
         SParams = New Dictionary(Of SqlParameter, Object)
@@ -286,7 +291,7 @@ Public Class CopiarArtigo
         SParams = New Dictionary(Of SqlParameter, Object)
         ' The barcode is built from the new identity and the typed code. For example, CodAuto 1234
         ' and code VD4 give "*1234-VD4*".
-        SParams.Add(New SqlParameter("@CBarras", SqlDbType.VarChar), "*" & CodAuto & "-" & TextBoxX1.Text & "*")
+        SParams.Add(New SqlParameter("@CBarras", SqlDbType.VarChar), "*" & CodAuto & "-" & TextBoxX1.Text.Trim & "*")
         _modelContext.ExecuteNonQuery(SQuery, SParams, Resultado)
 
         If Resultado = False Then
@@ -424,19 +429,22 @@ Public Class CopiarArtigo
 
                     End If
 
-                    ' Submeter transação
-                    If Not _modelContext.CommitTransaction() Then
-
-                        _modelContext.RollbackTransaction()
-                        MessageBox.Show("Erro ao submeter transação!", System.Windows.Forms.Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-
-                    End If
-
                 End If
 
             End If
 
         End If
+
+        ' Submeter transação
+        If Not _modelContext.CommitTransaction() Then
+
+            _modelContext.RollbackTransaction()
+            MessageBox.Show("Erro ao submeter transação!", System.Windows.Forms.Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Return
+
+        End If
+
+        CopiaOk = True
 
     End Sub
 
