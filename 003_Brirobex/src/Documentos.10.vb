@@ -224,7 +224,7 @@ Partial Public Class Documentos
         Dim updateLote As String = "UPDATE LOTES_LN SET MED_X = @NovaLarg, MED_Y = @NovaAlt, QUANTIDADE = @Quantidade, CODFORMA = @Forma WHERE COD_OP = @CodOp AND COD_LINHA = @Linha AND MED_X = @Larg AND MED_Y = @Alt"
 
         ' All three pieces share one Try. A failure on any piece skips the pieces after it, keeps
-        ' the ones already written, and shows nothing. Non-numeric quantity text also ends here,
+        ' the ones already written, and shows an error message. Non-numeric quantity text also ends here,
         ' before any piece is updated.
         Try
 
@@ -283,6 +283,8 @@ Partial Public Class Documentos
             command.ExecuteNonQuery()
 
         Catch ex As Exception
+
+            BrirobexComponents.MessageBox.Show("Erro ao modificar as medidas do lote!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
         Finally
 
