@@ -61,7 +61,7 @@ Partial Public Class Documentos
         End If
         ' The comma becomes a dot because Val only reads the dot as a decimal point. "0,5" passes
         ' as 0.5. Text that Val cannot read gives 0 and is rejected.
-        If Val(QuantidadeTextBox.Text.Replace(",", ".")) = 0 Then
+        If Val(QuantidadeTextBox.Text.Replace(",", ".")) <= 0 Then
             MessageBox.Show("A quantidade tem de ser superior a Zero!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             QuantidadeTextBox.Focus()
             QuantidadeTextBox.SelectAll()
@@ -748,6 +748,17 @@ Partial Public Class Documentos
                                                                                 Me.Cx1.Text = If(IsNothing(ULn.CaixaDp), String.Empty, ULn.CaixaDp)
                                                                                 Me.Vd2.Text = If(IsNothing(ULn.Cod_Prod_Dp), String.Empty, ULn.Cod_Prod_Dp)
                                                                             End If
+                                                                        Else
+                                                                            If My.Settings.VDescricaoProd Then
+                                                                                Dim Pr0 As ProdutosTable = ULn.GetProduto(True, True)
+                                                                                If IsNothing(Pr0) OrElse IsNothing(Pr0.EntityId) Then
+                                                                                    MessageBox.Show("Erro ao obter Produto 1 de Artigo Único!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                                                                    Return
+                                                                                End If
+                                                                                Me.Vd1.Text = If(IsNothing(Pr0.Descricao), String.Empty, Pr0.Descricao)
+                                                                            Else
+                                                                                Me.Vd1.Text = If(IsNothing(ULn.Cod_Prod), String.Empty, ULn.Cod_Prod)
+                                                                            End If
                                                                         End If
                                                                         If ULn.TpProd = "VT" Then
                                                                             If My.Settings.VDescricaoProd Then
@@ -820,6 +831,7 @@ Partial Public Class Documentos
                                                             ' line's values, the chosen article ID and
                                                             ' VChapaCheckBox unticked.
                                                             ToolStripButton4.PerformClick()
+                                                            Return
                                                         End If
                                                     End If
                                                 End If
