@@ -38,9 +38,9 @@ Partial Public Class Documentos
         Dim ValorAgr As Integer = 0
         Dim LimAgravamento As Double = 0
 
-        ' CType parses AreaTextBox.Text with the current culture. Empty or non-numeric text throws
-        ' InvalidCastException here, before the fallback below can run.
-        Dim TotalAreaComPecas As Double = CType(AreaTextBox.Text, Double)
+        ' CType parses AreaTextBox.Text with the current culture. Empty text is taken as 0, so the
+        ' fallback below runs. Non-numeric text throws InvalidCastException here.
+        Dim TotalAreaComPecas As Double = If(AreaTextBox.Text.Trim = "", 0, CType(AreaTextBox.Text, Double))
         If TotalAreaComPecas = 0 Then
             ' A zero area is rebuilt from the dimensions. Val reads only "." as a decimal point,
             ' hence the comma swap, and gives 0 for empty text. Dividing by 1,000,000 turns
@@ -263,7 +263,7 @@ Partial Public Class Documentos
             End If
 
             ' Any exception from the comparisons, the lookups or the grid writes is caught and
-            ' dropped without a message. The text boxes and the grid keep whatever was written
+            ' shown in a message. The text boxes and the grid keep whatever was written
             ' before the failure, so they can end up partly updated.
             Try
                 ' Each of Vd1, Cx1 and Vd2 is compared with the base composition. A position equal
@@ -295,6 +295,7 @@ Partial Public Class Documentos
                         DGridAgravamentos.Rows(DGridAgravamentos.RowCount - 1).Cells(1).Value = Preco_Base * ValorAgr / 100
                         DGridAgravamentos.Rows(DGridAgravamentos.RowCount - 1).Cells(2).Value = ValorAgr.ToString + "%"
                     End If
+                    If Not HaAgravamento Then DGridAgravamentos.Rows.Clear()
 
                 ElseIf Vd1.SelectedValue = Trim(Cod_Vidro_VD) And Cx1.SelectedValue <> Trim(CodCaixa) And Vd2.SelectedValue = Trim(Cod_Vidro_VD) Then
                     'Preço Cod_vidro_VD + Caixa Diferente + Cod_Vidro_VD
@@ -405,7 +406,7 @@ Partial Public Class Documentos
                     PrecoBaseTextBox.Text = Preco_Base.ToString
                     Valor1TextBox.Text = Get_Preco_Produto_VDuplo(Vd1.SelectedValue, Cod_ClienteTextBox.Text).ToString
                     ValorCXDPTextBox.Text = "0"
-                    Valor2TextBox.Text = Get_Preco_Produto_VDuplo(Vd2.SelectedValue, Cod_ClienteTextBox.Text).ToString
+                    Valor2TextBox.Text = "0"
                     Valor3TextBox.Text = "0"
                     ValorCXTPTextBox.Text = "0"
 
@@ -508,7 +509,8 @@ Partial Public Class Documentos
                     DGridAgravamentos.Rows(DGridAgravamentos.RowCount - 1).Cells(1).Value = Valor2TextBox.Text
                     DGridAgravamentos.Rows(DGridAgravamentos.RowCount - 1).Cells(2).Value = "+$"
                 End If
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         End If
 
@@ -616,6 +618,7 @@ Partial Public Class Documentos
                         DGridAgravamentos.Rows(DGridAgravamentos.RowCount - 1).Cells(1).Value = Preco_Base * ValorAgr / 100
                         DGridAgravamentos.Rows(DGridAgravamentos.RowCount - 1).Cells(2).Value = ValorAgr.ToString + "%"
                     End If
+                    If Not HaAgravamento Then DGridAgravamentos.Rows.Clear()
 
                 ElseIf Vd1.SelectedValue = Trim(Cod_Vidro_VT) And Cx1.SelectedValue = Trim(CodCaixa) And Vd2.SelectedValue = Trim(Cod_Vidro_VT) And Cx2.SelectedValue <> Trim(CodCaixa) And Vd3.SelectedValue = Trim(Cod_Vidro_VT) Then
                     Preco_VT_Por_M2 = Calcula_Preco_Base_Com_Desconto(Preco_VT_Por_M2, Cod_Vidro_VT, Cod_ClienteTextBox.Text)
@@ -1590,7 +1593,8 @@ Partial Public Class Documentos
                     DGridAgravamentos.Rows(DGridAgravamentos.RowCount - 1).Cells(2).Value = "+$"
                 End If
 
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         End If
 

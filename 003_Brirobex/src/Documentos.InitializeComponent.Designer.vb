@@ -4020,6 +4020,7 @@ Partial Class Documentos
         '
         Me.DGridAgravamentos.Name = "DGridAgravamentos"
         Me.DGridAgravamentos.AllowUserToAddRows = False
+        Me.DGridAgravamentos.ColumnCount = 3
         Me.DGridAgravamentos.Location = New System.Drawing.Point(530, 239)
         Me.DGridAgravamentos.Size = New System.Drawing.Size(258, 66)
         '
