@@ -151,10 +151,10 @@ Partial Public Class Documentos
             AlturaTmp = Val(AlturaTextBox.Text.Replace(",", "."))
 
             If LarguraTmp.Substring(LarguraTmp.Length - 1, 1) <> "0" Then
-                LarguraTmp = (Val(LarguraTmp.Substring(0, LarguraTmp.Length - 1)) + 1) & "0"
+                LarguraTmp = Math.Ceiling(Val(LarguraTextBox.Text.Replace(",", ".")) / 10) * 10
             End If
             If AlturaTmp.Substring(AlturaTmp.Length - 1, 1) <> "0" Then
-                AlturaTmp = (Val(AlturaTmp.Substring(0, AlturaTmp.Length - 1)) + 1) & "0"
+                AlturaTmp = Math.Ceiling(Val(AlturaTextBox.Text.Replace(",", ".")) / 10) * 10
             End If
 
             ' Each side is taken in metres to 2 decimals and the product is rounded to 2 decimals.
