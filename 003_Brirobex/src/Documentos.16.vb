@@ -329,7 +329,7 @@ Partial Public Class Documentos
                 Dim ValorTrab As Double = 0.0
 
                 ' A component rejected by _AddWorkValidation is skipped without a message. i
-                ' advances only for components that are applied.
+                ' advances for every component, so it stays in step with WorkList.
                 If _AddWorkValidation(TipoTR) Then
                     ' For these categories, the component's own quantity replaces the line
                     ' quantity when it is numeric and above zero. The decimal part is cut at "."
@@ -370,9 +370,9 @@ Partial Public Class Documentos
                     Preco_M2TextBox.Text = PrecoBaseTextBox.Text
                     ToolStripButton4.PerformClick()
                     ToolStripButton4.Enabled = False
-
-                    i = i + 1
                 End If
+
+                i = i + 1
             Next
 
             ' This message is shown even when every component was skipped by _AddWorkValidation.
@@ -380,6 +380,8 @@ Partial Public Class Documentos
 
             'log de final
             Escreve_Log(Principal.lblUser.Text & " : " & Date.Now.ToShortDateString & " - " & DateAndTime.Now.ToLongTimeString & " @ " & Me.Text & " - " & "Adicionar Trabalho Composto" & " " & CodigoTextBox2.Text & "[" & CompWorkID & "(" & CompWorkCode & ")]" & " - " & "Fim")
+        Else
+            frmCompositeSel.Dispose()
         End If
     End Sub
 
