@@ -23,8 +23,8 @@ Partial Public Class Documentos
         If TabControl1.SelectedIndex = 1 Then
 
             ' The navigator and tab control stay disabled through the whole new-document path.
-            ' Only the branch at the end re-enables them, so each Exit Sub below leaves them in
-            ' whatever state this line set.
+            ' Only the branch at the end and the edit-state exits re-enable them, so every other
+            ' Exit Sub below leaves them in whatever state this line set.
             DOCUMENTO_CBBindingNavigator.Enabled = False
             TabControl1.Enabled = False
             ' DoEvents repaints the disabled controls before the slow queries and saves start.
@@ -109,7 +109,7 @@ Partial Public Class Documentos
                             Else
 
 
-                                Dim FrmPass As Form = New OptionPWD("LimiteCredito", "Digite o código de segurança :")
+                                Using FrmPass As Form = New OptionPWD("LimiteCredito", "Digite o código de segurança :")
                                 ' The security-code dialog opens only when the stored
                                 ' LimiteCredito code differs from SimpleCrypt of the literal
                                 ' compared here. When they are equal, answering Yes is enough to
@@ -127,6 +127,7 @@ Partial Public Class Documentos
 
 
                                 End If
+                                End Using
 
                                 ' Accepting the override for a blocked customer jumps straight to
                                 ' PROCEED_CONTINUE, so the overdue-payment and credit-limit checks
@@ -169,7 +170,7 @@ Partial Public Class Documentos
                                 ' The overdue override has no GoTo: after a valid code, execution
                                 ' falls into the credit-limit check. A customer can therefore be
                                 ' asked for the code twice.
-                                Dim FrmPass As Form = New OptionPWD("LimiteCredito", "Digite o código de segurança :")
+                                Using FrmPass As Form = New OptionPWD("LimiteCredito", "Digite o código de segurança :")
                                 If GetOptionPWD("LimiteCredito") <> SimpleCrypt("NADA") Then
 
 
@@ -180,6 +181,7 @@ Partial Public Class Documentos
 
 
                                 End If
+                                End Using
 
                             End If
 
@@ -221,7 +223,7 @@ Partial Public Class Documentos
                                 Else
 
 
-                                    Dim FrmPass As Form = New OptionPWD("LimiteCredito", "Digite o código de segurança :")
+                                    Using FrmPass As Form = New OptionPWD("LimiteCredito", "Digite o código de segurança :")
                                     If GetOptionPWD("LimiteCredito") <> SimpleCrypt("NADA") Then
 
 
@@ -232,6 +234,7 @@ Partial Public Class Documentos
 
 
                                     End If
+                                    End Using
 
                                     ' After the credit-limit override, control goes to
                                     ' PROCEED_CONTINUE, the same end point used by the
@@ -287,7 +290,7 @@ Partial Public Class Documentos
                                         ' This override ends without a GoTo, but it is the last
                                         ' check in the block, so execution still reaches the end
                                         ' of the Select.
-                                        Dim FrmPass As Form = New OptionPWD("LimiteCredito", "Digite o código de segurança :")
+                                        Using FrmPass As Form = New OptionPWD("LimiteCredito", "Digite o código de segurança :")
                                         If GetOptionPWD("LimiteCredito") <> SimpleCrypt("NADA") Then
 
 
@@ -298,6 +301,7 @@ Partial Public Class Documentos
 
 
                                         End If
+                                        End Using
 
                                     End If
 
@@ -329,7 +333,7 @@ Partial Public Class Documentos
                                     Else
 
 
-                                        Dim FrmPass As Form = New OptionPWD("LimiteCredito", "Digite o código de segurança :")
+                                        Using FrmPass As Form = New OptionPWD("LimiteCredito", "Digite o código de segurança :")
                                         If GetOptionPWD("LimiteCredito") <> SimpleCrypt("NADA") Then
 
 
@@ -340,6 +344,7 @@ Partial Public Class Documentos
 
 
                                         End If
+                                        End Using
 
                                     End If
 
@@ -2092,7 +2097,7 @@ PROCEED_CONTINUE:
                 Dim arr_useredit() As String = Nothing
 
                 ' A Nothing result ends the method without a message. NewReg stays True and the
-                ' controls stay disabled.
+                ' controls are enabled again.
                 If Not IsNothing(UserInEdit) Then
 
                     ' "_legacy" switches to reading the INEDIT column directly. When it is set,
@@ -2101,6 +2106,8 @@ PROCEED_CONTINUE:
 
                         If Executa_Query_Retorna_Scalar_Boolean_No_ErrorMsg("SELECT ISNULL(INEDIT,0) AS INEDIT FROM DOCUMENTO_CB WHERE CODIGO_AUTO = '" & Codigo_AutoTextBox.Text.Replace("'", "''") & "'", "", "", False) = True Then
                             BrirobexComponents.MessageBox.Show("Documento aberto por outro utilizador!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            Me.DOCUMENTO_CBBindingNavigator.Enabled = True
+                            Me.TabControl1.Enabled = True
                             Exit Sub
                         End If
 
@@ -2121,11 +2128,15 @@ PROCEED_CONTINUE:
                             ' open.
                             If arr_useredit.Count < 2 Then
                                 BrirobexComponents.MessageBox.Show("Erro ao obter informações de estado de edição de documento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                Me.DOCUMENTO_CBBindingNavigator.Enabled = True
+                                Me.TabControl1.Enabled = True
                                 Exit Sub
                             End If
 
                             If UserInEdit = "_legacy" Then
                                 BrirobexComponents.MessageBox.Show("Documento aberto por outro utilizador (versão antiga)!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                Me.DOCUMENTO_CBBindingNavigator.Enabled = True
+                                Me.TabControl1.Enabled = True
                                 Exit Sub
                             End If
 
@@ -2133,6 +2144,8 @@ PROCEED_CONTINUE:
                             ' document.
                             If arr_useredit(0) <> Principal.lblUser.Text Then
                                 BrirobexComponents.MessageBox.Show("Documento aberto por outro utilizador (" & arr_useredit(0) & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                Me.DOCUMENTO_CBBindingNavigator.Enabled = True
+                                Me.TabControl1.Enabled = True
                                 Exit Sub
                             End If
 
@@ -2140,6 +2153,8 @@ PROCEED_CONTINUE:
                             ' cannot edit the document on two machines.
                             If arr_useredit(0) = Principal.lblUser.Text And arr_useredit(1) <> Principal.LblDeviceID.Text Then
                                 BrirobexComponents.MessageBox.Show("Documento aberto noutro posto!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                Me.DOCUMENTO_CBBindingNavigator.Enabled = True
+                                Me.TabControl1.Enabled = True
                                 Exit Sub
                             End If
 
@@ -2149,6 +2164,8 @@ PROCEED_CONTINUE:
 
                 Else
 
+                    Me.DOCUMENTO_CBBindingNavigator.Enabled = True
+                    Me.TabControl1.Enabled = True
                     Exit Sub
 
                 End If
