@@ -149,9 +149,9 @@ Partial Public Class Documentos
         ' Codwork is the fixed code 'BUTYL', Valor and Preco are 0 and there is no lot. Pronto 1
         ' and Executing 0 mean the line is inserted already marked ready.
         strSQL &= "    @CodigoCB, 'BUTYL', @Quantidade, @CodLinhaDocumento, 0, 1, 0, 0, NULL" & vbNewLine
-        ' IDENT_CURRENT gives the identity last issued for this table, and that value is taken as
-        ' the CodAuto of the new row and used for its barcode.
-        strSQL &= ") SELECT IDENT_CURRENT ('DOCUMENTO_WORK_LN')" & vbNewLine
+        ' SCOPE_IDENTITY gives the identity issued by this insert in this session and scope, and
+        ' that value is taken as the CodAuto of the new row and used for its barcode.
+        strSQL &= ") SELECT SCOPE_IDENTITY()" & vbNewLine
         Dim listOfParam4 As New Dictionary(Of SqlClient.SqlParameter, Object)
         listOfParam4.Add(New SqlClient.SqlParameter("@CodigoCB", SqlDbType.Int), CodWorkID)
         listOfParam4.Add(New SqlClient.SqlParameter("@Quantidade", SqlDbType.Decimal), QtdeTotal)
@@ -331,7 +331,7 @@ Partial Public Class Documentos
         strSQL &= "VALUES" & vbNewLine
         strSQL &= "(" & vbNewLine
         strSQL &= "    @CodigoCB, 'SILICA', @Quantidade, @CodLinhaDocumento, 0, 1, 0, 0, NULL" & vbNewLine
-        strSQL &= ") SELECT IDENT_CURRENT ('DOCUMENTO_WORK_LN')" & vbNewLine
+        strSQL &= ") SELECT SCOPE_IDENTITY()" & vbNewLine
         Dim listOfParam4 As New Dictionary(Of SqlClient.SqlParameter, Object)
         listOfParam4.Add(New SqlClient.SqlParameter("@CodigoCB", SqlDbType.Int), CodWorkID)
         listOfParam4.Add(New SqlClient.SqlParameter("@Quantidade", SqlDbType.Decimal), QtdeTotal)

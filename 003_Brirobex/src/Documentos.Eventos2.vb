@@ -60,7 +60,7 @@ Partial Public Class Documentos
         If Not Licenca_Valida() Then Exit Sub
         If Codigo_AutoTextBox2.Text.Trim = "" OrElse isDocumentIssued(CLng(Val(Codigo_AutoTextBox.Text))) Then Exit Sub
 
-        Dim novo As Long = CLng(Doc_Double(Doc_Scalar("INSERT INTO DOCUMENTO_LN (" & ColunasLinhaCopia & ") SELECT " & ColunasLinhaCopia & " FROM DOCUMENTO_LN WHERE Codigo_Auto = @p0 SELECT IDENT_CURRENT('DOCUMENTO_LN')", CLng(Codigo_AutoTextBox2.Text))))
+        Dim novo As Long = CLng(Doc_Double(Doc_Scalar("INSERT INTO DOCUMENTO_LN (" & ColunasLinhaCopia & ") SELECT " & ColunasLinhaCopia & " FROM DOCUMENTO_LN WHERE Codigo_Auto = @p0 SELECT SCOPE_IDENTITY()", CLng(Codigo_AutoTextBox2.Text))))
         If novo = 0 Then
             MessageBox.Show("Erro ao duplicar linha!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub

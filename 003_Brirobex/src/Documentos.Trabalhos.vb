@@ -9,7 +9,7 @@ Partial Public Class Documentos
     Private Function Get_Work_CB(Optional ByVal criar As Boolean = False) As Long
         Dim codigo As Long = CLng(Doc_Double(Doc_Scalar("SELECT TOP 1 Codigo FROM DOCUMENTO_WORK_CB WHERE CodDocumento = @p0", CodigoTextBox2.Text)))
         If codigo = 0 AndAlso criar Then
-            codigo = CLng(Doc_Double(Doc_Scalar("INSERT INTO DOCUMENTO_WORK_CB (CodDocumento) VALUES (@p0) SELECT IDENT_CURRENT('DOCUMENTO_WORK_CB')", CodigoTextBox2.Text)))
+            codigo = CLng(Doc_Double(Doc_Scalar("INSERT INTO DOCUMENTO_WORK_CB (CodDocumento) VALUES (@p0) SELECT SCOPE_IDENTITY()", CodigoTextBox2.Text)))
         End If
         Return codigo
     End Function
@@ -21,7 +21,7 @@ Partial Public Class Documentos
     Private Function Inserir_Work_Linha(ByVal tabela As String, ByVal pane As Integer, ByVal codWork As String, ByVal linha As String, ByVal quantidade As Double, ByVal valor As Double, ByVal preco As Double, ByVal pronto As Boolean, Optional ByVal criarCB As Boolean = False) As Long
         Dim codCB As Long = Get_Work_CB(criarCB)
         Dim codAuto As Long = CLng(Doc_Double(Doc_Scalar("INSERT INTO " & tabela & " (CodigoCB,Codwork,Quantidade,CodLinhaDocumento,Valor,Pronto,Executing,Preco) " &
-                                                         "VALUES (@p0,@p1,@p2,@p3,@p4,@p5,0,@p6) SELECT IDENT_CURRENT('" & tabela & "')",
+                                                         "VALUES (@p0,@p1,@p2,@p3,@p4,@p5,0,@p6) SELECT SCOPE_IDENTITY()",
                                                          codCB, If(codWork, ""), quantidade, linha, valor, pronto, preco)))
         If codAuto = 0 Then
             MessageBox.Show("Erro ao inserir trabalho!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
