@@ -371,7 +371,7 @@ Partial Public Class Documentos
                 .CommandText = "INSERT INTO DOCUMENTO_WORK_LN " & _
                             "(CodigoCB,Codwork,Quantidade,CodLinhaDocumento,Valor,Pronto,Executing,Preco) " & _
                             "VALUES ('" & CodCB.ToString & "','DOBRAGEM','1'," & _
-                            "@Linha,'0','0','0','0') SELECT IDENT_CURRENT ('DOCUMENTO_WORK_LN')"
+                            "@Linha,'0','0','0','0') SELECT SCOPE_IDENTITY()"
                 .Parameters.AddWithValue("@Linha", Linha)
                 .Connection = conn
             End With
