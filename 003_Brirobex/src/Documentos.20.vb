@@ -86,6 +86,15 @@ Partial Public Class Documentos
                     Precom2 = PrecoBase
                     Precom2 += Get_Preco_Produto_VDuplo(Vd1.SelectedValue, Cod_ClienteTextBox.Text)
                     Preco_M2TextBox.Text = Precom2.ToString.Replace(".", ",")
+                ElseIf Vd1.SelectedValue = Trim(VidroBase) And Cx1.SelectedValue <> Trim(CaixaBase) And Vd2.SelectedValue = Trim(VidroBase) Then
+                    Precom2 = PrecoBase
+                    Precom2 += Get_Preco_Produto_VDuplo(Cx1.SelectedValue, Cod_ClienteTextBox.Text)
+                    Preco_M2TextBox.Text = Precom2.ToString.Replace(".", ",")
+                ElseIf Vd1.SelectedValue <> Trim(VidroBase) And Cx1.SelectedValue = Trim(CaixaBase) And Vd2.SelectedValue <> Trim(VidroBase) Then
+                    Precom2 = PrecoBase
+                    Precom2 += Get_Preco_Produto_VDuplo(Vd1.SelectedValue, Cod_ClienteTextBox.Text)
+                    Precom2 += Get_Preco_Produto_VDuplo(Vd2.SelectedValue, Cod_ClienteTextBox.Text)
+                    Preco_M2TextBox.Text = Precom2.ToString.Replace(".", ",")
                 End If
 
             End If
@@ -115,7 +124,7 @@ Partial Public Class Documentos
                 ' CONFIGURACOES. Otherwise it keeps its current value.
                 If Executa_Query_Retorna_Scalar_Boolean("SELECT CORTA_VIDROS_EXTRA FROM CONFIGURACOES", "", "Erro ao verificar uso de corte de vidros extra!", False) = True Then
                     PercentExtra = Executa_Query_Retorna_Scalar_Integer("SELECT PERCENT_EXTRA FROM CONFIGURACOES", "", "Erro ao verificar quantidade de vidros extra!", 0)
-                    PercentExtra = Val(QuantidadeTextBox.Text) * PercentExtra / 100
+                    PercentExtra = Val(QuantidadeTextBox.Text.Replace(",", ".")) * PercentExtra / 100
                     ' The value is rounded up to whole pieces. For example, a quantity of 10 at
                     ' 15% gives 1.5, which becomes 2.
                     Quant_SegurancaTextBox.Text = Math.Ceiling(PercentExtra)
