@@ -449,16 +449,16 @@ SKIPPRE:
                 preExportDocumentoCbTable.Export_FT = False
                 If nowFlag = 0 Then
                     ' Cod fields on the source header hold a ", "-separated list of document
-                    ' codes. The first Replace removes an entry that follows a separator; the
-                    ' second removes it where it stands alone. Example: "12, 15" with Codigo "15"
+                    ' codes. Only entries equal to this document's code are removed, wherever
+                    ' they stand in the list. Example: "12, 15" with Codigo "15"
                     ' becomes "12", and "15" alone becomes an empty string. The list is only cut
                     ' when DocumentLineDelete set nowFlag to 0; any other value keeps it whole.
-                    preExportDocumentoCbTable.CodFT = preExportDocumentoCbTable.CodFT.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodFT = RemoveCodeFromList(preExportDocumentoCbTable.CodFT, CStr(documentoCbTable.Codigo))
                 End If
                 ' A list left empty or holding only spaces is stored as Nothing, not as blank
                 ' text. Trim is used only for this test; a non-empty list is saved with its spaces
                 ' unchanged.
-                preExportDocumentoCbTable.CodFT = If(preExportDocumentoCbTable.CodFT.Trim().Length > 0, preExportDocumentoCbTable.CodFT, Nothing)
+                preExportDocumentoCbTable.CodFT = If(preExportDocumentoCbTable.CodFT IsNot Nothing AndAlso preExportDocumentoCbTable.CodFT.Trim().Length > 0, preExportDocumentoCbTable.CodFT, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_FT", "CodFT", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -468,9 +468,9 @@ SKIPPRE:
             Case "Export_OP"
                 preExportDocumentoCbTable.Export_OP = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodOP = preExportDocumentoCbTable.CodOP.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodOP = RemoveCodeFromList(preExportDocumentoCbTable.CodOP, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodOP = If(preExportDocumentoCbTable.CodOP.Trim().Length > 0, preExportDocumentoCbTable.CodOP, Nothing)
+                preExportDocumentoCbTable.CodOP = If(preExportDocumentoCbTable.CodOP IsNot Nothing AndAlso preExportDocumentoCbTable.CodOP.Trim().Length > 0, preExportDocumentoCbTable.CodOP, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_OP", "CodOP", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -480,9 +480,9 @@ SKIPPRE:
             Case "Export_OPM"
                 preExportDocumentoCbTable.Export_OPM = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodOPM = preExportDocumentoCbTable.CodOPM.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodOPM = RemoveCodeFromList(preExportDocumentoCbTable.CodOPM, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodOPM = If(preExportDocumentoCbTable.CodOPM.Trim().Length > 0, preExportDocumentoCbTable.CodOPM, Nothing)
+                preExportDocumentoCbTable.CodOPM = If(preExportDocumentoCbTable.CodOPM IsNot Nothing AndAlso preExportDocumentoCbTable.CodOPM.Trim().Length > 0, preExportDocumentoCbTable.CodOPM, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_OPM", "CodOPM", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -492,9 +492,9 @@ SKIPPRE:
             Case "Export_OPNC"
                 preExportDocumentoCbTable.Export_OPNC = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodOPNC = preExportDocumentoCbTable.CodOPNC.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodOPNC = RemoveCodeFromList(preExportDocumentoCbTable.CodOPNC, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodOPNC = If(preExportDocumentoCbTable.CodOPNC.Trim().Length > 0, preExportDocumentoCbTable.CodOPNC, Nothing)
+                preExportDocumentoCbTable.CodOPNC = If(preExportDocumentoCbTable.CodOPNC IsNot Nothing AndAlso preExportDocumentoCbTable.CodOPNC.Trim().Length > 0, preExportDocumentoCbTable.CodOPNC, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_OPNC", "CodOPNC", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -504,9 +504,9 @@ SKIPPRE:
             Case "Export_OPMT"
                 preExportDocumentoCbTable.Export_OPMT = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodOPMT = preExportDocumentoCbTable.CodOPMT.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodOPMT = RemoveCodeFromList(preExportDocumentoCbTable.CodOPMT, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodOPMT = If(preExportDocumentoCbTable.CodOPMT.Trim().Length > 0, preExportDocumentoCbTable.CodOPMT, Nothing)
+                preExportDocumentoCbTable.CodOPMT = If(preExportDocumentoCbTable.CodOPMT IsNot Nothing AndAlso preExportDocumentoCbTable.CodOPMT.Trim().Length > 0, preExportDocumentoCbTable.CodOPMT, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_OPMT", "CodOPMT", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -516,9 +516,9 @@ SKIPPRE:
             Case "Export_GRM"
                 preExportDocumentoCbTable.Export_GRM = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodGRM = preExportDocumentoCbTable.CodGRM.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodGRM = RemoveCodeFromList(preExportDocumentoCbTable.CodGRM, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodGRM = If(preExportDocumentoCbTable.CodGRM.Trim().Length > 0, preExportDocumentoCbTable.CodGRM, Nothing)
+                preExportDocumentoCbTable.CodGRM = If(preExportDocumentoCbTable.CodGRM IsNot Nothing AndAlso preExportDocumentoCbTable.CodGRM.Trim().Length > 0, preExportDocumentoCbTable.CodGRM, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_GRM", "CodGRM", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -528,9 +528,9 @@ SKIPPRE:
             Case "Export_GT"
                 preExportDocumentoCbTable.Export_GT = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodGT = preExportDocumentoCbTable.CodGT.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodGT = RemoveCodeFromList(preExportDocumentoCbTable.CodGT, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodGT = If(preExportDocumentoCbTable.CodGT.Trim().Length > 0, preExportDocumentoCbTable.CodGT, Nothing)
+                preExportDocumentoCbTable.CodGT = If(preExportDocumentoCbTable.CodGT IsNot Nothing AndAlso preExportDocumentoCbTable.CodGT.Trim().Length > 0, preExportDocumentoCbTable.CodGT, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_GT", "CodGT", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -540,9 +540,9 @@ SKIPPRE:
             Case "Export_GTO"
                 preExportDocumentoCbTable.Export_GTO = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodGTO = preExportDocumentoCbTable.CodGTO.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodGTO = RemoveCodeFromList(preExportDocumentoCbTable.CodGTO, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodGTO = If(preExportDocumentoCbTable.CodGTO.Trim().Length > 0, preExportDocumentoCbTable.CodGTO, Nothing)
+                preExportDocumentoCbTable.CodGTO = If(preExportDocumentoCbTable.CodGTO IsNot Nothing AndAlso preExportDocumentoCbTable.CodGTO.Trim().Length > 0, preExportDocumentoCbTable.CodGTO, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_GTO", "CodGTO", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -552,9 +552,9 @@ SKIPPRE:
             Case "Export_NTD"
                 preExportDocumentoCbTable.Export_NTD = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodNTD = preExportDocumentoCbTable.CodNTD.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodNTD = RemoveCodeFromList(preExportDocumentoCbTable.CodNTD, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodNTD = If(preExportDocumentoCbTable.CodNTD.Trim().Length > 0, preExportDocumentoCbTable.CodNTD, Nothing)
+                preExportDocumentoCbTable.CodNTD = If(preExportDocumentoCbTable.CodNTD IsNot Nothing AndAlso preExportDocumentoCbTable.CodNTD.Trim().Length > 0, preExportDocumentoCbTable.CodNTD, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_NTD", "CodNTD", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -564,9 +564,9 @@ SKIPPRE:
             Case "Export_NTC"
                 preExportDocumentoCbTable.Export_NTC = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodNTC = preExportDocumentoCbTable.CodNTC.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodNTC = RemoveCodeFromList(preExportDocumentoCbTable.CodNTC, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodNTC = If(preExportDocumentoCbTable.CodNTC.Trim().Length > 0, preExportDocumentoCbTable.CodNTC, Nothing)
+                preExportDocumentoCbTable.CodNTC = If(preExportDocumentoCbTable.CodNTC IsNot Nothing AndAlso preExportDocumentoCbTable.CodNTC.Trim().Length > 0, preExportDocumentoCbTable.CodNTC, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_NTC", "CodNTC", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -576,9 +576,9 @@ SKIPPRE:
             Case "Export_NTCA"
                 preExportDocumentoCbTable.Export_NTCA = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodNTCA = preExportDocumentoCbTable.CodNTCA.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodNTCA = RemoveCodeFromList(preExportDocumentoCbTable.CodNTCA, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodNTCA = If(preExportDocumentoCbTable.CodNTCA.Trim().Length > 0, preExportDocumentoCbTable.CodNTCA, Nothing)
+                preExportDocumentoCbTable.CodNTCA = If(preExportDocumentoCbTable.CodNTCA IsNot Nothing AndAlso preExportDocumentoCbTable.CodNTCA.Trim().Length > 0, preExportDocumentoCbTable.CodNTCA, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_NTCA", "CodNTCA", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -590,9 +590,9 @@ SKIPPRE:
                 If nowFlag = 0 Then
                     ' CodOrc and CodORC name the same member, because Visual Basic identifiers
                     ' ignore case. The Save list spells the column CodORC.
-                    preExportDocumentoCbTable.CodOrc = preExportDocumentoCbTable.CodOrc.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodOrc = RemoveCodeFromList(preExportDocumentoCbTable.CodOrc, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodOrc = If(preExportDocumentoCbTable.CodOrc.Trim().Length > 0, preExportDocumentoCbTable.CodOrc, Nothing)
+                preExportDocumentoCbTable.CodOrc = If(preExportDocumentoCbTable.CodOrc IsNot Nothing AndAlso preExportDocumentoCbTable.CodOrc.Trim().Length > 0, preExportDocumentoCbTable.CodOrc, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_ORC", "CodORC", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -602,9 +602,9 @@ SKIPPRE:
             Case "Export_VND"
                 preExportDocumentoCbTable.Export_VND = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodVND = preExportDocumentoCbTable.CodVND.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodVND = RemoveCodeFromList(preExportDocumentoCbTable.CodVND, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodVND = If(preExportDocumentoCbTable.CodVND.Trim().Length > 0, preExportDocumentoCbTable.CodVND, Nothing)
+                preExportDocumentoCbTable.CodVND = If(preExportDocumentoCbTable.CodVND IsNot Nothing AndAlso preExportDocumentoCbTable.CodVND.Trim().Length > 0, preExportDocumentoCbTable.CodVND, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_VND", "CodVND", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -614,9 +614,9 @@ SKIPPRE:
             Case "Export_DEV"
                 preExportDocumentoCbTable.Export_DEV = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodDEV = preExportDocumentoCbTable.CodDEV.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodDEV = RemoveCodeFromList(preExportDocumentoCbTable.CodDEV, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodDEV = If(preExportDocumentoCbTable.CodDEV.Trim().Length > 0, preExportDocumentoCbTable.CodDEV, Nothing)
+                preExportDocumentoCbTable.CodDEV = If(preExportDocumentoCbTable.CodDEV IsNot Nothing AndAlso preExportDocumentoCbTable.CodDEV.Trim().Length > 0, preExportDocumentoCbTable.CodDEV, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_DEV", "CodDEV", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -626,9 +626,9 @@ SKIPPRE:
             Case "Export_EMP"
                 preExportDocumentoCbTable.Export_EMP = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodEMP = preExportDocumentoCbTable.CodEMP.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodEMP = RemoveCodeFromList(preExportDocumentoCbTable.CodEMP, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodEMP = If(preExportDocumentoCbTable.CodEMP.Trim().Length > 0, preExportDocumentoCbTable.CodEMP, Nothing)
+                preExportDocumentoCbTable.CodEMP = If(preExportDocumentoCbTable.CodEMP IsNot Nothing AndAlso preExportDocumentoCbTable.CodEMP.Trim().Length > 0, preExportDocumentoCbTable.CodEMP, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_EMP", "CodEMP", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -638,9 +638,9 @@ SKIPPRE:
             Case "Export_ENC"
                 preExportDocumentoCbTable.Export_ENC = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodENC = preExportDocumentoCbTable.CodENC.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodENC = RemoveCodeFromList(preExportDocumentoCbTable.CodENC, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodENC = If(preExportDocumentoCbTable.CodENC.Trim().Length > 0, preExportDocumentoCbTable.CodENC, Nothing)
+                preExportDocumentoCbTable.CodENC = If(preExportDocumentoCbTable.CodENC IsNot Nothing AndAlso preExportDocumentoCbTable.CodENC.Trim().Length > 0, preExportDocumentoCbTable.CodENC, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_ENC", "CodENC", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -650,9 +650,9 @@ SKIPPRE:
             Case "Export_NC"
                 preExportDocumentoCbTable.Export_NC = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.Cod_NC = preExportDocumentoCbTable.Cod_NC.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.Cod_NC = RemoveCodeFromList(preExportDocumentoCbTable.Cod_NC, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.Cod_NC = If(preExportDocumentoCbTable.Cod_NC.Trim().Length > 0, preExportDocumentoCbTable.Cod_NC, Nothing)
+                preExportDocumentoCbTable.Cod_NC = If(preExportDocumentoCbTable.Cod_NC IsNot Nothing AndAlso preExportDocumentoCbTable.Cod_NC.Trim().Length > 0, preExportDocumentoCbTable.Cod_NC, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_NC", "Cod_NC", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -662,9 +662,9 @@ SKIPPRE:
             Case "Export_FR"
                 preExportDocumentoCbTable.Export_FR = False
                 If nowFlag = 0 Then
-                    preExportDocumentoCbTable.CodFR = preExportDocumentoCbTable.CodFR.Replace(", " & documentoCbTable.Codigo, "").Replace(documentoCbTable.Codigo, "")
+                    preExportDocumentoCbTable.CodFR = RemoveCodeFromList(preExportDocumentoCbTable.CodFR, CStr(documentoCbTable.Codigo))
                 End If
-                preExportDocumentoCbTable.CodFR = If(preExportDocumentoCbTable.CodFR.Trim().Length > 0, preExportDocumentoCbTable.CodFR, Nothing)
+                preExportDocumentoCbTable.CodFR = If(preExportDocumentoCbTable.CodFR IsNot Nothing AndAlso preExportDocumentoCbTable.CodFR.Trim().Length > 0, preExportDocumentoCbTable.CodFR, Nothing)
                 If preExportDocumentoCbTable.Save({"Export_FR", "CodFR", "BLOQUEIA_EXPORTACOES"}) <> False Then
                     GoTo SKIP
                 Else
@@ -678,6 +678,19 @@ SKIP:
         ' either jumps to SKIP or returns False.
         Return True
 
+    End Function
+
+    Friend Shared Function RemoveCodeFromList(ByVal codeList As String, ByVal code As String) As String
+        If codeList Is Nothing Then
+            Return Nothing
+        End If
+        Dim kept As New List(Of String)
+        For Each entry As String In codeList.Split(New String() {", "}, StringSplitOptions.None)
+            If entry.Trim() <> code Then
+                kept.Add(entry)
+            End If
+        Next
+        Return String.Join(", ", kept.ToArray())
     End Function
 
 
