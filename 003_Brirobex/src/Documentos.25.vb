@@ -60,7 +60,7 @@ Partial Public Class Documentos
         ' Perimeter of the piece in metres, from the width and height in millimetres, rounded to
         ' three decimals. For example, 1250 x 875 gives 2.5 + 1.75 = 4.25. Both text boxes must
         ' hold whole numbers or CInt throws.
-        Dim m2 As Double = Math.Round((((CInt(LarguraTextBox.Text) * 2) / 1000) + ((CInt(AlturaTextBox.Text) * 2) / 1000)), 3, MidpointRounding.AwayFromZero)
+        Dim m2 As Double
 
         Dim Stock_Retirado As String = String.Empty
         Dim Msg_Erro As String = ""
@@ -68,6 +68,7 @@ Partial Public Class Documentos
         Dim hasResults As Boolean
 
         Try
+            m2 = Math.Round((((CInt(LarguraTextBox.Text) * 2) / 1000) + ((CInt(AlturaTextBox.Text) * 2) / 1000)), 3, MidpointRounding.AwayFromZero)
             hasResults = False
             ' The stock-out IDs are read here because DOCUMENTO_LN is deleted further down, and
             ' document type 4 needs them to put stock back. ISNULL turns a null value into an
@@ -276,7 +277,7 @@ Partial Public Class Documentos
                 Catch ex As Exception
 
                     ' Write error to log and show the user a friendly message.
-                    _modelContext.LogException(_modelContext.LastException)
+                    _modelContext.LogException(ex)
                     _modelContext.RollbackTransaction()
                     MessageBox.Show("Ocorreram erros a atualizar stock!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Return False
@@ -305,7 +306,7 @@ Partial Public Class Documentos
             Return False
         End Try
 
-        Return False
+        Return True
 
     End Function
 
