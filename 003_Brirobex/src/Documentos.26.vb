@@ -297,9 +297,10 @@ Partial Public Class Documentos
                                 Exit Sub
                             End If
 
-                        ' Type 2 has no statements, so a confirmed request for it changes nothing
-                        ' and shows no message.
+                        ' Type 2 only releases the lock, so a confirmed request for it changes
+                        ' nothing and shows no message.
                         Case "2"
+                            InEditUnlock()
                         ' Type 3 checks only the OPA export count and then the security code.
                         ' There is no payment gate and no issued test, so the document always goes
                         ' through Anula_Documento and never through Apaga_Ordem.
@@ -393,6 +394,7 @@ Partial Public Class Documentos
                                     Case "es-ES"
                                         msg = "Este documento ha sido exportado no se puede eliminar!"
                                 End Select
+                                InEditUnlock()
                                 BrirobexComponents.MessageBox.Show(msg, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                 Exit Sub
                             Else
@@ -1614,9 +1616,10 @@ Partial Public Class Documentos
                                 Exit Sub
                             End If
 
-                        ' Any other type text, such as 26, 27 or 29 to 32, does nothing after the
-                        ' confirmation.
+                        ' Any other type text, such as 26, 27 or 29 to 32, only releases the lock
+                        ' after the confirmation.
                         Case Else
+                            InEditUnlock()
 
 
                     End Select
@@ -1639,6 +1642,8 @@ Partial Public Class Documentos
                         msg = "You don't have permitions to realize this operation!"
                     Case "pt-PT"
                         msg = "Não tem permissões para realizar esta operação!"
+                    Case "es-ES"
+                        msg = "No tiene permisos para realizar esta operación!"
                 End Select
                 BrirobexComponents.MessageBox.Show(msg, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
