@@ -146,7 +146,7 @@ Partial Public Class Documentos
     Private Sub PC_Preco_UNID_S_AGR(ByVal Desc_1 As Double, ByVal Desc_2 As Double, ByVal Desc_3 As Double, ByVal TaxaIva As Double, _
                                ByVal PrecoProd As Double)
 
-        ' This routine never checks DescontosGlobaisCheckBox, so line discounts always apply.
+        ' Line discounts are dropped when DescontosGlobaisCheckBox is ticked.
         ' Every amount is rounded to 3 decimals instead of 2.
         Dim DecTaxaIva As Double = 0, DecSubtotal As Double = 0, DecPrecoFinalLinha As Double = 0, DecPrecoTotalLinha As Double = 0
 
@@ -220,6 +220,12 @@ Partial Public Class Documentos
 
         '8
         If Desc_1 = 0 And Desc_2 = 0 And Desc_3 = 0 Then
+            DecSubtotal = PrecoProd
+            DescontosTextBox1.Text = "0"
+        End If
+
+        ' SE OS DESCONTOS TOTAIS ESTIVEREM ACTIVOS FAÇO ISTO...
+        If DescontosGlobaisCheckBox.Checked = True Then
             DecSubtotal = PrecoProd
             DescontosTextBox1.Text = "0"
         End If
