@@ -801,6 +801,7 @@ Partial Public Class Documentos
                 ' The threshold text is converted to Double for the comparison. A threshold with
                 ' decimals is compared against the rounded integer max_dim.
                 If max_dim < DataGridView1.Rows(i).Cells(0).Value.ToString Then
+                    If i = 0 Then Exit For
                     If DataGridView1.Rows(i - 1).Cells(4).Value.ToString = "True" Then
                         If Not (Trim(DataGridView1.Rows(i - 1).Cells(7).Value.ToString) = DescAgr And (RMAgrav = True)) Then
 

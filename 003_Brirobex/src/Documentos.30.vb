@@ -154,6 +154,7 @@ Partial Public Class Documentos
                 ' is found, the bracket is the row before it, the last one whose limit lies below
                 ' Max.
                 If Max < DataGridView1.Rows(Soma_Ciclo_Quantidade).Cells(0).Value.ToString Then
+                    If Soma_Ciclo_Quantidade = 0 Then Exit For
                     If DataGridView1.Rows(Soma_Ciclo_Quantidade - 1).Cells(4).Value.ToString = "True" Then
                         ' While RMAgrav is True, a row whose trimmed description equals DescAgr is
                         ' skipped: it is neither listed nor added to the price. The totals below
