@@ -21,36 +21,36 @@ Partial Public Class Documentos
 
         'Cria os estilos para linhas, vidros, agravamentos, adicionais e trabalhos.
         Dim LinhaStyle As ElementStyle = New ElementStyle
-        ' Each call adds these five styles to AdvTree1.Styles again. The nodes below use these
+        ' These five styles are added to AdvTree1.Styles only once. The nodes below use these
         ' local instances directly, not a lookup by name.
         LinhaStyle.TextColor = Color.Black
         LinhaStyle.Font = New System.Drawing.Font(AdvTree1.Font.FontFamily, 8.5)
         LinhaStyle.Name = "LinhaStyle"
-        AdvTree1.Styles.Add(LinhaStyle)
+        AddStyleOnce(LinhaStyle)
 
         Dim VidrosStyle As ElementStyle = New ElementStyle
         VidrosStyle.TextColor = Color.DarkGreen
         VidrosStyle.Font = New System.Drawing.Font(AdvTree1.Font.FontFamily, 8)
         VidrosStyle.Name = "VidrosStyle"
-        AdvTree1.Styles.Add(VidrosStyle)
+        AddStyleOnce(VidrosStyle)
 
         Dim AgravaStyle As ElementStyle = New ElementStyle
         AgravaStyle.TextColor = Color.Red
         AgravaStyle.Font = New System.Drawing.Font(AdvTree1.Font.FontFamily, 8)
         AgravaStyle.Name = "AgravaStyle"
-        AdvTree1.Styles.Add(AgravaStyle)
+        AddStyleOnce(AgravaStyle)
 
         Dim AdicionaisStyle As ElementStyle = New ElementStyle
         AdicionaisStyle.TextColor = Color.Navy
         AdicionaisStyle.Font = New System.Drawing.Font(AdvTree1.Font.FontFamily, 8)
         AdicionaisStyle.Name = "AdicionaisStyle"
-        AdvTree1.Styles.Add(AdicionaisStyle)
+        AddStyleOnce(AdicionaisStyle)
 
         Dim TrabalhosStyle As ElementStyle = New ElementStyle
         TrabalhosStyle.TextColor = Color.Black
         TrabalhosStyle.Font = New System.Drawing.Font(AdvTree1.Font.FontFamily, 8)
         TrabalhosStyle.Name = "TrabalhosStyle"
-        AdvTree1.Styles.Add(TrabalhosStyle)
+        AddStyleOnce(TrabalhosStyle)
 
 
         'Apaga e preenche a tree view com todas as linhas
@@ -136,6 +136,7 @@ Partial Public Class Documentos
             AdvTree1.Nodes.Clear()
 
             AdvTree1.BeginUpdate()
+            Try
 
             Dim groupId As Integer = 0
             Dim alternateColor As Short = 0
@@ -216,10 +217,9 @@ Partial Public Class Documentos
                 'Adiciona primeiro apenas as linhas, deixando os subitems para agravamentos, vidros, etc..
 
                 Dim Node1 As Node = New Node(Row("Linha").ToString, LinhaStyle)
-                ' This is set to the line node only when the 1º pane header is built. A VD or VT
-                ' line with no first-pane work rows keeps this detached empty node, so its 2º and
-                ' 3º pane nodes are added under it and do not show in the tree.
-                Dim CodigoAutoLinhaVDAtualNode As Node = New Node()
+                ' This starts as the line node and is set to it again when the 1º pane header is
+                ' built, so the 2º and 3º pane nodes are always added under the line.
+                Dim CodigoAutoLinhaVDAtualNode As Node = Node1
 
                 ' mostra is reset for each line so that the 1º pane header is built once, on the
                 ' first work row.
@@ -712,7 +712,9 @@ Partial Public Class Documentos
 
             Next
 
-            AdvTree1.EndUpdate()
+            Finally
+                AdvTree1.EndUpdate()
+            End Try
 
         Catch ex As Exception
             ' Errors are only written to the console. The user sees no message.
@@ -723,6 +725,13 @@ Partial Public Class Documentos
         Return (0)
 
     End Function
+
+    Private Sub AddStyleOnce(ByVal style As ElementStyle)
+        For Each s As ElementStyle In AdvTree1.Styles
+            If s.Name = style.Name Then Return
+        Next
+        AdvTree1.Styles.Add(style)
+    End Sub
 
 #End Region
 
