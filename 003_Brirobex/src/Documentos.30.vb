@@ -30,9 +30,12 @@ Partial Public Class Documentos
         ' is the only record of the unsurcharged price. The large-piece area step uses it when
         ' surcharges must not compound.
         Dim PrecoProd1 As Double = PrecoProd
+        ' MLineares arrives in millimetres (the callers pass 2 × width + 2 × height from the size
+        ' boxes), so it is turned into metres once here, as VS_Preco_ML_C_AGR_SERVIÇOS does.
+        MLineares = MLineares / 1000
         ' This is the unit-price base for the small-piece branch, set before any surcharge is
         ' known. The surcharge paths reassign it once PrecoProd has changed.
-        Preco_Quantidade_MQA = PrecoProd * (MLineares / 1000) + ValorTR
+        Preco_Quantidade_MQA = PrecoProd * MLineares + ValorTR
         Dim LadoSupCheck As Integer
         ' This is the per-category side threshold. A piece with both sides under it is priced
         ' without the size table.
@@ -646,11 +649,11 @@ Partial Public Class Documentos
                 If CDbl(Area_UnitTextBox.Text) < DataGridView1.Rows(Soma_Ciclo_Quantidade).Cells(0).Value.ToString Then
                     PrecoProd = PrecoProd
                     Preco_M2TextBox.Text = PrecoProd.ToString()
-                    Preco_Quantidade_MQA = PrecoProd * (MLineares / 1000) + ValorTR
+                    Preco_Quantidade_MQA = PrecoProd * MLineares + ValorTR
                     If Verifica_Descontos_Totais() = True Then
-                        Preco_Tot = PrecoProd * (MLineares / 1000) + ValorTR
+                        Preco_Tot = PrecoProd * MLineares + ValorTR
                     Else
-                        Preco_Tot = PrecoProd * (MLineares / 1000)
+                        Preco_Tot = PrecoProd * MLineares
                     End If
                     If Desc_1 > 0 And Desc_2 > 0 And Desc_3 > 0 Then
                         DescontosTextBox1.Text = (Preco_Tot * Desc_1 / 100).ToString
@@ -900,11 +903,11 @@ Partial Public Class Documentos
                             End If
                         End If
                         Preco_M2TextBox.Text = PrecoProd.ToString
-                        Preco_Quantidade_MQA = PrecoProd * (MLineares / 1000) + ValorTR
+                        Preco_Quantidade_MQA = PrecoProd * MLineares + ValorTR
                         If Verifica_Descontos_Totais() = True Then
-                            Preco_Tot = PrecoProd * (MLineares / 1000) + ValorTR
+                            Preco_Tot = PrecoProd * MLineares + ValorTR
                         Else
-                            Preco_Tot = PrecoProd * (MLineares / 1000)
+                            Preco_Tot = PrecoProd * MLineares
                         End If
                         If Desc_1 > 0 And Desc_2 > 0 And Desc_3 > 0 Then
                             DescontosTextBox1.Text = (Preco_Tot * Desc_1 / 100).ToString
@@ -1349,8 +1352,8 @@ Partial Public Class Documentos
                         DGridAgravamentos.Rows(DGridAgravamentos.RowCount - 1).Cells(0).Value = DataGridView1.Rows(Soma_Ciclo_Quantidade).Cells(7).Value
                         DGridAgravamentos.Rows(DGridAgravamentos.RowCount - 1).Cells(1).Value = DataGridView1.Rows(Soma_Ciclo_Quantidade).Cells(2).Value
                         DGridAgravamentos.Rows(DGridAgravamentos.RowCount - 1).Cells(2).Value = "+" + "$"
+                        PrecoProd = PrecoProd + DataGridView1.Rows(Soma_Ciclo_Quantidade).Cells(2).Value
                     End If
-                    PrecoProd = PrecoProd + DataGridView1.Rows(Soma_Ciclo_Quantidade).Cells(2).Value
                     Preco_M2TextBox.Text = PrecoProd.ToString
                     Preco_Quantidade_MQA = PrecoProd * MLineares + ValorTR
                     If Verifica_Descontos_Totais() = True Then
