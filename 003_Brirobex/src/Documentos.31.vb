@@ -22,16 +22,17 @@ Partial Public Class Documentos
         ' CDbl throws on empty or non-numeric text, so AreaTextBox and QuantidadeTextBox must hold
         ' numbers before this method runs.
         Dim M2 As Double = CDbl(AreaTextBox.Text)
-        ' This value never has a discount applied. With PrecoProd 20, MLineares 1500, ValorTR 5
-        ' and quantity 4, it is (20 × 1.5 + 5) × 4 = 140, and the unit price is 35.
-        Dim Preco_Uni_Com_Transporte = (PrecoProd * (MLineares / 1000) + ValorTR) * CDbl(QuantidadeTextBox.Text)
+        ' This value never has a discount applied. ValorTR is the line's works total, already
+        ' counted for every piece, so it is added once. With PrecoProd 20, MLineares 1500, ValorTR
+        ' 5 and quantity 4, it is 20 × 1.5 × 4 + 5 = 125, and the unit price is 31.25.
+        Dim Preco_Uni_Com_Transporte = PrecoProd * (MLineares / 1000) * CDbl(QuantidadeTextBox.Text) + ValorTR
 
         ' When Verifica_Descontos_Totais() is True, ValorTR goes into the base before discounting,
         ' so the discounts also reduce the transport. When it is False, the transport stays out of
         ' the base and is added back at full value after rounding.
         If Verifica_Descontos_Totais() = True Then
 
-            Total_Peça_iliquido_S_iva = ((PrecoProd * (MLineares / 1000) + ValorTR) * CDbl(QuantidadeTextBox.Text))
+            Total_Peça_iliquido_S_iva = (PrecoProd * (MLineares / 1000)) * CDbl(QuantidadeTextBox.Text) + ValorTR
         Else
 
             Total_Peça_iliquido_S_iva = (PrecoProd * (MLineares / 1000)) * CDbl(QuantidadeTextBox.Text)
@@ -128,8 +129,7 @@ Partial Public Class Documentos
 
         Else
 
-            ' Here ValorTR is added once for the whole line. In the True branch it is added per
-            ' piece and multiplied by the quantity.
+            ' Here ValorTR is added once for the whole line, as in the True branch.
             Total_Peça_iliquido_S_iva = Math.Round(Total_Liquido, 2, MidpointRounding.AwayFromZero) + ValorTR
 
         End If
