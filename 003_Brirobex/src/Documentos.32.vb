@@ -56,6 +56,9 @@ Partial Public Class Documentos
             Taxa_IvaTextBox.Text = "0"
         End If
         Dim PercIVA As Double = CDbl(Taxa_IvaTextBox.Text)
+        If PercentDescontoPPTextBox.Text.Length = 0 Then
+            PercentDescontoPPTextBox.Text = "0"
+        End If
         Dim PercDescPP As Double = CDbl(PercentDescontoPPTextBox.Text)
         Dim PercDescGlobal As Double
 
