@@ -36,8 +36,8 @@ Partial Public Class Documentos
         AltTrb = AlturaTextBox.Text.Replace(",", ".")
         AltTrb = Val(AltTrb)
 
-        ArredondaLargura = LargTrb
-        ArredondaAltura = AltTrb
+        ArredondaLargura = CStr(Math.Ceiling(Val(LarguraTextBox.Text.Replace(",", "."))))
+        ArredondaAltura = CStr(Math.Ceiling(Val(AlturaTextBox.Text.Replace(",", "."))))
 
         ' Rounds the text up to the next multiple of ten by dropping the last digit and adding one
         ' ten, e.g. "1234" becomes "1240" while "1230" and "0" stay as they are.
@@ -82,7 +82,7 @@ Partial Public Class Documentos
 
             cn.Open()
 
-            Tipo_Trab = cmd.ExecuteScalar
+            Tipo_Trab = Convert.ToString(cmd.ExecuteScalar)
 
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Erro ao verificar tipo de transformação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -206,6 +206,7 @@ Partial Public Class Documentos
                     Espessura = EspDlg.TextBox1.Text.ToString
                     Funcoes_Partilhadas.Executa_Query_Sem_Retorno_Sem_OK("UPDATE PRODUTOS SET ESPESSURA = " & Espessura.ToString(Globalization.CultureInfo.InvariantCulture) & " WHERE CODIGO = '" & CodProd.ToString.Replace("'", "''") & "'", "", "Erro ao actualizar espessura do vidro na ficha do artigo!")
                 End If
+                EspDlg.Dispose()
             End If
 
 
@@ -262,6 +263,7 @@ Partial Public Class Documentos
                         Else
                             Preco = 0
                         End If
+                        Trab_AS.Dispose()
 
                         Exit For
 
@@ -295,6 +297,7 @@ Partial Public Class Documentos
                     Else
                         Preco = 0
                     End If
+                    Trab_AS.Dispose()
                 End If
 
             End If
@@ -348,6 +351,7 @@ Partial Public Class Documentos
                     For i = 0 To 100
                         If CodWorks = LWorks(i).CodWrk And CodProd = LWorks(i).CodVd Then
                             LWorks(i).PrecoWrk = Preco
+                            Verifica = True
                             Exit For
                         End If
                     Next

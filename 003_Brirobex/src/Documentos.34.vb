@@ -149,6 +149,7 @@ Partial Public Class Documentos
                     Espessura = frmEsp.TextBox1.Text.ToString
                     Funcoes_Partilhadas.Executa_Query_Sem_Retorno_Sem_OK("UPDATE PRODUTOS SET ESPESSURA = " & Espessura & " WHERE CODIGO = '" & Replace(CodProd.ToString, "'", "''") & "'", "", "Erro ao actualizar espessura do vidro na ficha do artigo!")
                 End If
+                frmEsp.Dispose()
             End If
 
             'VERIFICA SE O TRABALHO JÁ FOI DADO PELO OPERADOR!
@@ -183,6 +184,7 @@ Partial Public Class Documentos
                         Else
                             PrecoP = 0
                         End If
+                        FrmPT.Dispose()
                         Exit For
                     ElseIf CDbl(Espessura.ToString.Replace(",", ".")) = CDbl(row("Espessura_Min").ToString.Replace(",", ".")) Then
                         PrecoP = row("Valor").ToString
@@ -204,6 +206,7 @@ Partial Public Class Documentos
                     Else
                         PrecoP = 0
                     End If
+                    FrmPT.Dispose()
                 End If
             End If
 

@@ -22,10 +22,10 @@ Partial Public Class Documentos
         Dim DataReader As SqlDataReader
         Dim TipoTr As String
 
-        ' Both sizes are rounded up to the next multiple of ten for whole numbers. For example,
+        ' Both sizes are rounded up to a whole number, then to the next multiple of ten. For example,
         ' 1234 becomes 1240 and 1230 stays 1230. An empty box gives Val 0, which stays 0.
-        Dim LarguraTrb As String = Val(LarguraTextBox.Text.Replace(",", "."))
-        Dim AlturaTrb As String = Val(AlturaTextBox.Text.Replace(",", "."))
+        Dim LarguraTrb As String = Math.Ceiling(Val(LarguraTextBox.Text.Replace(",", ".")))
+        Dim AlturaTrb As String = Math.Ceiling(Val(AlturaTextBox.Text.Replace(",", ".")))
 
         If LarguraTrb.Substring(LarguraTrb.Length - 1, 1) <> "0" Then
             LarguraTrb = (Val(LarguraTrb.Substring(0, LarguraTrb.Length - 1)) + 1) & "0"
@@ -183,6 +183,7 @@ Partial Public Class Documentos
                         EspessuraVidroCorte = T1.TextBox1.Text.ToString
                         Executa_Query_Sem_Retorno_Sem_OK("UPDATE PRODUTOS SET ESPESSURA = " & EspessuraVidroCorte.ToString.Replace(",", ".") & " WHERE CODIGO = '" & CodProd.ToString.Replace("'", "''") & "'", "", "Erro ao actualizar espessura do vidro na ficha do artigo!")
                     End If
+                    T1.Dispose()
 
                 End If
 
@@ -225,6 +226,7 @@ Partial Public Class Documentos
                             Else
                                 valor_trabalho = 0
                             End If
+                            T1.Dispose()
 
                             Exit For
 
@@ -266,6 +268,7 @@ Partial Public Class Documentos
                                 Else
                                     valor_trabalho = 0
                                 End If
+                                T1.Dispose()
 
                         End Select
 
