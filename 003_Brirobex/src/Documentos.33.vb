@@ -246,6 +246,7 @@ Partial Public Class Documentos
                 Dim DsTrb As New DataSet
 
                 DaTrb.Fill(DsTrb, "NEW_TRANSFORM_LN")
+                Dim PrecoPedido As Boolean = False
 
                 ' Rows come ordered by Espessura_Min and the first band that fits wins; both band
                 ' ends count as inside, so with bands 3–5 and 5–8 a 5 mm pane takes the 3–5 price.
@@ -257,6 +258,7 @@ Partial Public Class Documentos
                     'Faz-se a verificação
                     If CDbl(Espessura.ToString.Replace(",", ".")) < CDbl(row("Espessura_Min").ToString.Replace(",", ".")) Then
 
+                        PrecoPedido = True
                         Dim Trab_AS As New PrecoTrans(Espessura, CodProd, CodWorks)
                         If Trab_AS.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                             Preco = Trab_AS.TextBox1.Text.ToString
@@ -286,7 +288,7 @@ Partial Public Class Documentos
                 ' A zero price here covers three cases: a thickness above every band, no band rows
                 ' at all, and a band whose Valor is 0. In each case the user is asked, and a
                 ' cancelled or non-numeric answer leaves the price at 0.
-                If Preco = 0 Then
+                If Preco = 0 And Not PrecoPedido Then
                     Dim Trab_AS As New PrecoTrans(Espessura, CodProd, CodWorks)
                     If Trab_AS.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                         If IsNumeric(Trab_AS.TextBox1.Text.ToString) Then

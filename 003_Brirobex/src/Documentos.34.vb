@@ -67,6 +67,9 @@ Partial Public Class Documentos
             Conbd2.Open()
 
             TrbQqMontagem = i.ExecuteScalar
+            If TrbQqMontagem Is Nothing Then
+                Return 0
+            End If
 
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Erro ao verificar tipo de transformação!", Application.ProductName,
@@ -147,7 +150,7 @@ Partial Public Class Documentos
                 Dim frmEsp As New EspessuraVidro(CodProd)
                 If frmEsp.ShowDialog() = DialogResult.OK Then
                     Espessura = frmEsp.TextBox1.Text.ToString
-                    Funcoes_Partilhadas.Executa_Query_Sem_Retorno_Sem_OK("UPDATE PRODUTOS SET ESPESSURA = " & Espessura & " WHERE CODIGO = '" & Replace(CodProd.ToString, "'", "''") & "'", "", "Erro ao actualizar espessura do vidro na ficha do artigo!")
+                    Funcoes_Partilhadas.Executa_Query_Sem_Retorno_Sem_OK("UPDATE PRODUTOS SET ESPESSURA = " & Espessura.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE CODIGO = '" & Replace(CodProd.ToString, "'", "''") & "'", "", "Erro ao actualizar espessura do vidro na ficha do artigo!")
                 End If
                 frmEsp.Dispose()
             End If
@@ -172,12 +175,14 @@ Partial Public Class Documentos
                 da.SelectCommand.Parameters.AddWithValue("@CodProd", CodProd.ToString)
                 Dim ds As New DataSet
                 da.Fill(ds, "NEW_TRANSFORM_LN")
+                Dim PrecoPedido As Boolean = False
 
                 ' Rows are ordered by Espessura_Min, so the first band that contains the
                 ' thickness, counting both limits, wins. Falling below a row's minimum means the
                 ' thickness lies in a gap, and the operator is asked for the price.
                 For Each row As DataRow In ds.Tables("NEW_TRANSFORM_LN").Rows
                     If CDbl(Espessura.ToString.Replace(",", ".")) < CDbl(row("Espessura_Min").ToString.Replace(",", ".")) Then
+                        PrecoPedido = True
                         Dim FrmPT As New PrecoTrans(Espessura, CodProd, CodWorks)
                         If FrmPT.ShowDialog() = DialogResult.OK Then
                             PrecoP = FrmPT.TextBox1.Text.ToString
@@ -199,7 +204,7 @@ Partial Public Class Documentos
                 Next
                 ' This also catches a thickness above every band or an empty table, since no row
                 ' then sets a price. Cancelling the dialog leaves the price at 0.
-                If PrecoP = 0 Then 'aqui alterado a 2012.04.17 (Verifica se o preco é = 0, se for abre para inserir preco)
+                If PrecoP = 0 And Not PrecoPedido Then 'aqui alterado a 2012.04.17 (Verifica se o preco é = 0, se for abre para inserir preco)
                     Dim FrmPT As New PrecoTrans(Espessura, CodProd, CodWorks)
                     If FrmPT.ShowDialog() = DialogResult.OK Then
                         PrecoP = FrmPT.TextBox1.Text.ToString
@@ -258,6 +263,7 @@ Partial Public Class Documentos
                 Do While n <= 100
                     If CodWorks = LWorks(n).CodWrk And CodProd = LWorks(n).CodVd Then
                         LWorks(n).PrecoWrk = PrecoP
+                        z = True
                         Exit Do
                     End If
                     n += 1
