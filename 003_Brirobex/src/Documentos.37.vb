@@ -115,7 +115,7 @@ Partial Public Class Documentos
             End If
             Return False
         Finally
-            If IsNothing(modelContext) Then
+            If con IsNot Nothing Then
                 con.Close()
             End If
         End Try
@@ -254,7 +254,7 @@ Partial Public Class Documentos
             End If
         End If
 
-        m2Atual = atual Mod DiaTotalCapacidade * horaDiaVidro / DiaTotalCapacidade
+        m2Atual = (atual Mod DiaTotalCapacidade) * horaDiaVidro / DiaTotalCapacidade
         m2Atual = Math.Round(m2Atual, 2, MidpointRounding.AwayFromZero)
         Data_EntregaDateTimePicker.Value = DateAdd(DateInterval.Day, CInt(namble), Data_EntregaDateTimePicker.Value)
 
@@ -276,7 +276,7 @@ Partial Public Class Documentos
         If m2Date = 0 Then
             m2Hoje = reajusteHrIdaDate
         Else
-            m2Hoje = Math.Round(m2Date Mod DiaTotalCapacidade * horaDiaVidro / DiaTotalCapacidade, 2, MidpointRounding.AwayFromZero)
+            m2Hoje = Math.Round((m2Date Mod DiaTotalCapacidade) * horaDiaVidro / DiaTotalCapacidade, 2, MidpointRounding.AwayFromZero)
         End If
 
         m2Total = m2Hoje + m2Atual
@@ -592,6 +592,8 @@ Partial Public Class Documentos
             DiaProducao = cmd2.ExecuteScalar
 
         Catch ex As Exception
+            BrirobexComponents.MessageBox.Show("Erro ao verificar capacidade de produção!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return 0
         Finally
             con.Close()
         End Try
