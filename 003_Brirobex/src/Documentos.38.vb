@@ -47,6 +47,7 @@ Partial Public Class Documentos
 
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Erro ao verificar configurações de planeamento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
 
         Finally
             SQLcon.Close()
