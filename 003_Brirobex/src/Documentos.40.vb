@@ -40,9 +40,8 @@ Partial Public Class Documentos
         Select Case Me.lblTipoDoc.Text
             Case "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "19", "45"
                 Principal.TpDocDestino = 11
-            ' Only credit notes split out type 33, sending it to 34. Source type 34 matches no
-            ' case here.
-            Case "33"
+            ' Only credit notes split out types 33 and 34, sending them to 34.
+            Case "33", "34"
                 Principal.TpDocDestino = 34
             Case "14", "15", "16", "17", "18", "20", "21", "22", "23", "24", "25"
                 Principal.TpDocDestino = 18
