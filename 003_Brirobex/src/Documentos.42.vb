@@ -23,6 +23,7 @@ Partial Public Class Documentos
         ' Declared outside the Try block so the Finally block can reach it and close it.
         Dim sqlConnection1 As SqlConnection = Nothing
         Dim Documento As String = String.Empty
+        Dim houveErro As Boolean = False
         ' The connection string is read from the application settings on every call, so changing
         ' the setting takes effect without a restart.
         Dim MyConnection As String = My.Settings.BrirobexConnectionString
@@ -685,7 +686,7 @@ Partial Public Class Documentos
                     myCommand.CommandType = CommandType.Text
                     ' Export_NC is raised here after the clear statement above has reset it to
                     ' '0'.
-                    myCommand.CommandText = "UPDATE DOCUMENTO_CB SET BLOQUEIA_EXPORTACOES = 0, Export_NC = 1, CodNC = Codigo WHERE CODIGO_AUTO = @CodDocumento"
+                    myCommand.CommandText = "UPDATE DOCUMENTO_CB SET BLOQUEIA_EXPORTACOES = 0, Export_NC = 1, Cod_NC = Codigo WHERE CODIGO_AUTO = @CodDocumento"
                     myCommand.Connection = sqlConnection1
                     myCommand.ExecuteNonQuery()
 
@@ -698,7 +699,7 @@ Partial Public Class Documentos
                         .CommandType = CommandType.Text
                         ' The lines receive the header's Codigo through the same subquery used in
                         ' the other Cases.
-                        .CommandText = "UPDATE DOCUMENTO_LN SET BLOQUEIA_EXPORTACOES = 0, Export_NC = 1, CodNC = (SELECT CODIGO FROM DOCUMENTO_CB WHERE CODIGO_AUTO = @CodDocumento) WHERE CODIGO = @CodDocumento"
+                        .CommandText = "UPDATE DOCUMENTO_LN SET BLOQUEIA_EXPORTACOES = 0, Export_NC = 1, Cod_NC = (SELECT CODIGO FROM DOCUMENTO_CB WHERE CODIGO_AUTO = @CodDocumento) WHERE CODIGO = @CodDocumento"
                         .Connection = sqlConnection1
                     End With
                     myCommand.ExecuteNonQuery()
@@ -752,6 +753,7 @@ Partial Public Class Documentos
             ' This warning is the only place a failed statement is reported. The exception itself
             ' is not shown and is not passed back to the caller.
             BrirobexComponents.MessageBox.Show(msg, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            houveErro = True
         Finally
             ' This runs on every path, so the connection opened inside whichever Case matched is
             ' released. Closing a connection that was never opened, as when no Case matched, does
@@ -772,9 +774,11 @@ Partial Public Class Documentos
                     msg = "Documento actualizado con éxito."
             End Select
 
-            ' The Finally block always runs, so this message box is shown after the Try block
-            ' completes and also after the warning in the Catch block.
-            BrirobexComponents.MessageBox.Show(msg, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ' The Finally block always runs, but this message box is shown only when the Try block
+            ' completed without the warning in the Catch block.
+            If Not houveErro Then
+                BrirobexComponents.MessageBox.Show(msg, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
         End Try
         ' The function has no declared return type and always returns 0. Callers cannot tell
         ' success from failure by this value.
