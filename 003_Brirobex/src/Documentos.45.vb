@@ -13,6 +13,7 @@ Partial Public Class Documentos
 
         Dim myConnection As System.Data.SqlClient.SqlConnection = Nothing
         Dim myCommand As SqlCommand
+        Dim myTrans As SqlTransaction = Nothing
         Dim sConnString As String = My.Settings.BrirobexConnectionString
 
         Try
@@ -34,6 +35,8 @@ Partial Public Class Documentos
             End With
 
             myConnection.Open()
+            myTrans = myConnection.BeginTransaction()
+            myCommand.Transaction = myTrans
             myCommand.ExecuteNonQuery()
 
             With myCommand
@@ -91,8 +94,7 @@ Partial Public Class Documentos
             End With
 
             NumLN = CInt(myCommand.ExecuteScalar())
-            ' Leaves out the remainder line, which is always the highest CODIGO_AUTO, so the
-            ' ascending TOP below covers every other line of the document.
+            ' Leaves out the remainder line, which is always the highest CODIGO_AUTO.
             NumLN = NumLN - 1
 
             'Linhas de Processamentos (imputações)
@@ -101,7 +103,7 @@ Partial Public Class Documentos
                 .CommandType = CommandType.Text
                 ' CORTE, DOBRAGEM and MONTAGEM keep their stored VALOR. The other processing lines
                 ' are re-priced against the new quantity.
-                .CommandText = "UPDATE DOCUMENTO_WORK_LN SET VALOR=PRECO*QUANTIDADE*@NMax WHERE CODLINHADOCUMENTO IN (SELECT Top " & NumLN.ToString & " CODIGO_AUTO FROM DOCUMENTO_LN WHERE CODIGO = @Codigo order by codigo_auto asc)" & " AND ((CODWORK <> 'CORTE') AND (CODWORK <> 'DOBRAGEM') AND (CODWORK <> 'MONTAGEM'))"
+                .CommandText = "UPDATE DOCUMENTO_WORK_LN SET VALOR=PRECO*QUANTIDADE*@NMax WHERE CODLINHADOCUMENTO IN (SELECT CODIGO_AUTO FROM DOCUMENTO_LN WHERE CODIGO = @Codigo AND CODIGO_AUTO IN (" & LinhasDivididas & "))" & " AND ((CODWORK <> 'CORTE') AND (CODWORK <> 'DOBRAGEM') AND (CODWORK <> 'MONTAGEM'))"
                 .Connection = myConnection
             End With
             myCommand.ExecuteNonQuery()
@@ -109,14 +111,14 @@ Partial Public Class Documentos
             With myCommand
                 .CommandType = CommandType.Text
                 ' The same rule is applied to each of the three processing tables.
-                .CommandText = "UPDATE DOCUMENTO_WORK_LN_2 SET VALOR=PRECO*QUANTIDADE*@NMax WHERE CODLINHADOCUMENTO IN (SELECT Top " & NumLN.ToString & " CODIGO_AUTO FROM DOCUMENTO_LN WHERE CODIGO = @Codigo order by codigo_auto asc)" & " AND ((CODWORK <> 'CORTE') AND (CODWORK <> 'DOBRAGEM') AND (CODWORK <> 'MONTAGEM'))"
+                .CommandText = "UPDATE DOCUMENTO_WORK_LN_2 SET VALOR=PRECO*QUANTIDADE*@NMax WHERE CODLINHADOCUMENTO IN (SELECT CODIGO_AUTO FROM DOCUMENTO_LN WHERE CODIGO = @Codigo AND CODIGO_AUTO IN (" & LinhasDivididas & "))" & " AND ((CODWORK <> 'CORTE') AND (CODWORK <> 'DOBRAGEM') AND (CODWORK <> 'MONTAGEM'))"
                 .Connection = myConnection
             End With
             myCommand.ExecuteNonQuery()
 
             With myCommand
                 .CommandType = CommandType.Text
-                .CommandText = "UPDATE DOCUMENTO_WORK_LN_3 SET VALOR=PRECO*QUANTIDADE*@NMax WHERE CODLINHADOCUMENTO IN (SELECT Top " & NumLN.ToString & " CODIGO_AUTO FROM DOCUMENTO_LN WHERE CODIGO = @Codigo order by codigo_auto asc)" & " AND ((CODWORK <> 'CORTE') AND (CODWORK <> 'DOBRAGEM') AND (CODWORK <> 'MONTAGEM'))"
+                .CommandText = "UPDATE DOCUMENTO_WORK_LN_3 SET VALOR=PRECO*QUANTIDADE*@NMax WHERE CODLINHADOCUMENTO IN (SELECT CODIGO_AUTO FROM DOCUMENTO_LN WHERE CODIGO = @Codigo AND CODIGO_AUTO IN (" & LinhasDivididas & "))" & " AND ((CODWORK <> 'CORTE') AND (CODWORK <> 'DOBRAGEM') AND (CODWORK <> 'MONTAGEM'))"
                 .Connection = myConnection
             End With
             myCommand.ExecuteNonQuery()
@@ -142,8 +144,15 @@ Partial Public Class Documentos
                 .Connection = myConnection
             End With
             myCommand.ExecuteNonQuery()
+            myTrans.Commit()
 
         Catch ex As Exception
+            If myTrans IsNot Nothing Then
+                Try
+                    myTrans.Rollback()
+                Catch
+                End Try
+            End If
             BrirobexComponents.MessageBox.Show("Erro ao actualizar quantidades da linha duplicada!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         Finally
