@@ -135,8 +135,8 @@ Partial Public Class Documentos
             Exit Sub
         End Try
 
-        ' Both branches bind the same header, line and profile queries. The first sets s2Via to
-        ' blank and, for TpDoc 4, also binds IMAGENS_LINHA. The second sets "2ª VIA".
+        ' Both branches bind the same header, line and profile queries, and for TpDoc 4 also
+        ' IMAGENS_LINHA. The first sets s2Via to blank and the second sets "2ª VIA".
         If VIA2 = False Then
             CType(Report.GetDataSource("DOCUMENTO_CB"), FastReport.Data.TableDataSource).SelectCommand = strSQL ' colocado report vista pre-impressao
             CType(Report.GetDataSource("DOCUMENTO_LN"), FastReport.Data.TableDataSource).SelectCommand = strSQLLn
@@ -279,6 +279,10 @@ Partial Public Class Documentos
 
             If PrintDetalhe = 6 Then
                 CType(Report.GetDataSource("ViewWorksLinha"), FastReport.Data.TableDataSource).SelectCommand = strSQLWorks ' colocado report vista pre-impressao
+            End If
+
+            If TpDoc = "4" Then
+                CType(Report.GetDataSource("IMAGENS_LINHA"), FastReport.Data.TableDataSource).SelectCommand = strSQLLnN
             End If
 
             Dim wm2 As New FastReport.Watermark

@@ -1406,6 +1406,10 @@ Partial Public Class Documentos
                 CType(Report.GetDataSource("ViewWorksLinha"), FastReport.Data.TableDataSource).SelectCommand = strSQLWL
             End If
 
+            If TPDoc = "4" Then
+                CType(Report.GetDataSource("IMAGENS_LINHA"), FastReport.Data.TableDataSource).SelectCommand = strSQLI
+            End If
+
             Dim wm As New FastReport.Watermark
 
             If isDocumentIssued(Codigo_AutoTextBox.Text) Then
