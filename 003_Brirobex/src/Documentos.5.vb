@@ -118,7 +118,7 @@ Partial Public Class Documentos
 
         ' For example, RoundUP(20, 6) = 20 + (6 - 2) = 24. An iRoundTo of 0 raises
         ' DivideByZeroException.
-        RoundUP = iNum + (iRoundTo - (iNum Mod iRoundTo))
+        If iNum Mod iRoundTo = 0 Then RoundUP = iNum Else RoundUP = iNum + (iRoundTo - (iNum Mod iRoundTo))
 
     End Function
 
