@@ -339,7 +339,8 @@ Partial Public Class Documentos
 
                     If Dialogo.ShowDialog() = Windows.Forms.DialogResult.OK Then
                         CustoTr = Dialogo.TextBox1.Text.ToString
-
+                    Else
+                        Exit Sub
                     End If
 
                     ' When remembering is on, the typed price is kept per work and glass code for
@@ -415,6 +416,7 @@ Partial Public Class Documentos
             End If
 
         Catch
+            BrirobexComponents.MessageBox.Show("Erro ao alterar valor do trabalho!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -469,11 +471,11 @@ Partial Public Class Documentos
                         ' example, 3.5 * 2 * 4 = 28. The line quantity is put into the SQL as
                         ' text; Val after the comma swap turns "2,5" into 2.5 and non-numeric text
                         ' into 0.
-                        .CommandText = "UPDATE DOCUMENTO_WORK_LN SET valor = preco * quantidade * " & Val(QuantidadeTextBox.Text.Replace(",", ".")).ToString & " WHERE CODLINHADOCUMENTO = @LinhaID AND CODWORK = @CodTR"
+                        .CommandText = "UPDATE DOCUMENTO_WORK_LN SET valor = preco * quantidade * " & Val(QuantidadeTextBox.Text.Replace(",", ".")).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE CODLINHADOCUMENTO = @LinhaID AND CODWORK = @CodTR"
                     Case 2
-                        .CommandText = "UPDATE DOCUMENTO_WORK_LN_2 SET valor = preco * quantidade * " & Val(QuantidadeTextBox.Text.Replace(",", ".")).ToString & "  WHERE CODLINHADOCUMENTO = @LinhaID AND CODWORK = @CodTR"
+                        .CommandText = "UPDATE DOCUMENTO_WORK_LN_2 SET valor = preco * quantidade * " & Val(QuantidadeTextBox.Text.Replace(",", ".")).ToString(System.Globalization.CultureInfo.InvariantCulture) & "  WHERE CODLINHADOCUMENTO = @LinhaID AND CODWORK = @CodTR"
                     Case 3
-                        .CommandText = "UPDATE DOCUMENTO_WORK_LN_3 SET valor = preco * quantidade * " & Val(QuantidadeTextBox.Text.Replace(",", ".")).ToString & "  WHERE CODLINHADOCUMENTO = @LinhaID AND CODWORK = @CodTR"
+                        .CommandText = "UPDATE DOCUMENTO_WORK_LN_3 SET valor = preco * quantidade * " & Val(QuantidadeTextBox.Text.Replace(",", ".")).ToString(System.Globalization.CultureInfo.InvariantCulture) & "  WHERE CODLINHADOCUMENTO = @LinhaID AND CODWORK = @CodTR"
                 End Select
                 .Connection = ConexaoSQL
             End With
