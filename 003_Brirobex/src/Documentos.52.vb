@@ -369,7 +369,7 @@ Partial Public Class Documentos
 
                 ' A blank second glass is reloaded from Cod_Prod_Dp of the stored line. If nothing
                 ' is found it stays blank and fails validation.
-                If Vd2.SelectedValue.ToString.Trim.Length = 0 Then
+                If IsNothing(Vd2.SelectedValue) OrElse Vd2.SelectedValue.ToString.Trim.Length = 0 Then
 
                     Dim Sql_ConsultaCódigo1 As String = "SELECT TOP 1 Cod_Prod_Dp FROM Documento_Ln WHERE Codigo_Auto = @Codigo_Auto"
                     Dim sqlParameters1 = New Dictionary(Of SqlClient.SqlParameter, Object)
@@ -516,7 +516,7 @@ Partial Public Class Documentos
 
                 End If
 
-                If Vd2.SelectedValue.ToString.Trim.Length = 0 Then
+                If IsNothing(Vd2.SelectedValue) OrElse Vd2.SelectedValue.ToString.Trim.Length = 0 Then
 
                     Dim Sql_ConsultaCódigo1 As String = "SELECT TOP 1 Cod_Prod_Dp FROM Documento_Ln WHERE Codigo_Auto = @Codigo_Auto"
                     Dim sqlParameters1 = New Dictionary(Of SqlClient.SqlParameter, Object)
@@ -552,7 +552,7 @@ Partial Public Class Documentos
 
                 End If
 
-                If Vd3.SelectedValue.ToString.Trim.Length = 0 Then
+                If IsNothing(Vd3.SelectedValue) OrElse Vd3.SelectedValue.ToString.Trim.Length = 0 Then
 
                     Dim Sql_ConsultaCódigo1 As String = "SELECT TOP 1 Cod_Prod_Trp FROM Documento_Ln WHERE Codigo_Auto = @Codigo_Auto"
                     Dim sqlParameters1 = New Dictionary(Of SqlClient.SqlParameter, Object)
