@@ -53,6 +53,7 @@ Partial Public Class Documentos
             myConnection.Open()
 
             TipoTr = myCommand.ExecuteScalar
+            If TipoTr Is Nothing Then TipoTr = ""
 
         Catch ex As Exception
 
@@ -211,6 +212,8 @@ Partial Public Class Documentos
 
                     da1.Fill(ds1, "NEW_TRANSFORM_LN")
 
+                    Dim PrecoPedido As Boolean = False
+
 
                     For Each dr1 In ds1.Tables("NEW_TRANSFORM_LN").Rows
 
@@ -220,6 +223,8 @@ Partial Public Class Documentos
                         If CDbl(EspessuraVidroCorte.ToString.Replace(",", ".")) < CDbl(dr1("Espessura_Min").ToString.Replace(",", ".")) Then
 
                             Dim T1 As New PrecoTrans(EspessuraVidroCorte, CodProd, CodWorks)
+
+                            PrecoPedido = True
 
                             If T1.ShowDialog = Windows.Forms.DialogResult.OK Then
                                 valor_trabalho = T1.TextBox1.Text.ToString
@@ -253,7 +258,7 @@ Partial Public Class Documentos
                     ' A thickness above every band leaves the price at 0, and so does a band whose
                     ' value is 0. BUTYL and SILICA are allowed to cost nothing. Every other job
                     ' asks the user for a price.
-                    If valor_trabalho = 0 Then
+                    If valor_trabalho = 0 And Not PrecoPedido Then
 
                         Select Case CodWorks.ToUpper
 
