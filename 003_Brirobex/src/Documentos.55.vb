@@ -146,9 +146,9 @@ Partial Public Class Documentos
                 Exit Sub
             End If
         Loop
-        ' Only values above 100 are rejected. Val stops at the first comma, so "150,5" is checked
-        ' as 150.
-        If Val(NovoDesconto) > 100 Then
+        ' Values above 100 or below zero are rejected. A comma is read as the decimal point, so
+        ' "150,5" is checked as 150.5.
+        If Val(NovoDesconto.Replace(",", ".")) > 100 OrElse Val(NovoDesconto.Replace(",", ".")) < 0 Then
             BrirobexComponents.MessageBox.Show("Percentagem de desconto inválida!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
@@ -190,6 +190,8 @@ Partial Public Class Documentos
                 Me.TssGroupedProducts.Visible = False
                 Me.LblGroupedProducts.Text = ""
                 Me.LblGroupedProducts.Visible = False
+                DOCUMENTO_CBBindingNavigator.Enabled = True
+                AdvTree1.Enabled = True
                 Exit Sub
             End If
 
@@ -199,6 +201,8 @@ Partial Public Class Documentos
                 Me.TssGroupedProducts.Visible = False
                 Me.LblGroupedProducts.Text = ""
                 Me.LblGroupedProducts.Visible = False
+                DOCUMENTO_CBBindingNavigator.Enabled = True
+                AdvTree1.Enabled = True
                 Exit Sub
             End If
 
