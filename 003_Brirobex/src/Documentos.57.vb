@@ -275,7 +275,9 @@ Partial Public Class Documentos
                     ok = True
                 End If
             Loop
-            remove_Select = remove_Select.Replace(",,", ",")
+            Do While remove_Select.Contains(",,")
+                remove_Select = remove_Select.Replace(",,", ",")
+            Loop
         End If
         ' For an idioma value not listed here no message is shown, but the sub still exits.
         If linhas = 0 Then
