@@ -656,7 +656,7 @@ Partial Public Class Documentos
     ''' <summary>
     ''' Returns a DataSet with the customer found by NIF in table CLIENTES, the name FormVerificaNIF
     ''' reads. A failed Open only shows a message, and Fill still runs. When Fill fails, the DataSet
-    ''' comes back without the CLIENTES table.
+    ''' comes back with an empty CLIENTES table.
     ''' </summary>
     Private Function GetClienteByNIF(ByVal nif As String) As DataSet
         Dim docCon As String = My.Settings.BrirobexConnectionString
@@ -678,6 +678,7 @@ Partial Public Class Documentos
             docDA.Fill(docDS, "CLIENTES")
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Erro ao obter lista de clientes #2.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If Not docDS.Tables.Contains("CLIENTES") Then docDS.Tables.Add("CLIENTES")
         Finally
             sqlConn.Close()
         End Try
@@ -708,6 +709,7 @@ Partial Public Class Documentos
             docDA.Fill(docDS, "FORNECEDORES")
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Erro ao obter lista de clientes #2.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If Not docDS.Tables.Contains("FORNECEDORES") Then docDS.Tables.Add("FORNECEDORES")
         Finally
             sqlConn.Close()
         End Try
