@@ -312,6 +312,7 @@ Partial Public Class Documentos
             Catch ex As Exception
                 Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email - atualizar metadados do anexo - " & ex.Message)
                 MessageBox.Show("Erro ao atualizar metadados do anexo!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                sAttachment.Dispose()
                 Exit Sub
             End Try
 
@@ -324,18 +325,19 @@ Partial Public Class Documentos
             If _emailNotifyBcc.Trim.Length > 0 AndAlso ValidateEmail(_emailNotifyBcc) Then MMail_BCC = New MailAddress(_emailNotifyBcc)
             For Each EMAILNOTIFICAR As String In Email_To.Split(";"c)
                 EMAILNOTIFICAR = EMAILNOTIFICAR.Trim
-                ' An empty or invalid entry stops the whole loop. Addresses earlier in the list
-                ' have already been sent, and the temp file deletion and the summary are skipped.
+                ' An empty or invalid entry is skipped and the loop continues with the next one.
+                ' Invalid entries are reported in the summary.
                 If EMAILNOTIFICAR.Length = 0 Then
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email - Endereço de Email Vazio.")
                     MessageBox.Show("Endereço de Email Vazio!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Exit Sub
+                    Continue For
                 End If
 
                 If Not ValidateEmail(EMAILNOTIFICAR) Then
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email - Endereço de Email inválido.")
                     MessageBox.Show("Endereço de Email inválido!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Exit Sub
+                    sMail_Not_Sent.Add(EMAILNOTIFICAR)
+                    Continue For
                 End If
 
                 ' A single Attachment instance, read from the temp file, is shared by every
@@ -378,8 +380,12 @@ Partial Public Class Documentos
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email: (" & EMAILNOTIFICAR & ") " & ex.Message)
                     MessageBox.Show("Erro ao enviar email para (" & EMAILNOTIFICAR & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End Try
+                MMail.Attachments.Clear()
+                MMail.Dispose()
+                SmtpMail.Dispose()
 
             Next ' EMAILNOTIFICAR
+            sAttachment.Dispose()
 
             Try
                 File.Delete(AttachFile)
@@ -394,7 +400,7 @@ Partial Public Class Documentos
                     MessageBox.Show("emails enviados com sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
-            ElseIf sMail_Not_Sent.Count = 1 Then
+            ElseIf sMail_Not_Sent.Count = 1 AndAlso sMail_Sent.Count <= 1 Then
                 ' With one failure and no successes, no summary is shown, because the per-address
                 ' warning was already displayed.
                 If sMail_Sent.Count = 0 Then
@@ -403,7 +409,7 @@ Partial Public Class Documentos
                     Exit Sub
                 End If
             Else
-                ' This branch covers two or more failures and lists every address with its result.
+                ' This branch covers the remaining mixed results and lists every address with its result.
                 Dim Mensagem_Final As String = ""
                 For Each ERRO As String In sMail_Not_Sent
                     Mensagem_Final = Mensagem_Final & ERRO & " - Erro!" & vbCrLf

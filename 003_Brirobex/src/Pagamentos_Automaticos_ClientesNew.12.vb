@@ -263,8 +263,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
             End If
 
             ' Each address gets its own message and SMTP connection. An empty entry (from ";;" or
-            ' a trailing ";") or an invalid one ends the whole method with Exit Sub, so later
-            ' addresses are not tried.
+            ' a trailing ";") or an invalid one is skipped, and later addresses are still tried.
             For Each clienteEmail As String In _clienteEmail.Split(CType(";", Char()))
                 clienteEmail = clienteEmail.Trim()
 
@@ -272,14 +271,15 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                 If clienteEmail.Length = 0 Then
                     Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "Erro ao Enviar Documento por Email - Endereço de Email Vazio.")
                     MessageBox.Show("Endereço de Email Vazio!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    Exit Sub
+                    Continue For
                 End If
 
                 'Email inválido
                 If Not _ValidateEmail(clienteEmail) Then
                     Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "Erro ao Enviar Documento por Email - Endereço de Email inválido.")
                     MessageBox.Show("Endereço de Email inválido!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    Exit Sub
+                    _emailsWithErrors.Add(clienteEmail)
+                    Continue For
                 End If
 
                 'Email válido
@@ -336,6 +336,9 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                     Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "Erro ao Enviar Documento por Email " + ex.Message)
                     MessageBox.Show("Erro ao enviar email para (" & clienteEmail & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
+                mail.Attachments.Clear()
+                mail.Dispose()
+                smtpClient.Dispose()
 
             Next
 
@@ -358,7 +361,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                     MessageBox.Show("emails enviados com sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             Else
-                If _emailsWithErrors.Count = 1 Then
+                If _emailsWithErrors.Count = 1 AndAlso _emailsSent.Count <= 1 Then
                     ' A lone failure with no successes adds nothing here; the per-address error
                     ' box has already been shown.
                     If _emailsSent.Count = 0 Then
@@ -367,7 +370,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                         MessageBox.Show(_emailsWithErrors(0) & " - Erro!" & vbCrLf & _emailsSent(0) & " - Sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End If
                 Else
-                    ' Two or more failures list every address, failures first, one per line.
+                    ' The remaining mixed results list every address, failures first, one per line.
                     Dim messagem As String = ""
                     For Each emailWithError As String In _emailsWithErrors
                         messagem += emailWithError & " - Erro!" & vbCrLf
