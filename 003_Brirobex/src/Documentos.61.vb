@@ -429,7 +429,7 @@ Partial Public Class Documentos
         ' An empty line field gives 0, which opens the editor with no line and no existing
         ' drawing.
         Dim lnAutoCode As Int64 = If(Me.Codigo_AutoTextBox2.Text.Trim.Length > 0, CLng(Me.Codigo_AutoTextBox2.Text.Trim), 0)
-        Dim docIssued As Boolean = isDocumentIssued(CLng(Me.Codigo_AutoTextBox.Text))
+        Dim docIssued As Boolean = If(Me.Codigo_AutoTextBox.Text.Trim.Length > 0, isDocumentIssued(CLng(Me.Codigo_AutoTextBox.Text.Trim)), False)
         Dim drawNameIn As String = "DxfDraw"
         Dim drawNameOut As String = "DxfDrawDetail"
 
