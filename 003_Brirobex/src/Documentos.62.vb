@@ -358,9 +358,9 @@ Partial Public Class Documentos
                 ElseIf cboMeses1.SelectedIndex = "2" Then
                     ' Gregorian leap rule: 2024 and 2000 give 29 February, while 1900 and 2023
                     ' give 28.
-                    If CInt(cboAnos1.Text) Mod 4 = 0 And _
-                    (CInt(cboAnos1.Text) Mod 100 <> 0 Or _
-                     CInt(cboAnos1.Text) Mod 400 = 0) Then
+                    If intAnoT Mod 4 = 0 And _
+                    (intAnoT Mod 100 <> 0 Or _
+                     intAnoT Mod 400 = 0) Then
                         intDiaT = 29
                     Else
                         intDiaT = 28
