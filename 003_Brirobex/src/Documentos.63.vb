@@ -58,7 +58,7 @@ Partial Public Class Documentos
 
         Dim selectQuery As String
 
-        selectQuery = "SELECT InEdit, InEditUser, InEditDev, InEditDateTime, ISNULL(DATEDIFF(second, InEditDateTime, GETDATE()), 0) AS inEditDateTimeDiff FROM Documento_Cb WHERE Codigo_Auto = @Id"
+        selectQuery = "SELECT InEdit, InEditUser, InEditDev, InEditDateTime, ISNULL(DATEDIFF(second, InEditDateTime, GETDATE()), 0) AS inEditDateTimeDiff FROM Documento_Cb WITH (UPDLOCK, ROWLOCK) WHERE Codigo_Auto = @Id"
         Dim selectParameters As New Dictionary(Of SqlClient.SqlParameter, Object)
         selectParameters.Add(New SqlClient.SqlParameter("@Id", SqlDbType.BigInt), documentoLnID)
         Dim selectTable As DataTable
@@ -517,7 +517,13 @@ Partial Public Class Documentos
         ' The field unlocks only when the document is not marked for issue on screen and
         ' isDocumentIssued returns False for its ID.
         If EmitirCheckBox.Checked Then Return
-        If isDocumentIssued(CLng(Codigo_AutoTextBox.Text)) Then Exit Sub
+        Dim documentoLnID As Long
+        Try
+            documentoLnID = CLng(Codigo_AutoTextBox.Text)
+        Catch ex As Exception
+            Exit Sub
+        End Try
+        If isDocumentIssued(documentoLnID) Then Exit Sub
 
         RIsencaoComboBox.Enabled = True
     End Sub
