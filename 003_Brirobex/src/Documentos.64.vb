@@ -51,7 +51,7 @@ Partial Public Class Documentos
 
         ' An ID of zero or less and a blank code both count as unset; either one being set
         ' makes the line linked.
-        If (documentoLn.GroupedExternalCodeHeaderId <= 0 And documentoLn.GroupedExternalCodeHeaderCode.Trim.Length = 0) Then
+        If (documentoLn.GroupedExternalCodeHeaderId <= 0 AndAlso If(documentoLn.GroupedExternalCodeHeaderCode, String.Empty).Trim.Length = 0) Then
             Return 0
         End If
 
