@@ -384,6 +384,13 @@ Partial Public Class Documentos
 
             NotasTextBox.Text = BodyRow.Notes
 
+            Dim BodyCountBefore As Integer = 0
+            For Each N As Node In AllNodes(AdvTree1.Nodes)
+                If Not N.Text.Trim = "»" Then
+                    BodyCountBefore += 1
+                End If
+            Next
+
             ToolStripButton4.PerformClick()
             Application.DoEvents()
 
@@ -394,9 +401,9 @@ Partial Public Class Documentos
                 End If
             Next
 
-            ' The comparison is made against the count taken before any product of this run was
-            ' added, not before this body.
-            If AdvTree1.Nodes.Count = 0 Or ClickCountAfter <= ClickCountBefore Then
+            ' The comparison is made against the count taken just before this body's line was
+            ' saved.
+            If AdvTree1.Nodes.Count = 0 Or ClickCountAfter <= BodyCountBefore Then
 
                 ToolStripButton5.PerformClick()
                 Application.DoEvents()
