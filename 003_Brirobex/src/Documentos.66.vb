@@ -446,8 +446,11 @@ Partial Public Class Documentos
                 If code = "Normal" Then
                     .SelectedValue = 0
                 Else
-                    'select last set of the combobox cause the data its ordered by insertion time and the most recent serial is the last one
-                    .SelectedValue = CType(.Items(.Items.Count - 1), KeyValuePair(Of Object, Object)).Key
+                    'select the first series added, because the data is ordered default first and then by most recent ID
+                    For Each firstSerial As SerialTable In SerialDataSource.Values
+                        .SelectedValue = firstSerial.ID
+                        Exit For
+                    Next
                 End If
 
 
