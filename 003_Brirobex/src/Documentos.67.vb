@@ -119,9 +119,11 @@ Partial Public Class Documentos
             Dim d As OptionPWD
             BrirobexComponents.MessageBox.Show("Passaram mais de 4 horas após a criação da Ordem de Produção." & vbCrLf & "A medida só poderá ser alterada com permissão superior!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             d = New OptionPWD("4HAlteracaoOrdemProducao", "Digite o código de segurança :")
+            Dim dr As Windows.Forms.DialogResult = d.ShowDialog()
+            d.Dispose()
             ' Only OK in the security-code dialog allows the edit; cancelling or closing it
             ' refuses.
-            If (d.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+            If (dr = Windows.Forms.DialogResult.OK) Then
                 Return True
             Else
                 Return False
