@@ -192,7 +192,7 @@ Partial Public Class Documentos
             BrirobexComponents.MessageBox.Show("Medida Inválida (Apenas números inteiros)." & vbCrLf & "Operação Cancelada!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        If CInt(sHeight) <= 0 Then
+        If CDec(sHeight) <= 0 Then
             '
             ' Altura inválida
             '
@@ -201,7 +201,7 @@ Partial Public Class Documentos
         End If
         ' Each dimension must be a whole number from 1 to 9999, checked one step at a time so the
         ' message names the exact problem.
-        If CInt(sHeight) > 9999 Then
+        If CDec(sHeight) > 9999 Then
             '
             ' Altura inválida
             '
@@ -234,14 +234,14 @@ Partial Public Class Documentos
             BrirobexComponents.MessageBox.Show("Medida Inválida (Apenas números inteiros)." & vbCrLf & "Operação Cancelada!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        If CInt(sWidth) <= 0 Then
+        If CDec(sWidth) <= 0 Then
             '
             ' Largura inválida
             '
             BrirobexComponents.MessageBox.Show("Medida Inválida (Apenas números positivos)." & vbCrLf & "Operação Cancelada!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
-        If CInt(sWidth) > 9999 Then
+        If CDec(sWidth) > 9999 Then
             '
             ' Largura inválida
             '
@@ -274,13 +274,15 @@ Partial Public Class Documentos
             '
             ' Operação Cancelada
             '
-            weight = Nothing
+            BrirobexComponents.MessageBox.Show("Operação Cancelada!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
         End If
-        If Not IsNumeric(sWidth) Then
+        If Not IsNumeric(sWeight) Then
             '
             ' Weight inválido
             '
-            weight = Nothing
+            BrirobexComponents.MessageBox.Show("Peso Inválido." & vbCrLf & "Operação Cancelada!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
         End If
         If CDec(sWeight) <= 0 Then
             '
@@ -529,8 +531,9 @@ Partial Public Class Documentos
             commandCountText &= "AND Codigo = @ProductCode" & vbCrLf
             commandCountText &= "ORDER BY Cod_Auto ASC" & vbCrLf
             ' Scalar execution returns the first result set, and INSERT...SELECT produces none, so
-            ' the value read back is this identity, taken as the new product's Cod_Auto.
-            commandCountText &= "SELECT IDENT_CURRENT('PRODUTOS')"
+            ' the value read back is the identity created by this insert, taken as the new
+            ' product's Cod_Auto, or NULL when no row was copied.
+            commandCountText &= "SELECT SCOPE_IDENTITY()"
 
             skipLineCheckCount = False
             commandCountParameters = New Dictionary(Of SqlParameter, Object)
