@@ -13,10 +13,12 @@ Partial Public Class Documentos
     End Sub
 
     Private Sub AdvTree1_AfterNodeSelect(ByVal sender As Object, ByVal e As DevComponents.AdvTree.AdvTreeNodeEventArgs) Handles AdvTree1.AfterNodeSelect
+        ' A selection that was cleared (no node) reads nothing and shows nothing.
+        If IsNothing(AdvTree1.SelectedNode) Then Return
         Try
             ' Cell 11 of the selected node is tried first, then its parent, then its grandparent.
             ' A missing or non-numeric cell throws and moves up one level. If all three fail, the
-            ' error is swallowed and the grid keeps whatever it held before.
+            ' grid and exemption selection are cleared and an error message is shown.
             DOCUMENTO_LNTableAdapter.FillByCodSelec(Me.BrirobexDataSet.DOCUMENTO_LN, CType(AdvTree1.SelectedNode.Cells.Item(11).Text.ToString(), Long))
             RIsencaoCodeDatabaseRead(CLng(AdvTree1.SelectedNode.Cells(11).Text.ToString))
         Catch
@@ -28,6 +30,9 @@ Partial Public Class Documentos
                     DOCUMENTO_LNTableAdapter.FillByCodSelec(Me.BrirobexDataSet.DOCUMENTO_LN, CType(AdvTree1.SelectedNode.Parent.Parent.Cells.Item(11).Text.ToString(), Long))
                     RIsencaoCodeDatabaseRead(CLng(AdvTree1.SelectedNode.Parent.Parent.Cells(11).Text.ToString))
                 Catch
+                    Me.BrirobexDataSet.DOCUMENTO_LN.Clear()
+                    RIsencaoComboBox.SelectedIndex = -1
+                    BrirobexComponents.MessageBox.Show("Erro ao ler linhas do documento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
             End Try
         End Try
