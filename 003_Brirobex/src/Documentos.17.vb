@@ -48,11 +48,11 @@ Partial Public Class Documentos
         AdvTree1.Nodes.Clear()
 
         If TabControl1.SelectedIndex = 0 Then
-            TabPage1.AutoScrollPosition = New Point(-TabPage1.AutoScrollPosition.Y, 0)
+            TabPage1.AutoScrollPosition = New Point(0, 0)
         End If
 
         If TabControl1.SelectedIndex = 1 Then
-            TabPage2.AutoScrollPosition = New Point(-TabPage2.AutoScrollPosition.Y, 0)
+            TabPage2.AutoScrollPosition = New Point(0, 0)
         End If
 
 

@@ -14,7 +14,7 @@ Partial Public Class Documentos
     ''' its lines and locks or unlocks the controls depending on whether the document is issued.
     ''' </summary>
     Private Sub DOCUMENTO_CBDataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DOCUMENTO_CBDataGridView.CellDoubleClick, DOCUMENTO_CBDataGridView.CellContentDoubleClick
-        Me.TabPage1.AutoScrollPosition = New Point(0 - TabPage1.AutoScrollPosition.Y, 0)
+        Me.TabPage1.AutoScrollPosition = New Point(0, 0)
 
         ' The form closes if the combos fail to load.
         If LoadInitialCombos() = False Then
