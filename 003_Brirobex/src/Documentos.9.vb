@@ -40,8 +40,9 @@ Partial Public Class Documentos
         Dim Cod_Cx2 As String = Me.Cx2.SelectedValue
         ' Perimeter in metres, rounded to 3 places, used as the profile quantity for VD and VT
         ' stock moves. For 1200 x 800 mm: 2.4 + 1.6 = 4.000. It is computed before any check
-        ' below, so both boxes must already hold numeric text here.
-        Dim Quantidade_Corte_Reguet As Double = Math.Round(CType((CInt(LarguraTextBox.Text) * 2 / 1000) + (CInt(AlturaTextBox.Text) * 2 / 1000), Double), 3, MidpointRounding.AwayFromZero)
+        ' below, so for products other than PC both boxes must already hold numeric text here.
+        ' PC lines do not use it and get 0.
+        Dim Quantidade_Corte_Reguet As Double = If(TpProdTextBox.Text = "PC", 0.0, Math.Round(CType((CInt(LarguraTextBox.Text) * 2 / 1000) + (CInt(AlturaTextBox.Text) * 2 / 1000), Double), 3, MidpointRounding.AwayFromZero))
 
         ' OrElse keeps CType from running on empty text.
         If QuantidadeTextBox.Text.Length = 0 OrElse CType(QuantidadeTextBox.Text, Double) = 0 Then
@@ -314,12 +315,12 @@ Partial Public Class Documentos
 
             If TProd <> "PC" Then
                 If ImageLinha = True Then
-                    Dim s As New MemoryStream
-                    Dim image1 As System.Drawing.Image
-
-                    image1 = System.Drawing.Image.FromFile("C:\Brirobex\OFMimgs\" & ImagemLinha)
-                    image1.Save(s, image1.RawFormat)
-                    ImagemOptManual = s.GetBuffer
+                    Using s As New MemoryStream
+                        Using image1 As System.Drawing.Image = System.Drawing.Image.FromFile("C:\Brirobex\OFMimgs\" & ImagemLinha)
+                            image1.Save(s, image1.RawFormat)
+                        End Using
+                        ImagemOptManual = s.ToArray
+                    End Using
 
 
                     Call Inserir_Imagem_Opt_Manual(ImagemOptManual, strLine)
