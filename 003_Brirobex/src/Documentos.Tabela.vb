@@ -29,7 +29,7 @@ Partial Public Class Documentos
             Next
 
             ' This drops the trailing comma left by the loop.
-            If CodigosSeleccionados.Substring(CodigosSeleccionados.Length - 1, 1).ToString = "," Then
+            If CodigosSeleccionados.EndsWith(",") Then
                 CodigosSeleccionados = CodigosSeleccionados.Remove(CodigosSeleccionados.Length - 1, 1)
             End If
 
@@ -44,6 +44,8 @@ Partial Public Class Documentos
                 Agrupar = True
             End If
         End If
+
+        If CodigosSeleccionados.Length = 0 Then Exit Sub
 
         Dim Strconn As String
         Strconn = My.Settings.BrirobexConnectionString
