@@ -549,7 +549,7 @@ Partial Public Class Documentos
         ' example, id 0 with "" gives 0, id 5 with "" gives 1, and id 0 with "A1" gives 1.
         Dim possibleExternal As Nullable(Of Boolean) = doc.CodigoExternoClienteCbId <= 0
 
-        possibleExternal = If(doc.CodigoExternoClienteCbCode.Trim().Length = 0, possibleExternal, False)
+        possibleExternal = If(If(doc.CodigoExternoClienteCbCode, String.Empty).Trim().Length = 0, possibleExternal, False)
 
         If possibleExternal Then
             Return 0

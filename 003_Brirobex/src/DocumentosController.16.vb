@@ -352,7 +352,7 @@ Partial Public Class DocumentosController
             Return -1
         ElseIf IsNothing(documentoLn.CodigoExternoClienteCbId) And IsNothing(documentoLn.CodigoExternoClienteCbCode) Then
             Return 0
-        ElseIf (documentoLn.CodigoExternoClienteCbId <= 0) And (documentoLn.CodigoExternoClienteCbCode.Trim.Length = 0) Then
+        ElseIf (documentoLn.CodigoExternoClienteCbId <= 0) And (If(documentoLn.CodigoExternoClienteCbCode, String.Empty).Trim.Length = 0) Then
             Return 0
         Else
             codigosExternosClienteCb = New CodigosExternosClienteCbTable(_modelContext, documentoLn.CodigoExternoClienteCbId, Nothing)
@@ -376,7 +376,7 @@ Partial Public Class DocumentosController
             Return -1
         ElseIf IsNothing(documentoLn.GroupedExternalCodeHeaderId) And IsNothing(documentoLn.GroupedExternalCodeHeaderCode) Then
             Return 0
-        ElseIf (documentoLn.GroupedExternalCodeHeaderId <= 0) And (documentoLn.GroupedExternalCodeHeaderCode.Trim.Length = 0) Then
+        ElseIf (documentoLn.GroupedExternalCodeHeaderId <= 0) And (If(documentoLn.GroupedExternalCodeHeaderCode, String.Empty).Trim.Length = 0) Then
             Return 0
         Else
             groupedExternalCodeHeader = New GroupedExternalCodeHeaderTable(_modelContext, documentoLn.GroupedExternalCodeHeaderId, Nothing)
