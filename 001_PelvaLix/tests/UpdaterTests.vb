@@ -56,6 +56,34 @@ Public Class UpdaterTests
         Assert.Equal(InstalledBuild, File.ReadAllText(Path.Combine(program, "versao.log")))
     End Sub
 
+    <Fact>
+    Public Sub UpdateInstallsFilesOfNestedFolders()
+        Using package As New Ionic.Zip.ZipFile()
+            package.AddEntry("versao.log", "build: 15.12.2026-00.00")
+            package.AddEntry("plugins/dxf/reader.txt", "new")
+            package.Save(Path.Combine(updates, "updata.zip"))
+        End Using
+        Using sha As New Security.Cryptography.SHA256Managed(), stream = File.OpenRead(Path.Combine(updates, "updata.zip"))
+            File.WriteAllText(Path.Combine(updates, "updata.csm"), BitConverter.ToString(sha.ComputeHash(stream)).Replace("-", ""))
+            File.WriteAllText(Path.Combine(updates, "updata.fsz"), stream.Length.ToString())
+        End Using
+
+        RunUpdater()
+
+        Assert.Equal("new", File.ReadAllText(Path.Combine(program, "plugins", "dxf", "reader.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateWithNoPackageOnTheServerReportsOnlyTheDownloadError()
+        File.Delete(Path.Combine(updates, "updata.zip"))
+
+        Dim log = RunUpdater()
+
+        Assert.Contains("download de updates efectuado com erro!", log)
+        Assert.DoesNotContain("integridade de updates verificada com erro", log)
+        Assert.Equal(InstalledBuild, File.ReadAllText(Path.Combine(program, "versao.log")))
+    End Sub
+
     ''' <summary>
     ''' Runs the updater from StartUpdate until it closes, on a thread of its own with a Windows Forms message
     ''' queue (its downloads end there), answering its message boxes; returns its log (PelvaLix.log).
