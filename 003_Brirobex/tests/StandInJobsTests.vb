@@ -157,4 +157,19 @@ Public Class StandInJobsTests
                 End Using
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TheDebtControlByCustomerWithNoCustomerSelectedOnlyWarns()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Using form = DebtControl("Por Cliente")
+                    ProgramForms.Control(Of DataGridView)(form, "FiltroDataGridView").ClearSelection()
+                    Using replies As New Replies(Function(text) "OK")
+                        ProgramForms.Click(form, "BtnOk")
+                        Assert.Equal({"Filtro de clientes vazio!"}, replies.Messages)
+                    End Using
+                End Using
+            End Sub)
+    End Sub
 End Class

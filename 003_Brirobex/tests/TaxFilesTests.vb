@@ -183,4 +183,40 @@ Public Class TaxFilesTests
                 Assert.Equal({"FL4 3.00 UN M", "PERFIL 15.00 UN M"}, StockRows(stockFile).OrderBy(Function(r) r))
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AnArticleWithMovementsButNoOpeningStockIsInTheStockFile()
+        ProgramForms.RunSta(
+            Sub()
+                ArticlesWithStock()
+                TestDatabase.Execute("DELETE FROM StockZero WHERE Code = 'PERFIL'")
+                ProgramForms.LoggedIn()
+                Dim target = Path.Combine(_folder, "Stock_1_02.xml")
+
+                OnStockForm(
+                    Sub(form)
+                        CountStock(form, New Date(2025, 3, 31))
+                        ExportStock(form, target)
+                    End Sub)
+
+                Dim stockFile As New XmlDocument()
+                stockFile.Load(target)
+                Assert.Equal({"FL4 3.00 UN M", "PERFIL 5.00 UN M"}, StockRows(stockFile).OrderBy(Function(r) r))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StoringTheNextMonthsCountLeavesThePreviousMonthsRowsAsTheyWere()
+        ProgramForms.RunSta(
+            Sub()
+                ArticlesWithStock()
+                ProgramForms.LoggedIn()
+
+                OnStockForm(Sub(form) CountStock(form, New Date(2025, 3, 31)))
+                OnStockForm(Sub(form) CountStock(form, New Date(2025, 4, 30)))
+
+                Assert.Equal(2, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM StockComBody WHERE StockComHeaderID = 20250331")))
+                Assert.Equal(2, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM StockComBody WHERE StockComHeaderID = 20250430")))
+            End Sub)
+    End Sub
 End Class
