@@ -90,6 +90,8 @@ Public Class TypedQuoteTests
                     TypeLine(form, "VS", {"FL4"}, "1000", "500", 2, 2)
                     TypeLine(form, "VD", {"FL4", "CX12", "FL6"}, "800", "600", 3, 1)
                     Dim lines = ProgramForms.Control(Of DevComponents.AdvTree.AdvTree)(form, "AdvTree1")
+                    ' The double glass, without jobs, lists its second pane under it.
+                    Assert.Contains("2º", lines.Nodes(1).Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) n.Text))
                     lines.SelectedNode = lines.Nodes(0)
                     TypeLine(form, "VD", {"FL4", "CX12", "FL6"}, "700", "400", 4, 1, {"700", "400", "690", "390"})
 
@@ -100,6 +102,23 @@ Public Class TypedQuoteTests
 
                     Assert.Empty(dialogs.Messages)
                     Assert.Equal({"FL4 1 1004 504", "FL4 2 803 603", "FL4 3 704 404", "FL6 2 803 603", "FL6 3 694 394"}, Batches())
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' With the price table's double-glass base FL4 / CX12 / FL4 at 30 per m², a double glass
+    ''' FL6 / CX12 / FL4 costs the base plus FL6's extra of 5, and only its first glass has an add-on.
+    ''' </summary>
+    <Fact>
+    Public Sub ADoubleGlassAddsOnlyTheGlassThatDiffersFromTheBase()
+        ProgramForms.RunSta(
+            Sub()
+                Using dialogs As New Dialogs(), form = StartQuote()
+                    TestDatabase.Execute("UPDATE TBPRECOS_CB SET Vd_Duplo_Base = 'FL4', Caixa_base = 'CX12', Vd_Duplo_Preco_Base = 30; UPDATE TBPRECOS_LN SET Preco_Duplo = 2; " &
+                                         "INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco, MdCalculo, Preco_Duplo) VALUES (1, 'FL6', 25, 3, 5)")
+                    TypeLine(form, "VD", {"FL6", "CX12", "FL4"}, "800", "600", 3, 1)
+                    Assert.Equal({35D, 5D, 0D, 0D}, {"Preco_M2", "Valor1", "ValorCXDP", "Valor2"}.Select(Function(c) Convert.ToDecimal(TestDatabase.Scalar("SELECT " & c & " FROM DOCUMENTO_LN"))))
                 End Using
             End Sub)
     End Sub
