@@ -259,6 +259,46 @@ Public Class TypedQuoteTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Two lines typed, the second deleted as the delete button does once confirmed (Apaga_Linha_OP,
+    ''' behind its licence check): the delete reports success, so the lines and totals are reloaded.
+    ''' </summary>
+    <Fact>
+    Public Sub ADeletedQuoteLineIsReportedDone()
+        ProgramForms.RunSta(
+            Sub()
+                Using dialogs As New Dialogs(), form = StartQuote()
+                    TypeLine(form, "VS", {"FL4"}, "1000", "500", 0, 0)
+                    TypeLine(form, "VS", {"FL4"}, "800", "600", 0, 0)
+                    Dim linha = ProgramForms.Control(Of TextBox)(form, "Codigo_AutoTextBox2").Text
+                    Assert.True(CBool(ProgramForms.Invoke(form, "Apaga_Linha_OP", linha)))
+                    Assert.Contains("Linha apagada com sucesso!", dialogs.Messages)
+                    Assert.Equal(1, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM DOCUMENTO_LN")))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A single glass of 1000 x 500 priced by length (2 × 1000 + 2 × 500 mm = 3 m) at 20.00 per
+    ''' metre, with surcharges on, under the category's larger-side limit: 60.00 a piece and in total.
+    ''' </summary>
+    <Fact>
+    Public Sub AGlassPricedByLengthIsPricedByTheMetre()
+        ProgramForms.RunSta(
+            Sub()
+                Using dialogs As New Dialogs(), form = StartQuote()
+                    TypeLine(form, "VS", {"FL4"}, "1000", "500", 0, 0)
+                    TestDatabase.Execute("UPDATE PRODUTOS SET ModoCalculo = 4, Categoria = 'Vidro Float' WHERE Codigo = 'FL4'; " &
+                                         "INSERT INTO AGDIMENSIONAIS (Categ_Prod, TpLadoSup, VLadoSup) VALUES ('Vidro Float', 1, 2000)")
+                    ProgramForms.Control(Of CheckBox)(form, "ChMdCalcCheckBox").Checked = True
+                    ProgramForms.Control(Of CheckBox)(form, "AgravamentosCheckBox").Checked = True
+                    Type(form, "Preco_M2TextBox", "20")
+                    ProgramForms.Invoke(form, "CalcularPreco")
+                    Assert.Equal({"60", "60"}, {"Preco_UnitTextBox", "Preco_TotalTextBox"}.Select(Function(n) ProgramForms.Control(Of TextBox)(form, n).Text))
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>Each batch line as glass, line, width and height, for the glasses of the quote.</summary>
     Private Shared Function Batches() As String()
         Dim lines As New List(Of String)
