@@ -120,6 +120,22 @@ Public Class DocumentJobsTests
             End Sub)
     End Sub
 
+    ' The invoice dated in February of an earlier year, listed with every year ("+") and February
+    ' picked in the year and month boxes.
+    <Fact>
+    Public Sub TheDocumentListOfEveryYearInFebruaryShowsItsDocuments()
+        ProgramForms.RunSta(
+            Sub()
+                Using form = InvoicesEditor()
+                    TestDatabase.Execute("UPDATE DOCUMENTO_CB SET DataEmissao = '2024-02-10' WHERE Tipo_Doc = 1")
+                    ProgramForms.Control(Of ToolStripComboBox)(form, "cboAnos1").SelectedIndex = 0
+                    ProgramForms.Control(Of ToolStripComboBox)(form, "cboMeses1").SelectedIndex = 2
+                    Dim grid = ProgramForms.Control(Of DataGridView)(form, "DOCUMENTO_CBDataGridView")
+                    Assert.Equal({"TFT " & _year & "/1"}, grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("CodDoc").Value)))
+                End Using
+            End Sub)
+    End Sub
+
     ' Sending by e-mail (BtnSendEmail) sits behind the licence-validity check; behind it,
     ' Envia_Documento_Email makes the PDF, asks for the addresses and sends to the SMTP server of
     ' the settings (here a listener of the test).
@@ -147,6 +163,29 @@ Public Class DocumentJobsTests
             Dim mail = smtp.Messages.Single()
             Assert.Contains("RCPT TO:<cliente@example.test>", mail)
             Assert.Contains("TFT_" & _year & "-1.pdf", mail)
+        End Using
+    End Sub
+
+    ' A bad entry between two good addresses: both good ones get the mail, and the summary names
+    ' each address with its result.
+    <Fact>
+    Public Sub AnInvoiceIsEMailedToEveryGoodAddressOfTheList()
+        Using smtp As New SmtpListener()
+            TestDatabase.Execute("UPDATE CONFIGURACOES SET SMTP = '127.0.0.1', SmtpPort = " & smtp.Port & ", SmtpSsl = 0, FROMEMAIL = 'vidros@example.test'")
+            ProgramForms.RunSta(
+                Sub()
+                    Using form = InvoicesEditor(), replies As New Replies(Function(text) Nothing,
+                                                                        Function(f)
+                                                                            If TypeOf f IsNot Brirobex.EnderecosEmail Then Return False
+                                                                            CType(f, Brirobex.EnderecosEmail).TextBox1.Text = "cliente@example.test;x;outro@example.test"
+                                                                            CType(f, Brirobex.EnderecosEmail).AcceptButton.PerformClick()
+                                                                            Return True
+                                                                        End Function)
+                        ProgramForms.Invoke(form, "Envia_Documento_Email", "TFT " & _year & "/1", "Documento em anexo.", "1")
+                        Assert.Equal({"Endereço de Email inválido!", "x - Erro!" & vbCrLf & "cliente@example.test - Sucesso!" & vbCrLf & "outro@example.test - Sucesso!" & vbCrLf}, replies.Messages)
+                    End Using
+                End Sub)
+            Assert.Equal(2, smtp.Messages.Count)
         End Using
     End Sub
 End Class
