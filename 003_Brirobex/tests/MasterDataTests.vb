@@ -71,6 +71,23 @@ Public Class MasterDataTests
     End Sub
 
     <Fact>
+    Public Sub AgrDimensionaisTreeTakesAnEntryOfATypedCategoryNoCategoryHas()
+        ProgramForms.RunSta(
+            Sub()
+                SignIn()
+                TestDatabase.Execute("INSERT INTO CATEGORIAS (Cod_Categoria, Descricao) VALUES (1, 'Vidro'); " &
+                                     "INSERT INTO AGDIMENSIONAIS (Descricao, Categ_Prod) VALUES ('Grande', 'Vidro'), ('Extra', 'Espelho')")
+                Using dialogs As New Dialogs(), form As New Brirobex.AgrDimensionais()
+                    ' The tree as Load and every save rebuild it (an exception there, at Load, stops the form).
+                    ProgramForms.Invoke(form, "Arvore")
+                    Dim tree = ProgramForms.Control(Of TreeView)(form, "TreeView1")
+                    Assert.Equal({"Vidro"}, tree.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+                    Assert.Equal({"Grande"}, tree.Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ProdutosSavesAnArticleBehindTheLicenceCheck()
         ProgramForms.RunSta(
             Sub()

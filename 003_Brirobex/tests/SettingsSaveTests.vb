@@ -52,4 +52,26 @@ Public Class SettingsSaveTests
                 Assert.Equal("Brirobex", CStr(settings("BDados")))
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ConfiguracoesGravarOnTheLocalConnectionKeepsTheLocalReportFolder()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                ' The local server as Login shows it (its ComboBox1 item "Local (Express)").
+                ProgramForms.Control(Of Object)(ProgramForms.Principal(), "stsBDados").Text = "Brirobex - Local (Express)"
+                Using dialogs As New Dialogs(), form As New Brirobex.Configuracoes()
+                    form.Show()
+                    Ui.Pump()
+                    Dim box = ProgramForms.Control(Of Control)(form, "LocReportsExpressTextBox")
+                    box.Focus()
+                    box.Text = "RelatoriosLocais"
+                    ProgramForms.Control(Of Control)(form, "LocReportsTextBox").Focus()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "ToolStripButton7")
+                End Using
+
+                Assert.Equal("RelatoriosLocais", CStr(TestDatabase.Settings()("Reports")))
+            End Sub)
+    End Sub
 End Class
