@@ -106,7 +106,7 @@ Partial Public Class Configuracoes
         Dim tst As String = Principal.stsBDados.Text
         If Principal.stsBDados.Text.Replace("Brirobex - ", "") = "VPN" Then
             My.Settings.Reports = LocReportsTextBox.Text
-        ElseIf Principal.stsBDados.Text.Substring(8, 5) = "Local" Then
+        ElseIf Principal.stsBDados.Text.Replace("Brirobex - ", "").StartsWith("Local") Then
             My.Settings.Reports = LocReportsExpressTextBox.Text
         Else
             My.Settings.Reports = LocReportsTextBox.Text
@@ -277,7 +277,7 @@ Partial Public Class Configuracoes
         Dim tst As String = Principal.stsBDados.Text
         If Principal.stsBDados.Text.Replace("Brirobex - ", "") = "VPN" Then
             My.Settings.Reports = LocReportsTextBox.Text
-        ElseIf Principal.stsBDados.Text.Substring(8, 5) = "Local" Then
+        ElseIf Principal.stsBDados.Text.Replace("Brirobex - ", "").StartsWith("Local") Then
             My.Settings.Reports = LocReportsExpressTextBox.Text
         Else
             My.Settings.Reports = LocReportsTextBox.Text
@@ -408,7 +408,7 @@ Partial Public Class Configuracoes
 
         email.Address = Me.EMAILNOTIFICARTextBox.Text
         email.Subject = "Teste de notificações do Inovaglass"
-        email.MessageBody = "  " + vbLf + vbCr + "Email de teste para notificações do BrirobexGlass."
+        email.MessageBody = "  " + vbCrLf + "Email de teste para notificações do BrirobexGlass."
         email.Export = pdf
         Dim falha_envio As Boolean = False
         Try

@@ -43,8 +43,8 @@ Partial Public Class Controlo_Deb_Clientes
         Dim Cod As String = String.Empty
         Dim Cliente_Des As String = String.Empty
         Dim Num_Select As Integer = 0
-        ' The loop keeps the values of the last selected row. Only more than one selected row is
-        ' rejected, so with no row selected Cod and Cliente_Des stay empty.
+        ' The loop keeps the values of the last selected row. Any count other than exactly one
+        ' selected row is rejected.
         For i As Integer = 0 To FiltroDataGridView.RowCount - 1 Step 1
             If FiltroDataGridView.Rows(i).Selected Then
                 Num_Select = Num_Select + 1
@@ -53,7 +53,7 @@ Partial Public Class Controlo_Deb_Clientes
             End If
         Next
 
-        If (Num_Select > 1) Then
+        If (Num_Select <> 1) Then
             MessageBox.Show("Seleccione apenas 1 cliente!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
@@ -199,13 +199,14 @@ Partial Public Class Controlo_Deb_Clientes
                 If _emailTo.Length = 0 Then
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email - Endereço de Email Vazio.")
                     MessageBox.Show("Endereço de Email Vazio!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Exit Sub
+                    Continue For
                 Else
 
                     If Not _ValidateEmail(_emailTo) Then
                         Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email - Endereço de Email inválido.")
                         MessageBox.Show("Endereço de Email inválido!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                        Exit Sub
+                        EnviadosErro.Add(_emailTo)
+                        Continue For
 
                     End If
                 End If
@@ -216,9 +217,17 @@ Partial Public Class Controlo_Deb_Clientes
 
                 subject = "Notificação de Emissão de Documento de Extrato de Valores"
 
-                body = " Estimado Cliente " & Cliente_Des & "  " & vbLf & vbCr & "Vimos por este meio informar que procedemos à emissão do documento de extrato de valores." & vbLf & vbCr & " Para mais informações consultar documento em anexo." & vbLf & vbCr & vbLf & vbCr & Verifica_Empresa().ToString & vbLf & vbCr & "(enviado pelo software BRIROBEX GLASS®)"
+                body = " Estimado Cliente " & Cliente_Des & "  " & vbCrLf & "Vimos por este meio informar que procedemos à emissão do documento de extrato de valores." & vbCrLf & " Para mais informações consultar documento em anexo." & vbCrLf & vbCrLf & Verifica_Empresa().ToString & vbCrLf & "(enviado pelo software BRIROBEX GLASS®)"
 
-                Dim emailMessage As New System.Net.Mail.MailMessage(_emailNotifyFrom, _emailTo)
+                Dim emailMessage As System.Net.Mail.MailMessage
+                Try
+                    emailMessage = New System.Net.Mail.MailMessage(_emailNotifyFrom, _emailTo)
+                Catch ex As Exception
+                    EnviadosErro.Add(_emailTo)
+                    Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email " & ex.Message)
+                    MessageBox.Show("Erro ao enviar email para (" & _emailTo & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Continue For
+                End Try
 
                 Dim emailClient As System.Net.Mail.SmtpClient
 
@@ -264,6 +273,10 @@ Partial Public Class Controlo_Deb_Clientes
                     MessageBox.Show("Erro ao enviar email para (" & _emailTo & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Continue For
 
+                Finally
+                    emailMessage.Attachments.Clear()
+                    emailMessage.Dispose()
+                    emailClient.Dispose()
                 End Try
             Next _emailTo
 
@@ -281,15 +294,15 @@ Partial Public Class Controlo_Deb_Clientes
 
             ' The summary depends on the counts. With no errors, it shows one of two success
             ' texts, and nothing when nothing was sent. With exactly one error, it shows a
-            ' combined box only when exactly one address succeeded. With two or more errors, it
-            ' lists every address with its result.
+            ' combined box when exactly one address succeeded. With two or more errors, or one
+            ' error and two or more successes, it lists every address with its result.
             If EnviadosErro.Count = 0 Then
                 If Enviados.Count = 1 Then
                     MessageBox.Show("email enviado com sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf Enviados.Count > 1 Then
                     MessageBox.Show("emails enviados com sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
-            ElseIf EnviadosErro.Count = 1 Then
+            ElseIf EnviadosErro.Count = 1 AndAlso Enviados.Count <= 1 Then
                 If Enviados.Count <> 0 Then
                     If Enviados.Count = 1 Then
                         MessageBox.Show(EnviadosErro.Item(0) & " - Erro!" & vbNewLine & Enviados.Item(0) & " - Sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -308,6 +321,12 @@ Partial Public Class Controlo_Deb_Clientes
             End If
 
 
+        Else
+            Try
+                File.Delete(full_path)
+            Catch
+
+            End Try
         End If
     End Sub
 
@@ -323,7 +342,7 @@ Partial Public Class Controlo_Deb_Clientes
         Dim Cod As String = String.Empty
         Dim Cliente_Des As String = String.Empty
         Dim Num_Select As Integer = 0
-        ' The last selected row wins. Only a count above one is rejected.
+        ' The last selected row wins. Any count other than exactly one is rejected.
         For i As Integer = 0 To FiltroDataGridView.RowCount - 1 Step 1
             If FiltroDataGridView.Rows(i).Selected Then
                 Num_Select = Num_Select + 1
@@ -331,7 +350,7 @@ Partial Public Class Controlo_Deb_Clientes
                 Cliente_Des = FiltroDataGridView.Rows(i).Cells(1).Value.ToString
             End If
         Next
-        If (Num_Select > 1) Then
+        If (Num_Select <> 1) Then
             MessageBox.Show("Seleccione apenas 1 cliente!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
@@ -438,26 +457,35 @@ Partial Public Class Controlo_Deb_Clientes
 
             For Each _emailTo In emailTo.Split(";")
                 _emailTo = _emailTo.Trim
-                ' An empty or invalid entry stops the remaining sends. Earlier addresses have
-                ' already been sent.
+                ' An empty entry is skipped and an invalid one is reported in the summary; the
+                ' remaining addresses are still sent.
                 If _emailTo.Length = 0 Then
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email - Endereço de Email Vazio.")
                     MessageBox.Show("Endereço de Email Vazio!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Exit Sub
+                    Continue For
                 Else
                     If Not _ValidateEmail(_emailTo) Then
                         Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email - Endereço de Email inválido.")
                         MessageBox.Show("Endereço de Email inválido!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                        Exit Sub
+                        EnviadosErro.Add(_emailTo)
+                        Continue For
                     End If
                 End If
 
                 Dim subject As String
                 Dim body As String
                 subject = "Notificação de Emissão de Documento de Extrato de Valores"
-                body = " Estimado Cliente " & Cliente_Des & "  " & vbLf & vbCr & "Vimos por este meio informar que procedemos à emissão do documento de extrato de valores." & vbLf & vbCr & " Para mais informações consultar documento em anexo." & vbLf & vbCr & vbLf & vbCr & Verifica_Empresa().ToString & vbLf & vbCr & "(enviado pelo software BRIROBEX GLASS®)"
+                body = " Estimado Cliente " & Cliente_Des & "  " & vbCrLf & "Vimos por este meio informar que procedemos à emissão do documento de extrato de valores." & vbCrLf & " Para mais informações consultar documento em anexo." & vbCrLf & vbCrLf & Verifica_Empresa().ToString & vbCrLf & "(enviado pelo software BRIROBEX GLASS®)"
 
-                Dim emailMessage As New System.Net.Mail.MailMessage(_emailNotifyFrom, _emailTo)
+                Dim emailMessage As System.Net.Mail.MailMessage
+                Try
+                    emailMessage = New System.Net.Mail.MailMessage(_emailNotifyFrom, _emailTo)
+                Catch ex As Exception
+                    EnviadosErro.Add(_emailTo)
+                    Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email " & ex.Message)
+                    MessageBox.Show("Erro ao enviar email para (" & _emailTo & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Continue For
+                End Try
 
                 Dim emailClient As System.Net.Mail.SmtpClient
 
@@ -495,6 +523,10 @@ Partial Public Class Controlo_Deb_Clientes
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Erro ao Enviar Documento por Email " & ex.Message)
                     MessageBox.Show("Erro ao enviar email para (" & _emailTo & ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Continue For
+                Finally
+                    emailMessage.Attachments.Clear()
+                    emailMessage.Dispose()
+                    emailClient.Dispose()
                 End Try
             Next _emailTo
 
@@ -508,15 +540,15 @@ Partial Public Class Controlo_Deb_Clientes
             End Try
 
             Dim feedback As String = ""
-            ' With one error and zero or two or more successes, no summary box is shown beyond the
-            ' per-address warning.
+            ' With one error and no success, no summary box is shown beyond the per-address
+            ' warning.
             If EnviadosErro.Count = 0 Then
                 If Enviados.Count = 1 Then
                     MessageBox.Show("email enviado com sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf Enviados.Count > 1 Then
                     MessageBox.Show("emails enviados com sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
-            ElseIf EnviadosErro.Count = 1 Then
+            ElseIf EnviadosErro.Count = 1 AndAlso Enviados.Count <= 1 Then
                 If Enviados.Count <> 0 Then
                     If Enviados.Count = 1 Then
                         MessageBox.Show(EnviadosErro.Item(0) & " - Erro!" & vbNewLine & Enviados.Item(0) & " - Sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -533,6 +565,12 @@ Partial Public Class Controlo_Deb_Clientes
                 Next
                 MessageBox.Show(feedback, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
+        Else
+            Try
+                File.Delete(full_path)
+            Catch
+
+            End Try
         End If
     End Sub
 

@@ -36,8 +36,8 @@ Partial Public Class Documentos
         AltTrb = AlturaTextBox.Text.Replace(",", ".")
         AltTrb = Val(AltTrb)
 
-        ArredondaLargura = LargTrb
-        ArredondaAltura = AltTrb
+        ArredondaLargura = CStr(Math.Ceiling(Val(LarguraTextBox.Text.Replace(",", "."))))
+        ArredondaAltura = CStr(Math.Ceiling(Val(AlturaTextBox.Text.Replace(",", "."))))
 
         ' Rounds the text up to the next multiple of ten by dropping the last digit and adding one
         ' ten, e.g. "1234" becomes "1240" while "1230" and "0" stay as they are.
@@ -82,7 +82,7 @@ Partial Public Class Documentos
 
             cn.Open()
 
-            Tipo_Trab = cmd.ExecuteScalar
+            Tipo_Trab = Convert.ToString(cmd.ExecuteScalar)
 
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Erro ao verificar tipo de transformação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -206,6 +206,7 @@ Partial Public Class Documentos
                     Espessura = EspDlg.TextBox1.Text.ToString
                     Funcoes_Partilhadas.Executa_Query_Sem_Retorno_Sem_OK("UPDATE PRODUTOS SET ESPESSURA = " & Espessura.ToString(Globalization.CultureInfo.InvariantCulture) & " WHERE CODIGO = '" & CodProd.ToString.Replace("'", "''") & "'", "", "Erro ao actualizar espessura do vidro na ficha do artigo!")
                 End If
+                EspDlg.Dispose()
             End If
 
 
@@ -245,6 +246,7 @@ Partial Public Class Documentos
                 Dim DsTrb As New DataSet
 
                 DaTrb.Fill(DsTrb, "NEW_TRANSFORM_LN")
+                Dim PrecoPedido As Boolean = False
 
                 ' Rows come ordered by Espessura_Min and the first band that fits wins; both band
                 ' ends count as inside, so with bands 3–5 and 5–8 a 5 mm pane takes the 3–5 price.
@@ -256,12 +258,14 @@ Partial Public Class Documentos
                     'Faz-se a verificação
                     If CDbl(Espessura.ToString.Replace(",", ".")) < CDbl(row("Espessura_Min").ToString.Replace(",", ".")) Then
 
+                        PrecoPedido = True
                         Dim Trab_AS As New PrecoTrans(Espessura, CodProd, CodWorks)
                         If Trab_AS.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                             Preco = Trab_AS.TextBox1.Text.ToString
                         Else
                             Preco = 0
                         End If
+                        Trab_AS.Dispose()
 
                         Exit For
 
@@ -284,7 +288,7 @@ Partial Public Class Documentos
                 ' A zero price here covers three cases: a thickness above every band, no band rows
                 ' at all, and a band whose Valor is 0. In each case the user is asked, and a
                 ' cancelled or non-numeric answer leaves the price at 0.
-                If Preco = 0 Then
+                If Preco = 0 And Not PrecoPedido Then
                     Dim Trab_AS As New PrecoTrans(Espessura, CodProd, CodWorks)
                     If Trab_AS.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                         If IsNumeric(Trab_AS.TextBox1.Text.ToString) Then
@@ -295,6 +299,7 @@ Partial Public Class Documentos
                     Else
                         Preco = 0
                     End If
+                    Trab_AS.Dispose()
                 End If
 
             End If
@@ -348,6 +353,7 @@ Partial Public Class Documentos
                     For i = 0 To 100
                         If CodWorks = LWorks(i).CodWrk And CodProd = LWorks(i).CodVd Then
                             LWorks(i).PrecoWrk = Preco
+                            Verifica = True
                             Exit For
                         End If
                     Next

@@ -22,10 +22,10 @@ Partial Public Class Documentos
         Dim DataReader As SqlDataReader
         Dim TipoTr As String
 
-        ' Both sizes are rounded up to the next multiple of ten for whole numbers. For example,
+        ' Both sizes are rounded up to a whole number, then to the next multiple of ten. For example,
         ' 1234 becomes 1240 and 1230 stays 1230. An empty box gives Val 0, which stays 0.
-        Dim LarguraTrb As String = Val(LarguraTextBox.Text.Replace(",", "."))
-        Dim AlturaTrb As String = Val(AlturaTextBox.Text.Replace(",", "."))
+        Dim LarguraTrb As String = Math.Ceiling(Val(LarguraTextBox.Text.Replace(",", ".")))
+        Dim AlturaTrb As String = Math.Ceiling(Val(AlturaTextBox.Text.Replace(",", ".")))
 
         If LarguraTrb.Substring(LarguraTrb.Length - 1, 1) <> "0" Then
             LarguraTrb = (Val(LarguraTrb.Substring(0, LarguraTrb.Length - 1)) + 1) & "0"
@@ -53,6 +53,7 @@ Partial Public Class Documentos
             myConnection.Open()
 
             TipoTr = myCommand.ExecuteScalar
+            If TipoTr Is Nothing Then TipoTr = ""
 
         Catch ex As Exception
 
@@ -183,6 +184,7 @@ Partial Public Class Documentos
                         EspessuraVidroCorte = T1.TextBox1.Text.ToString
                         Executa_Query_Sem_Retorno_Sem_OK("UPDATE PRODUTOS SET ESPESSURA = " & EspessuraVidroCorte.ToString.Replace(",", ".") & " WHERE CODIGO = '" & CodProd.ToString.Replace("'", "''") & "'", "", "Erro ao actualizar espessura do vidro na ficha do artigo!")
                     End If
+                    T1.Dispose()
 
                 End If
 
@@ -210,6 +212,8 @@ Partial Public Class Documentos
 
                     da1.Fill(ds1, "NEW_TRANSFORM_LN")
 
+                    Dim PrecoPedido As Boolean = False
+
 
                     For Each dr1 In ds1.Tables("NEW_TRANSFORM_LN").Rows
 
@@ -220,11 +224,14 @@ Partial Public Class Documentos
 
                             Dim T1 As New PrecoTrans(EspessuraVidroCorte, CodProd, CodWorks)
 
+                            PrecoPedido = True
+
                             If T1.ShowDialog = Windows.Forms.DialogResult.OK Then
                                 valor_trabalho = T1.TextBox1.Text.ToString
                             Else
                                 valor_trabalho = 0
                             End If
+                            T1.Dispose()
 
                             Exit For
 
@@ -251,7 +258,7 @@ Partial Public Class Documentos
                     ' A thickness above every band leaves the price at 0, and so does a band whose
                     ' value is 0. BUTYL and SILICA are allowed to cost nothing. Every other job
                     ' asks the user for a price.
-                    If valor_trabalho = 0 Then
+                    If valor_trabalho = 0 And Not PrecoPedido Then
 
                         Select Case CodWorks.ToUpper
 
@@ -266,6 +273,7 @@ Partial Public Class Documentos
                                 Else
                                     valor_trabalho = 0
                                 End If
+                                T1.Dispose()
 
                         End Select
 

@@ -90,6 +90,8 @@ Public Class TypedQuoteTests
                     TypeLine(form, "VS", {"FL4"}, "1000", "500", 2, 2)
                     TypeLine(form, "VD", {"FL4", "CX12", "FL6"}, "800", "600", 3, 1)
                     Dim lines = ProgramForms.Control(Of DevComponents.AdvTree.AdvTree)(form, "AdvTree1")
+                    ' The double glass, without jobs, lists its second pane under it.
+                    Assert.Contains("2º", lines.Nodes(1).Nodes.Cast(Of DevComponents.AdvTree.Node)().Select(Function(n) n.Text))
                     lines.SelectedNode = lines.Nodes(0)
                     TypeLine(form, "VD", {"FL4", "CX12", "FL6"}, "700", "400", 4, 1, {"700", "400", "690", "390"})
 
@@ -100,6 +102,23 @@ Public Class TypedQuoteTests
 
                     Assert.Empty(dialogs.Messages)
                     Assert.Equal({"FL4 1 1004 504", "FL4 2 803 603", "FL4 3 704 404", "FL6 2 803 603", "FL6 3 694 394"}, Batches())
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' With the price table's double-glass base FL4 / CX12 / FL4 at 30 per m², a double glass
+    ''' FL6 / CX12 / FL4 costs the base plus FL6's extra of 5, and only its first glass has an add-on.
+    ''' </summary>
+    <Fact>
+    Public Sub ADoubleGlassAddsOnlyTheGlassThatDiffersFromTheBase()
+        ProgramForms.RunSta(
+            Sub()
+                Using dialogs As New Dialogs(), form = StartQuote()
+                    TestDatabase.Execute("UPDATE TBPRECOS_CB SET Vd_Duplo_Base = 'FL4', Caixa_base = 'CX12', Vd_Duplo_Preco_Base = 30; UPDATE TBPRECOS_LN SET Preco_Duplo = 2; " &
+                                         "INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco, MdCalculo, Preco_Duplo) VALUES (1, 'FL6', 25, 3, 5)")
+                    TypeLine(form, "VD", {"FL6", "CX12", "FL4"}, "800", "600", 3, 1)
+                    Assert.Equal({35D, 5D, 0D, 0D}, {"Preco_M2", "Valor1", "ValorCXDP", "Valor2"}.Select(Function(c) Convert.ToDecimal(TestDatabase.Scalar("SELECT " & c & " FROM DOCUMENTO_LN"))))
                 End Using
             End Sub)
     End Sub
@@ -236,6 +255,46 @@ Public Class TypedQuoteTests
                 End Using
                 Using dialogs As New Dialogs(), form = Open("1")
                     Assert.Contains("Erro ao ler documento final!", dialogs.Messages)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Two lines typed, the second deleted as the delete button does once confirmed (Apaga_Linha_OP,
+    ''' behind its licence check): the delete reports success, so the lines and totals are reloaded.
+    ''' </summary>
+    <Fact>
+    Public Sub ADeletedQuoteLineIsReportedDone()
+        ProgramForms.RunSta(
+            Sub()
+                Using dialogs As New Dialogs(), form = StartQuote()
+                    TypeLine(form, "VS", {"FL4"}, "1000", "500", 0, 0)
+                    TypeLine(form, "VS", {"FL4"}, "800", "600", 0, 0)
+                    Dim linha = ProgramForms.Control(Of TextBox)(form, "Codigo_AutoTextBox2").Text
+                    Assert.True(CBool(ProgramForms.Invoke(form, "Apaga_Linha_OP", linha)))
+                    Assert.Contains("Linha apagada com sucesso!", dialogs.Messages)
+                    Assert.Equal(1, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM DOCUMENTO_LN")))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A single glass of 1000 x 500 priced by length (2 × 1000 + 2 × 500 mm = 3 m) at 20.00 per
+    ''' metre, with surcharges on, under the category's larger-side limit: 60.00 a piece and in total.
+    ''' </summary>
+    <Fact>
+    Public Sub AGlassPricedByLengthIsPricedByTheMetre()
+        ProgramForms.RunSta(
+            Sub()
+                Using dialogs As New Dialogs(), form = StartQuote()
+                    TypeLine(form, "VS", {"FL4"}, "1000", "500", 0, 0)
+                    TestDatabase.Execute("UPDATE PRODUTOS SET ModoCalculo = 4, Categoria = 'Vidro Float' WHERE Codigo = 'FL4'; " &
+                                         "INSERT INTO AGDIMENSIONAIS (Categ_Prod, TpLadoSup, VLadoSup) VALUES ('Vidro Float', 1, 2000)")
+                    ProgramForms.Control(Of CheckBox)(form, "ChMdCalcCheckBox").Checked = True
+                    ProgramForms.Control(Of CheckBox)(form, "AgravamentosCheckBox").Checked = True
+                    Type(form, "Preco_M2TextBox", "20")
+                    ProgramForms.Invoke(form, "CalcularPreco")
+                    Assert.Equal({"60", "60"}, {"Preco_UnitTextBox", "Preco_TotalTextBox"}.Select(Function(n) ProgramForms.Control(Of TextBox)(form, n).Text))
                 End Using
             End Sub)
     End Sub
