@@ -124,7 +124,7 @@ Partial Public Class Controlo_Deb_Clientes 'Extrato de Valores
             sTos = frmMail.TextBox1.Text
 
             ' One attachment object is shared by every message and is disposed only after the
-            ' loop or before an early exit. Do not dispose mailMsg inside the loop: disposing a MailMessage disposes its
+            ' loop. Do not dispose mailMsg inside the loop: disposing a MailMessage disposes its
             ' attachments, which would close this one before the next send.
             Dim pdfAttachment As Attachment = New Attachment(pdfFile, System.Net.Mime.MediaTypeNames.Application.Pdf)
             Dim disposition As System.Net.Mime.ContentDisposition = pdfAttachment.ContentDisposition
