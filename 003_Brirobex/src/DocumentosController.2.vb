@@ -54,11 +54,12 @@ Partial Public Class DocumentosController
         Dim nCodes As String = String.Empty
 
         ' ************ OBTER HORA DO SERVER  E VERIFICAR **********************
-        serverDateTime = _modelContext.GetDate
-        If IsNothing(serverDateTime) Then
+        Dim serverDateValue As DateTime? = _modelContext.GetDate
+        If IsNothing(serverDateValue) Then
             MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Return False
+            Return Nothing
         End If
+        serverDateTime = serverDateValue.Value
         ' ********************************************************************
 
 
@@ -462,31 +463,37 @@ Partial Public Class DocumentosController
                     ElseIf (documentoCB.Tipo_Doc = 11) Then
                         Dim FT As String = documentoCB.CodFT
                         If IsNothing(FT) Then
+                            _modelContext.RollbackTransaction()
                             MessageBox.Show("Erro ao obter fatura de origem!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                            Return -1
+                            Return Nothing
                         End If
                         If FT.Trim.Length = 0 Then
+                            _modelContext.RollbackTransaction()
                             MessageBox.Show("Erro ao obter fatura de origem (vazio)!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                            Return -1
+                            Return Nothing
                         End If
                         Dim documentoCBFT As New DocumentoCbTable(_modelContext, Nothing, FT)
                         If Not documentoCBFT.Refresh Then
+                            _modelContext.RollbackTransaction()
                             MessageBox.Show("Erro ao ler fatura de origem!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                            Return -1
+                            Return Nothing
                         End If
                         Dim NTCA As String = documentoCBFT.CodNTCA
                         If IsNothing(NTCA) Then
+                            _modelContext.RollbackTransaction()
                             MessageBox.Show("Erro ao obter fatura de origem!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                            Return -1
+                            Return Nothing
                         End If
                         If NTCA.Trim.Length = 0 Then
+                            _modelContext.RollbackTransaction()
                             MessageBox.Show("Erro ao obter fatura de origem (vazio)!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                            Return -1
+                            Return Nothing
                         End If
                         Dim documentoCBNTCA As New DocumentoCbTable(_modelContext, Nothing, NTCA)
                         If Not documentoCBNTCA.Refresh Then
+                            _modelContext.RollbackTransaction()
                             MessageBox.Show("Erro ao ler fatura de origem!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                            Return -1
+                            Return Nothing
                         End If
                         ' This runs only when this document's total exceeds what remains on
                         ' the invoice after its advance credit note. The expression reduces to
@@ -499,7 +506,9 @@ Partial Public Class DocumentosController
                                 documentoCBFT.Liquidado = False
                             End If
                             If documentoCBFT.Save({"VPendente", "Liquidado"}) = False Then
-                                Return False
+                                _modelContext.RollbackTransaction()
+                                MessageBox.Show("Erro ao gravar valor pendente da fatura de origem!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                Return Nothing
                             End If
                         End If
                     End If
@@ -1031,13 +1040,13 @@ Partial Public Class DocumentosController
                     If Not IsNumeric(atcudNumber2) Then
                         _modelContext.RollbackTransaction()
                         MessageBox.Show("A série de documento para emissão do documento não contém um código AT válido (não numérico)!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                        Return -1
+                        Return Nothing
                     End If
                     Dim atcudNumber3 As Integer = 0
                     If Not Integer.TryParse(CStr(atcudNumber2), atcudNumber3) Or Not atcudNumber.Equals(atcudNumber3) Then
                         _modelContext.RollbackTransaction()
                         MessageBox.Show("A série de documento para emissão do documento não contém um código AT válido (atcudNumber)!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                        Return -1
+                        Return Nothing
                     End If
                 End If
             End If
