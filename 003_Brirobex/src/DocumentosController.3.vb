@@ -124,11 +124,12 @@ Partial Public Class DocumentosController
         ' The local clock and the document's server date are both returned, so the caller can tell
         ' them apart.
         clientDate = Date.Now
-        serverDate = documentoCb.GetDate()
-        If IsNothing(serverDate) Then
+        Dim serverDateValue As Date? = documentoCb.GetDate()
+        If IsNothing(serverDateValue) Then
             BrirobexComponents.MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         End If
+        serverDate = serverDateValue.Value
 
         ' The date of the last issued document is returned alongside the server date for the
         ' caller to compare.
