@@ -7,7 +7,7 @@ Partial Public Class DocumentosController
     ''' order is: company, header, load time, payment terms, down-payment process, entity,
     ''' simplified limits, lines, totals, clocks, numbering, atcud and hash. It stops at the first
     ''' failure after showing a message box for it. It returns -1 on failure and 1 only when
-    ''' everything passes. Two branches below return 0, so callers must tell 0 apart from both.
+    ''' everything passes. One branch below returns 0, so callers must tell 0 apart from both.
     ''' </summary>
     Public Function EmitirDocumentoValidation(ByVal documentoCb As Model.DocumentoCbTable, _
                                               ByVal downPaymentHeader As Model.DownPaymentHeaderTable, _
@@ -830,7 +830,7 @@ Partial Public Class DocumentosController
                 MessageBox.Show("Erro ao calcular preço dos produtos!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
                 Return result
-            ElseIf ((priceServices >= 100D) Or (priceProducts >= 1000D) Or documentoCb.Total_Sem_Retencao >= 1000D) And ((Not previewMode) And (StrComp(empresa.Country, "PT", CompareMethod.Text) = 0)) Then
+            ElseIf ((priceServices > 100D) Or (priceProducts > 1000D) Or documentoCb.Total_Sem_Retencao >= 1000D) And ((Not previewMode) And (StrComp(empresa.Country, "PT", CompareMethod.Text) = 0)) Then
                 Return result
             ElseIf ((priceServices > 100D) Or (priceProducts > 1000D) Or documentoCb.Total_Sem_Retencao >= 1000D) And (StrComp(empresa.Country, "PT", CompareMethod.Text) = 0) Then
                 If MessageBox.Show("Tenha em atenção que as Facturas Simplificadas têm um limite máximo de 100€ para serviços e 1000€ para produtos!" & vbLf & vbCr & "Deseja transformar o documento em Factura Normal?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = System.Windows.Forms.DialogResult.Yes Then
@@ -1325,7 +1325,7 @@ Partial Public Class DocumentosController
                         ElseIf Not documentoCb.VerifyHash(hash, hashText) Then
                             MessageBox.Show("Erro: a assinatura do documento não é válida!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
-                            Return 0
+                            Return result
                         End If
                     Else
                         hash = "1"
