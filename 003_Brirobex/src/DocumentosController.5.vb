@@ -52,7 +52,7 @@ Partial Public Class DocumentosController
                     Dim itemTaxExemption = item.GetIsencaoIva
 
                     ' If no invoice line matches, the header exemption is kept unchanged.
-                    If {"M30", "M31", "M32", "M33", "M40", "M41", "M42", "M43"}.Contains(itemTaxExemption.EntityId2) Then
+                    If IsNothing(itemTaxExemption) = False AndAlso {"M30", "M31", "M32", "M33", "M40", "M41", "M42", "M43"}.Contains(itemTaxExemption.EntityId2) Then
 
                         taxExemption = itemTaxExemption
                         Exit For
