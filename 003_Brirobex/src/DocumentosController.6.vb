@@ -28,7 +28,7 @@ Partial Public Class DocumentosController
         End If
 
         Dim docFinalLnList = docFinalCb.GetLines()
-        If IsNothing(documentoLnList) = True Then
+        If IsNothing(docFinalLnList) = True Then
             Return False
         End If
 
@@ -81,7 +81,7 @@ Partial Public Class DocumentosController
         End If
 
         Dim docFinalLnListNCA = docFinalCbNCA.GetLines()
-        If IsNothing(documentoLnListNCA) = True Then
+        If IsNothing(docFinalLnListNCA) = True Then
             Return False
         End If
 
@@ -135,7 +135,7 @@ Partial Public Class DocumentosController
             If docFinalNFCb.Refresh() = False Then Return False
 
             Dim docFinalNFLnList = docFinalNFCb.GetLines()
-            If IsNothing(documentoNFLnList) = True Then Return False
+            If IsNothing(docFinalNFLnList) = True Then Return False
 
             docFinalNFCb.Export_FT = documentoNFCb.Export_FT
             docFinalNFCb.CodFT = documentoNFCb.CodFT
