@@ -102,10 +102,9 @@ Partial Public Class Documentos
                         'Calcula Peço
                         cmdtempo.CommandType = CommandType.Text
                         ' Mode 4 charges by perimeter. For example, LARGURA 1 and ALTURA 0.5 give
-                        ' 3. It uses the DESCONTOS value already in the row, subtracted per unit
-                        ' from PRECO_M2, with no rounding. DESCONTOS is not recalculated for this
-                        ' mode.
-                        cmdtempo.CommandText = "UPDATE DOCUMENTO_LN SET PRECO_TOTAL=((PRECO_M2-DESCONTOS)*((LARGURA*2)+(ALTURA*2)))+" & VTrabs.ToString.Replace(",", ".") & "  WHERE CODIGO_AUTO = " & dra.Item("CODIGO_AUTO").ToString()
+                        ' 3. DESCONTO_1 is applied per unit to PRECO_M2, with no rounding, and
+                        ' DESCONTOS is recalculated from the undiscounted perimeter total.
+                        cmdtempo.CommandText = "UPDATE DOCUMENTO_LN SET DESCONTOS=(PRECO_M2*((LARGURA*2)+(ALTURA*2))*DESCONTO_1/100),PRECO_TOTAL=((PRECO_M2-(PRECO_M2*DESCONTO_1/100))*((LARGURA*2)+(ALTURA*2)))+" & VTrabs.ToString.Replace(",", ".") & "  WHERE CODIGO_AUTO = " & dra.Item("CODIGO_AUTO").ToString()
                         cmdtempo.Connection = conn
                         Retval = cmdtempo.ExecuteNonQuery
 
@@ -202,11 +201,11 @@ Partial Public Class Documentos
                             cmdtempo.Connection = conn
                             conn.Open()
                             Retval = cmdtempo.ExecuteScalar
+                            MessageBox.Show("Documento desbloqueado", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Catch ex As Exception
                             MessageBox.Show("Erro ao desbloquear documento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Finally
                             conn.Close()
-                            MessageBox.Show("Documento desbloqueado", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End Try
                     End If
                 Else
@@ -227,11 +226,11 @@ Partial Public Class Documentos
                                 cmdtempo.Connection = conn
                                 conn.Open()
                                 Retval = cmdtempo.ExecuteScalar
+                                MessageBox.Show("Documento desbloqueado", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Catch ex As Exception
                                 MessageBox.Show("Erro ao desbloquear documento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             Finally
                                 conn.Close()
-                                MessageBox.Show("Documento desbloqueado", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             End Try
                         End If
                     End If
