@@ -639,7 +639,7 @@ Partial Public Class Documentos
                 End If
 
             ' Type 32 has no detail variant; it only switches on Logo.
-            Case 32
+            Case "32"
 
                 If Logo = "SL" Then
 
@@ -1049,7 +1049,7 @@ Partial Public Class Documentos
             ' layers of one line add back to its total. For example, a VT line with Preco_Total 90
             ' and Peso_TL 45 prints three rows of 30.000 and 15.000.
             strSQLL =
-                "SELECT" & vbCrLf &
+                "SELECT * FROM (SELECT" & vbCrLf &
                 "    1 AS Layer, " &
                      "Codigo_Auto, VIEW_LINHAS_DOCS.Codigo, Cod_Prod, Quantidade, LargOpti_1 + (NArestasLarg * ArestaMM) AS Largura, AltOpti_1 + (NArestasAlt * ArestaMM) AS Altura, VIEW_LINHAS_DOCS.CBarras, " &
                      "Area, CAST(ROUND(Peso_Unit / (CASE TpProd WHEN 'VD' THEN 2.0 WHEN 'VT' THEN 3.0 ELSE 1.0 END), 3) AS DECIMAL(18,3)) AS Peso_Unit, CAST(ROUND(Peso_TL / (CASE TpProd WHEN 'VD' THEN 2.0 WHEN 'VT' THEN 3.0 ELSE 1.0 END), 3) AS DECIMAL(18,3)) AS Peso_TL, NULL AS CodWork, VIEW_LINHAS_DOCS.Notas, " &
@@ -1138,7 +1138,8 @@ Partial Public Class Documentos
                 "LEFT OUTER JOIN (SELECT DISTINCT Codigo, Descricao FROM Produtos) p ON VIEW_LINHAS_DOCS.Cod_Prod_Trp = p.Codigo" & vbCrLf &
                 "WHERE" & vbCrLf &
                 "    TpProd = 'VT' AND VIEW_LINHAS_DOCS.Codigo = (SELECT Codigo_Auto FROM VW_CABEC_DOCS WHERE Codigo LIKE ('" & sqlCodDoc & "'))" & vbCrLf &
-                "ORDER BY LINHA, Layer" & vbCrLf
+                ") u" & vbCrLf &
+                "ORDER BY CAST(LEFT(Linha, CHARINDEX('.', Linha) - 1) AS INT), Layer" & vbCrLf
         End If
 
         '## SQL para impressao Perfil nas Factura ###
