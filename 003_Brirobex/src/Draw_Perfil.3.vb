@@ -65,6 +65,7 @@ Partial Public Class Draw_Perfil : Inherits DevComponents.DotNetBar.Office2007Fo
         Dim mP As Pen = New Pen(Color.Black, 1)
         ' When a segment's box is checked, that segment is filled in its colour (A red, B yellow,
         ' C green, D blue). Otherwise it is drawn as an outline.
+        mAL.Dispose()
         If chkA.CheckState = CheckState.Checked Then mAL = New Pen(Color.Red, 1) Else mAL = New Pen(Color.Black, 1)
         ' With zero horizontal bars this loop does not run, and nothing horizontal is drawn.
         For aa = 0 To (NPerfilAlt.Value - 1)
@@ -72,7 +73,7 @@ Partial Public Class Draw_Perfil : Inherits DevComponents.DotNetBar.Office2007Fo
             ' matches the NPerfilLarg = 0 branch of the length calculation.
             If NPerfilLarg.Value = 0 Then
                 If chkA.CheckState = CheckState.Checked Then
-                    g.FillRectangle(Brushes.Red, 0, CInt(i), Painel.Width, 6)
+                    g.FillRectangle(Brushes.Red, 0, CInt(i) - 3, Painel.Width, 6)
                 Else
                     ' Bars are 6 px thick and centred on the bar line, which is why edges sit at
                     ' ±3 around i, w and the other positions.
@@ -154,12 +155,14 @@ Partial Public Class Draw_Perfil : Inherits DevComponents.DotNetBar.Office2007Fo
                                 g.FillPolygon(Brushes.Yellow, SetaPonta_4, Drawing.Drawing2D.FillMode.Alternate)
                             End If
                         Else
-                            g.DrawLine(mT, CInt(cm), CInt(n), CInt(cm) + 3, CInt(n) - 3)
-                            g.DrawLine(mT, CInt(cm), CInt(n), CInt(cm) + 3, CInt(n) + 3)
-                            g.DrawLine(mT, CInt(cm) + 3, CInt(n) - 3, CInt(cm) + CInt(by) - 4, CInt(n) - 3)
-                            g.DrawLine(mT, CInt(cm) + 3, CInt(n) + 3, CInt(cm) + CInt(by) - 4, CInt(n) + 3)
-                            g.DrawLine(mT, CInt(cm) + CInt(by) - 3, CInt(n) - 3, CInt(cm) + CInt(by), CInt(n))
-                            g.DrawLine(mT, CInt(cm) + CInt(by) - 3, CInt(n) + 3, CInt(cm) + CInt(by), CInt(n))
+                            If ut < Int(NPerfilLarg.Value) - 1 Then
+                                g.DrawLine(mT, CInt(cm), CInt(n), CInt(cm) + 3, CInt(n) - 3)
+                                g.DrawLine(mT, CInt(cm), CInt(n), CInt(cm) + 3, CInt(n) + 3)
+                                g.DrawLine(mT, CInt(cm) + 3, CInt(n) - 3, CInt(cm) + CInt(by) - 4, CInt(n) - 3)
+                                g.DrawLine(mT, CInt(cm) + 3, CInt(n) + 3, CInt(cm) + CInt(by) - 4, CInt(n) + 3)
+                                g.DrawLine(mT, CInt(cm) + CInt(by) - 3, CInt(n) - 3, CInt(cm) + CInt(by), CInt(n))
+                                g.DrawLine(mT, CInt(cm) + CInt(by) - 3, CInt(n) + 3, CInt(cm) + CInt(by), CInt(n))
+                            End If
                         End If
                         If ut < Int(NPerfilLarg.Value) - 1 Then
                             g.DrawString("B", F, Brushes.DarkRed, CInt(cm) + CInt(by) / 2, CInt(n) - 12)
@@ -264,8 +267,10 @@ Partial Public Class Draw_Perfil : Inherits DevComponents.DotNetBar.Office2007Fo
                                 g.FillPolygon(Brushes.Blue, SetaPonta_0, Drawing.Drawing2D.FillMode.Alternate)
                             End If
                         Else
-                            g.DrawLine(mP, CInt(y) - 3, CInt(q) + 4, CInt(y) - 3, CInt(q) + CInt(p) - 3)
-                            g.DrawLine(mP, CInt(y) + 3, CInt(q) + 4, CInt(y) + 3, CInt(q) + CInt(p) - 3)
+                            If ab < Int(NPerfilAlt.Value) - 1 Then
+                                g.DrawLine(mP, CInt(y) - 3, CInt(q) + 4, CInt(y) - 3, CInt(q) + CInt(p) - 3)
+                                g.DrawLine(mP, CInt(y) + 3, CInt(q) + 4, CInt(y) + 3, CInt(q) + CInt(p) - 3)
+                            End If
                             If ab < Int(NPerfilAlt.Value) - 1 Then
                                 g.DrawString("D", F, Brushes.DarkRed, CInt(y) + 2, CInt(q) + (CInt(j) / 2))
                             End If
@@ -296,7 +301,14 @@ Partial Public Class Draw_Perfil : Inherits DevComponents.DotNetBar.Office2007Fo
             w = z + w
         Next
 
+        mAL.Dispose()
+        mT.Dispose()
+        mL.Dispose()
+        mP.Dispose()
+        g.Dispose()
+        Dim imagemAnterior As Image = Painel.Image
         Painel.Image = bit
+        If imagemAnterior IsNot Nothing Then imagemAnterior.Dispose()
 
         ' The four branches cover every combination of zero and non-zero bar counts. Each branch
         ' rewrites all sixteen boxes so no stale value from an earlier count is left behind.

@@ -212,8 +212,10 @@ Partial Public Class Draw_Perfil
                             End If
                         Else
 
-                            g.DrawLine(PerfilB, CInt(Med_ComprimentoPerfilV2) + 3, CInt(Med_AlturaPerfilV2) - 3, CInt(Med_ComprimentoPerfilV2) + CInt(Med_ComprimentoPerfilV1) - 4, CInt(Med_AlturaPerfilV2) - 3)
-                            g.DrawLine(PerfilB, CInt(Med_ComprimentoPerfilV2) + 3, CInt(Med_AlturaPerfilV2) + 3, CInt(Med_ComprimentoPerfilV2) + CInt(Med_ComprimentoPerfilV1) - 4, CInt(Med_AlturaPerfilV2) + 3)
+                            If c1 < Int(NPerfilLarg.Value) - 1 Then
+                                g.DrawLine(PerfilB, CInt(Med_ComprimentoPerfilV2) + 3, CInt(Med_AlturaPerfilV2) - 3, CInt(Med_ComprimentoPerfilV2) + CInt(Med_ComprimentoPerfilV1) - 4, CInt(Med_AlturaPerfilV2) - 3)
+                                g.DrawLine(PerfilB, CInt(Med_ComprimentoPerfilV2) + 3, CInt(Med_AlturaPerfilV2) + 3, CInt(Med_ComprimentoPerfilV2) + CInt(Med_ComprimentoPerfilV1) - 4, CInt(Med_AlturaPerfilV2) + 3)
+                            End If
                         End If
 
                         If c1 < Int(NPerfilLarg.Value) - 1 Then
@@ -349,8 +351,10 @@ Partial Public Class Draw_Perfil
                                 g.FillPolygon(Brushes.Blue, aPe, System.Drawing.Drawing2D.FillMode.Alternate)
                             End If
                         Else
-                            g.DrawLine(PerfilD, CInt(Med_ComprimentoPerfilH2) - 3, CInt(Med_AlturaPerfilV33) + 4, CInt(Med_ComprimentoPerfilH2) - 3, CInt(Med_AlturaPerfilV33) + CInt(Med_AlturaPerfilV22) - 3)
-                            g.DrawLine(PerfilD, CInt(Med_ComprimentoPerfilH2) + 3, CInt(Med_AlturaPerfilV33) + 4, CInt(Med_ComprimentoPerfilH2) + 3, CInt(Med_AlturaPerfilV33) + CInt(Med_AlturaPerfilV22) - 3)
+                            If c1 < Int(NPerfilAlt.Value) - 1 Then
+                                g.DrawLine(PerfilD, CInt(Med_ComprimentoPerfilH2) - 3, CInt(Med_AlturaPerfilV33) + 4, CInt(Med_ComprimentoPerfilH2) - 3, CInt(Med_AlturaPerfilV33) + CInt(Med_AlturaPerfilV22) - 3)
+                                g.DrawLine(PerfilD, CInt(Med_ComprimentoPerfilH2) + 3, CInt(Med_AlturaPerfilV33) + 4, CInt(Med_ComprimentoPerfilH2) + 3, CInt(Med_AlturaPerfilV33) + CInt(Med_AlturaPerfilV22) - 3)
+                            End If
 
                             If c1 < Int(NPerfilAlt.Value) - 1 Then
                                 g.DrawString("D", F, Brushes.DarkRed, CInt(Med_ComprimentoPerfilH2) + 2, CInt(Med_AlturaPerfilV33) + CInt(Med_AlturaPerfilV1) / 2)
