@@ -63,6 +63,7 @@ Partial Public Class Draw_Perfil
         Dim PerfilC As System.Drawing.Pen = New Pen(Color.Black, 1)
         Dim PerfilD As System.Drawing.Pen = New Pen(Color.Black, 1)
         '----------------------------------------------------------------------------------------------------------------
+        PerfilA.Dispose()
         If chkA.CheckState = CheckState.Checked Then
             PerfilA = New Pen(Color.Red, 1)
         Else
@@ -82,7 +83,7 @@ Partial Public Class Draw_Perfil
                 'Visualiza graficamente a Lina de Separação do Perfil
                 If chkA.CheckState = CheckState.Checked Then
                     ' With no vertical dividers, A spans the whole panel width.
-                    g.FillRectangle(Brushes.Red, 0, CInt(Med_AlturaPerfilV), Painel.Width, 6)
+                    g.FillRectangle(Brushes.Red, 0, CInt(Med_AlturaPerfilV) - 3, Painel.Width, 6)
                 Else
                     g.DrawRectangle(Pens.Black, 0, CInt(Med_AlturaPerfilV) - 3, Painel.Width, 6)
                 End If
@@ -392,8 +393,16 @@ Partial Public Class Draw_Perfil
             Med_ComprimentoPerfilH = Med_ComprimentoPerfilV + Med_ComprimentoPerfilH
         Next
 
+        g.Dispose()
+        PerfilA.Dispose()
+        PerfilB.Dispose()
+        PerfilC.Dispose()
+        PerfilD.Dispose()
+
         'Mostra o desenho no PictureBox
+        Dim oldImage As Image = Painel.Image
         Painel.Image = b
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         '******************************************************************************************************************************************************************
         'Calcula as medidas e quantidades dos perfis
