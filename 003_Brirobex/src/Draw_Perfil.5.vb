@@ -178,7 +178,14 @@ Partial Public Class Draw_Perfil
         Next
 
 
+        grx.Dispose()
+        PenHorizontalUm.Dispose()
+        PenHorizontalDois.Dispose()
+        PenVerticalUm.Dispose()
+        PenVerticalDois.Dispose()
+        Dim oldImage As Image = Me.Painel.Image
         Me.Painel.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         ' With rows only, each row is one piece as wide as the pane minus the full deduction,
         ' since both of its ends meet the frame.
