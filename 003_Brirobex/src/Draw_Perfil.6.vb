@@ -195,7 +195,14 @@ Partial Public Class Draw_Perfil
         Next
         ' The image is only assigned after all drawing, so the panel shows the finished grid at
         ' once.
+        graph.Dispose()
+        PenA.Dispose()
+        PenB.Dispose()
+        PenC.Dispose()
+        PenD.Dispose()
+        Dim imagemAnterior As Image = Painel.Image
         Painel.Image = bitMap
+        If imagemAnterior IsNot Nothing Then imagemAnterior.Dispose()
 
         ' When the ends are not discounted, the first set gets no crossing allowance. The second
         ' set always gets the profile's crossing measure.
@@ -389,9 +396,12 @@ Partial Public Class Draw_Perfil
         If ContadorPerfis > 0 Then
             QuantidadePerfil = Verifica_Quantidade_Perfil_Existente(CodLinhaDocumento)
 
-            ' Printing, logging and closing with OK follow whatever the update returns.
+            ' Printing, logging and closing with OK follow only a successful update (False);
+            ' True means nothing was saved.
             If Actualizar_Perfil(QuantidadePerfil) = False Then
                 btnOK.Enabled = False
+            Else
+                Exit Sub
             End If
             Imprime_Perfil()
             'Escreve LoG
@@ -403,6 +413,8 @@ Partial Public Class Draw_Perfil
 
             If Criar_Novo_Perfil() = False Then
                 btnOK.Enabled = False
+            Else
+                Exit Sub
             End If
             Imprime_Perfil()
             'Escreve LoG

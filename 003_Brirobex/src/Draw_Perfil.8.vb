@@ -13,8 +13,8 @@ Partial Public Class Draw_Perfil
 
     ''' <summary>
     ''' Saves the edited drawing for line CodLinhaDocumento, reprices its PRFD work lines and
-    ''' rebooks the profile stock. Returns True only when the stock check stops it. After a database
-    ''' error it shows a message and still returns False.
+    ''' rebooks the profile stock. Returns True when the stock check stops it, and after a database
+    ''' error, which it shows in a message; False once saved.
     ''' </summary>
     Private Function Actualizar_Perfil(ByVal Quant_Inicial As String)
         Dim oConn As SqlConnection = Nothing
@@ -249,6 +249,7 @@ Partial Public Class Draw_Perfil
 
         Catch ex As Exception
             MessageBox.Show("Erro ao actualizar perfil!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return True
         Finally
             oConn.Close()
         End Try
