@@ -21,6 +21,7 @@ Partial Public Class Draw_Perfil
         Dim MyCmd2 As System.Data.SqlClient.SqlCommand
         Dim MyCmd3 As System.Data.SqlClient.SqlCommand
         Dim Ret As Integer = 0
+        Dim MyTrans As System.Data.SqlClient.SqlTransaction = Nothing
         ' Lengths are typed in millimetres with a " mm" suffix, so the sum is divided by 1000 to
         ' get metres. For example, 2 × "1500 mm" plus 1 × "600 mm" is 3600 mm, which gives 3.600
         ' m, rounded to 3 decimals away from zero.
@@ -59,14 +60,14 @@ Partial Public Class Draw_Perfil
         ' The stock check runs only for these document types. Other types save without checking.
         Select Case TipoDoc
             Case "3", "4", "5", "6"
-                If CDbl(Quantidade_Perfis_Disponiveis) < QuantidadeTotal Then
+                If CDbl(Quantidade_Perfis_Disponiveis) < Math.Round(QuantidadeTotal * Val(QuantVD.ToString.Replace(",", ".")), 3, MidpointRounding.AwayFromZero) Then
                     BrirobexComponents.MessageBox.Show("Não tem perfil disponivel para completar este desenho - " & Cod_PerfilComboBox.SelectedValue & " (Disponível/Total)! " & CDbl(Quantidade_Perfis_Disponiveis) & "/" & QuantidadeTotal, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     ' True means nothing was saved; the shortage has already been shown to the
                     ' user.
                     Return True
                 End If
             Case "1", "7", "8", "9", "13", "45"
-                If CDbl(Quantidade_Perfis_Disponiveis) < QuantidadeTotal Then
+                If CDbl(Quantidade_Perfis_Disponiveis) < Math.Round(QuantidadeTotal * Val(QuantVD.ToString.Replace(",", ".")), 3, MidpointRounding.AwayFromZero) Then
                     BrirobexComponents.MessageBox.Show("Não tem perfil disponivel para completar este desenho - " & Cod_PerfilComboBox.SelectedValue & " (Disponível/Total)! " & CDbl(Quantidade_Perfis_Disponiveis) & "/" & QuantidadeTotal, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Return True
                 End If
@@ -116,6 +117,10 @@ Partial Public Class Draw_Perfil
                 .Connection = MyConn
             End With
             MyConn.Open()
+            MyTrans = MyConn.BeginTransaction()
+            MyCmd.Transaction = MyTrans
+            MyCmd2.Transaction = MyTrans
+            MyCmd3.Transaction = MyTrans
             Ret = MyCmd.ExecuteNonQuery()
 
 
@@ -138,7 +143,7 @@ Partial Public Class Draw_Perfil
                         .CommandType = CommandType.Text
                         ' Numbers are written as text literals. The comma decimal separator is
                         ' swapped for a dot so SQL Server can read them, e.g. 40,5 becomes '40.5'.
-                        .CommandText = "INSERT INTO DOCUMENTO_WORK_LN (CODIGOCB, CODWORK, CodLinhaDocumento, VALOR, QUANTIDADE, PRECO) VALUES ('" & Ret.ToString & "','PRFD',@CodLinhaDocumento,'" & ValorTotal.ToString.Replace(",", ".") & "','" & QuantidadeTotalReal.ToString.Replace(",", ".") & "','" & PrecoOriginal.ToString.Replace(",", ".") & "') SELECT IDENT_CURRENT ('DOCUMENTO_WORK_LN')"
+                        .CommandText = "INSERT INTO DOCUMENTO_WORK_LN (CODIGOCB, CODWORK, CodLinhaDocumento, VALOR, QUANTIDADE, PRECO) VALUES ('" & Ret.ToString & "','PRFD',@CodLinhaDocumento,'" & ValorTotal.ToString.Replace(",", ".") & "','" & QuantidadeTotalReal.ToString.Replace(",", ".") & "','" & PrecoOriginal.ToString.Replace(",", ".") & "') SELECT SCOPE_IDENTITY()"
                         .Parameters.Clear()
                         .Parameters.AddWithValue("@CodLinhaDocumento", If(CodLinhaDocumento, String.Empty))
                         .Connection = MyConn
@@ -160,7 +165,7 @@ Partial Public Class Draw_Perfil
                 Case 2
                     With MyCmd3
                         .CommandType = CommandType.Text
-                        .CommandText = "INSERT INTO DOCUMENTO_WORK_LN_2 (CODIGOCB, CODWORK, CodLinhaDocumento, VALOR, QUANTIDADE, PRECO) VALUES ('" & Ret.ToString & "','PRFD',@CodLinhaDocumento,'" & ValorTotal.ToString.Replace(",", ".") & "','" & QuantidadeTotalReal.ToString.Replace(",", ".") & "','" & PrecoOriginal.ToString.Replace(",", ".") & "') SELECT IDENT_CURRENT ('DOCUMENTO_WORK_LN_2')"
+                        .CommandText = "INSERT INTO DOCUMENTO_WORK_LN_2 (CODIGOCB, CODWORK, CodLinhaDocumento, VALOR, QUANTIDADE, PRECO) VALUES ('" & Ret.ToString & "','PRFD',@CodLinhaDocumento,'" & ValorTotal.ToString.Replace(",", ".") & "','" & QuantidadeTotalReal.ToString.Replace(",", ".") & "','" & PrecoOriginal.ToString.Replace(",", ".") & "') SELECT SCOPE_IDENTITY()"
                         .Parameters.Clear()
                         .Parameters.AddWithValue("@CodLinhaDocumento", If(CodLinhaDocumento, String.Empty))
                         .Connection = MyConn
@@ -177,7 +182,7 @@ Partial Public Class Draw_Perfil
                 Case 3
                     With MyCmd3
                         .CommandType = CommandType.Text
-                        .CommandText = "INSERT INTO DOCUMENTO_WORK_LN_3 (CODIGOCB, CODWORK, CodLinhaDocumento, VALOR, QUANTIDADE, PRECO) VALUES ('" & Ret.ToString & "','PRFD',@CodLinhaDocumento,'" & ValorTotal.ToString.Replace(",", ".") & "','" & QuantidadeTotalReal.ToString.Replace(",", ".") & "','" & PrecoOriginal.ToString.Replace(",", ".") & "') SELECT IDENT_CURRENT ('DOCUMENTO_WORK_LN_3')"
+                        .CommandText = "INSERT INTO DOCUMENTO_WORK_LN_3 (CODIGOCB, CODWORK, CodLinhaDocumento, VALOR, QUANTIDADE, PRECO) VALUES ('" & Ret.ToString & "','PRFD',@CodLinhaDocumento,'" & ValorTotal.ToString.Replace(",", ".") & "','" & QuantidadeTotalReal.ToString.Replace(",", ".") & "','" & PrecoOriginal.ToString.Replace(",", ".") & "') SELECT SCOPE_IDENTITY()"
                         .Parameters.Clear()
                         .Parameters.AddWithValue("@CodLinhaDocumento", If(CodLinhaDocumento, String.Empty))
                         .Connection = MyConn
@@ -230,14 +235,17 @@ Partial Public Class Draw_Perfil
                     End With
                     Ret = CInt(MyCmd3.ExecuteNonQuery)
             End Select
+            MyTrans.Commit()
 
 
         Catch ex As Exception
+            If MyTrans IsNot Nothing AndAlso MyTrans.Connection IsNot Nothing Then MyTrans.Rollback()
             BrirobexComponents.MessageBox.Show(" Erro ao criar perfil!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return True
         Finally
             MyConn.Close()
         End Try
-        ' False is returned after the save and also after an error caught above.
+        ' False is returned after the save.
         Return False
 
     End Function
