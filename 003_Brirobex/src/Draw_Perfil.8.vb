@@ -19,6 +19,7 @@ Partial Public Class Draw_Perfil
     Private Function Actualizar_Perfil(ByVal Quant_Inicial As String)
         Dim oConn As SqlConnection = Nothing
         Dim oCmd As SqlCommand
+        Dim oTrans As SqlTransaction = Nothing
 
         ' Profile length in metres from the four cut pieces, rounded to three decimals with halves
         ' away from zero: 2 x 1200 mm + 2 x 800 mm = 4000 mm, giving 4.000. CDbl parses with the
@@ -56,19 +57,20 @@ Partial Public Class Draw_Perfil
         Dim QuantPerfilTotal As String = CStr(GetPerfilFisico(CStr(Me.Cod_PerfilComboBox.SelectedValue)))
         Dim QuantInicial As String = Quant_Inicial
 
-        ' Available stock is compared with QuantidadeAtual. On a shortage the function returns
+        ' Available stock plus the quantity booked before is compared with the new total booked
+        ' (length times line quantity). On a shortage the function returns
         ' True and writes nothing. Document types not listed here skip the check.
         Select Case TipoDoc
             Case "3", "4", "5", "6"
 
-                If CDbl(QuantPerfil) < QuantidadeAtual Then
+                If CDbl(QuantPerfil) + Val(Quant_Inicial.Replace(",", ".")) < Math.Round(QuantidadeAtual * Val(QuantVD.Replace(",", ".")), 3, MidpointRounding.AwayFromZero) Then
                     MessageBox.Show("Não tem perfil disponivel para completar este desenho - " & Me.Cod_PerfilComboBox.SelectedValue & " (Disponível/Total)! " & CDbl(QuantPerfil) & "/" & QuantidadeAtual, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Return True
                 End If
 
 
             Case "1", "13", "7", "8", "45", "9"
-                If CDbl(QuantPerfil) < QuantidadeAtual Then
+                If CDbl(QuantPerfil) + Val(Quant_Inicial.Replace(",", ".")) < Math.Round(QuantidadeAtual * Val(QuantVD.Replace(",", ".")), 3, MidpointRounding.AwayFromZero) Then
                     MessageBox.Show("Não tem perfil disponivel para completar este desenho - " & Me.Cod_PerfilComboBox.SelectedValue & " (Disponível/Total)! " & CDbl(QuantPerfil) & "/" & QuantidadeAtual, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Return True
                 End If
@@ -113,6 +115,8 @@ Partial Public Class Draw_Perfil
             End With
 
             oConn.Open()
+            oTrans = oConn.BeginTransaction()
+            oCmd.Transaction = oTrans
             oCmd.ExecuteNonQuery()
 
             With oCmd
@@ -247,7 +251,15 @@ Partial Public Class Draw_Perfil
 
             End Select
 
+            oTrans.Commit()
+
         Catch ex As Exception
+            If oTrans IsNot Nothing Then
+                Try
+                    oTrans.Rollback()
+                Catch
+                End Try
+            End If
             MessageBox.Show("Erro ao actualizar perfil!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return True
         Finally
