@@ -182,9 +182,10 @@ Partial Public Class Draw_Perfil
 
         e.Graphics.DrawString("PERFIL : ", myfontbold, System.Drawing.Brushes.Black, 50, 520)
         ' Falls back to the combo text when no profile code is set (Nothing also compares equal to
-        ' ""). The fallback stays in the field for later pages.
-        If CodPerfil = "" Then CodPerfil = Cod_PerfilComboBox.Text
-        e.Graphics.DrawString(CodPerfil & " - " & Get_Desc_Perfil(CodPerfil), myfont, System.Drawing.Brushes.Black, 125, 520)
+        ' ""). The fallback is used for this printout only and is not kept in the field.
+        Dim PerfilImp As String = CodPerfil
+        If PerfilImp = "" Then PerfilImp = Cod_PerfilComboBox.Text
+        e.Graphics.DrawString(PerfilImp & " - " & Get_Desc_Perfil(PerfilImp), myfont, System.Drawing.Brushes.Black, 125, 520)
 
         e.Graphics.DrawString("SECÇÃO A : ", myfontbold, System.Drawing.Brushes.Black, 50, 550)
         e.Graphics.DrawString(Quant_A2TextBox.Text & " x " & Med_A2TextBox.Text, myfont, System.Drawing.Brushes.Black, 140, 550)
@@ -209,6 +210,9 @@ Partial Public Class Draw_Perfil
         e.Graphics.DrawString("CORTE:", myfontbold, System.Drawing.Brushes.Black, 470, 550)
         e.Graphics.DrawString(Recto, myfont, System.Drawing.Brushes.Black, 555, 550)
 
+        myfont.Dispose()
+        myfontbold.Dispose()
+
     End Sub
 
     Private Sub btnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
@@ -225,10 +229,16 @@ Partial Public Class Draw_Perfil
         NPerfilAlt.Visible = True
         NPerfilLarg.Visible = True
 
-        ' Blank input was rejected above, and typed input is limited to digits. A value beyond
-        ' Integer range still makes CInt throw.
-        LargVD = CInt(txtLargura.Text)
-        AltVD = CInt(txtAltura.Text)
+        ' Blank input was rejected above, and typed input is limited to digits. Text that is not a
+        ' whole number within Integer range is rejected here.
+        Dim Larg As Integer
+        Dim Alt As Integer
+        If Not Integer.TryParse(txtLargura.Text, Larg) OrElse Not Integer.TryParse(txtAltura.Text, Alt) Then
+            BrirobexComponents.MessageBox.Show("Verificar medidas do vidro!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+        LargVD = Larg
+        AltVD = Alt
 
         lblMedVidro.Text = "Vidro : " & LargVD & " x " & AltVD
 
