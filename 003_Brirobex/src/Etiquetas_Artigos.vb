@@ -38,7 +38,7 @@ Public Class Etiquetas_Artigos
         ' the in-stock selection.
         CType(report.GetDataSource("ADOQuery1"), FastReport.Data.TableDataSource).SelectCommand = strSQL
 
-        FastReport.Utils.Config.PreviewSettings.Buttons = FastReport.PreviewButtons.All Or (FastReport.PreviewButtons.Design Or (FastReport.PreviewButtons.Email Or FastReport.PreviewButtons.Save))
+        FastReport.Utils.Config.PreviewSettings.Buttons = FastReport.PreviewButtons.All And Not (FastReport.PreviewButtons.Design Or (FastReport.PreviewButtons.Email Or FastReport.PreviewButtons.Save))
 
         report.Show()
         report.Dispose()
