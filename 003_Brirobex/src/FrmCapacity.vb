@@ -3,11 +3,15 @@ Imports System.Windows.Forms.DataVisualization.Charting
 
 Public Class FrmCapacity
 
+    ' Day the charts were loaded for; the double-click handlers open the detail for this day.
+    Private loadDay As Date
+
     Private Sub FrmCapacity_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim beginDateNow As New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0)
+        loadDay = Now.Date
+        Dim beginDateNow As New Date(loadDay.Year, loadDay.Month, loadDay.Day, 0, 0, 0)
         ' BETWEEN is inclusive, so each day runs from 00:00:00 to 23:59:59.
-        Dim endDateNow As New Date(Now.Year, Now.Month, Now.Day, 23, 59, 59)
+        Dim endDateNow As New Date(loadDay.Year, loadDay.Month, loadDay.Day, 23, 59, 59)
         Dim beginDateYesterDay As Date = beginDateNow.AddDays(-1)
         Dim endDateYesterDay As Date = endDateNow.AddDays(-1)
         Dim beginDateTomorrow As Date = beginDateNow.AddDays(1)
@@ -57,7 +61,7 @@ Public Class FrmCapacity
         Dim area As Decimal = If(IsDBNull(dt.Rows(0)("Area")), 0D, dt.Rows(0)("Area"))
         CapacityLabel.Text = capacidade.ToString
         AreaLabel.Text = area.ToString
-        PercentLabel.Text = Math.Round(area * 100 / capacidade, 2, MidpointRounding.AwayFromZero).ToString & "%"
+        PercentLabel.Text = If(capacidade = 0, "-", Math.Round(area * 100 / capacidade, 2, MidpointRounding.AwayFromZero).ToString & "%")
 
         ' The percentage label is already set, so it can still read above 100%; raising capacity
         ' here only keeps the free slice from going negative. With area 250 and capacity 200, the
@@ -97,10 +101,10 @@ Public Class FrmCapacity
 
     Private Sub ChartYesterday_DoubleClick(sender As Object, e As EventArgs) Handles ChartYesterday.DoubleClick
         Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Click: " & Me.ChartYesterday.Name)
-        ' The range is rebuilt from the current clock, so after midnight it no longer matches the
-        ' day the chart was loaded for.
-        Dim beginDateNow As New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0)
-        Dim endDateNow As New Date(Now.Year, Now.Month, Now.Day, 23, 59, 59)
+        ' The range is built from the day the chart was loaded for, so it still matches after
+        ' midnight.
+        Dim beginDateNow As New Date(loadDay.Year, loadDay.Month, loadDay.Day, 0, 0, 0)
+        Dim endDateNow As New Date(loadDay.Year, loadDay.Month, loadDay.Day, 23, 59, 59)
         Dim beginDateYesterDay As Date = beginDateNow.AddDays(-1)
         Dim endDateYesterDay As Date = endDateNow.AddDays(-1)
         Dim selçãoData As Integer = 2
@@ -109,16 +113,16 @@ Public Class FrmCapacity
 
     Private Sub ChartToday_DoubleClick(sender As Object, e As EventArgs) Handles ChartToday.DoubleClick
         Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Click: " & Me.ChartToday.Name)
-        Dim beginDateNow As New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0)
-        Dim endDateNow As New Date(Now.Year, Now.Month, Now.Day, 23, 59, 59)
+        Dim beginDateNow As New Date(loadDay.Year, loadDay.Month, loadDay.Day, 0, 0, 0)
+        Dim endDateNow As New Date(loadDay.Year, loadDay.Month, loadDay.Day, 23, 59, 59)
         Dim selçãoData As Integer = 2
         Principal.AddChildFormArgs(GetType(Controlo_Producao), sender, New Object() {selçãoData, beginDateNow, endDateNow}, True, Nothing)
     End Sub
 
     Private Sub ChartTomorrow_DoubleClick(sender As Object, e As EventArgs) Handles ChartTomorrow.DoubleClick
         Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Click: " & Me.ChartTomorrow.Name)
-        Dim beginDateNow As New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0)
-        Dim endDateNow As New Date(Now.Year, Now.Month, Now.Day, 23, 59, 59)
+        Dim beginDateNow As New Date(loadDay.Year, loadDay.Month, loadDay.Day, 0, 0, 0)
+        Dim endDateNow As New Date(loadDay.Year, loadDay.Month, loadDay.Day, 23, 59, 59)
         Dim beginDateTomorrow As Date = beginDateNow.AddDays(1)
         Dim endDateTomorrow As Date = endDateNow.AddDays(1)
         Dim selçãoData As Integer = 2
