@@ -174,7 +174,7 @@ Public Class FrmCompositeWork
         ' ## PRINT HEADER REPORT ##
 
         ' ## CREATE NEW REPORT OBJECT ##
-        Dim report As New FastReport.Report
+        Using report As New FastReport.Report
 
         ' ## LOAD REPORT FROM DISK ##
         Try
@@ -238,6 +238,8 @@ Public Class FrmCompositeWork
 
         ' ## SHOW REPORT ##
         report.Show()
+
+        End Using
 
     End Sub
 
