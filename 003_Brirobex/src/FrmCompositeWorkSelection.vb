@@ -120,7 +120,7 @@ Public Class FrmCompositeWorkSelection
 
     Private Sub DgvCompositeWorkHeader_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvCompositeWorkHeader.CellDoubleClick
         ' Don't waste our time
-        If IsNothing(_headerDataTable) Or IsNothing(_bodyDataTable) Then
+        If e.RowIndex < 0 Or IsNothing(_headerDataTable) Or IsNothing(_bodyDataTable) Then
             ' A pick needs both the header and the body loaded.
             Return
         End If
