@@ -484,6 +484,7 @@ Public Class FrmDPDownPaymentCreditNote
                             Application.ProductName,
                             MessageBoxButtons.OK,
                             MessageBoxIcon.Exclamation)
+            report.Dispose()
             Return False
         End Try
 
@@ -615,6 +616,7 @@ Public Class FrmDPDownPaymentCreditNote
             End If
         End If
 
+        report.Dispose()
         Return True
     End Function
 
