@@ -318,6 +318,7 @@ Partial Public Class FrmDPDownPaymentInvoice
             Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "Ocorreram erros. O documento #" & _documentoCb.EntityId & " - " & entity_2 & " não foi emitido!")
             MessageBox.Show("Ocorreram erros. O documento não foi emitido!", Application.ProductName, MessageBoxButtons.OK,  MessageBoxIcon.Error)
             Me.Close()
+            Return
         Else
             Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "Documento #" & _documentoCb.EntityId & " - " & entity_2 & " => " & retEmitirDocumento & " Emitido com sucesso!")
             MessageBox.Show("Documento Emitido (" & retEmitirDocumento & ")!", Application.ProductName, MessageBoxButtons.OK,  MessageBoxIcon.Information)
