@@ -211,9 +211,9 @@ Partial Public Class FrmDPDownPaymentInvoice
     Private Function _LoadInitialData() As Boolean
         Dim datServerDate As Date = Nothing
         ' The issue date shown comes from the server, not the local clock.
-        datServerDate = _downPaymentHeader.GetDate
+        datServerDate = If(_downPaymentHeader.GetDate, Date.MinValue)
 
-        If IsNothing(datServerDate) Then
+        If datServerDate = Date.MinValue Then
             Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - " & "Erro ao obter data do servidor!")
 
             MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
