@@ -376,9 +376,9 @@ Partial Public Class Documentos
 
                     If String.IsNullOrWhiteSpace(code) Then
                         'locate serial; search for a serial that corresponds to the current date 
-                        serialNow = serialEntity.GetDate()
+                        serialNow = If(serialEntity.GetDate(), Date.MinValue)
 
-                        If IsNothing(serialNow) Then
+                        If serialNow = Date.MinValue Then
                             'ERROR serial now
                             ' serie ba base de dados
                             Return False

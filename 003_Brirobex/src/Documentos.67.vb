@@ -87,9 +87,9 @@ Partial Public Class Documentos
 
         Dim data_server As Date
         ' Age is measured against the server clock, not the workstation's.
-        data_server = doc.GetDate
+        data_server = If(doc.GetDate, Date.MinValue)
 
-        If (IsNothing(data_server)) Then
+        If (data_server = Date.MinValue) Then
             BrirobexComponents.MessageBox.Show("Erro ao ler data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
         End If

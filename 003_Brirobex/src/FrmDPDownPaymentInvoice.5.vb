@@ -69,9 +69,9 @@ Partial Public Class FrmDPDownPaymentInvoice
 
         ' This one value stamps every date field and the created or modified texts, so the header,
         ' line and down-payment record all carry the same instant.
-        Dim _date As DateTime = _downPaymentHeader.GetDate
+        Dim _date As DateTime = If(_downPaymentHeader.GetDate, DateTime.MinValue)
 
-        If IsNothing(_date) Then
+        If _date = DateTime.MinValue Then
             _modelContext.RollbackTransaction()
             Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString() & " - " & Now.ToLongTimeString() & " @ " & Me.Text & " - ERRO - Erro ao obter data do servidor!")
             MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -216,7 +216,7 @@ Partial Public Class FrmDPDownPaymentInvoice
         If _id = 0 Then
             _res = _documentoLn.Save()
         Else
-            _res = _documentoLn.Save({"Notas",
+            _res = _documentoLn.Save({"Descricao",
                                       "PrecoBase",
                                       "Preco_M2",
                                       "Preco_Unit",

@@ -191,8 +191,8 @@ Partial Public Class FrmDPDownPaymentInvoice
     ''' </summary>
     Private Function _DeleteData(ByVal motivo As String) As Boolean
 
-        Dim nowDateTime As Date = _downPaymentHeader.GetDate
-        If IsNothing(nowDateTime) Then
+        Dim nowDateTime As Date = If(_downPaymentHeader.GetDate, Date.MinValue)
+        If nowDateTime = Date.MinValue Then
             Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao obter data do servidor!")
             MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return False

@@ -144,8 +144,8 @@ Public Class FrmReturnPayments
                     Exit Sub
                 Else
                     'Obter dados da devolução
-                    returnDate = returnDoc.GetDate()
-                    If IsNothing(returnDate) Then
+                    returnDate = If(returnDoc.GetDate(), DateTime.MinValue)
+                    If returnDate = DateTime.MinValue Then
                         MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
@@ -1564,8 +1564,8 @@ Public Class FrmReturnPayments
             ' own day on the in-memory object, so a series stays valid through its whole last day.
             ' The comparisons are strict, so a BeginDate equal to the server date does not
             ' qualify.
-            serverDate = item.GetDate()
-            If IsNothing(serverDate) Then
+            serverDate = If(item.GetDate(), DateTime.MinValue)
+            If serverDate = DateTime.MinValue Then
                 Return Nothing
             End If
 

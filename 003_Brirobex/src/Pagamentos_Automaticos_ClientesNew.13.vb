@@ -237,9 +237,9 @@ EndSub:
         Dim serialsOnDate As Dictionary(Of String, Model.SerialTable) = New Dictionary(Of String, Model.SerialTable)
         For Each serial In serials.Values
             'Comparações só com datas TRUCAR HORAS
-            Dim beginDate As Date = serial.GetDate
+            Dim beginDate As Date = If(serial.GetDate, Date.MinValue)
 
-            If IsNothing(beginDate) Then Return Nothing
+            If beginDate = Date.MinValue Then Return Nothing
             ' Moving the end to 23:59:59 makes the whole last day count. This changes EndDate on
             ' the listed serial objects themselves.
             serial.EndDate = New Date(serial.EndDate.Year, serial.EndDate.Month, serial.EndDate.Day, 23, 59, 59)
@@ -305,9 +305,9 @@ EndSub:
         Dim serialsOnDate As Dictionary(Of String, Model.SerialTable) = New Dictionary(Of String, Model.SerialTable)
         For Each serial In serials.Values
             'Comparações só com datas TRUCAR HORAS
-            Dim beginDate As Date = serial.GetDate
+            Dim beginDate As Date = If(serial.GetDate, Date.MinValue)
 
-            If IsNothing(beginDate) Then Return Nothing
+            If beginDate = Date.MinValue Then Return Nothing
             serial.EndDate = New Date(serial.EndDate.Year, serial.EndDate.Month, serial.EndDate.Day, 23, 59, 59)
 
             ' Same date window and ATCode rule as GetSerialForPGC, here for document type 28.

@@ -265,8 +265,8 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                         Return
                     End If
 
-                    Dim docDateP As DateTime = _pagamentoAutoCliCb.GetDate()
-                    If IsNothing(docDateP) Then
+                    Dim docDateP As DateTime = If(_pagamentoAutoCliCb.GetDate(), DateTime.MinValue)
+                    If docDateP = DateTime.MinValue Then
                         RollbackTransaction()
                         Funcoes_Partilhadas.Escreve_Log(My.Forms.Principal.lblUser.Text & " : " & DateTime.Now.ToShortDateString() & " - " & DateTime.Now.ToLongTimeString() & " @ " & Me.Text & " - ERRO - não é possível obter data do servidor!")
                         MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

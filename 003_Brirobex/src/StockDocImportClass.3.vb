@@ -1023,9 +1023,9 @@ Partial Public Class StockDocImportClass
                     Return False
                 End If
 
-                Dim documentDate As Date = dlcb.GetDate
+                Dim documentDate As Date = If(dlcb.GetDate, Date.MinValue)
 
-                If IsNothing(documentDate) = True Then
+                If documentDate = Date.MinValue Then
                     ex = New Exception("Erro ao obter Data de Servidor!")
                     Return False
                 End If

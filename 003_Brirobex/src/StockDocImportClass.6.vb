@@ -141,8 +141,8 @@ Partial Public Class StockDocImportClass
 
             ' This single date is reused for the header date, the creation stamps of header and
             ' lines, and the Modificado text of new remnant products.
-            Dim docDate As Date = stockNotesDocType.GetDate
-            If IsNothing(docDate) Then
+            Dim docDate As Date = If(stockNotesDocType.GetDate, Date.MinValue)
+            If docDate = Date.MinValue Then
 
                 If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
 

@@ -71,9 +71,9 @@ Partial Public Class Tabelas_Precos
 
         ' The server's time is used, and the same value serves as the log ID for every line
         ' changed in this run.
-        Dim TimeStamp As Date = _modelContext.GetDate
+        Dim TimeStamp As Date = If(_modelContext.GetDate, Date.MinValue)
 
-        If IsNothing(TimeStamp) Then
+        If TimeStamp = Date.MinValue Then
             BrirobexComponents.MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If

@@ -106,9 +106,9 @@ Partial Public Class Tabelas_Precos
 
         ' The timestamp is taken from the server, not the local clock, so logs from different
         ' machines line up.
-        processDate = _modelContext.GetDate
+        processDate = If(_modelContext.GetDate, Date.MinValue)
 
-        If IsNothing(processDate) Then
+        If processDate = Date.MinValue Then
 
             BrirobexComponents.MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, _
                                             MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -46,8 +46,8 @@ Partial Public Class Tabelas_Precos
         If BrirobexComponents.MessageBox.Show(strQuestion, Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Exit Sub
 
         ' Obter Data de Alteracao
-        Dim updateDate As Date = _modelContext.GetDate
-        If IsNothing(updateDate) Then
+        Dim updateDate As Date = If(_modelContext.GetDate, Date.MinValue)
+        If updateDate = Date.MinValue Then
             BrirobexComponents.MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
