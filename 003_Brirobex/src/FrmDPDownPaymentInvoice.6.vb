@@ -83,6 +83,7 @@ Partial Public Class FrmDPDownPaymentInvoice
             ' missing file. The method then returns False before any preview is shown.
             BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName,
                             MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            _fr.Dispose()
             Return False
         End Try
 
@@ -219,6 +220,7 @@ Partial Public Class FrmDPDownPaymentInvoice
             End If
         End If
 
+        _fr.Dispose()
         Return True
 
     End Function
@@ -274,6 +276,7 @@ Partial Public Class FrmDPDownPaymentInvoice
             For Each _serial As SerialTable In _series.Values
                 If String.IsNullOrWhiteSpace(code) Then
                     ' verify if it is the document's serial ( To print the serial in the representation )
+                    If IsNothing(_serial.GetDate()) Then Return New Dictionary(Of String, SerialTable)
                     Dim _date As Date = _serial.GetDate().Value
                     If IsNothing(_date) Then Return New Dictionary(Of String, SerialTable)
                     ' EndDate is moved to 23:59:59 so that a series ending on a given day still
