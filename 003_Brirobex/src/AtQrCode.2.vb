@@ -558,7 +558,7 @@ Partial Public Class AtQrCode
         End If
 
         ' A document without a server date cannot be checked further.
-        If IsNothing(documentoCb.GetDate().Value) Then
+        If Not documentoCb.GetDate().HasValue Then
             errorMessage = "Unknown Server Date"
             Return False
         End If

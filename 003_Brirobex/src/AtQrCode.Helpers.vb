@@ -11,7 +11,7 @@ Partial Public Class AtQrCode
             Return False
         End If
 
-        If IsNothing(pagamentoAutoCliCb.GetDate().Value) Then
+        If Not pagamentoAutoCliCb.GetDate().HasValue Then
             errorMessage = "Unknown Server Date"
             Return False
         End If

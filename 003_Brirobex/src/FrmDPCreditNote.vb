@@ -206,7 +206,7 @@ Public Class FrmDPCreditNote
         'Current Document Date
         With _downPaymentHeader
             ' The same date check is repeated at the start of _LoadData.
-            If IsNothing(.GetDate.Value) = True Then
+            If Not .GetDate.HasValue Then
                 Escreve_Log(Principal.lblUser.Text & " : " & Date.Now.ToShortDateString & " - " & Date.Now.ToLongTimeString & " @ " & Me.Text & " - " & "ERRO - " & "Erro ao obter data do servidor!")
 
                 MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName,
@@ -500,7 +500,7 @@ Public Class FrmDPCreditNote
     Private Function _LoadData(refreshForm As Boolean) As Boolean
 
         'Current Document Date
-        If IsNothing(_downPaymentHeader.GetDate.Value) = True Then
+        If Not _downPaymentHeader.GetDate.HasValue Then
             Escreve_Log(Principal.lblUser.Text & " : " & Date.Now.ToShortDateString & " - " & Date.Now.ToLongTimeString & " @ " & Me.Text & " - " & "ERRO - " & "Erro ao obter data do servidor!")
 
             MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName,

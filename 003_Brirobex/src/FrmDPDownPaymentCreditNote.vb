@@ -167,7 +167,7 @@ Public Class FrmDPDownPaymentCreditNote
 
         With _downPaymentHeader
             ' Date
-            If IsNothing(.GetDate.Value) Then
+            If Not .GetDate.HasValue Then
                 Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Text & " - " & "ERRO - Erro ao obter data do servidor!")
                 BrirobexComponents.MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return False
@@ -337,7 +337,7 @@ Public Class FrmDPDownPaymentCreditNote
     Private Function _LoadData(ByVal refreshForm As Boolean) As Boolean
         Dim documentoLnList As Dictionary(Of String, DocumentoLnTable)
 
-        If IsNothing(_downPaymentHeader.GetDate.Value) Then
+        If Not _downPaymentHeader.GetDate.HasValue Then
             Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Text & " - " & "ERRO - Erro ao obter data do servidor!")
             BrirobexComponents.MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False

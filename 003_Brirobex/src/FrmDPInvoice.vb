@@ -181,7 +181,7 @@ Public Class FrmDPInvoice
         Dim systemDate As System.DateTime = Nothing
 
         With _downPaymentHeader
-            If IsNothing(.GetDate.Value) = True Then
+            If Not .GetDate.HasValue Then
                 Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "ERRO - " & "Erro ao obter data do servidor!")
                 MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 

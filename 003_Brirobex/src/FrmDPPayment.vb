@@ -237,7 +237,7 @@ Public Class FrmDPPayment
         With _downPaymentHeader
 
             ' Check the server date against invalid value
-            If (IsNothing(.GetDate.Value)) Then
+            If (Not .GetDate.HasValue) Then
 
                 Funcoes_Partilhadas.Escreve_Log(My.Forms.Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao obter data do servidor!")
                 BrirobexComponents.MessageBox.Show("Erro ao obter data do servidor!",
@@ -528,7 +528,7 @@ Public Class FrmDPPayment
     Private Function _LoadData(ByVal refreshForm As Boolean) As Boolean
 
         ' Check the server date
-        If IsNothing(_downPaymentHeader.GetDate.Value) Then
+        If Not _downPaymentHeader.GetDate.HasValue Then
 
             Funcoes_Partilhadas.Escreve_Log(My.Forms.Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao obter data do servidor!")
             BrirobexComponents.MessageBox.Show("Erro ao obter data do servidor!",
