@@ -24,8 +24,8 @@ Partial Public Class FrmDPProcess
 
         ' Audit stamps take the date from GetDate, which the error text calls the server date,
         ' rather than the local clock used in the log text.
-        Dim nowDateTime As System.DateTime = _downPaymentHeader.GetDate()
-        If (IsNothing(nowDateTime)) Then
+        Dim nowDateTime As System.DateTime = If(_downPaymentHeader.GetDate(), DateTime.MinValue)
+        If nowDateTime = DateTime.MinValue Then
             Call Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao obter data do servidor!")
             BrirobexComponents.MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Function
@@ -224,7 +224,7 @@ Partial Public Class FrmDPProcess
                 .DownPaymentInvoiceTotal = 0D
                 .DownPaymentCreditNoteTotal = 0D
                 .InvoiceTotal = 0D
-                .DownPaymentCreditNoteTotal = 0D
+                .CreditNoteTotal = 0D
                 .PaymentTotal = 0D
 
                 .Comments = TxtComments.Text.Trim
@@ -314,8 +314,8 @@ Partial Public Class FrmDPProcess
 
         _DeleteData = False
 
-        Dim nowDateTime As System.DateTime = _downPaymentHeader.GetDate
-        If (IsNothing(nowDateTime)) Then
+        Dim nowDateTime As System.DateTime = If(_downPaymentHeader.GetDate, DateTime.MinValue)
+        If nowDateTime = DateTime.MinValue Then
             Call Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao obter data do servidor!")
             BrirobexComponents.MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Function
