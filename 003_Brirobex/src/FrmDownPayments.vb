@@ -119,11 +119,11 @@ Public Class FrmDownPayments
             ' since both also start with it. Otherwise every node would be drawn bold; as it is,
             ' only header nodes end up bold.
             If (e.Node.Tag.ToString().StartsWith("DownPaymentName")) Then
-                nodeFont = New Font(nodeFont, FontStyle.Regular)
+                nodeFont = __RestyleFont(nodeFont, FontStyle.Regular)
             ElseIf (e.Node.Tag.ToString().StartsWith("DownPaymentDocument")) Then
-                nodeFont = New Font(nodeFont, FontStyle.Regular)
+                nodeFont = __RestyleFont(nodeFont, FontStyle.Regular)
             ElseIf (e.Node.Tag.ToString().StartsWith("DownPayment")) Then
-                nodeFont = New Font(nodeFont, FontStyle.Bold)
+                nodeFont = __RestyleFont(nodeFont, FontStyle.Bold)
             End If
 
             ' Tag values are the exact strings built in _LoadData. A tag that matches none of
@@ -190,7 +190,7 @@ Public Class FrmDownPayments
 
 
         ' Draws the node.
-        If e.State And TreeNodeStates.Selected <> 0 Then
+        If (e.State And TreeNodeStates.Selected) <> 0 Then
 
             If (e.Node.Tag = "DownPayment" _
                 Or e.Node.Tag = "DownPayment_Aborted" _
@@ -241,7 +241,15 @@ Public Class FrmDownPayments
             e.Graphics.FillRectangle(SystemBrushes.Window, e.Bounds)
             TextRenderer.DrawText(e.Graphics, e.Node.Text, nodeFont, e.Bounds, nodeForeColor, Color.Empty, TextFormatFlags.VerticalCenter)
         End If
+
+        nodeFont.Dispose()
     End Sub
+
+    Private Shared Function __RestyleFont(ByVal oldFont As Font, ByVal style As FontStyle) As Font
+        Dim rtFont As Font = New Font(oldFont, style)
+        oldFont.Dispose()
+        Return rtFont
+    End Function
 
     Private Sub TrvDownPayments_MouseUp(sender As Object, e As MouseEventArgs) Handles TrvDownPayments.MouseUp
         ' Only right-clicks are handled here; left-click selection is left to the TreeView.
@@ -278,6 +286,8 @@ Public Class FrmDownPayments
                 End If
 
                 CtxDownPaymentProcess.Show(TrvDownPayments, p)
+                Me._oldSelectNode = Nothing
+                Return
             End If
 
             TrvDownPayments.SelectedNode = Me._oldSelectNode
@@ -514,9 +524,9 @@ Public Class FrmDownPayments
 
         dictSqlParameters = New Dictionary(Of SqlParameter, Object)()
         dictSqlParameters.Add(New SqlParameter("@Filter_Year", SqlDbType.Int), filterYear)
-        ' With size 20, ADO.NET sends only the first 20 characters of the search text, although
-        ' the box accepts 100.
-        dictSqlParameters.Add(New SqlParameter("@Filter_Text", SqlDbType.VarChar, 20), filterText)
+        ' The size is taken from the search text, so ADO.NET sends the whole text typed in the
+        ' box.
+        dictSqlParameters.Add(New SqlParameter("@Filter_Text", SqlDbType.VarChar), filterText)
 
         ' C accepts status N, active and not deleted. T accepts status N, inactive and not
         ' deleted. A accepts status A, inactive, deleted or not.
@@ -612,7 +622,7 @@ Public Class FrmDownPayments
 
         dictSqlParameters = New Dictionary(Of SqlParameter, Object)()
         dictSqlParameters.Add(New SqlParameter("@Filter_Year", SqlDbType.Int), filterYear)
-        dictSqlParameters.Add(New SqlParameter("@Filter_Text", SqlDbType.VarChar, 20), filterText)
+        dictSqlParameters.Add(New SqlParameter("@Filter_Text", SqlDbType.VarChar), filterText)
 
         If (filterStatus = "C") Then        ' PROCESSOS CORRENTES
             dictSqlParameters.Add(New SqlParameter("@Filter_Status_1", SqlDbType.VarChar, 1), "N")

@@ -88,8 +88,12 @@ Public Class FrmReturnPayments
                 Select Case node.Tag
                     Case "ReturnPayment", "ReturnPayment_0", "ReturnPayment_1"
                         CtxReturnPaymentsReturn.Show(TrvReturnPayments, p)
+                        _oldSelectNode = Nothing
+                        Exit Sub
                     Case "SettleReturnPayment", "SettleReturnPayment_0", "SettleReturnPayment_1"
                         CtxReturnPaymentsSettle.Show(TrvReturnPayments, p)
+                        _oldSelectNode = Nothing
+                        Exit Sub
                 End Select
 
                 'Desselecionar nó à esquerda
@@ -1266,10 +1270,9 @@ Public Class FrmReturnPayments
         ' LoadYears ensures by adding at least one year and selecting index 0 before any other
         ' call.
         sqlParams.Add(New SqlParameter("@Filter_Year", SqlDbType.Int), CInt(CmbReturnPaymentsYearFilter.Items(CmbReturnPaymentsYearFilter.SelectedIndex)))
-        ' The parameter is declared with size 20, so only the first 20 characters of the trimmed
-        ' filter take part in the match. An empty filter becomes '%%' and matches every row whose
-        ' searched column is not NULL.
-        sqlParams.Add(New SqlParameter("@Filter_Text", SqlDbType.VarChar, 20), TxtReturnPaymentsFilter.Text.Trim())
+        ' The size is taken from the filter, so the whole trimmed text takes part in the match.
+        ' An empty filter becomes '%%' and matches every row whose searched column is not NULL.
+        sqlParams.Add(New SqlParameter("@Filter_Text", SqlDbType.VarChar), TxtReturnPaymentsFilter.Text.Trim())
 
         'Iterar documentos de adiantamento
         returnRecordSet = _modelContext.ExecuteReader(returnSelect, sqlParams, terminate)
