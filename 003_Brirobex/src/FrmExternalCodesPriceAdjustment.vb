@@ -876,7 +876,12 @@ Public Class FrmExternalCodesPriceAdjustment
         End Try
 
         ' A zero adjustment returns without a message.
-        If _priceAdjustment = 0 Then Exit Sub
+        If _priceAdjustment = 0 Then
+            GrpOperationType.Enabled = True
+            GrpOperation.Enabled = True
+            BtnPreview.Enabled = True
+            Exit Sub
+        End If
 
         ' Same (-100, 100] range as the text box check. It bounds the typed value, not the scaled
         ' operand.
