@@ -366,10 +366,10 @@ Public Class FrmGroupedExternalCodes
             End If
 
             For Each groupedExternalCodeBody In _groupedExternalCodeBodyList
-                ' Shows "---" when the external code has no manual price. The lookup needs the
-                ' line's external code in _externalCodesList, which holds only codes matching the
-                ' current TxtExternalCodeFind filter.
-                LstExternalCodes.Items.Add(New Microsoft.VisualBasic.Compatibility.VB6.ListBoxItem(groupedExternalCodeBody.Value.Quantity.ToString.PadLeft(10, " ") & " | " & groupedExternalCodeBody.Value.ExternalCodeCode.PadRight(30, " ") & " | " & If(IsNothing(_externalCodesList(groupedExternalCodeBody.Value.ExternalCodeID).Preco_Manual) = True, "---", _externalCodesList(groupedExternalCodeBody.Value.ExternalCodeID).Preco_Manual).ToString.PadLeft(10, " "), groupedExternalCodeBody.Value.EntityId))
+                ' Shows "---" when the external code has no manual price or is not in
+                ' _externalCodesList, which holds only codes matching the current
+                ' TxtExternalCodeFind filter.
+                LstExternalCodes.Items.Add(New Microsoft.VisualBasic.Compatibility.VB6.ListBoxItem(groupedExternalCodeBody.Value.Quantity.ToString.PadLeft(10, " ") & " | " & groupedExternalCodeBody.Value.ExternalCodeCode.PadRight(30, " ") & " | " & If(_externalCodesList.ContainsKey(groupedExternalCodeBody.Value.ExternalCodeID) = False OrElse IsNothing(_externalCodesList(groupedExternalCodeBody.Value.ExternalCodeID).Preco_Manual) = True, "---", _externalCodesList(groupedExternalCodeBody.Value.ExternalCodeID).Preco_Manual).ToString.PadLeft(10, " "), groupedExternalCodeBody.Value.ExternalCodeID))
             Next
             SumExternalCodesAmount()
 
@@ -406,7 +406,7 @@ Public Class FrmGroupedExternalCodes
         Next
 
         ' A new entry starts at quantity 1 and carries the external code ID as ItemData. Entries
-        ' loaded in DgvMain_CellDoubleClick carry the body line's EntityId instead.
+        ' loaded in DgvMain_CellDoubleClick carry their line's external code ID as well.
         LstExternalCodes.Items.Add(New Microsoft.VisualBasic.Compatibility.VB6.ListBoxItem("1".PadLeft(10, " ") & " | " & LstExternalCodesAvailable.GetItemText(LstExternalCodesAvailable.SelectedItem).PadRight(30, " ") & " | " & If(IsNothing(_externalCodesList(LstExternalCodesAvailable.SelectedValue).Preco_Manual) = True, "---", _externalCodesList(LstExternalCodesAvailable.SelectedValue).Preco_Manual.ToString).PadLeft(10, " "), LstExternalCodesAvailable.SelectedValue))
         SumExternalCodesAmount()
     End Sub
@@ -499,6 +499,7 @@ Public Class FrmGroupedExternalCodes
         If _modelContext.CommitTransaction() = False Then
             _modelContext.RollbackTransaction()
             BrirobexComponents.MessageBox.Show("Erro ao submeter transação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
         End If
 
         BrirobexComponents.MessageBox.Show("Código externo agrupado eliminado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -521,8 +522,8 @@ Public Class FrmGroupedExternalCodes
             Exit Sub
         End If
 
-        Dim saveDate As DateTime = _groupedExternalCodeHeader.GetDate()
-        If IsNothing(saveDate) = True Then
+        Dim saveDate As DateTime = If(_groupedExternalCodeHeader.GetDate(), DateTime.MinValue)
+        If saveDate = DateTime.MinValue Then
             _modelContext.RollbackTransaction()
             BrirobexComponents.MessageBox.Show("Erro ao obter data de servidor para gravar código externo agrupado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -534,6 +535,7 @@ Public Class FrmGroupedExternalCodes
                 If CmbExtraServiceProduct.SelectedValue > 0 Then
                     extraServiceProduct = New ProdutosTable(_modelContext, CmbExtraServiceProduct.SelectedValue, Nothing)
                     If extraServiceProduct.Refresh = False Then
+                        _modelContext.RollbackTransaction()
                         BrirobexComponents.MessageBox.Show("Erro ao ler serviço extra!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     End If
@@ -599,11 +601,11 @@ Public Class FrmGroupedExternalCodes
 
         Dim isFound As Boolean = False
         Dim removableExternalCodeList As New List(Of Integer)
-        ' A stored line whose EntityId matches no list entry's ItemData was taken out by the user.
+        ' A stored line whose ExternalCodeID matches no list entry's ItemData was taken out by the user.
         For Each externalCode In _groupedExternalCodeBodyList
             isFound = False
             For Each selectedItem As Microsoft.VisualBasic.Compatibility.VB6.ListBoxItem In LstExternalCodes.Items
-                If selectedItem.ItemData = externalCode.Value.EntityId Then
+                If selectedItem.ItemData = externalCode.Value.ExternalCodeID Then
                     isFound = True
                     Exit For
                 End If
@@ -641,7 +643,7 @@ Public Class FrmGroupedExternalCodes
             isFound = False
 
             For Each externalCode In _groupedExternalCodeBodyList
-                If selectedItem.ItemData = externalCode.Value.EntityId Then
+                If selectedItem.ItemData = externalCode.Value.ExternalCodeID Then
                     isFound = True
                     ' For a used group, or one whose usage is unknown, existing lines are left
                     ' untouched, quantities included.
@@ -690,6 +692,7 @@ Public Class FrmGroupedExternalCodes
         If _modelContext.CommitTransaction() = False Then
             _modelContext.RollbackTransaction()
             BrirobexComponents.MessageBox.Show("Erro ao submeter transação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
         End If
 
         BrirobexComponents.MessageBox.Show("Código externo agrupado gravado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
