@@ -21,9 +21,9 @@ Partial Public Class FrmGroupedProduct
             Return False
         End If
 
-        Dim dteServer As DateTime = Entity.GetDate
+        Dim dteServer As DateTime = If(Entity.GetDate, DateTime.MinValue)
 
-        If IsNothing(dteServer) Then
+        If dteServer = DateTime.MinValue Then
             ModelContext.RollbackTransaction()
 
             MessageAndLog(_locRM.GetString("Error_Getting_Server_Date"), MessageBoxIcon.Exclamation, MessageBoxButtons.OK)
@@ -382,8 +382,14 @@ Partial Public Class FrmGroupedProduct
             ' Provisional. SaveEntity renumbers all bodies in dictionary order.
             .Position = CShort(_bodyEntities.Count + 1)
 
-            ' For new bodies SaveEntity replaces this with the trimmed user name.
-            .CreatedBy = Principal.lblUser.Text
+            If IsNothing(.EntityId) Then
+                While _bodyEntities.Contains(-1 * .Position)
+                    .Position = CShort(.Position + 1)
+                End While
+
+                ' For new bodies SaveEntity replaces this with the trimmed user name.
+                .CreatedBy = Principal.lblUser.Text
+            End If
         End With
 
         DgvBodyMaster.Enabled = True
@@ -439,7 +445,13 @@ Partial Public Class FrmGroupedProduct
             .ProductCode = CmbDetailProductCode.SelectedValue
             ' Provisional. SaveEntity renumbers products from 1 within each body.
             .Position = CShort(_detailEntities.Count + 1)
-            .CreatedBy = Principal.lblUser.Text
+            If IsNothing(.EntityId) Then
+                While _detailEntities.Contains(-1 * .Position)
+                    .Position = CShort(.Position + 1)
+                End While
+
+                .CreatedBy = Principal.lblUser.Text
+            End If
             ' STag carries the body's SUUID. SaveEntity uses it, not BodyID, to attach the product
             ' to its body, then sets BodyID and HeaderID from the saved rows.
             .STag = _bodyEntity.SUUID
@@ -498,7 +510,13 @@ Partial Public Class FrmGroupedProduct
             .Quantity = NumWorkQuantity.Value
             ' Provisional. SaveEntity renumbers works from 1 within each product.
             .Position = CShort(_workEntities.Count + 1)
-            .CreatedBy = Principal.lblUser.Text
+            If IsNothing(.EntityId) Then
+                While _workEntities.Contains(-1 * .Position)
+                    .Position = CShort(.Position + 1)
+                End While
+
+                .CreatedBy = Principal.lblUser.Text
+            End If
             ' STag carries the product's SUUID. SaveEntity uses it to attach the work to its
             ' product and, through that product, to its body.
             .STag = _detailEntity.SUUID
