@@ -190,6 +190,12 @@ Public Class FrmReturnPayment
         DtpDeposit.Value = New DateTime(DtpDeposit.Value.Year, DtpDeposit.Value.Month, DtpDeposit.Value.Day, 0, 0, 0, 0)
 
 
+        ' A deposit day later than the return maximum would leave the return range below its
+        ' minimum, so the maximum is raised to the deposit day.
+        If DtpDeposit.Value > DtpReturn.MaxDate Then
+            DtpReturn.MaxDate = DtpDeposit.Value
+        End If
+
         ' Ajustar mínimo para data de restituição
         If DtpReturn.Value < DtpDeposit.Value Then
             ' Acerta a Data de Devolução
