@@ -43,18 +43,21 @@ Public Class FrmReturnPayments
             Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - INICIO - Erro ao aceder a base de dados!")
             MessageBox.Show("Erro ao aceder a base de dados!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Me.Close()
+            Exit Sub
         End If
 
         'Carregar filtro com lista de anos
         If Not LoadYears() Then
             Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - INICIO - Erro ao carregar dados (anos)!")
             Me.Close()
+            Exit Sub
         End If
 
         'Carregar dados
         If Not LoadData() Then
             Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - INICIO - Erro ao carregar dados!")
             Me.Close()
+            Exit Sub
         End If
 
         Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - INICIO")
@@ -222,7 +225,11 @@ Public Class FrmReturnPayments
                         )
 
                         'Executar dialogo
-                        If frmSettle.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        Dim settleResult As System.Windows.Forms.DialogResult = frmSettle.ShowDialog
+                        If settleResult <> Windows.Forms.DialogResult.OK Then
+                            frmSettle.Dispose()
+                        End If
+                        If settleResult = Windows.Forms.DialogResult.OK Then
                             'Validar e carregar dados
                             settleCode = frmSettle.SettleDate
                             If IsNothing(settleCode) Then
@@ -235,6 +242,7 @@ Public Class FrmReturnPayments
                             ' A zero or negative amount is refused before any transaction starts.
                             If settleTotal <= 0 Then
                                 MessageBox.Show("Erro: O valor da liquidação tem que ser superior a zero!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                frmSettle.Dispose()
                                 Exit Sub
                             End If
                             settleComments = frmSettle.Comments
@@ -650,7 +658,9 @@ Public Class FrmReturnPayments
                         frmOption = New OptionPWD("DeleteDoc", "Digite o código de segurança :")
                         ' The cancellation continues only when the security-code dialog returns
                         ' OK.
-                        If frmOption.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                        Dim optionResult As System.Windows.Forms.DialogResult = frmOption.ShowDialog()
+                        frmOption.Dispose()
+                        If optionResult = System.Windows.Forms.DialogResult.OK Then
                             If Not BeginTransaction() Then
                                 Exit Sub
                             End If
@@ -891,7 +901,9 @@ Public Class FrmReturnPayments
                         Dim frmOption As New OptionPWD("DeleteDoc", "Digite o código de segurança :")
                         ' As with settlements, the return is cancelled only after the
                         ' security-code dialog returns OK.
-                        If frmOption.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                        Dim optionResult As System.Windows.Forms.DialogResult = frmOption.ShowDialog()
+                        frmOption.Dispose()
+                        If optionResult = System.Windows.Forms.DialogResult.OK Then
                             If Not BeginTransaction() Then
                                 Exit Sub
                             End If
@@ -1105,6 +1117,9 @@ Public Class FrmReturnPayments
             e.Graphics.FillRectangle(SystemBrushes.Window, e.Bounds)
             TextRenderer.DrawText(e.Graphics, e.Node.Text, nodeFont, e.Bounds, fontColor, Color.Empty, TextFormatFlags.VerticalCenter)
         End If
+        If Not nodeFont Is TrvReturnPayments.Font AndAlso Not nodeFont Is e.Node.NodeFont Then
+            nodeFont.Dispose()
+        End If
     End Sub
 
     ''' <summary>
@@ -1157,7 +1172,7 @@ Public Class FrmReturnPayments
         Dim stmtYearList As String = "" & _
             "SELECT DISTINCT CONVERT(VARCHAR(4), YEAR(ISNULL(Data_Conclusao, DataEmissao))) + ' ' " & _
             "FROM Documento_Cb " & _
-            "WHERE Emitir = 1 AND InvoiceStatus <> 'A' AND Tipo_Doc = " & 28 & " OR Tipo_Doc = " & 30 & " " & _
+            "WHERE Emitir = 1 AND InvoiceStatus <> 'A' AND (Tipo_Doc = " & 28 & " OR Tipo_Doc = " & 30 & ") " & _
             "ORDER BY CONVERT(VARCHAR(4), YEAR(ISNULL(Data_Conclusao, DataEmissao))) + ' ' DESC " & _
             "FOR XML PATH('')"
 
@@ -1251,10 +1266,10 @@ Public Class FrmReturnPayments
         returnSettleSelect &= "    , Cod_Cliente AS ClientCode" & vbNewLine
         returnSettleSelect &= "    , Nome_Cliente AS ClientName" & vbNewLine
         returnSettleSelect &= "    , GrandTotal AS SettleValue" & vbNewLine
-        ' Unlike ReturnReason, this column is not wrapped in ISNULL. One settlement with NULL
-        ' Observacoes makes the check below fail the whole load. Settlements created on this form
+        ' Like ReturnReason, this column is wrapped in ISNULL. A settlement with NULL
+        ' Observacoes is shown with empty observations. Settlements created on this form
         ' store String.Empty when the dialog returns no comments.
-        returnSettleSelect &= "    , Observacoes AS SettleObs" & vbNewLine
+        returnSettleSelect &= "    , ISNULL(Observacoes, '') AS SettleObs" & vbNewLine
         returnSettleSelect &= "FROM Documento_Cb dcb" & vbNewLine
         returnSettleSelect &= "WHERE" & vbNewLine
         returnSettleSelect &= "    Tipo_Doc = " & 30 & " AND" & vbNewLine
