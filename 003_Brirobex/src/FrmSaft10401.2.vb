@@ -250,16 +250,17 @@ Partial Public Class FrmSaft10401
         If Me.SaveFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             Brirobex.Registry.WriteUserString("FrmSaft10401.FileDialog.InitialDirectory", Path.GetDirectoryName(Me.SaveFileDialog.FileName))
-            ' The copy below builds its destination from InitialDirectory and the fixed name, so
-            ' the folder chosen here decides where the file is written.
+            ' The copy below writes to the full path chosen here, folder and file name.
             Me.SaveFileDialog.InitialDirectory() = Path.GetDirectoryName(Me.SaveFileDialog.FileName)
 
+        Else
+            Return
         End If
 
         Try
             ' Overwrite is True, so an existing file with the same name in that folder is replaced
             ' without asking.
-            File.Copy(Me._tempFilename, Path.Combine(Me.SaveFileDialog.InitialDirectory, Me._empresa.TaxRegistrationNumber & "_" & CStr(Me.DtpDateEnd.Value.Year) & Me.DtpDateEnd.Value.Month.ToString.PadLeft(2, "0"c) & ".xml"), True)
+            File.Copy(Me._tempFilename, Me.SaveFileDialog.FileName, True)
             Me.LogMessage("Ficheiro de SAFT criado com sucesso. Verifique o ficheiro com o validador da AT!", 1, True)
         Catch ex As Exception
             Me.LogMessage("Erro ao gravar ficheiro de SAFT (" & ex.Message & ")", -1, True)
@@ -413,7 +414,7 @@ Partial Public Class FrmSaft10401
                                         ' The eight values must stay in the order of the lines
                                         ' grid columns. The amount column takes DebitAmount when
                                         ' the element exists, otherwise CreditAmount.
-                                        values = {CInt(xDocumentTotals("LineNumber").InnerText), xDocumentTotals("ProductCode").InnerText, xDocumentTotals("Description").InnerText, CInt(xDocumentTotals("Quantity").InnerText), xDocumentTotals("UnitOfMeasure").InnerText, xDocumentTotals("UnitPrice").InnerText, If(IsNothing(xDocumentTotals("DebitAmount")), xDocumentTotals("CreditAmount").InnerText, xDocumentTotals("DebitAmount").InnerText), xDocumentTotals("Tax")("TaxPercentage").InnerText}
+                                        values = {CInt(xDocumentTotals("LineNumber").InnerText), xDocumentTotals("ProductCode").InnerText, xDocumentTotals("Description").InnerText, XmlConvert.ToDecimal(xDocumentTotals("Quantity").InnerText), xDocumentTotals("UnitOfMeasure").InnerText, xDocumentTotals("UnitPrice").InnerText, If(IsNothing(xDocumentTotals("DebitAmount")), xDocumentTotals("CreditAmount").InnerText, xDocumentTotals("DebitAmount").InnerText), xDocumentTotals("Tax")("TaxPercentage").InnerText}
                                         linesDataGridView.Rows.Add(values)
                                     End If
                                 Next
@@ -453,7 +454,7 @@ Partial Public Class FrmSaft10401
                                 Dim tipoDoc = Me._tiposDocumentosList.Item(linecode)
                                 For Each xDocumentTotals As XmlNode In xInvoice.ChildNodes
                                     If xDocumentTotals.Name = "Line" Then
-                                        values = {CInt(xDocumentTotals("LineNumber").InnerText), xDocumentTotals("ProductCode").InnerText, xDocumentTotals("Description").InnerText, CInt(xDocumentTotals("Quantity").InnerText), xDocumentTotals("UnitOfMeasure").InnerText, xDocumentTotals("UnitPrice").InnerText, If(IsNothing(xDocumentTotals("DebitAmount")), xDocumentTotals("CreditAmount").InnerText, xDocumentTotals("DebitAmount").InnerText), xDocumentTotals("Tax")("TaxPercentage").InnerText}
+                                        values = {CInt(xDocumentTotals("LineNumber").InnerText), xDocumentTotals("ProductCode").InnerText, xDocumentTotals("Description").InnerText, XmlConvert.ToDecimal(xDocumentTotals("Quantity").InnerText), xDocumentTotals("UnitOfMeasure").InnerText, xDocumentTotals("UnitPrice").InnerText, If(IsNothing(xDocumentTotals("DebitAmount")), xDocumentTotals("CreditAmount").InnerText, xDocumentTotals("DebitAmount").InnerText), xDocumentTotals("Tax")("TaxPercentage").InnerText}
                                         linesDataGridView.Rows.Add(values)
                                     End If
                                 Next

@@ -49,7 +49,7 @@ Partial Public Class FrmSaft10401
                                         ' Quantity, UnitOfMeasure, UnitPrice and
                                         ' Tax/TaxPercentage. The amount column shows DebitAmount
                                         ' when present, otherwise CreditAmount.
-                                        row = New Object() {CInt(xn_line("LineNumber").InnerText), xn_line("ProductCode").InnerText, xn_line("Description").InnerText, CInt(xn_line("Quantity").InnerText), xn_line("UnitOfMeasure").InnerText, xn_line("UnitPrice").InnerText, If(IsNothing(xn_line("DebitAmount")), xn_line("CreditAmount").InnerText, xn_line("DebitAmount").InnerText), xn_line("Tax")("TaxPercentage").InnerText}
+                                        row = New Object() {CInt(xn_line("LineNumber").InnerText), xn_line("ProductCode").InnerText, xn_line("Description").InnerText, XmlConvert.ToDecimal(xn_line("Quantity").InnerText), xn_line("UnitOfMeasure").InnerText, xn_line("UnitPrice").InnerText, If(IsNothing(xn_line("DebitAmount")), xn_line("CreditAmount").InnerText, xn_line("DebitAmount").InnerText), xn_line("Tax")("TaxPercentage").InnerText}
                                         dgv2.Rows.Add(row)
                                     End If
                                     xn_line = Nothing

@@ -91,8 +91,8 @@ Public Class TaxFilesTests
                     If placed Then File.Delete(schema)
                 End Try
 
-                ' The file is saved in the chosen folder under the company's tax number and the month.
-                Dim saved = Path.Combine(_folder, "999999990_202503.xml")
+                ' The file is saved under the folder and name chosen in the dialog.
+                Dim saved = Path.Combine(_folder, "saft.xml")
                 Assert.True(File.Exists(saved), String.Join(" | ", messages))
                 Dim saft As New XmlDocument()
                 saft.Load(saved)
