@@ -379,6 +379,8 @@ Partial Public Class FrmSaft10401
         TxtSimplifiedInvoicesTotalCredit.Text = String.Empty
         TxtInvoiceReceiptsCount.Text = String.Empty
         TxtInvoiceReceiptsTotalCredit.Text = String.Empty
+        DgvInvoiceReceipts.Rows.Clear()
+        DgvInvoiceReceiptsLines.Rows.Clear()
         DgvSimplifiedInvoices.Rows.Clear()
         DgvSimplifiedInvoicesLines.Rows.Clear()
         TxtDownPaymentInvoicesCount.Text = String.Empty
