@@ -20,9 +20,11 @@ Partial Public Class FrmSaft10401
             xmlSettings.ValidationType = Xml.ValidationType.Schema
             xmlSettings.ValidationFlags = Xml.Schema.XmlSchemaValidationFlags.ProcessInlineSchema Or Xml.Schema.XmlSchemaValidationFlags.ReportValidationWarnings
             reader = Xml.XmlReader.Create(filename, xmlSettings)
-            ' Load reads the whole file, and with no validation handler the first schema error
-            ' throws into the catch.
-            xmlDoc.Load(reader)
+            Using reader
+                ' Load reads the whole file, and with no validation handler the first schema error
+                ' throws into the catch.
+                xmlDoc.Load(reader)
+            End Using
 
             Return True
 
