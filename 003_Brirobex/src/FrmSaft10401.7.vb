@@ -322,11 +322,13 @@ Partial Public Class FrmSaft10401
         '   Obter elemento Sources/MovementOfGoods
         Dim movOfGoodsElementList As XmlNodeList = _xml_doc.GetElementsByTagName("MovementOfGoods")
         If movOfGoodsElementList.Count <> 1 Then
+            _modelContext.RollbackTransaction()
             LogMessage("Erro ao obter Documentos Comerciais do ficheiro XML. O ficheiro de SAFT não pode ser gerado!", -1, True)
             Return False
         End If
         '   Validar existência de nós no elemento
         If Not movOfGoodsElementList(0).HasChildNodes Then
+            _modelContext.RollbackTransaction()
             LogMessage("Erro ao obter dados de Documentos Comerciais do ficheiro XML. O ficheiro de SAFT não pode ser gerado!", -1, True)
             Return False
         End If
@@ -414,11 +416,13 @@ Partial Public Class FrmSaft10401
         '   Obter elemento Sources/WorkingDocuments
         Dim workingDocsElementList As XmlNodeList = _xml_doc.GetElementsByTagName("WorkingDocuments")
         If workingDocsElementList.Count <> 1 Then
+            _modelContext.RollbackTransaction()
             LogMessage("Erro ao obter Documentos Comerciais do ficheiro XML. O ficheiro de SAFT não pode ser gerado!", -1, True)
             Return False
         End If
         '   Validar existência de nós no elemento
         If Not workingDocsElementList(0).HasChildNodes Then
+            _modelContext.RollbackTransaction()
             LogMessage("Erro ao obter dados de Documentos Comerciais do ficheiro XML. O ficheiro de SAFT não pode ser gerado!", -1, True)
             Return False
         End If
@@ -512,11 +516,13 @@ Partial Public Class FrmSaft10401
         '   Obter elemento Sources/Payments
         Dim paymentsElementList As XmlNodeList = _xml_doc.GetElementsByTagName("Payments")
         If paymentsElementList.Count <> 1 Then
+            _modelContext.RollbackTransaction()
             LogMessage("Erro ao obter Pagamentos do ficheiro XML. O ficheiro de SAFT não pode ser gerado!", -1, True)
             Return False
         End If
         '   Validar existência de nós no elemento
         If Not paymentsElementList(0).HasChildNodes Then
+            _modelContext.RollbackTransaction()
             LogMessage("Erro ao obter dados de Pagamentos do ficheiro XML. O ficheiro de SAFT não pode ser gerado!", -1, True)
             Return False
         End If
