@@ -62,6 +62,7 @@ Public Class FrmSecurityAppAccess
         If IsNothing(queryResult) = True Then
             MessageBox.Show("Erro ao obter Categorias!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Me.Close()
+            Exit Sub
         End If
 
         If queryResult.Rows.Count < 1 Then
@@ -303,6 +304,7 @@ Public Class FrmSecurityAppAccess
         If IsNothing(queryTable) = True Then
             MessageBox.Show("Erro ao obter Permissões!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Me.Close()
+            Exit Sub
         End If
 
         ' An empty result, such as a category with no sections for this department, is handled
@@ -366,6 +368,7 @@ Public Class FrmSecurityAppAccess
 
         ' The grid leaves edit mode and reloads whatever the save step left in the database.
         Call UpdateUserSecurityAppAccess()
+        If Me.IsDisposed Then Exit Sub
         DgvAccess.ReadOnly = True
         BtnSave.Visible = False
         BtnCancel.Visible = False
