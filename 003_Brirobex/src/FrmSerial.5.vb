@@ -71,9 +71,9 @@ Partial Public Class FrmSerial
         End If
 
         ' The audit timestamps below use this value, not the local clock.
-        dtToday = _serial.GetDate()
+        dtToday = _serial.GetDate().GetValueOrDefault()
 
-        If IsNothing(dtToday) Then
+        If dtToday = DateTime.MinValue Then
             _modelContext.RollbackTransaction()
             Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & _
                                            Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & _

@@ -232,7 +232,7 @@ Public Class FrmStockManual
             End If
 
             'Data de Cabeçalho
-            Dim data_cab As Date = TipoDocCab.GetDate()
+            Dim data_cab As Date? = TipoDocCab.GetDate()
             If IsNothing(data_cab) Then
                 Me._modelContext.RollbackTransaction()
                 Me._modelContext.LogException(Me._modelContext.LastException)

@@ -21,9 +21,9 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
             Exit Sub
         End If
 
-        Dim date_now As Date = _pagamentoAutoCliCb.GetDate()
+        Dim date_now As Date = _pagamentoAutoCliCb.GetDate().GetValueOrDefault()
 
-        If IsNothing(date_now) Then
+        If date_now = Date.MinValue Then
             MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
