@@ -109,9 +109,9 @@ Public Class FrmSerials
             ' "SerialDescription" must be tested before "Serial", since description tags also
             ' start with "Serial". Swapping the order would make descriptions bold.
             If e.Node.Tag.ToString.StartsWith("SerialDescription") Then
-                _fontStyle = New Font(_fontStyle, FontStyle.Regular)
+                __ReplaceFont(_fontStyle, FontStyle.Regular)
             ElseIf e.Node.Tag.ToString.StartsWith("Serial") Then
-                _fontStyle = New Font(_fontStyle, FontStyle.Bold)
+                __ReplaceFont(_fontStyle, FontStyle.Bold)
             End If
             ' Tags are compared as whole strings. They must match exactly the suffixes _LoadData
             ' appends ("_Inactive", "_ATCode", "_ATCode__IsDefault").
@@ -131,7 +131,7 @@ Public Class FrmSerials
         End If
 
         ' Se esse node estiver selecionado.
-        If e.State And TreeNodeStates.Selected <> 0 Then
+        If (e.State And TreeNodeStates.Selected) <> 0 Then
 
             ' Selected series rows get a stronger highlight than selected description rows.
             If e.Node.Tag = "Serial" _
@@ -162,6 +162,8 @@ Public Class FrmSerials
 
         End If
 
+        _fontStyle.Dispose()
+
     End Sub
 
     ' Tree View Serials - Double Click
@@ -178,6 +180,7 @@ Public Class FrmSerials
 
             ' Mostrar Form.
             _threadObj.ShowDialog(Me)
+            _threadObj.Dispose()
 
             ' Refrescar dados
             BtnToolbarRefresh_Click(sender, e)
@@ -216,6 +219,7 @@ Public Class FrmSerials
 
         ' Mostrar Form.
         _threadObj.ShowDialog(Me)
+        _threadObj.Dispose()
 
         ' Refrescar dados
         BtnToolbarRefresh_Click(sender, e)
@@ -413,9 +417,9 @@ Public Class FrmSerials
                 _serialNode.Tag = "Serial"
                 If _row("IsActive") = False Then
                     _serialNode.Tag &= "_Inactive"
-                ElseIf Not IsDBNull(_row("ATCode")) And Not IsDBNull(_row("IsDefault")) Then
+                ElseIf Not IsDBNull(_row("ATCode")) And Not IsDBNull(_row("IsDefault")) AndAlso _row("IsDefault") = True Then
                     _serialNode.Tag &= "_ATCode__IsDefault"
-                ElseIf Not IsDBNull(_row("ATCode")) And IsDBNull(_row("IsDefault")) Then
+                ElseIf Not IsDBNull(_row("ATCode")) Then
                     _serialNode.Tag &= "_ATCode"
                 End If
                 ' __GetSerialIDFromTreeSelectedNode parses the ID back out of this "SerialID_<ID>"
@@ -435,9 +439,9 @@ Public Class FrmSerials
                 _serialDescriptionNode.Tag = "SerialDescription"
                 If _row("IsActive") = False Then
                     _serialDescriptionNode.Tag &= "_Inactive"
-                ElseIf Not IsDBNull(_row("ATCode")) And Not IsDBNull(_row("IsDefault")) Then
+                ElseIf Not IsDBNull(_row("ATCode")) And Not IsDBNull(_row("IsDefault")) AndAlso _row("IsDefault") = True Then
                     _serialDescriptionNode.Tag &= "_ATCode__IsDefault"
-                ElseIf Not IsDBNull(_row("ATCode")) And IsDBNull(_row("IsDefault")) Then
+                ElseIf Not IsDBNull(_row("ATCode")) Then
                     _serialDescriptionNode.Tag &= "_ATCode"
                 End If
                 TrvSerials.Nodes(_i).Nodes.Add(_serialDescriptionNode)
@@ -452,6 +456,12 @@ Public Class FrmSerials
         Return True
 
     End Function
+
+    Private Sub __ReplaceFont(ByRef font As Font, ByVal style As FontStyle)
+        Dim _oldFont As Font = font
+        font = New Font(_oldFont, style)
+        _oldFont.Dispose()
+    End Sub
 
     ''' <summary>
     ''' Carrega estados a aplicar como possíveis de filtrar o estado das Séries.
