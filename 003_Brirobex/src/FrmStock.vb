@@ -867,8 +867,8 @@ Public Class FrmStock
         End If
 
         ' Each dimension is clamped to 0 to 9999 so it fits the 4-character parameter, so 12000
-        ' becomes 9999. When only one dimension is given, the other is set to 0 so both parameters
-        ' always exist.
+        ' becomes 9999. When only one dimension is given, the other stays empty, so its parameter
+        ' is blank and matches any value.
         If IsNumeric(height) Then
             If height > 9999 Then
                 height = 9999
@@ -879,7 +879,7 @@ Public Class FrmStock
             height = Int(height)
 
             If Not IsNumeric(width) Then
-                width = 0
+                width = Nothing
             End If
         End If
 
@@ -893,7 +893,7 @@ Public Class FrmStock
             width = Int(width)
 
             If Not IsNumeric(height) Then
-                height = 0
+                height = Nothing
             End If
         End If
 
@@ -987,14 +987,14 @@ Public Class FrmStock
                     End If
 
                 Case "Height"
-                    If e.FilterPanel.Control.Text.Trim().Length > 0 Then
+                    If IsNumeric(e.FilterPanel.Control.Text.Trim()) Then
                         _stockFilterHeight = CInt(e.FilterPanel.Control.Text.Trim())
                     Else
                         _stockFilterHeight = Nothing
                     End If
 
                 Case "Width"
-                    If e.FilterPanel.Control.Text.Trim().Length > 0 Then
+                    If IsNumeric(e.FilterPanel.Control.Text.Trim()) Then
                         _stockFilterWidth = CInt(e.FilterPanel.Control.Text.Trim())
                     Else
                         _stockFilterWidth = Nothing
