@@ -233,6 +233,7 @@ Public Class FrmStockDetail
         Dim entityCOde As String = Nothing
         ' Cancelling the picker leaves the current entity and its text boxes unchanged.
         If Not entidadeForm.ShowDialog = Windows.Forms.DialogResult.OK Then 'CLIENTES
+            entidadeForm.Dispose()
             Exit Sub
         Else
             ' The first cell of the picked row holds the entity code. Nothing and DBNull are both
@@ -240,12 +241,14 @@ Public Class FrmStockDetail
             If IsNothing(entidadeForm.CLIENTESDataGridView.CurrentRow.Cells(0).Value) Or IsDBNull(entidadeForm.CLIENTESDataGridView.CurrentRow.Cells(0).Value) Then
                 Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "ERRO" & " - " & "Erro ao obter código de entidade!")
                 BrirobexComponents.MessageBox.Show("Erro ao obter código de entidade!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                entidadeForm.Dispose()
                 Exit Sub
             Else
                 ' A code of "0" or a blank code counts as no entity.
                 If entidadeForm.CLIENTESDataGridView.CurrentRow.Cells(0).Value.ToString.Trim = "0" Or entidadeForm.CLIENTESDataGridView.CurrentRow.Cells(0).Value.ToString.Trim = "" Then
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "ERRO" & " - " & "Erro ao obter código de entidade (vazio)!")
                     BrirobexComponents.MessageBox.Show("Erro ao obter código de entidade (vazio)!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    entidadeForm.Dispose()
                     Exit Sub
                 Else
                     entityCOde = entidadeForm.CLIENTESDataGridView.CurrentRow.Cells(0).Value.ToString.Trim
