@@ -65,6 +65,7 @@ Public Class FrmStockManual
         ' Clear the verified marker and stock before any lookup. If a later step exits early, the
         ' row stays unverified and cannot be submitted with stale data.
         Me.LblProductDescription.Text = String.Empty
+        Me.lblMeasurementUnitCode.Text = String.Empty
         ' Cells are read by position. Columns 0 to 7 follow the order the designer adds them to
         ' the grid, so reordering columns breaks these indexes here and in BtnSubmit_Click.
         Me.DgvData.Rows(RowIndex).Cells(3).Value = System.DBNull.Value
@@ -170,7 +171,7 @@ Public Class FrmStockManual
     End Sub
 
     Private Sub BtnSubmit_Click(sender As Object, e As EventArgs) Handles BtnSubmit.Click
-        If Me.DgvData.Rows.Count = 0 Then Exit Sub
+        If Me.DgvData.Rows.Count = 0 OrElse (Me.DgvData.Rows.Count = 1 AndAlso Me.DgvData.Rows(0).IsNewRow) Then Exit Sub
 
         If BrirobexComponents.MessageBox.Show("Confirma os dados para ajuste de stock?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             ' The grid and submit button stay disabled during the transaction. Every failure path
@@ -573,7 +574,7 @@ Public Class FrmStockManual
                 End If
 
                 'Actualizar Produto
-                If linha.Type = -1 Or linha.Type = 1 Then
+                If CmbPlace.SelectedIndex = 0 And (linha.Type = -1 Or linha.Type = 1) Then
                     If IsNothing(linha.ProductID) Or IsNothing(linha.ProductCode) Then
                         Me._modelContext.RollbackTransaction()
                         BrirobexComponents.MessageBox.Show("Erro ao obter ID de produto para atualização de stock!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
