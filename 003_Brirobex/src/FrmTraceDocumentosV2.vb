@@ -46,6 +46,7 @@ Public Class FrmTraceDocumentosV2
             Exit Sub
         End If
 
+        Try
         Dim Cabecalho_oDoc As Model.DocumentoCbTable = New Model.DocumentoCbTable(_modelContext, _id)
         If Not Cabecalho_oDoc.Refresh() Then
             MessageBox.Show("Erro ao ler documento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -504,8 +505,10 @@ Public Class FrmTraceDocumentosV2
             TlvTracking.Nodes.Add(adx)
         Next
 
-        TlvTracking.ResumeLayout()
-        TlvTracking.EndUpdate()
+        Finally
+            TlvTracking.ResumeLayout()
+            TlvTracking.EndUpdate()
+        End Try
         TlvTracking.Scrollable = True
     End Sub
 
