@@ -168,12 +168,19 @@ Public Class GuiasAT
 
             Dim reader As XmlReader = XmlReader.Create(myFile, settings)
             Dim ds2 As New DataSet
-            ds2.ReadXml(reader)
+            Try
+                ds2.ReadXml(reader)
 
-            ' Only the first table read from the XML is shown; column 0 must hold the document
-            ' code and column 1 the AT code.
-            dgDocs.DataSource = ds2.Tables(0)
-            reader.Close()
+                ' Only the first table read from the XML is shown; column 0 must hold the document
+                ' code and column 1 the AT code.
+                If ds2.Tables.Count > 0 Then
+                    dgDocs.DataSource = ds2.Tables(0)
+                End If
+            Catch ex As XmlException
+                BrirobexComponents.MessageBox.Show("Erro ao ler o ficheiro " + myFile, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Finally
+                reader.Close()
+            End Try
             ds2.Dispose()
 
         End If
@@ -183,9 +190,9 @@ Public Class GuiasAT
     Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
         If DataGridViewX1.RowCount > 0 Then
             For I As Integer = 0 To DataGridViewX1.RowCount - 1
-                ' Only cells holding exactly "VAZIO" are skipped; every other row is saved and
+                ' Cells holding "VAZIO" or a blank code are skipped; every other row is saved and
                 ' marked as sent to the AT.
-                If DataGridViewX1.Rows(I).Cells(4).Value.ToString = "VAZIO" Then
+                If DataGridViewX1.Rows(I).Cells(4).Value.ToString = "VAZIO" OrElse Trim(DataGridViewX1.Rows(I).Cells(4).Value.ToString) = "" Then
                 Else
                     Atualiza_Codigo_AT(DataGridViewX1.Rows(I).Cells(0).Value.ToString, DataGridViewX1.Rows(I).Cells(4).Value.ToString)
                 End If
