@@ -440,11 +440,16 @@ Public Class GuiasAT_wbs
                 CodPostal = Trim(dw_CB("Cod_Postal").ToString)
 
                 ' This loop only ends with a valid code: a cancelled InputBox returns an empty
-                ' string, which fails the check and shows the prompt again. Every attempt, valid
-                ' or not, is written to both tables.
+                ' string, which stops the request for this document with an exception. Only a
+                ' valid code is written to both tables.
                 While IsValidZip(CodPostal) = False
                     CodPostal = InputBox("O Código Postal tem estar no formato 9999-999." & ControlChars.Lf & ControlChars.Cr & "Se não souber o código postal completo termine de preencher com Zeros.", Application.ProductName, CodPostal)
-                    Me.ActualizaCodPostalDocumento(CodDocumento, CodPostal, "Cod_Postal")
+                    If CodPostal = "" Then
+                        Throw New ApplicationException("Código postal inválido no documento " & CodDocumento)
+                    End If
+                    If IsValidZip(CodPostal) Then
+                        Me.ActualizaCodPostalDocumento(CodDocumento, CodPostal, "Cod_Postal")
+                    End If
                 End While
 
                 AddressTo_PostalCode = Trim(dw_CB("AddressTo_PostalCode").ToString)
@@ -454,7 +459,12 @@ Public Class GuiasAT_wbs
                 If AddressTo_PostalCode.Length > 0 Then
                     While IsValidZip(AddressTo_PostalCode) = False
                         AddressTo_PostalCode = InputBox("O Código Postal tem estar no formato 9999-999." & ControlChars.Lf & ControlChars.Cr & "Se não souber o código postal completo termine de preencher com Zeros.", Application.ProductName, AddressTo_PostalCode)
-                        Me.ActualizaCodPostalDocumento(CodDocumento, AddressTo_PostalCode, "AddressTo_PostalCode")
+                        If AddressTo_PostalCode = "" Then
+                            Throw New ApplicationException("Código postal inválido no documento " & CodDocumento)
+                        End If
+                        If IsValidZip(AddressTo_PostalCode) Then
+                            Me.ActualizaCodPostalDocumento(CodDocumento, AddressTo_PostalCode, "AddressTo_PostalCode")
+                        End If
                     End While
                 End If
 
