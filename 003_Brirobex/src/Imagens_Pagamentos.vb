@@ -68,7 +68,9 @@ Public Class Imagens_Pagamentos
         Select Case Extension
             Case ".bmp", ".jpg", ".jpeg", ".gif", ".png",
                 ".BMP", ".JPG", ".JPEG", ".GIF", ".PNG"
-                PictureBox1.BackgroundImage = Image.FromFile(TextBox1.Text)
+                Dim oldImage As Image = PictureBox1.BackgroundImage
+                PictureBox1.BackgroundImage = Image.FromStream(New MemoryStream(IO.File.ReadAllBytes(TextBox1.Text)))
+                If oldImage IsNot Nothing Then oldImage.Dispose()
 
             Case Else
                 PictureBox1.BackgroundImage = My.Resources.myfiles
@@ -159,7 +161,9 @@ Public Class Imagens_Pagamentos
                 Select Case Extension
                     Case ".bmp", ".jpg", ".jpeg", ".gif", ".png",
                         ".BMP", ".JPG", ".JPEG", ".GIF", ".PNG"
-                        PictureBox1.BackgroundImage = Image.FromFile(fd.FileName)
+                        Dim oldImage As Image = PictureBox1.BackgroundImage
+                        PictureBox1.BackgroundImage = Image.FromStream(New MemoryStream(IO.File.ReadAllBytes(fd.FileName)))
+                        If oldImage IsNot Nothing Then oldImage.Dispose()
 
                     Case Else
                         PictureBox1.BackgroundImage = My.Resources.myfiles
@@ -179,14 +183,16 @@ Public Class Imagens_Pagamentos
         Dim numBytes As Long = fInfo.Length
 
         'Open FileStream to read file
-        Dim fStream As New FileStream(sPath, FileMode.Open, FileAccess.Read)
+        Using fStream As New FileStream(sPath, FileMode.Open, FileAccess.Read)
 
-        'Use BinaryReader to read file stream into byte array.
-        Dim br As New BinaryReader(fStream)
+            'Use BinaryReader to read file stream into byte array.
+            Using br As New BinaryReader(fStream)
 
-        'When you use BinaryReader, you need to supply number of bytes to read from file.
-        'In this case we want to read entire file. So supplying total number of bytes.
-        data = br.ReadBytes(CInt(numBytes))
+                'When you use BinaryReader, you need to supply number of bytes to read from file.
+                'In this case we want to read entire file. So supplying total number of bytes.
+                data = br.ReadBytes(CInt(numBytes))
+            End Using
+        End Using
 
         Return data
     End Function
@@ -218,7 +224,7 @@ Public Class Imagens_Pagamentos
 
                         PictureBox1.BackgroundImage.Save(ms, PictureBox1.BackgroundImage.RawFormat)
 
-                        Dim arrImage As Byte() = ms.GetBuffer
+                        Dim arrImage As Byte() = ms.ToArray
                         ms.Close()
 
                         cmd.Parameters.Add(New SqlClient.SqlParameter("@Imagem", System.Data.SqlDbType.Image)).Value = arrImage
@@ -271,7 +277,7 @@ Public Class Imagens_Pagamentos
             Dim strSQL As String
 
             Dim ConStr As String = My.Settings.BrirobexConnectionString
-            Dim lcn As New SqlClient.SqlConnection(ConStr)
+            Using lcn As New SqlClient.SqlConnection(ConStr)
 
             lcn.Open()
 
@@ -286,7 +292,8 @@ Public Class Imagens_Pagamentos
             Dim strPath As String = dir & "\" & sFileName
 
             If (data IsNot Nothing) Then
-                Using fs As New FileStream(sFileName, FileMode.OpenOrCreate, FileAccess.Write)
+                Directory.CreateDirectory(dir)
+                Using fs As New FileStream(strPath, FileMode.Create, FileAccess.Write)
                     fs.Write(data, 0, data.Length)
                     fs.Flush()
                     fs.Close()
@@ -296,11 +303,12 @@ Public Class Imagens_Pagamentos
 
                 ' Opens the written file with the program associated with its extension, through
                 ' the "Open" verb.
-                ShellEx(hwnd, "Open", sFileName, "", "", 10)
+                ShellEx(hwnd, "Open", strPath, "", "", 10)
 
             End If
 
             lcn.Close()
+            End Using
 
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Erro ao abrir o ficheiro anexo!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -328,7 +336,9 @@ Public Class Imagens_Pagamentos
             Dim strm As New MemoryStream(Data)
             Dim bmp As New Bitmap(strm)
 
+            Dim oldImage As Image = PictureBox1.BackgroundImage
             PictureBox1.BackgroundImage = bmp
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             cmd.Dispose()
             DS.Dispose()
             cmd.Dispose()
@@ -338,12 +348,13 @@ Public Class Imagens_Pagamentos
             PictureBox1.Width = 600
             PictureBox1.Height = 545
 
-            ' Setting 0 fires ValueChanged. With Value 0 the shrink factor is 0, so the size set
-            ' above stays and OldValue becomes 0.
+            ' OldValue is cleared first, so when setting 0 fires ValueChanged the size set above
+            ' stays.
+            OldValue = 0
             Slider1.Value = 0
 
         Catch
-            PictureBox1.Image = Nothing
+            PictureBox1.BackgroundImage = Nothing
             PictureBox1.Refresh()
 
             BrirobexComponents.MessageBox.Show("Erro ao carregar a imagem!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -352,8 +363,9 @@ Public Class Imagens_Pagamentos
     End Sub
 
     ''' <summary>
-    ''' Each step scales by the new slider value, not by the difference. From 600 wide, 0→1 gives
-    ''' 600+60=660, then 1→2 gives 660+132=792, and 2→1 gives 792-79.2, stored as 713.
+    ''' Growing scales by the new slider value and shrinking divides by the old value's factor, not
+    ''' by the difference. From 600 wide, 0→1 gives 600+60=660, then 1→2 gives 660+132=792, and
+    ''' 2→1 gives 792/1.2=660.
     ''' </summary>
     Private Sub Slider1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Slider1.ValueChanged
         If Slider1.Value > OldValue Then
@@ -363,8 +375,8 @@ Public Class Imagens_Pagamentos
             OldValue = Slider1.Value
 
         ElseIf Slider1.Value < OldValue Then
-            PictureBox1.Width = PictureBox1.Width - (PictureBox1.Width) * (Slider1.Value / 10)
-            PictureBox1.Height = PictureBox1.Height - (PictureBox1.Height) * (Slider1.Value / 10)
+            PictureBox1.Width = PictureBox1.Width / (1 + OldValue / 10)
+            PictureBox1.Height = PictureBox1.Height / (1 + OldValue / 10)
 
             OldValue = Slider1.Value
 
@@ -461,7 +473,7 @@ Public Class Imagens_Pagamentos
                     Fill_Nomes_Imagens()
 
                     If DataGridView1.RowCount = 0 Then
-                        PictureBox1.Image = My.Resources.FBranco
+                        PictureBox1.BackgroundImage = My.Resources.FBranco
                     Else
                         Get_Imagens_Doc(DataGridView1.Rows(0).Cells(0).Value.ToString)
                     End If
@@ -502,6 +514,11 @@ Public Class Imagens_Pagamentos
             End If
 
         Next
+
+        If strClausula = "" Then
+            BrirobexComponents.MessageBox.Show("Seleccione pelo menos uma imagem para imprimir!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
 
         report = New Report
 
