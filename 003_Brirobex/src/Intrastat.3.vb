@@ -48,9 +48,9 @@ Partial Public Class Intrastat
 
         ' Writing the value back also changes what the picker itself holds, not just diaI.
         DtpData_Inicio.Value = New DateTime(DtpData_Inicio.Value.Year, DtpData_Inicio.Value.Month, DtpData_Inicio.Value.Day, 0, 0, 0)
-        ' Style 105 reads the text as dd-mm-yyyy, so diaI and diaF must come out day first in the
-        ' current culture.
-        diaI = DtpData_Inicio.Value
+        ' Style 105 reads the text as dd-mm-yyyy, so diaI and diaF are written day first whatever
+        ' the current culture.
+        diaI = DtpData_Inicio.Value.ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
 
 
         DtpData_Inicio.CustomFormat = "dd-MM-yyyy"
@@ -67,7 +67,7 @@ Partial Public Class Intrastat
         DtpData_Fim.Value = New DateTime(DtpData_Fim.Value.Year, DtpData_Fim.Value.Month, DtpData_Fim.Value.Day, 23, 59, 59)
         ' Picking 01-03 to 31-03 gives 01-03 00:00:00 through 31-03 23:59:59, so both end days are
         ' covered in full.
-        diaF = DtpData_Fim.Value
+        diaF = DtpData_Fim.Value.ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
 
         DtpData_Fim.CustomFormat = "dd-MM-yyyy"
 

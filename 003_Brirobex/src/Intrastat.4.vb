@@ -26,13 +26,13 @@ Partial Public Class Intrastat
 
         DtpData_Inicio.Value = New DateTime(DtpData_Inicio.Value.Year, DtpData_Inicio.Value.Month, DtpData_Inicio.Value.Day, 0, 0, 0)
 
-        Dim DtData_Inicial As String = DtpData_Inicio.Value
+        Dim DtData_Inicial As String = DtpData_Inicio.Value.ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         DtpData_Inicio.CustomFormat = "dd-MM-yyyy"
 
         DtpData_Fim.Format = DateTimePickerFormat.Custom
         DtpData_Fim.CustomFormat = "dd-MM-yyyy HH:mm:ss"
         DtpData_Fim.Value = New DateTime(DtpData_Fim.Value.Year, DtpData_Fim.Value.Month, DtpData_Fim.Value.Day, 23, 59, 59)
-        Dim DtData_Final As String = DtpData_Fim.Value
+        Dim DtData_Final As String = DtpData_Fim.Value.ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         DtpData_Fim.CustomFormat = "dd-MM-yyyy"
         If GbConsulta.Text = "Todas as Vendas" Then
 
@@ -411,6 +411,8 @@ Partial Public Class Intrastat
                       "WHERE (InvoiceStatus <> 'A') AND (Tipo_Doc IN ('1', '13', '45')))) AND (dbo.DOCUMENTO_CB.DataEmissao >= CONVERT(DATETIME, '" + DtData_Inicial + "', 105) " & _
                       "AND dbo.DOCUMENTO_CB.DataEmissao <= CONVERT(DATETIME, '" + DtData_Final + "', 105)) and (DOCUMENTO_CB.Cod_Cliente IN (" + Filtro + "))", ConBDBrirobex)
 
+            If Filtro = "" Then Exit Sub
+
             Dim DTA_Consulta_VS As New SqlDataAdapter("SELECT 'VS' AS Produto, 'm2' AS Unidade, SUM(dbo.DOCUMENTO_LN.Area) AS Area_Total, SUM(dbo.DOCUMENTO_LN.Preco_Total) AS Preco_Total FROM dbo.DOCUMENTO_LN INNER JOIN " & _
                       " dbo.DOCUMENTO_CB ON dbo.DOCUMENTO_LN.Codigo = dbo.DOCUMENTO_CB.Codigo_Auto " & _
                       "WHERE (dbo.DOCUMENTO_LN.TpProd = 'VS') AND (dbo.DOCUMENTO_LN.Codigo IN " & _
@@ -641,6 +643,8 @@ Partial Public Class Intrastat
                       "WHERE (InvoiceStatus <> 'A') AND (Tipo_Doc IN ('1', '13', '45')))) AND (dbo.DOCUMENTO_CB.DataEmissao >= CONVERT(DATETIME, '" + DtData_Inicial + "', 105) " & _
                       "AND dbo.DOCUMENTO_CB.DataEmissao <= CONVERT(DATETIME, '" + DtData_Final + "', 105)) and dbo.DOCUMENTO_CB.Vendedor IN(" + Filtro + ") ", ConBDBrirobex)
 
+            If Filtro = "" Then Exit Sub
+
             If chkVD.CheckState = CheckState.Checked Then
 
 
@@ -852,6 +856,8 @@ Partial Public Class Intrastat
                       "WHERE (InvoiceStatus <> 'A') AND (Tipo_Doc IN ('1', '13', '45')))) AND (dbo.DOCUMENTO_CB.DataEmissao >= CONVERT(DATETIME, '" + DtData_Inicial + "', 105) " & _
                       "AND dbo.DOCUMENTO_CB.DataEmissao <= CONVERT(DATETIME, '" + DtData_Final + "', 105)) and (DOCUMENTO_CB.Cod_Cliente IN (SELECT CODIGO_MANUAL FROM CLIENTES WHERE ZONA_CLIENTE IN (" + Filtro + "))) ", ConBDBrirobex)
 
+            If Filtro = "" Then Exit Sub
+
             If chkVD.CheckState = CheckState.Checked Then
 
 
@@ -860,7 +866,7 @@ Partial Public Class Intrastat
                                 " dbo.DOCUMENTO_CB ON dbo.DOCUMENTO_LN.Codigo = dbo.DOCUMENTO_CB.Codigo_Auto " & _
                                 "WHERE (dbo.DOCUMENTO_LN.TpProd = 'VD') AND (dbo.DOCUMENTO_LN.Codigo IN " & _
                                 "(SELECT Codigo_Auto FROM dbo.DOCUMENTO_CB AS DOCUMENTO_CB_1 " & _
-                                "WHERE (Tipo_Doc IN ('1', '13', '45')))) AND (dbo.DOCUMENTO_CB.DataEmissao >= CONVERT(DATETIME, '" + DtData_Inicial + "', 105) " & _
+                                "WHERE (InvoiceStatus <> 'A') AND (Tipo_Doc IN ('1', '13', '45')))) AND (dbo.DOCUMENTO_CB.DataEmissao >= CONVERT(DATETIME, '" + DtData_Inicial + "', 105) " & _
                                 "AND dbo.DOCUMENTO_CB.DataEmissao <= CONVERT(DATETIME, '" + DtData_Final + "', 105)) and (DOCUMENTO_CB.Cod_Cliente IN (SELECT CODIGO_MANUAL FROM CLIENTES WHERE ZONA_CLIENTE IN (" + Filtro + ")))"
 
             End If
@@ -1306,7 +1312,11 @@ Partial Public Class Intrastat
                 'Fim
             End If
             Try
-                VendaFullArea += CDbl(ResumoVendasDataGridView.Rows(x1).Cells(2).Value)
+                If Convert.ToString(ResumoVendasDataGridView.Rows(x1).Cells(1).Value) = "Unidades" Then
+                    VendaFullQuantidadeUn += CDbl(ResumoVendasDataGridView.Rows(x1).Cells(2).Value)
+                Else
+                    VendaFullArea += CDbl(ResumoVendasDataGridView.Rows(x1).Cells(2).Value)
+                End If
             Catch
             End Try
 
