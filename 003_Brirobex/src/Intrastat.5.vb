@@ -116,8 +116,8 @@ Partial Public Class Intrastat
 
             If GbConsulta.Text = "Por Vendedor" Then
                 Dim DS As New DataSet
-                Dim DA1 As New SqlDataAdapter("SELECT Codigo, Nome as Nome_Cliente FROM   FUNCIONARIOS  WHERE  (Vendedor = 1) and  Nome like '%" & Filtro_Texto & "%'", cn)
-                Select_Por_Vendedor = "SELECT Codigo, Nome as Nome_Cliente FROM   FUNCIONARIOS  WHERE  (Vendedor = 1) and  Nome like '%" & Filtro_Texto & "%'"
+                Dim DA1 As New SqlDataAdapter("SELECT CodContabilistico as Codigo, Nome as Nome_Cliente FROM   FUNCIONARIOS  WHERE  (Vendedor = 1) and  Nome like '%" & Filtro_Texto & "%'", cn)
+                Select_Por_Vendedor = "SELECT CodContabilistico as Codigo, Nome as Nome_Cliente FROM   FUNCIONARIOS  WHERE  (Vendedor = 1) and  Nome like '%" & Filtro_Texto & "%'"
                 DA1.Fill(DS, "FUNCIONARIOS")
                 Me.FiltroDataGridView.DataSource = DS.Tables("FUNCIONARIOS")
             End If
@@ -134,16 +134,16 @@ Partial Public Class Intrastat
 
             If GbConsulta.Text = "Por Cliente" Then
                 Dim DS As New DataSet
-                Dim DA1 As New SqlDataAdapter("SELECT Codigo_Manual as Codigo, Nome_Cliente FROM CLIENTES where Codigo like '%" & Filtro_Texto & "%' ", cn)
-                Select_Por_Cliente = "SELECT Codigo_Manual as Codigo, Nome_Cliente FROM CLIENTES where Codigo like '%" & Filtro_Texto & "%' "
+                Dim DA1 As New SqlDataAdapter("SELECT Codigo_Manual as Codigo, Nome_Cliente FROM CLIENTES where Codigo_Manual like '%" & Filtro_Texto & "%' ", cn)
+                Select_Por_Cliente = "SELECT Codigo_Manual as Codigo, Nome_Cliente FROM CLIENTES where Codigo_Manual like '%" & Filtro_Texto & "%' "
                 DA1.Fill(DS, "CLIENTES")
                 Me.FiltroDataGridView.DataSource = DS.Tables("CLIENTES")
             End If
 
             If GbConsulta.Text = "Por Vendedor" Then
                 Dim DS As New DataSet
-                Dim DA1 As New SqlDataAdapter("SELECT Codigo, Nome as Nome_Cliente FROM FUNCIONARIOS WHERE (Vendedor = 1) and  Codigo like '%" & Filtro_Texto & "%'", cn)
-                Select_Por_Vendedor = "SELECT Codigo, Nome as Nome_Cliente FROM FUNCIONARIOS  WHERE (Vendedor = 1) and Codigo like '%" & Filtro_Texto & "%'"
+                Dim DA1 As New SqlDataAdapter("SELECT CodContabilistico as Codigo, Nome as Nome_Cliente FROM FUNCIONARIOS WHERE (Vendedor = 1) and  CodContabilistico like '%" & Filtro_Texto & "%'", cn)
+                Select_Por_Vendedor = "SELECT CodContabilistico as Codigo, Nome as Nome_Cliente FROM FUNCIONARIOS  WHERE (Vendedor = 1) and CodContabilistico like '%" & Filtro_Texto & "%'"
                 DA1.Fill(DS, "FUNCIONARIOS")
                 Me.FiltroDataGridView.DataSource = DS.Tables("FUNCIONARIOS")
             End If
@@ -157,7 +157,7 @@ Partial Public Class Intrastat
             End If
 
         End If
-        If Me.NomeToolStripMenuItem.Text = "" Then
+        If Me.ToolStripTextBox1.Text = "" Then
 
 
             If GbConsulta.Text = "Por Cliente" Then
@@ -170,8 +170,8 @@ Partial Public Class Intrastat
 
             If GbConsulta.Text = "Por Vendedor" Then
                 Dim DS As New DataSet
-                Dim DA1 As New SqlDataAdapter("SELECT Codigo, Nome as Nome_Cliente FROM FUNCIONARIOS WHERE (Vendedor = 1)", cn)
-                Select_Por_Vendedor = "SELECT Codigo, Nome as Nome_Cliente FROM FUNCIONARIOS WHERE (Vendedor = 1)"
+                Dim DA1 As New SqlDataAdapter("SELECT CodContabilistico as Codigo, Nome as Nome_Cliente FROM FUNCIONARIOS WHERE (Vendedor = 1)", cn)
+                Select_Por_Vendedor = "SELECT CodContabilistico as Codigo, Nome as Nome_Cliente FROM FUNCIONARIOS WHERE (Vendedor = 1)"
                 DA1.Fill(DS, "FUNCIONARIOS")
                 Me.FiltroDataGridView.DataSource = DS.Tables("FUNCIONARIOS")
             End If
