@@ -407,6 +407,9 @@ Public Class Login
                     TextBox2.Focus()
                     Exit Sub
                 Case Else
+                    MessageBox.Show("Tem de introduzir a password.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    _model.Close()
+                    TextBox2.Focus()
                     Exit Sub
             End Select
         End If
@@ -513,10 +516,10 @@ Public Class Login
                                         Principal.lbluserLevel.Text = "1 - Total Access"
                                         Principal.stsBDados.Text = "Brirobex - " & ComboBox1.SelectedItem.ToString
                                     Case Is = "pt-PT" ' Português
-                                        Principal.User_Level.Text = "1 - Acesso Total"
+                                        Principal.lbluserLevel.Text = "1 - Acesso Total"
                                         Principal.stsBDados.Text = "Brirobex - " & ComboBox1.SelectedItem.ToString
                                     Case Is = "es-ES" '  Espanhol
-                                        Principal.User_Level.Text = "1 - Acceso Total"
+                                        Principal.lbluserLevel.Text = "1 - Acceso Total"
                                         Principal.stsBDados.Text = "Brirobex - " & ComboBox1.SelectedItem.ToString
                                     Case Else
                                         Principal.lbluserLevel.Text = "1 - Acesso Total"
@@ -1184,12 +1187,12 @@ Public Class Login
             End If
 
             Dim fileversion As String = System.IO.Path.Combine(appDirectory, "versao.log")
-            Dim versionInstalled As String = "build: 20-10-2014-18.00"
+            Dim versionInstalled As String = "build: 20.10.2014-18.00"
             If System.IO.File.Exists(fileversion) Then
                 Try
                     versionInstalled = My.Computer.FileSystem.ReadAllText(fileversion).Trim
                 Catch ex As Exception
-                    versionInstalled = "build: 01-01-2020-00.00"
+                    versionInstalled = "build: 01.01.2020-00.00"
                 End Try
                 Application.DoEvents()
             End If
