@@ -1,5 +1,6 @@
 Imports System.Drawing.Printing
 Imports System.Threading
+Imports System.Runtime.ExceptionServices
 
 Public Class Rate
     ''' <summary>
@@ -46,6 +47,7 @@ Public Class PrntDoc
     Private T As Thread
     Private W1 As EventWaitHandle
     Private W2 As EventWaitHandle
+    Private PPEError As Exception
 
     Public Delegate Sub PrintPagesEventHandler(ByVal sender As Object, ByRef e As PrintPageEventArgs)
     Public Event PrintPages As PrintPagesEventHandler
@@ -54,6 +56,8 @@ Public Class PrntDoc
         ' A new thread and new handles are made for each print job because a Thread can be started
         ' only once.
         T = New Thread(AddressOf RaisePPE)
+        T.IsBackground = True
+        PPEError = Nothing
         W1 = New EventWaitHandle(False, EventResetMode.AutoReset)
         W2 = New EventWaitHandle(False, EventResetMode.AutoReset)
     End Sub
@@ -73,6 +77,9 @@ Public Class PrntDoc
             T.Start()
         End If
         W1.WaitOne()
+        If PPEError IsNot Nothing Then
+            ExceptionDispatchInfo.Capture(PPEError).Throw()
+        End If
         e = SavedE
     End Sub
 
@@ -87,7 +94,11 @@ Public Class PrntDoc
     End Sub
 
     Private Sub RaisePPE()
-        RaiseEvent PrintPages(SavedSender, SavedE)
+        Try
+            RaiseEvent PrintPages(SavedSender, SavedE)
+        Catch ex As Exception
+            PPEError = ex
+        End Try
         ' Releases the last PrintPage with HasMorePages left false, which ends the job.
         W1.Set()
     End Sub
