@@ -82,6 +82,7 @@ Partial Public Class MenuPrincipal
             Next t
         Catch
             MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Relatorio.Dispose()
             Exit Sub
         End Try
 
@@ -138,6 +139,8 @@ Partial Public Class MenuPrincipal
         Catch
             MessageBox.Show("Falha ao enviar email de notificação de letras a vencer!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
+
+        Relatorio.Dispose()
 
     End Sub
 
@@ -199,6 +202,7 @@ Partial Public Class MenuPrincipal
             Next t
         Catch
             MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Relatorio.Dispose()
             Exit Sub
         End Try
 
@@ -247,6 +251,8 @@ Partial Public Class MenuPrincipal
             MessageBox.Show("Falha ao enviar email de notificação de letras a reformar!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
+        Relatorio.Dispose()
+
     End Sub
 
 #End Region
@@ -281,6 +287,7 @@ Partial Public Class MenuPrincipal
             Next t
         Catch
             MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Relatorio.Dispose()
             Exit Sub
         End Try
 
@@ -317,6 +324,8 @@ Partial Public Class MenuPrincipal
         Catch
             MessageBox.Show("Falha ao enviar email de notificação de cheques a depositar!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
+
+        Relatorio.Dispose()
 
     End Sub
 

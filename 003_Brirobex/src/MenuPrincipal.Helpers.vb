@@ -128,6 +128,7 @@ Partial Public Class MenuPrincipal
             Next t
         Catch
             MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Relatorio.Dispose()
             Exit Sub
         End Try
 
@@ -164,6 +165,8 @@ Partial Public Class MenuPrincipal
         Catch
             MessageBox.Show("Falha ao enviar email de notificação de cheques a descontar!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
+
+        Relatorio.Dispose()
 
     End Sub
 
