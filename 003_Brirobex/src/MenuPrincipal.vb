@@ -151,6 +151,9 @@ Partial Public Class MenuPrincipal
             Case "es-ES"
                 MenuSel = "Producción"
                 DescSel = "Control de la Producción"
+            Case Else
+                MenuSel = "Produção"
+                DescSel = "Controlo de Produção"
 
         End Select
 
