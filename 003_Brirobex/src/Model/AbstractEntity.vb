@@ -382,7 +382,7 @@ Namespace Model
 
                     If _tableFieldDecimalSizes.ContainsKey(_tableKey2) Then
                         sqlParams.First().Key.Precision = CByte(Math.Truncate(_tableFieldDecimalSizes(_tableKey2)))
-                        sqlParams.First().Key.Scale = CByte(_tableFieldDecimalSizes(_tableKey2) - Math.Truncate(_tableFieldDecimalSizes(_tableKey2)))
+                        sqlParams.First().Key.Scale = CByte((_tableFieldDecimalSizes(_tableKey2) - Math.Truncate(_tableFieldDecimalSizes(_tableKey2))) * 10)
                     End If
                 End If
             Else
@@ -393,7 +393,7 @@ Namespace Model
 
                     If _tableFieldDecimalSizes.ContainsKey(_tableKey) Then
                         sqlParams.First().Key.Precision = CByte(Math.Truncate(_tableFieldDecimalSizes(_tableKey)))
-                        sqlParams.First().Key.Scale = CByte(_tableFieldDecimalSizes(_tableKey) - Math.Truncate(_tableFieldDecimalSizes(_tableKey)))
+                        sqlParams.First().Key.Scale = CByte((_tableFieldDecimalSizes(_tableKey) - Math.Truncate(_tableFieldDecimalSizes(_tableKey))) * 10)
                     End If
                 End If
             End If
@@ -455,7 +455,7 @@ Namespace Model
 
                         If _tableFieldDecimalSizes.ContainsKey(_tableKey2) Then
                             sqlParams.First().Key.Precision = CByte(Math.Truncate(_tableFieldDecimalSizes(_tableKey2)))
-                            sqlParams.First().Key.Scale = CByte(_tableFieldDecimalSizes(_tableKey2) - Math.Truncate(_tableFieldDecimalSizes(_tableKey2)))
+                            sqlParams.First().Key.Scale = CByte((_tableFieldDecimalSizes(_tableKey2) - Math.Truncate(_tableFieldDecimalSizes(_tableKey2))) * 10)
                         End If
                     End If
                 Else
@@ -466,7 +466,7 @@ Namespace Model
 
                         If _tableFieldDecimalSizes.ContainsKey(_tableKey) Then
                             sqlParams.First().Key.Precision = CByte(Math.Truncate(_tableFieldDecimalSizes(_tableKey)))
-                            sqlParams.First().Key.Scale = CByte(_tableFieldDecimalSizes(_tableKey) - Math.Truncate(_tableFieldDecimalSizes(_tableKey)))
+                            sqlParams.First().Key.Scale = CByte((_tableFieldDecimalSizes(_tableKey) - Math.Truncate(_tableFieldDecimalSizes(_tableKey))) * 10)
                         End If
                     End If
                 End If
@@ -653,7 +653,7 @@ Namespace Model
                                 ' The dictionary was empty before this Add, so First() is the
                                 ' @EntityId parameter.
                                 sqlParams.First().Key.Precision = CByte(Math.Truncate(_tableFieldDecimalSizes(_tableKey)))
-                                sqlParams.First().Key.Scale = CByte(_tableFieldDecimalSizes(_tableKey) - Math.Truncate(_tableFieldDecimalSizes(_tableKey)))
+                                sqlParams.First().Key.Scale = CByte((_tableFieldDecimalSizes(_tableKey) - Math.Truncate(_tableFieldDecimalSizes(_tableKey))) * 10)
                             End If
                         End If
 
@@ -679,7 +679,7 @@ Namespace Model
 
                         If _tableFieldDecimalSizes.ContainsKey(_tableKey) Then
                             sqlParams.First().Key.Precision = CByte(Math.Truncate(_tableFieldDecimalSizes(_tableKey)))
-                            sqlParams.First().Key.Scale = CByte(_tableFieldDecimalSizes(_tableKey) - Math.Truncate(_tableFieldDecimalSizes(_tableKey)))
+                            sqlParams.First().Key.Scale = CByte((_tableFieldDecimalSizes(_tableKey) - Math.Truncate(_tableFieldDecimalSizes(_tableKey))) * 10)
                         End If
                     End If
                 End If
@@ -725,7 +725,9 @@ Namespace Model
                 If success Then
                     If insert And _tableIsKeyAuto Then
                         _entityId = primaryKeyValue
-                        _SetPropertyValue(_tableKey, _entityId)
+                        Dim keyType As Type = GetPropertyType(_tableKey)
+                        If IsNullableType(keyType) Then keyType = Nullable.GetUnderlyingType(keyType)
+                        _SetPropertyValue(_tableKey, Convert.ChangeType(primaryKeyValue, keyType))
                     End If
                     _LoadEntityValues()
                     _entityLastDatabaseLoad = DateTime.Now()
@@ -942,7 +944,7 @@ Namespace Model
 
                     If _tableFieldDecimalSizes.ContainsKey(_tableKey2) Then
                         sqlParams.First().Key.Precision = CByte(Math.Truncate(_tableFieldDecimalSizes(_tableKey2)))
-                        sqlParams.First().Key.Scale = CByte(_tableFieldDecimalSizes(_tableKey2) - Math.Truncate(_tableFieldDecimalSizes(_tableKey2)))
+                        sqlParams.First().Key.Scale = CByte((_tableFieldDecimalSizes(_tableKey2) - Math.Truncate(_tableFieldDecimalSizes(_tableKey2))) * 10)
                     End If
                 End If
             Else
@@ -953,7 +955,7 @@ Namespace Model
 
                     If _tableFieldDecimalSizes.ContainsKey(_tableKey) Then
                         sqlParams.First().Key.Precision = CByte(Math.Truncate(_tableFieldDecimalSizes(_tableKey)))
-                        sqlParams.First().Key.Scale = CByte(_tableFieldDecimalSizes(_tableKey) - Math.Truncate(_tableFieldDecimalSizes(_tableKey)))
+                        sqlParams.First().Key.Scale = CByte((_tableFieldDecimalSizes(_tableKey) - Math.Truncate(_tableFieldDecimalSizes(_tableKey))) * 10)
                     End If
                 End If
             End If
