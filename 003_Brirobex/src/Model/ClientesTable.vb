@@ -347,7 +347,7 @@ Namespace Model
             Dim tmp_cod_vendedor As String = If(IsNothing(Zona_Cliente) = True, 0, Zona_Cliente)
             Dim r_entity As New ZonasTable(Me.ModelContext, tmp_cod_vendedor)
             ' A zero or negative zone returns a blank entity instead of loading a row.
-            If (Zona_Cliente <= 0) Then
+            If (IsNothing(Zona_Cliente) = True OrElse Zona_Cliente <= 0) Then
                 r_entity = New ZonasTable(Me.ModelContext)
                 r_entity.Init()
                 Return r_entity '0 ALLOWED FOR ZONA
