@@ -577,9 +577,9 @@ Public Class CodExtCliDxfDrawTable
         If IsNothing(_result) Then
             Return Nothing
         End If
-        ' A drawing without detail rows is never copied, even when ShapesCount and
+        ' A drawing without detail rows is copied only when ShapesCount and
         ' ShapePolylinesLinesCount are both zero.
-        If _result < 1 Then
+        If _result < 1 AndAlso (ShapesCount + ShapePolylinesLinesCount) <> 0 Then
             Return Nothing
         End If
         ' Each shape is one row, and each line of a polyline is one more row. For example, 3
