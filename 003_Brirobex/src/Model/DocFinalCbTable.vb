@@ -323,7 +323,7 @@ Partial Public Class DocFinalCbTable
         If IsNothing(Me.EntityId) Or IsNothing(Me.EntityLastDatabaseLoad) Or Me.EntityIsDeleted Then Return Nothing
         ' Cod_Cliente is treated as a customer code only for the types in
         ' DocumentoCbTable.TipoDocumentosCliente. Other types return Nothing.
-        If Not DocumentoCbTable.TipoDocumentosCliente.Contains(Me.Tipo_Doc.Value) Then Return Nothing
+        If IsNothing(Me.Tipo_Doc) OrElse Not DocumentoCbTable.TipoDocumentosCliente.Contains(Me.Tipo_Doc.Value) Then Return Nothing
 
         Dim clienteId As String = If(IsNothing(Me.Cod_Cliente), "", Me.Cod_Cliente)
         Dim myCliente As ClientesTable = New ClientesTable(MyBase.ModelContext, Nothing, clienteId)
@@ -341,7 +341,7 @@ Partial Public Class DocFinalCbTable
     Public Function GetFornecedor() As FornecedoresTable
         If IsNothing(Me.EntityId) Or IsNothing(Me.EntityLastDatabaseLoad) Or Me.EntityIsDeleted Then Return Nothing
         ' For supplier document types, the same Cod_Cliente field holds the supplier code.
-        If Not DocumentoCbTable.TipoDocumentosFornecedor.Contains(Me.Tipo_Doc.Value) Then Return Nothing
+        If IsNothing(Me.Tipo_Doc) OrElse Not DocumentoCbTable.TipoDocumentosFornecedor.Contains(Me.Tipo_Doc.Value) Then Return Nothing
 
         Dim clienteId As String = If(IsNothing(Me.Cod_Cliente), "", Me.Cod_Cliente)
         Dim myFornec As FornecedoresTable = New FornecedoresTable(MyBase.ModelContext, Nothing, clienteId)
@@ -536,6 +536,7 @@ Partial Public Class DocFinalCbTable
             RSAHashingProvider.FromXmlString("YOUR_RSA_PRIVATE_KEY_XML")
 
         Catch ex As Exception
+            If Not IsNothing(RSAHashingProvider) Then RSAHashingProvider.Clear()
             Return Nothing
         End Try
 
@@ -545,7 +546,11 @@ Partial Public Class DocFinalCbTable
 
 
         ' Sign the concatenated data with the RSA key
-        signature = Convert.ToBase64String(RSAHashingProvider.SignData(byteofdString, "SHA1"))
+        Try
+            signature = Convert.ToBase64String(RSAHashingProvider.SignData(byteofdString, "SHA1"))
+        Finally
+            RSAHashingProvider.Clear()
+        End Try
 
         ' The 172-character checks elsewhere fit a 128-byte signature, 43 Base64 groups of 4
         ' characters, which is what a 1024-bit key produces. A key of another size fails those
@@ -616,30 +621,35 @@ Partial Public Class DocFinalCbTable
             RSAHashingProvider.FromXmlString("<RSAKeyValue><Modulus>z+BNykeC0tOdC55p2G+FMO4dPjH7WxVVFzmNNtLyF2q0/y0h4NkeJoLNs0g1wo/HApJD5wR2BCa6RcRhisAmQQthoT84pqeSEhOL5h65Z9EeA90xmmFTh9sOHUta86Nz6WVwqI4kQLK9kY28i/1W089AKMiWfExwh2OMmiiCGuk=</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>")
 
         Catch ex As Exception
+            If Not IsNothing(RSAHashingProvider) Then RSAHashingProvider.Clear()
             Return False
         End Try
 
 
-        ' Create document hash again based on metadata and last hash
-        documentHash = Me.BuildDocumentHash(documentHashText)
+        Try
+            ' Create document hash again based on metadata and last hash
+            documentHash = Me.BuildDocumentHash(documentHashText)
 
-        If IsNothing(documentHash) Or IsNothing(documentHashText) Then Return False
-        If documentHash.Trim.Length <> 172 Or documentHashText.Trim.Length < 40 Then Return False
-        ' Base64 and the hash text are case-sensitive, so both comparisons use
-        ' CompareMethod.Binary and must match exactly.
-        If StrComp(documentHash, Me.Hash, CompareMethod.Binary) <> 0 Or StrComp(documentHashText, Me.HashText, CompareMethod.Binary) <> 0 Then Return False
-
-
-        ' Convert the original string to a byte array
-        DataText = Encoding.GetEncoding("Windows-1252").GetBytes(Me.HashText)
+            If IsNothing(documentHash) Or IsNothing(documentHashText) Then Return False
+            If documentHash.Trim.Length <> 172 Or documentHashText.Trim.Length < 40 Then Return False
+            ' Base64 and the hash text are case-sensitive, so both comparisons use
+            ' CompareMethod.Binary and must match exactly.
+            If StrComp(documentHash, Me.Hash, CompareMethod.Binary) <> 0 Or StrComp(documentHashText, Me.HashText, CompareMethod.Binary) <> 0 Then Return False
 
 
-        ' Convert the received signed data from Base64 string to a byte array.
-        signature = Convert.FromBase64String(Me.Hash)
+            ' Convert the original string to a byte array
+            DataText = Encoding.GetEncoding("Windows-1252").GetBytes(Me.HashText)
 
-        ' Verification runs over the stored HashText encoded as Windows-1252, the same encoding
-        ' BuildDocumentHash signs.
-        Return RSAHashingProvider.VerifyData(DataText, "SHA1", signature)
+
+            ' Convert the received signed data from Base64 string to a byte array.
+            signature = Convert.FromBase64String(Me.Hash)
+
+            ' Verification runs over the stored HashText encoded as Windows-1252, the same encoding
+            ' BuildDocumentHash signs.
+            Return RSAHashingProvider.VerifyData(DataText, "SHA1", signature)
+        Finally
+            RSAHashingProvider.Clear()
+        End Try
 
     End Function
 
@@ -814,13 +824,18 @@ Partial Public Class DocFinalCbTable
             RSAHashingProvider.FromXmlString("YOUR_RSA_PRIVATE_KEY_XML")
 
         Catch ex As Exception
+            If Not IsNothing(RSAHashingProvider) Then RSAHashingProvider.Clear()
             Return False
         End Try
 
         ' The signed bytes are the key's string form, so key 1520 gives "1520". VerifySignature
         ' signs the same text, so both methods must keep this exact conversion.
         byteofdString = Encoding.GetEncoding("Windows-1252").GetBytes(Me.EntityId.ToString)
-        signature = Convert.ToBase64String(RSAHashingProvider.SignData(byteofdString, "SHA1"))
+        Try
+            signature = Convert.ToBase64String(RSAHashingProvider.SignData(byteofdString, "SHA1"))
+        Finally
+            RSAHashingProvider.Clear()
+        End Try
 
         ' The Base64 signature is 172 characters, so this NVarChar size holds it exactly. SignData
         ' on this provider uses PKCS#1 v1.5 padding, which is deterministic. VerifySignature can
@@ -1021,11 +1036,16 @@ Partial Public Class DocFinalCbTable
 
         Catch ex As Exception
             ' -1 here means the check could not run, not that the signature differs.
+            If Not IsNothing(RSAHashingProvider) Then RSAHashingProvider.Clear()
             Return -1
         End Try
 
         byteofdString = Encoding.GetEncoding("Windows-1252").GetBytes(Me.EntityId.ToString)
-        signature = Convert.ToBase64String(RSAHashingProvider.SignData(byteofdString, "SHA1"))
+        Try
+            signature = Convert.ToBase64String(RSAHashingProvider.SignData(byteofdString, "SHA1"))
+        Finally
+            RSAHashingProvider.Clear()
+        End Try
 
         paramDict.Add(New SqlClient.SqlParameter("@EntityIdHash", SqlDbType.NVarChar, 172), signature)
         ' The outer SELECT has no FROM, and every column reference sits in a subquery, so a single

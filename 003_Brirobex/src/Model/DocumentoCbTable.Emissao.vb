@@ -344,14 +344,19 @@ Partial Public Class DocumentoCbTable
             lastHash = previous.Hash
         End If
         hashText = issueDate.ToString("yyyy-MM-dd") & ";" & issueDate.ToString("yyyy-MM-dd") & "T" & issueDate.TimeOfDay.ToString.Substring(0, 8) & ";" & code & ";" & Me.Total_Sem_Retencao.ToString.Replace(",", ".") & ";" & lastHash
-        Dim RSAHashingProvider As RSACryptoServiceProvider
+        Dim RSAHashingProvider As RSACryptoServiceProvider = Nothing
         Try
             RSAHashingProvider = New RSACryptoServiceProvider
             RSAHashingProvider.FromXmlString("YOUR_RSA_PRIVATE_KEY_XML")
         Catch ex As Exception
+            If Not IsNothing(RSAHashingProvider) Then RSAHashingProvider.Clear()
             Return Nothing
         End Try
-        Return Convert.ToBase64String(RSAHashingProvider.SignData(Encoding.GetEncoding("Windows-1252").GetBytes(hashText), "SHA1"))
+        Try
+            Return Convert.ToBase64String(RSAHashingProvider.SignData(Encoding.GetEncoding("Windows-1252").GetBytes(hashText), "SHA1"))
+        Finally
+            RSAHashingProvider.Clear()
+        End Try
     End Function
 
     ''' <summary>
@@ -364,9 +369,10 @@ Partial Public Class DocumentoCbTable
         If IsNothing(checkHash) OrElse checkHash.Trim.Length <> 172 Then Return False
         If IsNothing(checkText) OrElse checkText.Trim.Length < 40 Then Return False
         Try
-            Dim RSAHashingProvider As New RSACryptoServiceProvider
-            RSAHashingProvider.FromXmlString("<RSAKeyValue><Modulus>z+BNykeC0tOdC55p2G+FMO4dPjH7WxVVFzmNNtLyF2q0/y0h4NkeJoLNs0g1wo/HApJD5wR2BCa6RcRhisAmQQthoT84pqeSEhOL5h65Z9EeA90xmmFTh9sOHUta86Nz6WVwqI4kQLK9kY28i/1W089AKMiWfExwh2OMmiiCGuk=</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>")
-            Return RSAHashingProvider.VerifyData(Encoding.GetEncoding("Windows-1252").GetBytes(checkText), "SHA1", Convert.FromBase64String(checkHash))
+            Using RSAHashingProvider As New RSACryptoServiceProvider
+                RSAHashingProvider.FromXmlString("<RSAKeyValue><Modulus>z+BNykeC0tOdC55p2G+FMO4dPjH7WxVVFzmNNtLyF2q0/y0h4NkeJoLNs0g1wo/HApJD5wR2BCa6RcRhisAmQQthoT84pqeSEhOL5h65Z9EeA90xmmFTh9sOHUta86Nz6WVwqI4kQLK9kY28i/1W089AKMiWfExwh2OMmiiCGuk=</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>")
+                Return RSAHashingProvider.VerifyData(Encoding.GetEncoding("Windows-1252").GetBytes(checkText), "SHA1", Convert.FromBase64String(checkHash))
+            End Using
         Catch ex As Exception
             Return False
         End Try

@@ -368,7 +368,7 @@ Partial Public Class DocumentoCbTable
         If IsNothing(Me.EntityId) Or IsNothing(Me.EntityLastDatabaseLoad) Or Me.EntityIsDeleted Then Return Nothing
         ' Cod_Cliente is treated as a customer code only for the types in
         ' DocumentoCbTable.TipoDocumentosCliente. Other types return Nothing.
-        If Not DocumentoCbTable.TipoDocumentosCliente.Contains(Me.Tipo_Doc.Value) Then Return Nothing
+        If IsNothing(Me.Tipo_Doc) OrElse Not DocumentoCbTable.TipoDocumentosCliente.Contains(Me.Tipo_Doc.Value) Then Return Nothing
 
         Dim clienteId As String = If(IsNothing(Me.Cod_Cliente), "", Me.Cod_Cliente)
         Dim myCliente As ClientesTable = New ClientesTable(MyBase.ModelContext, Nothing, clienteId)
@@ -386,7 +386,7 @@ Partial Public Class DocumentoCbTable
     Public Function GetFornecedor() As FornecedoresTable
         If IsNothing(Me.EntityId) Or IsNothing(Me.EntityLastDatabaseLoad) Or Me.EntityIsDeleted Then Return Nothing
         ' For supplier document types, the same Cod_Cliente field holds the supplier code.
-        If Not DocumentoCbTable.TipoDocumentosFornecedor.Contains(Me.Tipo_Doc.Value) Then Return Nothing
+        If IsNothing(Me.Tipo_Doc) OrElse Not DocumentoCbTable.TipoDocumentosFornecedor.Contains(Me.Tipo_Doc.Value) Then Return Nothing
 
         Dim clienteId As String = If(IsNothing(Me.Cod_Cliente), "", Me.Cod_Cliente)
         Dim myFornec As FornecedoresTable = New FornecedoresTable(MyBase.ModelContext, Nothing, clienteId)
