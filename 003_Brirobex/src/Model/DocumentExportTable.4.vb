@@ -52,7 +52,7 @@ Namespace Model
             End If
 
             ' 0 marks "not exported from anything", kept apart from the -1 error value.
-            If IsNothing(readResult) Then
+            If IsNothing(readResult) OrElse IsDBNull(readResult) Then
                 Return 0
             End If
 
@@ -206,25 +206,24 @@ Namespace Model
             query = query & "            dt.LinesCount" & vbNewLine
             query = query & "        END AS [ExportedNTCLinesCount]" & vbNewLine
             query = query & "        , CASE WHEN dt.TypeID = 3 OR dt.TypeID = 4 OR dt.TypeID = 5 OR dt.TypeID = 6 THEN" & vbNewLine
-            ' Example: 7 of 8 lines gives 87.50. DECIMAL(6,3) holds values up to 999.999, so both
-            ' counts must stay below 1000, and SLinesCount must not be zero.
-            query = query & "            CAST(ROUND(CAST(dt.LinesCount AS DECIMAL(6,3)) * 100.0 / CAST(dt.SLinesCount AS DECIMAL(6,3)), 2) AS DECIMAL(5,2))" & vbNewLine
+            ' Example: 7 of 8 lines gives 87.50. SLinesCount must not be zero.
+            query = query & "            CAST(ROUND(dt.LinesCount * 100.0 / dt.SLinesCount, 2) AS DECIMAL(5,2))" & vbNewLine
             query = query & "        END AS [ExportedOPLinesPercent]" & vbNewLine
             query = query & "        , CASE WHEN dt.TypeID = 7 OR dt.TypeID = 16 THEN" & vbNewLine
-            query = query & "            CAST(ROUND(CAST(dt.LinesCount AS DECIMAL(6,3)) * 100.0 / CAST(dt.SLinesCount AS DECIMAL(6,3)), 2) AS DECIMAL(5,2))" & vbNewLine
+            query = query & "            CAST(ROUND(dt.LinesCount * 100.0 / dt.SLinesCount, 2) AS DECIMAL(5,2))" & vbNewLine
             query = query & "        END AS [ExportedGRMLinesPercent]" & vbNewLine
             query = query & "        , CASE WHEN dt.TypeID = 8 OR dt.TypeID = 22 THEN" & vbNewLine
-            query = query & "            CAST(ROUND(CAST(dt.LinesCount AS DECIMAL(6,3)) * 100.0 / CAST(dt.SLinesCount AS DECIMAL(6,3)), 2) AS DECIMAL(5,2))" & vbNewLine
+            query = query & "            CAST(ROUND(dt.LinesCount * 100.0 / dt.SLinesCount, 2) AS DECIMAL(5,2))" & vbNewLine
             query = query & "        END AS [ExportedGTLinesPercent]" & vbNewLine
             query = query & "        , CASE WHEN dt.TypeID = 9 THEN" & vbNewLine
-            query = query & "            CAST(ROUND(CAST(dt.LinesCount AS DECIMAL(6,3)) * 100.0 / CAST(dt.SLinesCount AS DECIMAL(6,3)), 2) AS DECIMAL(5,2))" & vbNewLine
+            query = query & "            CAST(ROUND(dt.LinesCount * 100.0 / dt.SLinesCount, 2) AS DECIMAL(5,2))" & vbNewLine
             query = query & "        END AS [ExportedGTOLinesPercent]" & vbNewLine
             query = query & "        , CASE WHEN dt.TypeID = 1 OR dt.TypeID = 13 OR dt.TypeID = 14 OR dt.TypeID = 24 OR dt.TypeID = 33 OR dt.TypeID = 45 THEN" & vbNewLine
             ' This group is cast to DECIMAL(6,2) while the others use DECIMAL(5,2).
-            query = query & "            CAST(ROUND(CAST(dt.LinesCount AS DECIMAL(6,3)) * 100.0 / CAST(dt.SLinesCount AS DECIMAL(6,3)), 2) AS DECIMAL(6,2))" & vbNewLine
+            query = query & "            CAST(ROUND(dt.LinesCount * 100.0 / dt.SLinesCount, 2) AS DECIMAL(6,2))" & vbNewLine
             query = query & "        END AS [ExportedFTLinesPercent]" & vbNewLine
             query = query & "        , CASE WHEN dt.TypeID = 11 OR dt.TypeID = 18 OR dt.TypeID = 34 THEN" & vbNewLine
-            query = query & "            CAST(ROUND(CAST(dt.LinesCount AS DECIMAL(6,3)) * 100.0 / CAST(dt.SLinesCount AS DECIMAL(6,3)), 2) AS DECIMAL(5,2))" & vbNewLine
+            query = query & "            CAST(ROUND(dt.LinesCount * 100.0 / dt.SLinesCount, 2) AS DECIMAL(5,2))" & vbNewLine
             query = query & "        END AS [ExportedNTCLinesPercent]" & vbNewLine
             query = query & "    FROM" & vbNewLine
             query = query & "    (" & vbNewLine
