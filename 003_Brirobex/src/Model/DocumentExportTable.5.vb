@@ -614,10 +614,9 @@ Partial Public Class DocumentExportTable
         ' Example: reached flags (1,0,0) and forced flags (1,1,0) give 1 + 1 = 2.
         Command &= "            ,SUM(IsExportedOP) + SUM(CASE IsExportedOP WHEN 1 THEN 0 ELSE IsExportedOPForce END) AS ExportedOPLinesCount" & vbNewLine
         ' The percentage uses reached lines only; forced lines are left out. Example: 3 reached of
-        ' 4 lines gives 3.00 * 100 / 4 = 75.00, stored as Decimal(5,2). That type holds at most
-        ' 999.99, so a document with 1000 or more rows in T0 makes the COUNT cast fail and the
-        ' whole statement with it.
-        Command &= "            ,CAST(SUM(IsExportedOP) AS DECIMAL(5,2)) * CAST(100 AS DECIMAL(5,2)) / CAST(COUNT(*) AS DECIMAL(5,2)) AS ExportedOPLinesPercent" & vbNewLine
+        ' 4 lines gives 3.00 * 100 / 4 = 75.00, stored as Decimal(5,2). The sum and the count are
+        ' cast to DECIMAL(18,2) so large line counts fit; the result never exceeds 100.00.
+        Command &= "            ,CAST(SUM(IsExportedOP) AS DECIMAL(18,2)) * CAST(100 AS DECIMAL(5,2)) / CAST(COUNT(*) AS DECIMAL(18,2)) AS ExportedOPLinesPercent" & vbNewLine
         ' Builds "LineId,flag" pairs joined by ';', for example "101,1;102,0". STUFF drops the
         ' leading ';'. The flag is the reached flag only, forced lines show 0. The inner SELECT
         ' has no ORDER BY, so pair order is not fixed.
@@ -634,7 +633,7 @@ Partial Public Class DocumentExportTable
         ' GRM, GT, GTO, FT and NTC repeat the OP count, percentage and line-list logic with their
         ' own columns.
         Command &= "            ,SUM(IsExportedGRM) + SUM(CASE IsExportedGRM WHEN 1 THEN 0 ELSE IsExportedGRMForce END) AS ExportedGRMLinesCount" & vbNewLine
-        Command &= "            ,CAST(SUM(IsExportedGRM) AS DECIMAL(5,2)) * CAST(100 AS DECIMAL(5,2)) / CAST(COUNT(*) AS DECIMAL(5,2)) AS ExportedGRMLinesPercent" & vbNewLine
+        Command &= "            ,CAST(SUM(IsExportedGRM) AS DECIMAL(18,2)) * CAST(100 AS DECIMAL(5,2)) / CAST(COUNT(*) AS DECIMAL(18,2)) AS ExportedGRMLinesPercent" & vbNewLine
         Command &= "            ,STUFF" & vbNewLine
         Command &= "                (" & vbNewLine
         Command &= "                    (" & vbNewLine
@@ -646,7 +645,7 @@ Partial Public Class DocumentExportTable
         Command &= "                    ), 1, 1, ''" & vbNewLine
         Command &= "                ) AS ExportedGRMLines" & vbNewLine
         Command &= "            ,SUM(IsExportedGT) + SUM(CASE IsExportedGT WHEN 1 THEN 0 ELSE IsExportedGTForce END) AS ExportedGTLinesCount" & vbNewLine
-        Command &= "            ,CAST(SUM(IsExportedGT) AS DECIMAL(5,2)) * CAST(100 AS DECIMAL(5,2)) / CAST(COUNT(*) AS DECIMAL(5,2)) AS ExportedGTLinesPercent" & vbNewLine
+        Command &= "            ,CAST(SUM(IsExportedGT) AS DECIMAL(18,2)) * CAST(100 AS DECIMAL(5,2)) / CAST(COUNT(*) AS DECIMAL(18,2)) AS ExportedGTLinesPercent" & vbNewLine
         Command &= "            ,STUFF" & vbNewLine
         Command &= "                (" & vbNewLine
         Command &= "                    (" & vbNewLine
@@ -658,7 +657,7 @@ Partial Public Class DocumentExportTable
         Command &= "                    ), 1, 1, ''" & vbNewLine
         Command &= "                ) AS ExportedGTLines" & vbNewLine
         Command &= "            ,SUM(IsExportedGTO) + SUM(CASE IsExportedGTO WHEN 1 THEN 0 ELSE IsExportedGTOForce END) AS ExportedGTOLinesCount" & vbNewLine
-        Command &= "            ,CAST(SUM(IsExportedGTO) AS DECIMAL(5,2)) * CAST(100 AS DECIMAL(5,2)) / CAST(COUNT(*) AS DECIMAL(5,2)) AS ExportedGTOLinesPercent" & vbNewLine
+        Command &= "            ,CAST(SUM(IsExportedGTO) AS DECIMAL(18,2)) * CAST(100 AS DECIMAL(5,2)) / CAST(COUNT(*) AS DECIMAL(18,2)) AS ExportedGTOLinesPercent" & vbNewLine
         Command &= "            ,STUFF" & vbNewLine
         Command &= "                (" & vbNewLine
         Command &= "                    (" & vbNewLine
@@ -670,7 +669,7 @@ Partial Public Class DocumentExportTable
         Command &= "                    ), 1, 1, ''" & vbNewLine
         Command &= "                ) AS ExportedGTOLines" & vbNewLine
         Command &= "            ,SUM(IsExportedFT) + SUM(CASE IsExportedFT WHEN 1 THEN 0 ELSE IsExportedFTForce END) AS ExportedFTLinesCount" & vbNewLine
-        Command &= "            ,CAST(SUM(IsExportedFT) AS DECIMAL(5,2)) * CAST(100 AS DECIMAL(5,2)) / CAST(COUNT(*) AS DECIMAL(5,2)) AS ExportedFTLinesPercent" & vbNewLine
+        Command &= "            ,CAST(SUM(IsExportedFT) AS DECIMAL(18,2)) * CAST(100 AS DECIMAL(5,2)) / CAST(COUNT(*) AS DECIMAL(18,2)) AS ExportedFTLinesPercent" & vbNewLine
         Command &= "            ,STUFF" & vbNewLine
         Command &= "                (" & vbNewLine
         Command &= "                    (" & vbNewLine
@@ -682,7 +681,7 @@ Partial Public Class DocumentExportTable
         Command &= "                    ), 1, 1, ''" & vbNewLine
         Command &= "                ) AS ExportedFTLines " & vbNewLine
         Command &= "            ,SUM(IsExportedNTC) + SUM(CASE IsExportedNTC WHEN 1 THEN 0 ELSE IsExportedNTCForce END) AS ExportedNTCLinesCount" & vbNewLine
-        Command &= "            ,CAST(SUM(IsExportedNTC) AS DECIMAL(5,2)) * CAST(100 AS DECIMAL(5,2)) / CAST(COUNT(*) AS DECIMAL(5,2)) AS ExportedNTCLinesPercent" & vbNewLine
+        Command &= "            ,CAST(SUM(IsExportedNTC) AS DECIMAL(18,2)) * CAST(100 AS DECIMAL(5,2)) / CAST(COUNT(*) AS DECIMAL(18,2)) AS ExportedNTCLinesPercent" & vbNewLine
         Command &= "            ,STUFF" & vbNewLine
         Command &= "                (" & vbNewLine
         Command &= "                    (" & vbNewLine
