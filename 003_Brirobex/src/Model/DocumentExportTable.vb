@@ -98,7 +98,7 @@ Namespace Model
 
             'Populate SQL Parameters Dictionary
             sqlParams.Add(New SqlClient.SqlParameter("@SId", SqlDbType.BigInt), SId)
-            sqlParams.Add(New SqlClient.SqlParameter("@DId", SqlDbType.Int), DId)
+            sqlParams.Add(New SqlClient.SqlParameter("@DId", SqlDbType.BigInt), DId)
             ' @SLineId is referenced only by the line query. The ParentId/SLineId check above
             ' guarantees it is present exactly when that query is used.
             If Not IsNothing(SLineId) Then
