@@ -1608,6 +1608,8 @@ Public Class DocumentoLnTable
         newEnt.GroupedExternalCodeHeaderQuantity = Me.GroupedExternalCodeHeaderQuantity
         newEnt.VLargura = Me.VLargura
         newEnt.VAltura = Me.VAltura
+        newEnt.TaxCountryRegion = Me.TaxCountryRegion
+        newEnt.TaxCode = Me.TaxCode
         newEnt.QuantProduzir_2 = Me.QuantProduzir_2
         newEnt.QuantProduzido_2 = Me.QuantProduzido_2
         newEnt.QuantProduzir_3 = Me.QuantProduzir_3
@@ -1780,10 +1782,15 @@ Public Class DocumentoLnTable
         Me.GroupedExternalCodeHeaderQuantity = documentoLn.GroupedExternalCodeHeaderQuantity
         Me.VLargura = documentoLn.VLargura
         Me.VAltura = documentoLn.VAltura
+        Me.TaxCountryRegion = documentoLn.TaxCountryRegion
+        Me.TaxCode = documentoLn.TaxCode
         Me.QuantProduzir_2 = documentoLn.QuantProduzir_2
         Me.QuantProduzido_2 = documentoLn.QuantProduzido_2
         Me.QuantProduzir_3 = documentoLn.QuantProduzir_3
         Me.QuantProduzido_3 = documentoLn.QuantProduzido_3
+        Me.OFM_StockOut_IDs = documentoLn.OFM_StockOut_IDs
+        Me.OFM_StockIn = documentoLn.OFM_StockIn
+        Me.OFM_Garbage = documentoLn.OFM_Garbage
         Me.UniqueProductID = documentoLn.UniqueProductID
         Me.UniqueProductCode = documentoLn.UniqueProductCode
     End Sub
