@@ -104,7 +104,7 @@ Public Class GroupedExternalCodeBodyTable
         result.Init()
 
 
-        If IsNothing(EntityId) Or IsNothing(EntityId2) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or
+        If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or
           IsNothing(HeaderID) Or IsNothing(HeaderCode) Then
             Return result
         End If

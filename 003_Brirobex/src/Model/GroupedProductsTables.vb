@@ -793,7 +793,7 @@ Namespace Model
 
             ' This test must stay ahead of the next line, which calls Trim on the code and would
             ' throw if the code were Nothing.
-            If IsNothing(EntityId) Or IsNothing(EntityId2) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or IsNothing(CompositeWorkHeaderID) Or IsNothing(CompositeWorkHeaderCode) Then Return header
+            If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or IsNothing(CompositeWorkHeaderID) Or IsNothing(CompositeWorkHeaderCode) Then Return header
             ' A blank code or an ID below 1 counts as no header. For example, a code of "  " or an
             ' ID of 0 both give back the empty header.
             If CompositeWorkHeaderCode.Trim.Length = 0 Or CompositeWorkHeaderID < 1 Then Return header
@@ -826,7 +826,7 @@ Namespace Model
             Dim work As Model.NewTransformCbTable = New Model.NewTransformCbTable(ModelContext, Nothing, Nothing)
             work.Init()
 
-            If IsNothing(EntityId) Or IsNothing(EntityId2) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or IsNothing(WorkID) Or IsNothing(WorkCode) Then Return work
+            If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or IsNothing(WorkID) Or IsNothing(WorkCode) Then Return work
             If WorkCode.Trim.Length = 0 Or WorkID < 1 Then Return work
 
             work = New Model.NewTransformCbTable(ModelContext, WorkID, Nothing)
