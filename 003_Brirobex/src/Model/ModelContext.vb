@@ -344,6 +344,9 @@ Public Class ModelContext
       isSuccess = False
       Return returnValue
     Finally
+      If Not IsNothing(dataReader) Then
+        dataReader.Close()
+      End If
       dataReader = Nothing
       If Not IsNothing(sqlCommand) Then
         sqlCommand.Dispose()
