@@ -210,7 +210,7 @@ Public Class GroupedProductWorkTable
         result.Init()
 
 
-        If IsNothing(EntityId) Or IsNothing(EntityId2) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or
+        If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or
            IsNothing(DetailID) Then
             Return result
         End If
@@ -252,7 +252,7 @@ Public Class GroupedProductWorkTable
         result.Init()
 
 
-        If IsNothing(EntityId) Or IsNothing(EntityId2) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or
+        If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or
            IsNothing(BodyID) Then
             Return result
         End If
@@ -291,7 +291,7 @@ Public Class GroupedProductWorkTable
         result.Init()
 
 
-        If IsNothing(EntityId) Or IsNothing(EntityId2) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or
+        If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or
            IsNothing(HeaderID) Then
             Return result
         End If

@@ -75,7 +75,7 @@ Namespace Model
             loadedBody.Init()
 
             '*** Testa il caricamento
-            If IsNothing(EntityId) Or IsNothing(EntityId2) Or IsNothing(EntityLastDatabaseLoad) _
+            If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) _
                 Or EntityIsDeleted Or IsNothing(BodyID) Then Return loadedBody
 
             ' A zero or negative BodyID counts as no parent, so the empty body built above is
@@ -109,7 +109,7 @@ Namespace Model
             loadedHeader.Init()
 
             '*** Testa il caricamento
-            If IsNothing(EntityId) Or IsNothing(EntityId2) Or IsNothing(EntityLastDatabaseLoad) _
+            If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) _
                 Or EntityIsDeleted Or IsNothing(HeaderID) Then Return loadedHeader
 
             ' A zero or negative HeaderID means no header, and the empty header is returned.
@@ -259,7 +259,7 @@ Namespace Model
             loadedHeader.Init()
 
             '*** Testa il caricamento
-            If IsNothing(EntityId) Or IsNothing(EntityId2) Or IsNothing(EntityLastDatabaseLoad) _
+            If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) _
                 Or EntityIsDeleted Or IsNothing(HeaderID) Then Return loadedHeader
 
             ' A zero or negative HeaderID means no header, and the empty header is returned.
