@@ -67,8 +67,8 @@ Namespace Model
             If serialTable.Refresh = False Then Return Nothing
 
             If serialTable.IsActive = False Or serialTable.IsDeleted = True Then Return Nothing
-            Dim timeNow As Date = Me.GetDate 'server date
-            If IsNothing(timeNow) Then Return Nothing
+            Dim timeNow As Date = If(Me.GetDate, Date.MinValue) 'server date
+            If timeNow = Date.MinValue Then Return Nothing
             ' The series must be valid on the server date, between BeginDate and EndDate, and must
             ' carry an ATCode.
             If serialTable.BeginDate > timeNow Or serialTable.EndDate < timeNow Or String.IsNullOrWhiteSpace(serialTable.ATCode) Then Return Nothing
@@ -236,8 +236,8 @@ Namespace Model
 
             ' The server date is used for all of the header's dates, so the note does not depend
             ' on the client clock.
-            Dim timeNow As Date = docType.GetDate 'server date
-            If IsNothing(timeNow) Then
+            Dim timeNow As Date = If(docType.GetDate, Date.MinValue) 'server date
+            If timeNow = Date.MinValue Then
                 message = "Erro ao obter data do servidor para Atualizar Stock!"
                 ex = Me.ModelContext.LastException
                 Me.ModelContext.RollbackTransaction()
@@ -250,6 +250,12 @@ Namespace Model
             noteHead.DocTypeID = docType.EntityId 'Nota de Stock
             ' With update True the series counter is advanced while the transaction is open.
             noteHead.Code = noteHead.GetEmissaoNextCode2(True, serialCode, codigoNota)
+            If IsNothing(noteHead.Code) Then
+                message = "Erro ao obter código de nota de stock!"
+                ex = New Exception("Unknown Document Code")
+                Me.ModelContext.RollbackTransaction()
+                Return Nothing
+            End If
             noteHead.DocDate = timeNow
             noteHead.SourceDocID = Nothing
             noteHead.SourceBatchID = Nothing
