@@ -211,6 +211,12 @@ Public Class ProdutosTable
 
         '' Update Produtos_Fornecedores (change ID)
         Dim success As Boolean
+        ' The three statements run in one transaction, so a failed delete also undoes the sum and
+        ' a later run does not add the stock twice.
+        If modelContext.BeginTransaction() = False Then
+            modelContext.LogException(modelContext.LastException)
+            Return False
+        End If
         ' Supplier rows are moved first so that, once the duplicates are deleted, no
         ' Produtos_Fornecedores row points at a removed Cod_Auto. The last condition leaves alone
         ' rows that already point at the group's lowest Cod_Auto.
@@ -258,10 +264,11 @@ Public Class ProdutosTable
         sql &= "    p3.Cod_Auto IS NOT NULL" & vbCrLf
         sql &= "    AND pf.CodPrdAuto <> p3.ID_Min"
         modelContext.ExecuteNonQuery(sql, Nothing, success)
-        ' Each statement is sent by its own call. On a failure the exception is logged, False is
-        ' returned and the later steps do not run.
+        ' Each statement is sent by its own call. On a failure the exception is logged, the
+        ' transaction is rolled back, False is returned and the later steps do not run.
         If success = False Then
             modelContext.LogException(modelContext.LastException)
+            modelContext.RollbackTransaction()
             Return False
         End If
 
@@ -309,6 +316,7 @@ Public Class ProdutosTable
         modelContext.ExecuteNonQuery(sql, Nothing, success)
         If success = False Then
             modelContext.LogException(modelContext.LastException)
+            modelContext.RollbackTransaction()
             Return False
         End If
 
@@ -348,6 +356,12 @@ Public Class ProdutosTable
         sql &= ")"
         modelContext.ExecuteNonQuery(sql, Nothing, success)
         If success = False Then
+            modelContext.LogException(modelContext.LastException)
+            modelContext.RollbackTransaction()
+            Return False
+        End If
+
+        If modelContext.CommitTransaction() = False Then
             modelContext.LogException(modelContext.LastException)
             Return False
         End If
