@@ -381,14 +381,14 @@ Public Class ReBatchTable
 
 
     ''' <summary>
-    ''' New rows start active, not deleted and with IsArchived already True. These flags are set
+    ''' New rows start active, not deleted and not archived. These flags are set
     ''' after the base constructor returns, so whatever the base assigns to them during that call is
     ''' overwritten.
     ''' </summary>
     Public Sub New(modelContext As ModelContext, Optional id As Object = Nothing, Optional id2 As Object = Nothing)
         MyBase.New(modelContext, id, id2)
 
-        IsArchived = True
+        IsArchived = False
         IsActive = True
         IsDeleted = False
 
