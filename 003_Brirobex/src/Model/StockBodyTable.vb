@@ -99,9 +99,8 @@ Public Class StockBodyTable
         temp.Init()
 
         ' An entity that was never loaded or is deleted gets an empty initialized header rather
-        ' than Nothing. This check also needs EntityId2, which the line and product lookups do
-        ' not.
-        If IsNothing(EntityId) Or IsNothing(EntityId2) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or IsNothing(StockHeaderID) Then
+        ' than Nothing. This check matches the one in the line and product lookups.
+        If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or IsNothing(StockHeaderID) Then
             Return temp
         End If
 
@@ -128,7 +127,7 @@ Public Class StockBodyTable
         Dim temp As New DocumentoCbTable(ModelContext)
         temp.Init()
 
-        If IsNothing(EntityId) Or IsNothing(EntityId2) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or IsNothing(DocID) Then
+        If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or IsNothing(DocID) Then
             Return temp
         End If
 
