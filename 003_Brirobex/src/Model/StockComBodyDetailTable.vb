@@ -223,16 +223,16 @@ Partial Public Class StockComBodyDetailTable
     End Sub
     ''' <summary>
     ''' This returns an empty StockComHeaderTable unless this detail was loaded from the database,
-    ''' is not deleted, and has both EntityId and EntityId2. It returns Nothing when IsInDatabase
+    ''' is not deleted, and has an EntityId. It returns Nothing when IsInDatabase
     ''' gives -1 or Refresh fails, and the unloaded instance when IsInDatabase gives 0.
     ''' </summary>
     Public Function GetStockComHeader() As StockComHeaderTable
         Dim rc As New StockComHeaderTable(modelContext)
         rc.Init()
 
-        ' Unlike the other loaders, this one also requires EntityId2. A detail without it always
+        ' This table has a single key, so only EntityId is required. A detail without it always
         ' gets the empty header.
-        If IsNothing(EntityId) Or IsNothing(EntityId2) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or IsNothing(StockComHeaderID) Then Return rc
+        If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or IsNothing(StockComHeaderID) Then Return rc
 
         rc = New StockComHeaderTable(modelContext, StockComHeaderID)
         rc.Init()
