@@ -167,7 +167,7 @@ Namespace Model
 			stockComHeader.Init()
 
 			' Or, not OrElse, so every condition is evaluated even after one is true.
-			If IsNothing(EntityId) Or IsNothing(EntityId2) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or IsNothing(StockComHeaderID) Then
+			If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or IsNothing(StockComHeaderID) Then
 				Return stockComHeader
 			End If
 
