@@ -122,8 +122,8 @@ Partial Public Class StockZeroTable
 
         If IsNothing(EntityId) Or IsNothing(EntityLastDatabaseLoad) Or EntityIsDeleted Or IsNothing(ID) Then Return rc
 
-        ' The product is looked up with this record's own ID as its key.
-        rc = New ProdutosTable(modelContext, ID)
+        ' The product is looked up with this record's Code as its key.
+        rc = New ProdutosTable(modelContext, Nothing, Code)
         rc.Init()
 
         Select Case rc.IsInDatabase()
