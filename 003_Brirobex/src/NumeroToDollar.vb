@@ -8,15 +8,17 @@ Module NumeroToDollar
             If number = 0 Then Return "Zero Dollars"
             ' Takes the cents from the fractional part, rounding half to even: 12.345 gives 34.5,
             ' which becomes 34 cents; 12.355 gives 35.5, which becomes 36 cents.
-            Dim decimals As Integer = Convert.ToInt32(Decimal.Round((number - Int(number)) * 100, MidpointRounding.ToEven))
-            number = Int(number)
+            Dim decimals As Integer = Convert.ToInt32(Decimal.Round(Math.Abs(number - Fix(number)) * 100, MidpointRounding.ToEven))
+            If decimals = 100 Then decimals = 0 : number += Math.Sign(number)
+            Dim sign As String = If(number < 0, "-", "")
+            number = Fix(number)
 
             If decimals > 0 Then
 
                 ' getDecimal output already ends with a space, so "Cents" is appended without one.
                 If number = 1 Then Return "One Dollar and " & getDecimal(decimals) & "Cents"
-                If number = 0 Then Return getDecimal(decimals) & "Cents"
-                Return getInteger(number) & " Dollars and " & getDecimal(decimals) & "Cents"
+                If number = 0 Then Return sign & getDecimal(decimals) & "Cents"
+                Return getInteger(number).Trim() & " Dollars and " & getDecimal(decimals) & "Cents"
             Else
                 If number = 1 Then Return "One Dollar"
                 ' Trim removes the trailing space that getInteger leaves on some results, such as
@@ -43,7 +45,7 @@ Module NumeroToDollar
                     Return tens(number - 1) & " "
                 Case 20 To 99
                     Dim hundreds As String() = {"Twenty", "Thirty", "Forty", "Fifty", "Sixty", "Seventy", "Eighty", "Ninety"}
-                    If number Mod 10 = 0 Then Return hundreds(number \ 10 - 2) & " " Else Return hundreds(number \ 10 - 2) & " " & getDecimal(number Mod 10) & " "
+                    If number Mod 10 = 0 Then Return hundreds(number \ 10 - 2) & " " Else Return hundreds(number \ 10 - 2) & " " & getDecimal(number Mod 10)
                 Case Else
                     Return String.Empty
             End Select
@@ -94,11 +96,11 @@ Module NumeroToDollar
                     ' Thousand, Two Hundred Fifty".
                     If (number Mod 1000 = 0) Then Return "One Thousand" Else If (number Mod 1000 <= 100) Then Return "One Thousand and " & getInteger(number Mod 1000) Else Return "One Thousand, " & getInteger(number Mod 1000)
                 Case 2000 To 999999
-                    If (number Mod 1000 = 0) Then Return getInteger(Convert.ToInt64(number) \ 1000) & " Thousand " Else If (number Mod 1000 <= 100) Then Return getInteger(Convert.ToInt64(number) \ 1000) & " Thousand and " & getInteger(number Mod 1000) Else Return getInteger(Convert.ToInt64(number) \ 1000) & " Thousand, " & getInteger(number Mod 1000)
+                    If (number Mod 1000 = 0) Then Return getInteger(Convert.ToInt64(number) \ 1000).Trim() & " Thousand " Else If (number Mod 1000 <= 100) Then Return getInteger(Convert.ToInt64(number) \ 1000).Trim() & " Thousand and " & getInteger(number Mod 1000) Else Return getInteger(Convert.ToInt64(number) \ 1000).Trim() & " Thousand, " & getInteger(number Mod 1000)
                 Case 1000000 To 1999999
                     If (number Mod 1000000 = 0) Then Return "One Million" Else If (number Mod 1000000 <= 100) Then Return "One Million and " & getInteger(number Mod 1000000) Else Return "One Million, " & getInteger(number Mod 1000000)
                 Case 2000000 To 999999999
-                    If (number Mod 1000000 = 0) Then Return getInteger(Convert.ToInt64(number) \ 1000000) & " Millions" Else If (number Mod 1000000 <= 100) Then Return getInteger(Convert.ToInt64(number) \ 1000000).Trim() & " Millions and " & getInteger(number Mod 1000000) Else Return getInteger(Convert.ToInt64(number) \ 1000000).Trim() & " Millions, " & getInteger(number Mod 1000000)
+                    If (number Mod 1000000 = 0) Then Return getInteger(Convert.ToInt64(number) \ 1000000).Trim() & " Millions" Else If (number Mod 1000000 <= 100) Then Return getInteger(Convert.ToInt64(number) \ 1000000).Trim() & " Millions and " & getInteger(number Mod 1000000) Else Return getInteger(Convert.ToInt64(number) \ 1000000).Trim() & " Millions, " & getInteger(number Mod 1000000)
                 Case 1000000000 To 1999999999
                     If (number Mod 1000000000 = 0) Then Return "One Billion" Else If (number Mod 1000000000 <= 100) Then Return "One Billion and " & getInteger(number Mod 1000000000) Else Return "One Billion, " & getInteger(number Mod 1000000000)
                 Case Else
