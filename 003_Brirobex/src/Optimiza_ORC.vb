@@ -286,7 +286,8 @@ Public Class Optimiza_ORC
             End If
         Next
         For I1 = 0 To (DOCUMENTO_LNDataGridView.RowCount - 1)
-            If Not Produtos.Contains(DOCUMENTO_LNDataGridView.Rows(I1).Cells("Cod_Prod_DP").Value.ToString) Then
+            If DOCUMENTO_LNDataGridView.Rows(I1).Cells("Cod_Prod_DP").Value.ToString <> String.Empty _
+               AndAlso Not Produtos.Contains(DOCUMENTO_LNDataGridView.Rows(I1).Cells("Cod_Prod_DP").Value.ToString) Then
                 Produtos.Add(DOCUMENTO_LNDataGridView.Rows(I1).Cells("Cod_Prod_DP").Value.ToString)
                 x += 1
                 Codigo_Produto &= ";" & DOCUMENTO_LNDataGridView.Rows(I1).Cells("Cod_Prod_DP").Value.ToString
@@ -294,7 +295,8 @@ Public Class Optimiza_ORC
 
         Next
         For I1 = 0 To (DOCUMENTO_LNDataGridView.RowCount - 1)
-            If Not Produtos.Contains(DOCUMENTO_LNDataGridView.Rows(I1).Cells("Cod_Prod_TRP").Value.ToString) Then
+            If DOCUMENTO_LNDataGridView.Rows(I1).Cells("Cod_Prod_TRP").Value.ToString <> String.Empty _
+               AndAlso Not Produtos.Contains(DOCUMENTO_LNDataGridView.Rows(I1).Cells("Cod_Prod_TRP").Value.ToString) Then
                 Produtos.Add(DOCUMENTO_LNDataGridView.Rows(I1).Cells("Cod_Prod_TRP").Value.ToString)
                 x += 1
                 Codigo_Produto &= ";" & DOCUMENTO_LNDataGridView.Rows(I1).Cells("Cod_Prod_TRP").Value.ToString
