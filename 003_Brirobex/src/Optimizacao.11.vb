@@ -94,9 +94,9 @@ Partial Class Optimizacao
         '***************** obter identity SheetInfo
         With SqlCmd2
             .CommandType = CommandType.Text
-            ' The highest ID is taken as the row just inserted. The query runs on the same
-            ' transaction, so the uncommitted row is visible.
-            .CommandText = "SELECT TOP (1) ID_Sheet_Info  FROM  SheetInfo ORDER BY ID_Sheet_Info DESC"
+            ' The last identity generated in this session is taken as the row just inserted.
+            ' The query runs on the same connection and transaction as the insert.
+            .CommandText = "SELECT CAST(@@IDENTITY AS INT)"
             .Connection = SqlConn
             .Transaction = SqlTrans
 
@@ -149,7 +149,7 @@ Partial Class Optimizacao
 
                     StockFIFO = _modelContext.ExecuteScalar("SELECT StockFIFO FROM CONFIGURACOES", Nothing, erro)
 
-                    If erro = False Or IsNothing(Disc_vidro) Then
+                    If erro = False Or IsNothing(StockFIFO) Then
                         errorMessage = "Erro ao inserir otimizações (verificar rotatividade do stock)!"
                         Return False
                     End If
@@ -459,7 +459,7 @@ Partial Class Optimizacao
                     objWaste.getBx & "," & _
                     objWaste.getBy & "," & _
                     ID_Sheet_Info & ",@ID_Lote) " & _
-                    "SELECT IDENT_CURRENT ('WASTE');"
+                    "SELECT SCOPE_IDENTITY();"
 
                     ' The stock entry is created before the waste row is inserted. Its size comes
                     ' from the unmirrored coordinates: Tx 0 and Bx 800 give DimX 800.
@@ -523,7 +523,7 @@ Partial Class Optimizacao
                     _BottomX & "," & _
                     objWaste.getBy & "," & _
                     ID_Sheet_Info & ",@ID_Lote) " & _
-                    "SELECT IDENT_CURRENT ('WASTE');"
+                    "SELECT SCOPE_IDENTITY();"
 
                     If Criar_Retalhos = True Then
 
