@@ -482,6 +482,7 @@ Partial Friend Class Optimizacao
         End Try
 
         DGSubMoldes.DataSource = SelectMoldesLN_DataSet.Tables("TABELA_MOLDES_LN")
+        Return True
     End Function
 
     Private Function LigaMaquinaCorte() As Boolean
