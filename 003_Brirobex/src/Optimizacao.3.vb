@@ -335,7 +335,7 @@ Partial Friend Class Optimizacao
 
                 RefreshDisplay()
                 cbStart.Enabled = False
-                Cursor.Tag = Cursors.WaitCursor
+                Cursor = Cursors.WaitCursor
 
                 Dim totalVidrosAux As Long = 0
 
@@ -723,14 +723,18 @@ Partial Friend Class Optimizacao
 
                 tsPrgBar1.Value = 0
                 cbStart.Enabled = False
-                ' There is no fallback in this branch, so a value that cannot be converted throws
-                ' here.
-                Distancia_Minima = PRODUTOSDataGridView.Rows(0).Cells("Distancia_Min").Value
+                ' Distancia_Min falls back to 10 when the cell cannot be read or converted, such
+                ' as a DBNull value.
+                Try
+                    Distancia_Minima = PRODUTOSDataGridView.Rows(0).Cells("Distancia_Min").Value
+                Catch
+                    Distancia_Minima = 10
+                End Try
                 Optimization2DX1.MinimalWidthBreakage = Distancia_Minima
 
                 RefreshDisplay()
                 cbStart.Enabled = False
-                Cursor.Tag = Cursors.WaitCursor
+                Cursor = Cursors.WaitCursor
 
                 Dim totalVidrosAux As Long = 0
 
@@ -776,20 +780,20 @@ Partial Friend Class Optimizacao
                             Optimization2DX1.SetRepositoryPiece(totalVidrosAux, Med_X, Med_Y, 0, 0, TarjaY, TarjaX, totalVidrosAux, firstDir, 0)
 
                             '''NOVO GUARDAR INFORMAÇÃO DAS CHAPAS
-                            inf_chapa(totalVidrosAux).CodChapa = PRODUTOSDataGridView.Rows(0).Cells("Cod_Produto").Value
+                            inf_chapa(totalVidrosAux).CodChapa = PRODUTOSDataGridView.Rows(j).Cells("Cod_Produto").Value
                             inf_chapa(totalVidrosAux).MedX = PRODUTOSDataGridView.Rows(j).Cells("Medida_X").Value
                             inf_chapa(totalVidrosAux).MedY = PRODUTOSDataGridView.Rows(j).Cells("Medida_Y").Value
                             inf_chapa(totalVidrosAux).TarjaX = TarjaX
                             inf_chapa(totalVidrosAux).TarjaY = TarjaY
-                            inf_chapa(totalVidrosAux).Descricao = PRODUTOSDataGridView.Rows(0).Cells("Descricao").Value
-                            inf_chapa(totalVidrosAux).Espessura = PRODUTOSDataGridView.Rows(0).Cells("Espessura").Value
+                            inf_chapa(totalVidrosAux).Descricao = PRODUTOSDataGridView.Rows(j).Cells("Descricao").Value
+                            inf_chapa(totalVidrosAux).Espessura = PRODUTOSDataGridView.Rows(j).Cells("Espessura").Value
 
-                            Chapa_Espessura = PRODUTOSDataGridView.Rows(0).Cells("Espessura").Value
+                            Chapa_Espessura = PRODUTOSDataGridView.Rows(j).Cells("Espessura").Value
                             Chapa_Altura = PRODUTOSDataGridView.Rows(j).Cells("Medida_X").Value
                             Chapa_Largura = PRODUTOSDataGridView.Rows(j).Cells("Medida_Y").Value
-                            Chapa_CodChapa = PRODUTOSDataGridView.Rows(0).Cells("Cod_Produto").Value
+                            Chapa_CodChapa = PRODUTOSDataGridView.Rows(j).Cells("Cod_Produto").Value
 
-                            If PRODUTOSDataGridView.Rows(0).Cells("LowE").Value.ToString = "True" Then
+                            If PRODUTOSDataGridView.Rows(j).Cells("LowE").Value.ToString = "True" Then
                                 inf_chapa(totalVidrosAux).LowE = 2
                             Else
                                 inf_chapa(totalVidrosAux).LowE = 1
@@ -832,20 +836,20 @@ Partial Friend Class Optimizacao
                                 Optimization2DX1.SetRepositoryPiece(totalVidrosAux, Med_X, Med_Y, 0, 0, TarjaY, TarjaX, totalVidrosAux, firstDir, 0)
 
                                 '''NOVO GUARDAR INFORMAÇÃO DAS CHAPAS
-                                inf_chapa(totalVidrosAux).CodChapa = PRODUTOSDataGridView.Rows(0).Cells("Cod_Produto").Value()
+                                inf_chapa(totalVidrosAux).CodChapa = PRODUTOSDataGridView.Rows(i).Cells("Cod_Produto").Value()
                                 inf_chapa(totalVidrosAux).MedX = PRODUTOSDataGridView.Rows(i).Cells("Medida_X").Value
                                 inf_chapa(totalVidrosAux).MedY = PRODUTOSDataGridView.Rows(i).Cells("Medida_Y").Value
                                 inf_chapa(totalVidrosAux).TarjaX = TarjaX
                                 inf_chapa(totalVidrosAux).TarjaY = TarjaY
-                                inf_chapa(totalVidrosAux).Descricao = PRODUTOSDataGridView.Rows(0).Cells("Descricao").Value
-                                inf_chapa(totalVidrosAux).Espessura = PRODUTOSDataGridView.Rows(0).Cells("Espessura").Value
+                                inf_chapa(totalVidrosAux).Descricao = PRODUTOSDataGridView.Rows(i).Cells("Descricao").Value
+                                inf_chapa(totalVidrosAux).Espessura = PRODUTOSDataGridView.Rows(i).Cells("Espessura").Value
 
-                                Chapa_Espessura = PRODUTOSDataGridView.Rows(0).Cells("Espessura").Value
+                                Chapa_Espessura = PRODUTOSDataGridView.Rows(i).Cells("Espessura").Value
                                 Chapa_Altura = PRODUTOSDataGridView.Rows(i).Cells("Medida_X").Value
                                 Chapa_Largura = PRODUTOSDataGridView.Rows(i).Cells("Medida_Y").Value
-                                Chapa_CodChapa = PRODUTOSDataGridView.Rows(0).Cells("Cod_Produto").Value
+                                Chapa_CodChapa = PRODUTOSDataGridView.Rows(i).Cells("Cod_Produto").Value
 
-                                If PRODUTOSDataGridView.Rows(0).Cells("LowE").Value.ToString = "True" Then
+                                If PRODUTOSDataGridView.Rows(i).Cells("LowE").Value.ToString = "True" Then
                                     inf_chapa(totalVidrosAux).LowE = 2
                                 Else
                                     inf_chapa(totalVidrosAux).LowE = 1
@@ -927,17 +931,19 @@ Partial Friend Class Optimizacao
             If Not Verifica_Configs(_modelContext) Then
                 _modelContext.RollbackTransaction()
                 BrirobexComponents.MessageBox.Show("Erro ao verificar configurações!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Cursor = Cursors.Default
                 cbStartFinish()
                 Exit Sub
             End If
 
             ' The start button is re-enabled before the optimizer runs.
             cbStart.Enabled = True
-            Cursor.Tag = Cursors.Default
+            Cursor = Cursors.Default
             iteration = 0
 
             Dim _iterations As Integer = 0
             Dim _not_finished As Boolean = True
+            Dim _lastError As String = ""
 
             Dim _forcaHorizontal As Integer = 0
             Dim _forcaTamanho As Integer = 0
@@ -963,9 +969,9 @@ Partial Friend Class Optimizacao
             tstMaquina.Text = (View_MaquinasDataGridView.CurrentRow.Cells(0).Value.ToString & " : " & View_MaquinasDataGridView.CurrentRow.Cells(1).Value.ToString & " - " & View_MaquinasDataGridView.CurrentRow.Cells(2).Value.ToString)
 
 
-            ' Up to 21 attempts (counter 0 to 20). Any exception thrown while setting up or
-            ' running the optimizer is swallowed and the attempt is repeated with the same seed
-            ' and inputs. Only a pass that reaches the end of the Try clears _not_finished.
+            ' Up to 21 attempts (counter 0 to 20). An exception thrown while setting up or
+            ' running the optimizer ends the loop and its message is kept for the error shown
+            ' below. Only a pass that reaches the end of the Try clears _not_finished.
             While _iterations <= 20 And _not_finished
                 Try
                     Dim ss As String = View_MaquinasDataGridView.CurrentRow.Cells(1).Value
@@ -1108,23 +1114,25 @@ Partial Friend Class Optimizacao
 
                         Optimization2DX1.StartMultiStages()
 
+                    Else
+                        ' No listed brand/model pair matches, so the optimizer is not started
+                        ' and the run is rolled back below.
+                        Exit While
                     End If
 
-                    ' This is also reached when no brand/model pair below matches. In that case
-                    ' the optimizer is never started, yet the run counts as finished and goes on
-                    ' to commit.
                     _not_finished = False
 
                 Catch ex As Exception
-
+                    _lastError = ex.Message
+                    Exit While
                 End Try
 
                 _iterations += 1
             End While
 
-            ' Reached when the attempt counter has passed 20. The run is rolled back and nothing
+            ' Reached when no attempt finished. The run is rolled back and nothing
             ' is committed.
-            If _iterations > 20 Then
+            If _not_finished Then
 
                 Select Case My.Settings.idioma
                     Case "it-IT"
@@ -1142,7 +1150,7 @@ Partial Friend Class Optimizacao
 
                 _modelContext.RollbackTransaction()
 
-                BrirobexComponents.MessageBox.Show(msg, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                BrirobexComponents.MessageBox.Show(msg & vbCrLf & _lastError, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 cbStartFinish()
                 Exit Sub
             End If
