@@ -209,6 +209,7 @@ Partial Class Optimizacao
     Private Sub cmdSaveImage_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveImage.Click
         bmp = Picture1.Image
         Dim g As Graphics = Graphics.FromImage(bmp)
+        g.Dispose()
 
         Picture1.Image = bmp
 
@@ -217,7 +218,16 @@ Partial Class Optimizacao
         save.RestoreDirectory = True
 
         If save.ShowDialog() = DialogResult.OK Then
-            Picture1.Image.Save(save.FileName)
+            Select Case save.FilterIndex
+                Case 1
+                    Picture1.Image.Save(save.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
+                Case 2
+                    Picture1.Image.Save(save.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
+                Case 3
+                    Picture1.Image.Save(save.FileName, System.Drawing.Imaging.ImageFormat.Gif)
+                Case Else
+                    Picture1.Image.Save(save.FileName)
+            End Select
         End If
     End Sub
     Private Sub BtnPrint_Click(sender As System.Object, e As EventArgs) Handles BtnPrint.Click
