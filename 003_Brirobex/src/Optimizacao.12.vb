@@ -652,7 +652,7 @@ Partial Friend Class Optimizacao
             NumLinha = Linha
             InicioNumLinha = InStr(NewVidro, "/")
             EspacoAPartirInicio = InStr(NewVidro, " ")
-            CodVidro = NewVidro.Substring(0, (EspacoAPartirInicio - 1))
+            If EspacoAPartirInicio > 0 Then CodVidro = NewVidro.Substring(0, (EspacoAPartirInicio - 1))
 
             'Separar numero da linha no codigo vidro
             NewVidro = NewVidro.Substring(InicioNumLinha, NewVidro.Length - InicioNumLinha)

@@ -398,7 +398,7 @@ Partial Class Optimizacao
                 e.Graphics.DrawString("PLANO DE PEDIDOS ", Titulo, Brushes.Black, MrgX, 60)
                 e.Graphics.DrawString("Plano de  Pedidos: ", TabelaVidrosFont, Brushes.Black, MrgX, 80)
                 e.Graphics.DrawString(val_C_planoPedido, TabelaVidrosFont, Brushes.Black, MrgX + 100, 80)
-                e.Graphics.DrawString("Descrição: ", TabelaVidrosFont, Brushes.Black, MrgX, 110)
+                e.Graphics.DrawString("Descrição: ", TabelaVidrosFont, Brushes.Black, MrgX, 100)
                 e.Graphics.DrawString(val_C_Descricao, TabelaVidrosFont, Brushes.Black, MrgX + 100, 100)
                 e.Graphics.DrawString("Data: ", TabelaVidrosFont, Brushes.Black, MrgX, 120)
                 e.Graphics.DrawString(val_C_Data, TabelaVidrosFont, Brushes.Black, MrgX + 100, 120)
@@ -709,6 +709,7 @@ Partial Class Optimizacao
                         Dim hb As Drawing2D.LinearGradientBrush
                         hb = New System.Drawing.Drawing2D.LinearGradientBrush(u2, Color.WhiteSmoke, Color.SteelBlue, LinearGradientMode.Vertical)
                         e.Graphics.FillRectangle(hb, u2)
+                        hb.Dispose()
                     End If
 
                     text_size = e.Graphics.MeasureString((i + 1).ToString, F)
@@ -733,9 +734,8 @@ Partial Class Optimizacao
                         ' text after the first "/" is kept, so "12/345" gives "345". Otherwise the
                         ' part between the first and second "-" is kept and its leading zeros are
                         ' stripped, so "AB-00123-7" gives "123". If no second "-" follows,
-                        ' everything after the first is kept and its zeros stay. A code with "/"
-                        ' must also contain a space, and a code without "/" must contain a "-". In
-                        ' either case Substring would otherwise get a length of −1 and throw. The
+                        ' everything after the first is kept and its zeros stay. A code without
+                        ' "/" must contain a "-", or Substring would get a length of −1 and throw. The
                         ' kept part must also contain a non-zero character, or the zero-stripping
                         ' loop runs out of characters.
                         Dim aux_ch As Long = InStr(ValorOP, "/")
@@ -749,7 +749,7 @@ Partial Class Optimizacao
                             valorOPini = InStr(ValorOP, "/")
                             aux_linha = InStr(ValorOP, " ")
 
-                            ValorOP.Substring(0, aux_linha - 1)
+                            If aux_linha > 0 Then ValorOP.Substring(0, aux_linha - 1)
 
                             ValorOP = ValorOP.Substring(valorOPini, ValorOP.Length - valorOPini)
 
@@ -788,6 +788,7 @@ Partial Class Optimizacao
                                 p_lcx = p_lcx + 1
                                 Dim sf_plcx As New Drawing.Font("Arial", p_lcx, FontStyle.Regular)
                                 text_size = e.Graphics.MeasureString(ValorOP.ToString() & "/" & valor_linha.ToString, sf_plcx)
+                                sf_plcx.Dispose()
                             End While
 
                             If p_lcx < 0 Or p_lcx = 0 Then
@@ -800,6 +801,7 @@ Partial Class Optimizacao
                             Else
                                 e.Graphics.DrawString(ValorOP.ToString() & "/" & valor_linha.ToString, fontePosicao, Brushes.MidnightBlue, (sh.getLength * aux) - ((bx + tx) / 2) - (text_size.Width / 2), (by + ty) / 2 - (text_size.Height / 2))
                             End If
+                            fontePosicao.Dispose()
                         Else
                             'Situação vertical
                             While 10 + text_size.Width <= bx - tx And 10 + text_size.Height <= by - ty
@@ -807,6 +809,7 @@ Partial Class Optimizacao
                                 p_lcx = p_lcx + 1
                                 Dim sf_plcx As New Drawing.Font("Arial", p_lcx, FontStyle.Regular)
                                 text_size = e.Graphics.MeasureString(ValorOP.ToString() & "/" & valor_linha.ToString, sf_plcx)
+                                sf_plcx.Dispose()
                             End While
 
                             If p_lcx < 0 Or p_lcx = 0 Then
@@ -823,6 +826,7 @@ Partial Class Optimizacao
                             End If
 
                             e.Graphics.RotateTransform(90, Drawing2D.MatrixOrder.Append)
+                            f_v.Dispose()
                         End If
                     End If
                     'FIM DO MOSTRAR POSIÇÂO
@@ -835,7 +839,7 @@ Partial Class Optimizacao
                         ' row shares its Id with that line.
                         Dim idDocumento As Long = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Long("SELECT codigo_auto FROM documento_cb WHERE codigo = '" & Replace(inf_vidros(vidroID).CodOP, "'", "''") & "'", "", "Erro ao obter Id de documento", 0)
                         If idDocumento > 0 Then
-                            Dim idLinha As Long = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Long("SELECT codigo_auto FROM documento_ln WHERE codigo = " & idDocumento.ToString() & " AND linha = " & inf_vidros(vidroID).CodLinha, "", "Erro ao obter Id de linha", 0)
+                            Dim idLinha As Long = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Long("SELECT codigo_auto FROM documento_ln WHERE codigo = " & idDocumento.ToString() & " AND linha = " & inf_vidros(vidroID).CodLinha.Replace("*", ""), "", "Erro ao obter Id de linha", 0)
                             If idLinha > 0 Then
                                 Dim idDxf As Long = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Long("SELECT Id FROM DxfDraw WHERE Id = " & idLinha.ToString(), "", "Erro ao obter Id de dxf", 0)
                                 If idDxf > 0 Then
@@ -848,7 +852,8 @@ Partial Class Optimizacao
                                     dxfCanvas.TabIndex = 5
                                     dxfCanvas.LogFilename = IO.Path.Combine(Application.StartupPath, "BrirobexDxf.log")
                                     dxfCanvas.DebugMode = True
-                                    dxfCanvas.SqlConnection = New SqlClient.SqlConnection(My.Settings.BrirobexConnectionString)
+                                    Dim dxfConn As New SqlClient.SqlConnection(My.Settings.BrirobexConnectionString)
+                                    dxfCanvas.SqlConnection = dxfConn
                                     dxfCanvas.GUIMargins = New BrirobexDXFLib.Geom.PointD(0D, 0D)
                                     ' A failed load shows a message box for each such piece, and
                                     ' that piece gets no image. Printing then goes on.
@@ -869,7 +874,10 @@ Partial Class Optimizacao
                                         Dim offX As Integer = 25
                                         Dim offY As Integer = 721
                                         e.Graphics.DrawImage(imagemDxf, RecX + Tm + offX, RecY + Lm + offY)
+                                        imagemDxf.Dispose()
                                     End If
+                                    dxfCanvas.Dispose()
+                                    dxfConn.Dispose()
                                 End If
                             End If
                         End If
@@ -1125,9 +1133,10 @@ Partial Class Optimizacao
                                 Dim difAlt As Double = altEsqF - altDirF
                                 Dim coefA As Double = difAlt * 2 / (2 * baseF)
                                 Dim coefB As Double = -(-(baseF * baseF) - difAlt * difAlt) / (2 * baseF)
+                                Dim coefB2 As Double = -(-(baseF * baseF) - difAlt * difAlt) / (2 * baseF)
                                 coefB = -(coefB * coefA * 2)
                                 coefA = coefA * coefA + 1
-                                Dim coefC As Double = -(raioF * raioF - coefB * coefB)
+                                Dim coefC As Double = -(raioF * raioF - coefB2 * coefB2)
                                 Dim centroY As Double = (-coefB + Math.Sqrt(coefB * coefB - 4 * (coefA * coefC))) / (2 * coefA)
                                 Dim centroX As Double = (2 * difAlt * centroY - baseF * baseF - difAlt * difAlt) / (2 * baseF)
                                 Dim centroX2 As Double = centroX + baseF
@@ -1141,7 +1150,7 @@ Partial Class Optimizacao
                                 centroY = centroY * aux - be
                                 centroX = centroX * aux
                                 Dim arco As New Rectangle(CInt(-radius - centroX), CInt(0 - centroY), radius * 2, radius * 2)
-                                e.Graphics.DrawArc(Pens.Blue, arco, CSng(-(angFim * 180 / Math.PI)), CSng((angFim - angIni * 180) / Math.PI))
+                                e.Graphics.DrawArc(Pens.Blue, arco, CSng(-(angFim * 180 / Math.PI)), CSng((angFim - angIni) * 180 / Math.PI))
                                 Dim contorno As New Rectangle(0, 0, be, altEsqEsc)
                                 e.Graphics.DrawRectangle(Pens.Blue, contorno)
                                 e.Graphics.DrawLine(Pens.Black, 0, 0, 0, altEsqEsc)
@@ -1219,7 +1228,7 @@ Partial Class Optimizacao
                                             Dim arco As New Rectangle(CInt(offX + RecX - radius - centroX), CInt(offY + RecY + Lm * aux + Rm * aux - centroY), radius * 2, radius * 2)
                                             e.Graphics.DrawArc(Pens.Red, arco, CSng(-(angFim * 180 / Math.PI)), CSng((angFim - angIni) * 180 / Math.PI))
                                         Else
-                                            Dim arco As New Rectangle(CInt(offX + RecX - radius - centroX), CInt(RecY + Lm * aux + Rm * aux), offY + radius * 2, radius * 2)
+                                            Dim arco As New Rectangle(CInt(offX + RecX - radius - centroX), CInt(offY + RecY + Lm * aux + Rm * aux), radius * 2, radius * 2)
                                             e.Graphics.DrawArc(Pens.Red, arco, CSng(-(angFim * 180 / Math.PI)), CSng(-((angFim - angIni) * 180) / Math.PI))
                                         End If
                                     ElseIf angIni > 0 Then
@@ -1701,7 +1710,7 @@ Partial Class Optimizacao
                             linhaOP = inf_vidros(vidroID).CodLinha
                             iniOP = InStr(codOP, "/")
                             posEspaco = InStr(codOP, " ")
-                            codOP.Substring(0, posEspaco - 1)
+                            If posEspaco > 0 Then codOP.Substring(0, posEspaco - 1)
                             codOP = codOP.Substring(iniOP, codOP.Length - iniOP)
                         Else
                             linhaOP = inf_vidros(vidroID).CodLinha
