@@ -147,7 +147,7 @@ Partial Friend Class Optimizacao
             ' q equals eD. r runs across all sheets, so File_Struct is one flat list where Chapa
             ' and Peca identify the sheet and the cut.
             Optimization2DX1.BasicCNCNumberOfCuts(q, Num_Cortes, rep_Index, rep_ID)
-            For k = 0 To Num_Cortes
+            For k = 0 To Num_Cortes - 1
                 Optimization2DX1.BasicCNCGetCut(q, k, cncTX, cncTY, cncBX, cncBY, cncThickness, level, CavityType, rep_Index, rep_ID)
 
 
@@ -241,8 +241,8 @@ Partial Friend Class Optimizacao
         Dim existe_no_anterior As Boolean = False
         Dim posicao As Integer
 
-        ' This reads slot 0, so at least one pane must have been placed.
-        anterior = inicio_fim(0).ToString
+        ' Slot 0 is read only when at least one pane was placed.
+        If TotalNumberOfDemandPiece >= 0 Then anterior = inicio_fim(0).ToString
 
         cont = 0
 
