@@ -174,7 +174,7 @@ Partial Class Optimizacao
                         ' same name inside this loop.
                         For d = 0 To DGSubMoldes.RowCount - 1
                             Dim filePath As String = NewPath & DGSubMoldes.Rows(d).Cells(8).Value & ".DAT"
-                            Dim CNC_FIC As New StreamWriter(filePath, False, _utf8WithoutBom)
+                            Using CNC_FIC As New StreamWriter(filePath, False, _utf8WithoutBom)
                             ' The size line is Dim2 then Dim1, each followed by ".000000" and four
                             ' spaces. For example, 1200 and 800 give "1200.000000    800.000000
                             ' ".
@@ -296,6 +296,7 @@ Partial Class Optimizacao
                             ' and WriteLine leaves a newline after them.
                             CNC_FIC.WriteLine("999999       999999       999999       999999       999999       999999")
                             CNC_FIC.Close()
+                            End Using
                         Next
                     End If
                     ' Shape code 24 ends the whole export here. It shows the success message and
@@ -322,7 +323,7 @@ Partial Class Optimizacao
                     End If
 
                     con -= 1
-                    Dim outputFile As New StreamWriter(filePath, False, _utf8WithoutBom)
+                    Using outputFile As New StreamWriter(filePath, False, _utf8WithoutBom)
                     Dim xx, yy, a0, a1, a2, a3, a4 As Double
                     Dim aa0, ab1, ab2, ei, tr As Double
 
@@ -767,7 +768,7 @@ Partial Class Optimizacao
                             Y1 = ab1 - aa0
                             outputFile.WriteLine(X0.ToString.Replace(",", ".") & "   " & X1.ToString.Replace(",", ".") & "   " & _
                                          X2.ToString.Replace(",", ".") & "   " & Y0.ToString.Replace(",", ".") & "   " & Y1.ToString.Replace(",", ".") & "     " & "1000" & Chr(13))
-                        Case 24
+                        Case 24, 20
                             X0 = 0
                             X1 = 0
                             X2 = 0
@@ -1243,6 +1244,7 @@ Partial Class Optimizacao
                     ' file.
                     outputFile.Write("999999      999999      999999      999999      999999      999999")
                     outputFile.Close()
+                    End Using
 
                 End If
                 Select Case CInt(GridFormaLinha.Rows(n).Cells(2).Value)

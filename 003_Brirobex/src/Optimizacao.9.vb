@@ -455,9 +455,9 @@ Partial Class Optimizacao
                     Dim Forma = GridFormaLinha.Rows(K).Cells(2).Value
                     ' Types 8 to 10 and any type not listed add no segment row.
                     Select Case Forma
-                        Case 24
+                        Case 24, 20
 
-                            ' Type 24 gets one all-zero segment row.
+                            ' Types 24 and 20 get one all-zero segment row.
                             KFrsVa1 = 0
                             KFrsVa2 = 0
                             KFrsVa3 = 0
