@@ -54,6 +54,7 @@ Partial Class Optimizacao
 
             ' Passing False overwrites an existing plan file.
             Dim sw As New StreamWriter(filePath, False, _utf8WithoutBom)
+            Try
 
             Contador = 0
             ' Writes one plan line per used sheet; indexListaDeChapas maps the position to an
@@ -94,8 +95,10 @@ Partial Class Optimizacao
             ' Redraws the sheet shown before export, since the loop drew each used sheet in turn.
             Draw(draw_Dll.infoSheet(IndexDaChapaUsada))
 
+            Finally
             ' The plan file is complete and closed before any DAT file is written.
             sw.Close()
+            End Try
 
             K = 0
             ' K starts at 1, so row 0 is never exported. Rows whose type in cell 2 is 0 are
@@ -118,6 +121,7 @@ Partial Class Optimizacao
                     contadorApasta = contadorApasta - 1
 
                     Dim sw1 As New StreamWriter(filePath, False, _utf8WithoutBom)
+                    Try
                     Contador = 0
 
                     ' This fills DGSubMoldes for this shape. Sub-template files are written only
@@ -196,6 +200,7 @@ Partial Class Optimizacao
                             ' folder as the shape files, and replaces any file of that name.
                             Nomeficheiro = DirectorioAActuar & DGSubMoldes.Rows(X).Cells(6).Value & ".DAT"
                             Dim ssw As New StreamWriter(Nomeficheiro, False, _utf8WithoutBom)
+                            Try
 
                             ' WriteLine already ends with CR LF, so the added vbCr makes each line
                             ' end CR CR LF. The terminator line has no vbCr.
@@ -264,7 +269,9 @@ Partial Class Optimizacao
 
                             End Select
                             ssw.WriteLine("999999        999999      999999      999999      999999      999999")
+                            Finally
                             ssw.Close()
+                            End Try
                         Next
                     End If
 
@@ -821,7 +828,9 @@ Partial Class Optimizacao
 
                     ' Every exported row's file ends with this terminator line.
                     sw1.WriteLine("999999        999999      999999      999999      999999      999999")
+                    Finally
                     sw1.Close()
+                    End Try
                 End If
                 Dim frs As Integer
                 frs = GridFormaLinha.Rows(K).Cells(2).Value
