@@ -94,7 +94,7 @@ Partial Class Optimizacao
     ''' that code page do not reach the check unchanged. A nonzero result means the path exists, so
     ''' test it against zero rather than against a particular value.
     ''' </summary>
-    Private Declare Function PathFileExists Lib "shlwapi.dll" Alias "PathFileExistsA" (ByVal pszPath As String) As Long
+    Private Declare Function PathFileExists Lib "shlwapi.dll" Alias "PathFileExistsA" (ByVal pszPath As String) As Integer
     Friend WithEvents demandGrid As DataGridView
     Friend WithEvents repositoryGrid As DataGridView
 
