@@ -5,7 +5,7 @@ Public Class OptionPWD
     Dim Texto As String
     Public Property BaseForm() As Documentos
         Get
-            Return Documentos
+            Return _baseform
         End Get
         Set(ByVal value As Documentos)
             _baseform = value
