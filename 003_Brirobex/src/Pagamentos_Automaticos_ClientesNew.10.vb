@@ -285,6 +285,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                     ' below uses the stored VPendente rather than the cached one.
                     Dim docCbTable = New Model.DocumentoCbTable(_modelContext, Codigo, Nothing)
                     If Not docCbTable.Refresh Then
+                        RollbackTransaction()
                         Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Date.Now.ToShortDateString & " - " & Date.Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao ler documento a pagamento!")
                         MessageBox.Show("Erro ao ler documento a pagamento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Return False
@@ -293,6 +294,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                     ' The balance just saved must equal the absolute remaining value computed for
                     ' this row. If it doesn't, the method stops and returns False.
                     If docCbTable.VPendente <> Math.Abs(VPagar) Then
+                        RollbackTransaction()
                         Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Date.Now.ToShortDateString & " - " & Date.Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - valor pendente de documento a pagamento diferente de valor pendente calculado!")
                         MessageBox.Show("Erro: valor pendente de documento a pagamento diferente de valor pendente calculado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Return False
