@@ -97,6 +97,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                 Catch ex As Exception
                     Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Ficheiro de relatório não encontrado!")
                     BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    newReport.Dispose()
                     Return
                 End Try
                 Try
@@ -122,6 +123,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                 Catch ex As Exception
                     Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Campos do relatório não encontrados!")
                     BrirobexComponents.MessageBox.Show("Campos do relatório não encontrados!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    newReport.Dispose()
                     Return
                 End Try
                 newWatermark = New Watermark
@@ -167,6 +169,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                     newReport.PrintSettings.Copies = _tipoDocumento.NCopias
                     newReport.Print()
                 End If
+                newReport.Dispose()
             End If
         End If
     End Sub
@@ -208,6 +211,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
         Catch ex As Exception
             Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Ficheiro de relatório não encontrado!")
             BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            newReport.Dispose()
             Return
         End Try
         Try
@@ -215,12 +219,14 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
         Catch ex As Exception
             Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Campos de relátório não encontrados!")
             BrirobexComponents.MessageBox.Show("Campos de relátório não encontrados!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            newReport.Dispose()
             Return
         End Try
 
         Utils.Config.PreviewSettings.Buttons = PreviewButtons.All
 
         newReport.Show()
+        newReport.Dispose()
 
     End Sub
 
