@@ -67,6 +67,53 @@ Public Class OptimisationTests
                 End Using
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub PiecesLargerThanEverySheetWarnThatNotAllPiecesWerePlaced()
+        ProgramForms.RunSta(
+            Sub()
+                ' Both lines now measure 4000 x 3000: none fits on a 3210 x 2250 sheet.
+                TestDatabase.Execute("UPDATE LOTES_LN SET Med_X = 4000, Med_Y = 3000")
+                ProgramForms.LoggedIn()
+                ProgramForms.Principal().CodLoteOptz = "1"
+                ProgramForms.Principal().CodProdOptz = "FL4"
+
+                Using form = ProgramForms.Create("Optimizacao", "Optimizacao")
+                    Dim messages = ProgramForms.Answering(DialogResult.OK,
+                        Sub()
+                            form.Show()
+                            Application.DoEvents()
+                            ProgramForms.Click(form, "cbStart")
+                        End Sub)
+
+                    Assert.Equal("0", ProgramForms.Control(Of Control)(form, "txtTotalVidros").Text)
+                    Assert.Contains("diferente do total de vidros pedidos", Assert.Single(messages))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnOrderCodeWithASlashAndNoSpaceIsOptimised()
+        ProgramForms.RunSta(
+            Sub()
+                TestDatabase.Execute("UPDATE LOTES_LN SET Cod_OP = 'OP/25'")
+                ProgramForms.LoggedIn()
+                ProgramForms.Principal().CodLoteOptz = "1"
+                ProgramForms.Principal().CodProdOptz = "FL4"
+
+                Using form = ProgramForms.Create("Optimizacao", "Optimizacao")
+                    Dim messages = ProgramForms.Answering(DialogResult.OK,
+                        Sub()
+                            form.Show()
+                            Application.DoEvents()
+                            ProgramForms.Click(form, "cbStart")
+                        End Sub)
+
+                    Assert.Empty(messages)
+                    Assert.Equal("3", ProgramForms.Control(Of Control)(form, "txtTotalVidros").Text)
+                End Using
+            End Sub)
+    End Sub
 End Class
 
 ' The shape table (Tabela_Formas, "Desenhar Molde"): the shape picked in its DataRepeater (the

@@ -102,6 +102,8 @@ Public Class TypedQuoteTests
 
                     Assert.Empty(dialogs.Messages)
                     Assert.Equal({"FL4 1 1004 504", "FL4 2 803 603", "FL4 3 704 404", "FL6 2 803 603", "FL6 3 694 394"}, Batches())
+                    ' The single glass first, without a second glass, makes no batch without a glass.
+                    Assert.Equal(0, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM LOTES_TEMP_CB WHERE Cod_Produto = ''")))
                 End Using
             End Sub)
     End Sub
