@@ -168,4 +168,34 @@ Public Class ExternalCodesTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A customer's grouped code (FrmGroupedExternalCodes) opened again after the search of the codes
+    ''' it can hold was left on a text that its own code does not match.
+    ''' </summary>
+    <Fact>
+    Public Sub AGroupedCodeOpensAgainAfterItsCodesSearchWasNarrowed()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tb_Precos) VALUES ('C1', 'Vidraria', 1)")
+                Dim client = CInt(TestDatabase.Scalar("SELECT Codigo FROM CLIENTES WHERE Codigo_Manual = 'C1'"))
+                TestDatabase.Execute("INSERT INTO CODIGOS_EXTERNOS_CLIENTE_CB (Cod_Cliente, Cod_Externo, Quant) VALUES ('C1', 'J1', 1), ('C1', 'J2', 1)")
+                TestDatabase.Execute("INSERT INTO GroupedExternalCodeHeader (Code, ClientID, ClientCode, Description, IsActive, CreatedAt, CreatedBy) VALUES ('KIT1', " & client & ", 'C1', 'Kit um', 1, '2025-03-01', 'admin')")
+                TestDatabase.Execute("INSERT INTO GroupedExternalCodeBody (HeaderID, HeaderCode, ExternalCodeID, ExternalCodeCode, Quantity) SELECT 1, 'KIT1', Cod_Auto, Cod_Externo, 1 FROM CODIGOS_EXTERNOS_CLIENTE_CB WHERE Cod_Externo = 'J1'")
+                Using dialogs As New Dialogs(), form = ProgramForms.Create("FrmGroupedExternalCodes", client, "Edit")
+                    form.Show()
+                    Ui.Pump()
+                    Dim grid = ProgramForms.Control(Of DataGridView)(form, "DgvMain")
+                    ProgramForms.Invoke(form, "DgvMain_CellDoubleClick", grid, New DataGridViewCellEventArgs(0, 0))
+                    Type(form, "TxtExternalCodeFind", "J2")
+                    Click(form, "BtnCancel")
+                    ProgramForms.Invoke(form, "DgvMain_CellDoubleClick", grid, New DataGridViewCellEventArgs(0, 0))
+                    Ui.Pump()
+
+                    Assert.Empty(dialogs.Messages)
+                    Assert.Equal({"J1"}, ProgramForms.Control(Of ListBox)(form, "LstExternalCodes").Items.Cast(Of Object)().Select(Function(i) i.ToString().Split("|"c)(1).Trim()).ToArray())
+                End Using
+            End Sub)
+    End Sub
+
 End Class

@@ -110,6 +110,75 @@ Public Class TaxFilesTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub CancellingTheSaftSaveDialogWritesNoFile()
+        ProgramForms.RunSta(
+            Sub()
+                InvoicesOfTwoMonths()
+                ProgramForms.LoggedIn()
+                Dim schema = Path.Combine(Application.StartupPath, "SAFTPT10401XSD10.xsd")
+                Dim placed = Not File.Exists(schema)
+                If placed Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SAFTPT10401XSD10.xsd"), schema)
+                Dim messages As List(Of String)
+                Dim folder As String = Nothing
+                Try
+                    Using form = ProgramForms.Create("FrmSaft10401", TestDatabase.ConnectionString)
+                        messages = ProgramForms.Answering(DialogResult.OK,
+                            Sub()
+                                form.Show()
+                                Application.DoEvents()
+                                ProgramForms.Control(Of DateTimePicker)(form, "DtpDateBegin").Value = New Date(2025, 3, 1)
+                                ProgramForms.Control(Of DateTimePicker)(form, "DtpDateEnd").Value = New Date(2025, 3, 31, 23, 59, 59)
+                                ProgramForms.Click(form, "BtnFilter")
+                                Assert.True(ProgramForms.Control(Of Button)(form, "BtnCreate").Enabled)
+                                Dim dialog = ProgramForms.Control(Of SaveFileDialog)(form, "SaveFileDialog")
+                                Using timer As New Timer With {.Interval = 100}
+                                    AddHandler timer.Tick,
+                                        Sub()
+                                            Dim shown = CType(GetType(CommonDialog).GetField("form", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), Form)
+                                            If shown Is Nothing OrElse Not shown.Visible Then Return
+                                            CType(GetType(FileDialog).GetField("cancelButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), Button).PerformClick()
+                                        End Sub
+                                    timer.Start()
+                                    ProgramForms.Click(form, "BtnCreate")
+                                End Using
+                                folder = dialog.InitialDirectory
+                            End Sub)
+                    End Using
+                Finally
+                    If placed Then File.Delete(schema)
+                End Try
+
+                ' Cancel writes nothing, neither in the dialog's folder nor anywhere it reports.
+                Assert.Empty(messages)
+                Assert.False(File.Exists(Path.Combine(folder, "999999990_202503.xml")))
+            End Sub)
+    End Sub
+
+    ' A transport guide waiting for its AT code, with none stored yet.
+    <Fact>
+    Public Sub SavingTheAtCodesLeavesAGuideWithoutACodeUnsent()
+        ProgramForms.RunSta(
+            Sub()
+                For Each table In {"DOCUMENTO_CB", "DOCFINAL_CB"}
+                    TestDatabase.Execute("INSERT INTO " & table & " (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, Emitir, InvoiceStatus, SentAT) " &
+                                         "VALUES ('GT 2025/1', 7, 'C1', 'Cliente Um', '2025-03-14', 1, 'N', 0)")
+                Next
+                ProgramForms.LoggedIn()
+                Using form = ProgramForms.Create("GuiasAT")
+                    ProgramForms.Answering(DialogResult.OK,
+                        Sub()
+                            form.Show()
+                            Application.DoEvents()
+                            ProgramForms.Click(form, "ToolStripButton2")
+                        End Sub)
+                End Using
+
+                Assert.False(CBool(TestDatabase.Scalar("SELECT SentAT FROM DOCFINAL_CB WHERE Codigo = 'GT 2025/1'")))
+                Assert.True(IsDBNull(TestDatabase.Scalar("SELECT ATDocCodeID FROM DOCFINAL_CB WHERE Codigo = 'GT 2025/1'")))
+            End Sub)
+    End Sub
+
     ' Two articles with opening stock (StockZero): PERFIL 10 with a stock note of +5 in March 2025 and
     ' another of +7 in April, and FL4 3 with no movement; both counted in units.
     Private Shared Sub ArticlesWithStock()
