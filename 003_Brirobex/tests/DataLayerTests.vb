@@ -36,6 +36,50 @@ Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub AnInsertedEntityWithAnIntegerKeyHoldsItsNewKey()
+        Using model = OpenContext()
+            Dim zona As New ZonasTable(model) With {.Descricao = "Norte", .Mercado = "PT"}
+            Assert.Equal(1L, CLng(zona.Save()))
+            Assert.Equal(1, zona.Codigo)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnEntityWithAFractionalDecimalKeyIsRefreshedByItsWholeKey()
+        ' A polyline's lines are keyed below it: line 15.003 belongs to shape 15.
+        TestDatabase.Execute("INSERT INTO CodExtCliDxfDrawDetail (Id, DxfDrawId, InternalId) VALUES (15, 1, 1), (15.003, 1, 3)")
+        Using model = OpenContext()
+            Dim line As New CodExtCliDxfDrawDetailTable(model, 15.003D)
+            Assert.True(line.Refresh())
+            Assert.Equal(3D, line.InternalId)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ACustomerWithoutAZoneGetsABlankZone()
+        TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Tipo_Cliente, Activo, Zona_Cliente) VALUES ('C1', 'Cliente Um', 1, 1, NULL)")
+        Using model = OpenContext()
+            Dim cliente As New ClientesTable(model, Nothing, "C1")
+            Assert.True(cliente.Refresh())
+            Dim zona = cliente.GetZona()
+            Assert.NotNull(zona)
+            Assert.Equal(0, zona.Codigo)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ADrawingWithoutShapesIsCopiedToALine()
+        TestDatabase.Execute("INSERT INTO CodExtCliDxfDraw (Id, Name, ShapesCount, ShapePolylinesLinesCount) VALUES (7, 'Vazio', 0, 0)")
+        Using model = OpenContext()
+            Dim desenho As New CodExtCliDxfDrawTable(model, 7L)
+            Assert.True(desenho.Refresh())
+            Dim copia = desenho.CopyToDxfDraw(42)
+            Assert.NotNull(copia)
+            Assert.Equal("Vazio", copia.Name)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ListFiltersLikeAndSortsAsAsked()
         TestDatabase.Execute("INSERT INTO ZONAS (Descricao, Mercado) VALUES ('Norte', 'PT'), ('Sul', 'PT'), ('Porto', 'PT')")
         Using model = OpenContext()
