@@ -74,4 +74,24 @@ Public Class DocumentLineTests
                 Assert.Equal(0, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM DOCUMENTO_LN")))
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AHeaderDoubleClickInTheCompositeWorkPickPicksNothing()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO CompositeWorkHeader (Code, Description) VALUES ('CW1', 'Duplo'), ('CW2', 'Triplo')")
+                TestDatabase.Execute("INSERT INTO CompositeWorkBody (CompositeWorkHeaderID, CompositeWorkHeaderCode, WorkCode, Quantity) VALUES (1, 'CW1', 'T1', 1), (2, 'CW2', 'T2', 1)")
+                Using dialogs As New Dialogs(), form As New Brirobex.FrmCompositeWorkSelection()
+                    form.Show()
+                    Ui.Pump()
+                    ' A header's double-click (row -1), which Mono's grid does not raise itself.
+                    Dim headers = ProgramForms.Control(Of DataGridView)(form, "DgvCompositeWorkHeader")
+                    ProgramForms.Invoke(form, "DgvCompositeWorkHeader_CellDoubleClick", headers, New DataGridViewCellEventArgs(0, -1))
+
+                    Assert.Equal(DialogResult.None, form.DialogResult)
+                    Assert.Equal(2, form.HeaderDataTable.Rows.Count)
+                End Using
+            End Sub)
+    End Sub
 End Class

@@ -69,6 +69,25 @@ Public Class MenuFormsTests
     End Sub
 
     <Fact>
+    Public Sub FrmCapacityOpensWithNoCapacitySet()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                ' Capacidades_Prod is empty, as on a new database: the capacity reads 0. An order
+                ' with 2.5 m2 of single glass is due today.
+                TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Pronto, Data_Entrega) VALUES ('ENC 1', 3, 0, '" & Date.Today.ToString("yyyy-MM-dd") & " 10:00'); " &
+                                     "INSERT INTO DOCUMENTO_LN (Codigo, Cod_Prod, Descricao, Area, TpProd, Pronto) VALUES (1, 'VD4', 'Float 4mm', 2.5, 'VS', 0)")
+                Using dialogs As New Dialogs(), form As New Brirobex.FrmCapacity()
+                    form.Show()
+                    Ui.Pump()
+
+                    Assert.Empty(dialogs.Messages)
+                    Assert.Equal("-", ProgramForms.Control(Of Label)(form, "LblTodayPercent").Text)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LetrasCreatesABill()
         ProgramForms.RunSta(
             Sub()
