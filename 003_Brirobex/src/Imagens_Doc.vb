@@ -35,7 +35,9 @@ Public Class Imagens_Doc
 
         Select Case Extension
             Case ".bmp", ".jpg", ".jpeg", ".gif", ".png", ".BMP", ".JPG", ".JPEG", ".GIF", ".PNG"
-                PictureBox1.BackgroundImage = Bitmap.FromFile(TextBox1.Text)
+                Dim oldImage As Image = PictureBox1.BackgroundImage
+                PictureBox1.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(TextBox1.Text)))
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             Case Else
                 PictureBox1.BackgroundImage = My.Resources.myfiles
 
@@ -81,7 +83,7 @@ Public Class Imagens_Doc
             Documento = Executa_Query_Retorna_Scalar_String_No_ErrorMsg("select CodOrc from documento_cb where codigo_auto = " & Documento, "", "", "")
             Sql = "SELECT fname FROM vidreira.dbo.anexos WHERE oritable='BO' AND recstamp =(SELECT TOP 1 bostamp FROM vidreira.dbo.bo WHERE vidreira.dbo.bo.ndos=7 and CAST(CAST(obrano AS VARCHAR(6)) + '/'+ CAST(YEAR(dataobra) AS VARCHAR(4)) AS VARCHAR)=@Documento) and fext not in ('pdf','txt','doc','docx','xls','xlsx','dwg','dxf')"
         Else
-            Sql = "SELECT FICHEIRO FROM IMAGENS_DOCUMENTO WHERE Id_Documento = @Documento and filetype not in ('.pdf','.txt','.doc','.docx','.xls','.xlsx')"
+            Sql = "SELECT FICHEIRO FROM IMAGENS_DOCUMENTO WHERE Id_Documento = @Documento and filetype not in ('.pdf','.txt','.doc','.docx','.xls','.xlsx','.dwg','.dxf')"
         End If
         Dim SqlDataAdp As New SqlClient.SqlDataAdapter(Sql, SqlConn)
         SqlDataAdp.SelectCommand.Parameters.AddWithValue("@Documento", Documento)
@@ -123,7 +125,9 @@ Public Class Imagens_Doc
 
                 Select Case Extension
                     Case ".bmp", ".jpg", ".jpeg", ".gif", ".png", ".BMP", ".JPG", ".JPEG", ".GIF", ".PNG"
-                        PictureBox1.BackgroundImage = Bitmap.FromFile(dialog.FileName)
+                        Dim oldImage As Image = PictureBox1.BackgroundImage
+                        PictureBox1.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(dialog.FileName)))
+                        If oldImage IsNot Nothing Then oldImage.Dispose()
                     Case Else
                         PictureBox1.BackgroundImage = My.Resources.myfiles
                 End Select
@@ -136,13 +140,16 @@ Public Class Imagens_Doc
         ' Abre o arquivo em um fileStream
         Dim fInfo As System.IO.FileInfo = New System.IO.FileInfo(sPath)
         Dim numBytes As Long = fInfo.Length
-        Dim fStream As New System.IO.FileStream(sPath, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+        Dim data As Byte()
+        Using fStream As New System.IO.FileStream(sPath, System.IO.FileMode.Open, System.IO.FileAccess.Read)
 
-        ' Lê o arquivo em um buffer
-        Dim br As New System.IO.BinaryReader(fStream)
+            ' Lê o arquivo em um buffer
+            Using br As New System.IO.BinaryReader(fStream)
 
-        ' Converte o objeto BinaryReader para um Array de Bytes
-        Dim data As Byte() = br.ReadBytes(CInt(numBytes))
+                ' Converte o objeto BinaryReader para um Array de Bytes
+                data = br.ReadBytes(CInt(numBytes))
+            End Using
+        End Using
 
         Return data
     End Function
@@ -198,12 +205,12 @@ Public Class Imagens_Doc
     ByVal nShowCmd As Integer) As Integer
 
 
-    Private Sub downLoadFile(ByVal iFileId As Long, ByVal sFileName As String, ByVal sFileExtension As String)
+    Private Sub downLoadFile(ByVal iFileId As Object, ByVal sFileName As String, ByVal sFileExtension As String)
         Dim Sql As String = ""
         Try
             Dim mySettings = My.MySettings.Default
             Dim strConnString As String = mySettings.BrirobexConnectionString
-            Dim SqlConn As New SqlClient.SqlConnection(strConnString)
+            Using SqlConn As New SqlClient.SqlConnection(strConnString)
             SqlConn.Open()
             If Verifica_Empresa() = "Empresa Exemplo Unipessoal" Then
                 Sql = "SELECT bdados FROM vidreira.dbo.anexos WHERE oritable='BO' AND recstamp = (SELECT TOP 1 bostamp FROM vidreira.dbo.bo WHERE vidreira.dbo.bo.ndos=7 and CAST(CAST(obrano AS VARCHAR(6)) + '/'+ CAST(YEAR(dataobra) AS VARCHAR(4)) AS VARCHAR)=@Documento) and fname = '" & iFileId & "'"
@@ -215,7 +222,8 @@ Public Class Imagens_Doc
             Dim bFileData() As Byte = CType(oDwnCmd.ExecuteScalar, Byte())
             Dim sDirPath As String = "C:\Brirobex\" + sFileName
             If Not bFileData Is Nothing Then
-                Using oFls As New System.IO.FileStream(sFileName, IO.FileMode.Create, IO.FileAccess.Write)
+                IO.Directory.CreateDirectory("C:\Brirobex")
+                Using oFls As New System.IO.FileStream(sDirPath, IO.FileMode.Create, IO.FileAccess.Write)
                     oFls.Write(bFileData, 0, bFileData.Length)
                     oFls.Flush()
                     oFls.Close()
@@ -226,10 +234,11 @@ Public Class Imagens_Doc
                 strFunction = "Open"
                 stringParam = ""
                 stringOption = ""
-                ShellEx(txt, strFunction, sFileName, stringParam, stringOption, 10)
+                ShellEx(txt, strFunction, sDirPath, stringParam, stringOption, 10)
             End If
 
             SqlConn.Close()
+            End Using
 
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Erro ao abrir o ficheiro anexo!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -256,15 +265,18 @@ Public Class Imagens_Doc
             Dim LogoReader() As Byte = DirectCast(myDataSet.Tables(0).Rows(0).Item(0), Byte())
             Dim mem As New System.IO.MemoryStream(LogoReader)
             Dim bmpTmp As New Bitmap(mem)
+            Dim oldImage As Image = PictureBox1.BackgroundImage
             PictureBox1.BackgroundImage = bmpTmp
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             SqlCmd.Dispose()
             myDataSet.Dispose()
             SqlCmd.Dispose()
             PictureBox1.Width = 600
             PictureBox1.Height = 545
+            OldValue = 0
             Slider1.Value = 0
         Catch
-            PictureBox1.Image = Nothing
+            PictureBox1.BackgroundImage = Nothing
             PictureBox1.Refresh()
             BrirobexComponents.MessageBox.Show("Erro ao carregar a imagem!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
@@ -277,8 +289,8 @@ Public Class Imagens_Doc
             OldValue = Slider1.Value
 
         ElseIf Slider1.Value < OldValue Then
-            PictureBox1.Width = PictureBox1.Width - PictureBox1.Width * (Slider1.Value / 10)
-            PictureBox1.Height = PictureBox1.Height - PictureBox1.Height * (Slider1.Value / 10)
+            PictureBox1.Width = PictureBox1.Width / (1 + OldValue / 10)
+            PictureBox1.Height = PictureBox1.Height / (1 + OldValue / 10)
             OldValue = Slider1.Value
 
         End If
@@ -353,7 +365,7 @@ Public Class Imagens_Doc
             If SuperTabControl1.SelectedTabIndex = 0 Then
                 Fill_Nomes_Imagens()
                 If DataGridView1.RowCount = 0 Then
-                    PictureBox1.Image = My.Resources.FBranco
+                    PictureBox1.BackgroundImage = My.Resources.FBranco
                 Else
                     Get_Imagens_Doc(DataGridView1.Rows(0).Cells(0).Value.ToString)
                 End If
@@ -386,6 +398,10 @@ Public Class Imagens_Doc
                 End If
             End If
         Next
+        If FilesSelected = "" Then
+            BrirobexComponents.MessageBox.Show("Seleccione pelo menos uma imagem para imprimir!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         Dim rel As FastReport.Report = New FastReport.Report
 
         Try
