@@ -46,7 +46,9 @@ Public Class Imagens_Recebimentos
 
         Select Case Extension
             Case ".bmp", ".jpg", ".jpeg", ".gif", ".png", ".BMP", ".JPG", ".JPEG", ".GIF", ".PNG"
-                Me.PictureBox1.BackgroundImage = Image.FromFile(Me.TextBox1.Text)
+                Dim oldImage As Image = Me.PictureBox1.BackgroundImage
+                Me.PictureBox1.BackgroundImage = Image.FromStream(New MemoryStream(IO.File.ReadAllBytes(Me.TextBox1.Text)))
+                If oldImage IsNot Nothing Then oldImage.Dispose()
 
             Case Else
                 Me.PictureBox1.BackgroundImage = My.Resources.myfiles
@@ -133,7 +135,9 @@ Public Class Imagens_Recebimentos
 
             Select Case Extension
                 Case ".bmp", ".jpg", ".jpeg", ".gif", ".png", ".BMP", ".JPG", ".JPEG", ".GIF", ".PNG"
-                    Me.PictureBox1.BackgroundImage = Image.FromFile(fd.FileName)
+                    Dim oldImage As Image = Me.PictureBox1.BackgroundImage
+                    Me.PictureBox1.BackgroundImage = Image.FromStream(New MemoryStream(IO.File.ReadAllBytes(fd.FileName)))
+                    If oldImage IsNot Nothing Then oldImage.Dispose()
 
                 Case Else
                     Me.PictureBox1.BackgroundImage = My.Resources.myfiles
@@ -154,12 +158,14 @@ Public Class Imagens_Recebimentos
         Dim numBytes As Long = fInfo.Length
 
         'Open FileStream to read file
-        Dim fStream As New FileStream(sPath, FileMode.Open, FileAccess.Read)
+        Using fStream As New FileStream(sPath, FileMode.Open, FileAccess.Read)
 
-        'Use BinaryReader to read file stream into byte array.
-        Dim br As New BinaryReader(fStream)
+            'Use BinaryReader to read file stream into byte array.
+            Using br As New BinaryReader(fStream)
 
-        data = br.ReadBytes(CInt(numBytes))
+                data = br.ReadBytes(CInt(numBytes))
+            End Using
+        End Using
 
         Return data
 
@@ -234,7 +240,7 @@ Public Class Imagens_Recebimentos
             Dim ConnectionString As String = String.Empty
 
             ConnectionString = My.Settings.BrirobexConnectionString
-            Dim sqlConnection As New SqlClient.SqlConnection(ConnectionString)
+            Using sqlConnection As New SqlClient.SqlConnection(ConnectionString)
             sqlConnection.Open()
 
             Dim selectSQL As String = String.Empty
@@ -254,7 +260,9 @@ Public Class Imagens_Recebimentos
                     localFileName &= sFileExtension
                 End If
 
-                Using fs As New FileStream(localFileName, FileMode.OpenOrCreate, FileAccess.Write)
+                localFileName = "C:\Brirobex\" & localFileName
+                Directory.CreateDirectory("C:\Brirobex")
+                Using fs As New FileStream(localFileName, FileMode.Create, FileAccess.Write)
                     fs.Write(binaryFile, 0, binaryFile.Length)
                     fs.Flush()
                     fs.Close()
@@ -266,6 +274,7 @@ Public Class Imagens_Recebimentos
 
             End If
             sqlConnection.Close()
+            End Using
         Catch ex As Exception
             MessageBox.Show("Erro ao abrir o ficheiro anexo!", System.Windows.Forms.Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
@@ -309,7 +318,9 @@ Public Class Imagens_Recebimentos
 
             ' imagem na Picturebox
 
+            Dim oldImage As Image = PictureBox1.BackgroundImage
             PictureBox1.BackgroundImage = newBitmap
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
 
             objCommand.Dispose()
@@ -319,11 +330,12 @@ Public Class Imagens_Recebimentos
             PictureBox1.Width = 600
             PictureBox1.Height = 545
 
+            OldValue = 0
             Slider1.Value = 0
 
         Catch
 
-            PictureBox1.Image = Nothing
+            PictureBox1.BackgroundImage = Nothing
             PictureBox1.Refresh()
             MessageBox.Show("Erro ao carregar a imagem!", System.Windows.Forms.Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
@@ -343,8 +355,8 @@ Public Class Imagens_Recebimentos
 
         ElseIf Slider1.Value < OldValue Then
 
-            PictureBox1.Width = PictureBox1.Width - (PictureBox1.Width * (Slider1.Value / 10))
-            PictureBox1.Height = PictureBox1.Height - (PictureBox1.Height * (Slider1.Value / 10))
+            PictureBox1.Width = PictureBox1.Width / (1 + OldValue / 10)
+            PictureBox1.Height = PictureBox1.Height / (1 + OldValue / 10)
 
             OldValue = Slider1.Value
 
@@ -446,7 +458,7 @@ Public Class Imagens_Recebimentos
                 Fill_Nomes_Imagens()
 
                 If DataGridView1.RowCount = 0 Then
-                    PictureBox1.Image = My.Resources.FBranco
+                    PictureBox1.BackgroundImage = My.Resources.FBranco
                 Else
                     Get_Imagens_Doc(DataGridView1.Rows(0).Cells(0).Value.ToString)
                 End If
@@ -480,6 +492,11 @@ Public Class Imagens_Recebimentos
                 End If
             End If
         Next
+
+        If Ficheiros = "" Then
+            MessageBox.Show("Seleccione pelo menos uma imagem para imprimir!", System.Windows.Forms.Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
 
         Dim report1 As New FastReport.Report
 
