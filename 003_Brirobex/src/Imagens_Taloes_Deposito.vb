@@ -66,8 +66,11 @@ Public Class Imagens_Taloes_Deposito
         Select Case Extension
 
             Case ".bmp", ".jpg", ".jpeg", ".gif", ".png", ".BMP", ".JPG", ".JPEG", ".GIF", ".PNG"
-                ' Image.FromFile keeps the file open until the image is disposed.
-                PictureBox1.BackgroundImage = Image.FromFile(TextBox1.Text)
+                ' The file is read into memory, so it is not kept open, and the previous picture is
+                ' released.
+                Dim oldImage As Image = PictureBox1.BackgroundImage
+                PictureBox1.BackgroundImage = Image.FromStream(New MemoryStream(IO.File.ReadAllBytes(TextBox1.Text)))
+                If oldImage IsNot Nothing Then oldImage.Dispose()
 
             Case Else
                 PictureBox1.BackgroundImage = My.Resources.myfiles
@@ -179,7 +182,9 @@ Public Class Imagens_Taloes_Deposito
                 Select Case Extension
 
                     Case ".bmp", ".jpg", ".jpeg", ".gif", ".png", ".BMP", ".JPG", ".JPEG", ".GIF", ".PNG"
-                        PictureBox1.BackgroundImage = Image.FromFile(fd.FileName)
+                        Dim oldImage As Image = PictureBox1.BackgroundImage
+                        PictureBox1.BackgroundImage = Image.FromStream(New MemoryStream(IO.File.ReadAllBytes(fd.FileName)))
+                        If oldImage IsNot Nothing Then oldImage.Dispose()
 
                     Case Else
                         PictureBox1.BackgroundImage = My.Resources.myfiles
@@ -202,15 +207,16 @@ Public Class Imagens_Taloes_Deposito
         Dim numBytes As Long = fInfo.Length
 
         ' Abrir o ficheiro para leitura
-        Dim fStream As New FileStream(sPath, FileMode.Open, FileAccess.Read)
+        Dim data As Byte()
+        Using fStream As New FileStream(sPath, FileMode.Open, FileAccess.Read)
 
-        ' Declarar as variaveis que vai receber o conteudo do ficheiro
-        Dim br As New BinaryReader(fStream)
+            ' Declarar as variaveis que vai receber o conteudo do ficheiro
+            Using br As New BinaryReader(fStream)
 
-        ' Ler o conteudo do ficheiro no buffer
-        Dim data As Byte() = br.ReadBytes(CInt(numBytes))
-        br = Nothing
-        fStream = Nothing
+                ' Ler o conteudo do ficheiro no buffer
+                data = br.ReadBytes(CInt(numBytes))
+            End Using
+        End Using
         fInfo = Nothing
         Return data
 
@@ -315,7 +321,7 @@ Public Class Imagens_Taloes_Deposito
             Dim displayFormBytes() As Byte
             Dim connectionString As String = My.Settings.BrirobexConnectionString
 
-            Dim BrirobexConnection As New SqlConnection(connectionString)
+            Using BrirobexConnection As New SqlConnection(connectionString)
 
             BrirobexConnection.Open()
 
@@ -334,7 +340,9 @@ Public Class Imagens_Taloes_Deposito
             ' A missing row makes ExecuteScalar return Nothing, and then no file is written or
             ' opened.
             If Not displayFormBytes Is Nothing Then
-                Using outputFileStream As New IO.FileStream(nomeFicheiro, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
+                nomeFicheiro = String.Concat("C:\Brirobex\", nomeFicheiro)
+                Directory.CreateDirectory("C:\Brirobex")
+                Using outputFileStream As New IO.FileStream(nomeFicheiro, IO.FileMode.Create, IO.FileAccess.Write)
                     outputFileStream.Write(displayFormBytes, 0, displayFormBytes.Length)
                     outputFileStream.Flush()
                     outputFileStream.Close()
@@ -347,6 +355,7 @@ Public Class Imagens_Taloes_Deposito
             End If
 
             BrirobexConnection.Close()
+            End Using
 
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Erro ao abrir o ficheiro anexo!",
@@ -383,21 +392,23 @@ Public Class Imagens_Taloes_Deposito
             ' left open here; disposing it would break later drawing or saving of the picture.
             Dim ms As New System.IO.MemoryStream(rawData)
             Dim bm As New System.Drawing.Bitmap(ms)
+            Dim oldImage As Image = PictureBox1.BackgroundImage
             PictureBox1.BackgroundImage = bm
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             cmd.Dispose()
             ds1.Dispose()
             cmd.Dispose()
 
             PictureBox1.Width = 600
             PictureBox1.Height = 545
-            ' The size is reset before the slider so the ValueChanged this may raise changes
-            ' nothing. With OldValue above 0 it takes the shrink branch with Value 0 and subtracts
-            ' width * 0, leaving 600 x 545 and resetting OldValue to 0.
+            ' OldValue is cleared first, so when setting 0 fires ValueChanged the size set above
+            ' stays.
+            OldValue = 0
             Slider1.Value = 0
 
         Catch Exp As Exception
 
-            PictureBox1.Image = Nothing
+            PictureBox1.BackgroundImage = Nothing
             PictureBox1.Refresh()
 
             BrirobexComponents.MessageBox.Show("Erro ao carregar a imagem!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -408,8 +419,8 @@ Public Class Imagens_Taloes_Deposito
 
     ''' <summary>
     ''' Each step scales the current size, not the original one. Going from 0 to 1 on 600 px gives
-    ''' 600 + 60 = 660, and from 1 to 2 gives 660 + 132 = 792. Going back from 2 to 1 subtracts
-    ''' 1/10, so 792 - 79.2 rounds to 713, not 660.
+    ''' 600 + 60 = 660, and from 1 to 2 gives 660 + 132 = 792. Going back divides by the old
+    ''' value's factor, so 2 to 1 gives 792 / 1.2 = 660.
     ''' </summary>
     Private Sub Slider1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slider1.ValueChanged
 
@@ -421,8 +432,8 @@ Public Class Imagens_Taloes_Deposito
 
         ElseIf Slider1.Value < OldValue Then
 
-            PictureBox1.Width = PictureBox1.Width - PictureBox1.Width * (Slider1.Value / 10)
-            PictureBox1.Height = PictureBox1.Height - PictureBox1.Height * (Slider1.Value / 10)
+            PictureBox1.Width = PictureBox1.Width / (1 + OldValue / 10)
+            PictureBox1.Height = PictureBox1.Height / (1 + OldValue / 10)
             OldValue = Slider1.Value
 
         End If
@@ -538,7 +549,7 @@ Public Class Imagens_Taloes_Deposito
 
                 If DataGridView1.RowCount = 0 Then
 
-                    PictureBox1.Image = My.Resources.FBranco
+                    PictureBox1.BackgroundImage = My.Resources.FBranco
 
                 Else
 
@@ -580,6 +591,11 @@ Public Class Imagens_Taloes_Deposito
                 End If
             End If
         Next
+
+        If SelectedImages = "" Then
+            BrirobexComponents.MessageBox.Show("Seleccione pelo menos uma imagem para imprimir!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Return
+        End If
 
         Dim ReportSetting As FastReport.Report = New FastReport.Report()
 
