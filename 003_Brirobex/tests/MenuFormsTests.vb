@@ -88,6 +88,26 @@ Public Class MenuFormsTests
     End Sub
 
     <Fact>
+    Public Sub IntrastatByClientWithNoClientPickedRunsNoQuery()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente) VALUES ('1', 'Cliente Um')")
+                Using dialogs As New Dialogs(), form As New Brirobex.Intrastat()
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Control(Of ComboBox)(form, "GbConsulta").SelectedIndex = 1
+                    Ui.Pump()
+                    ProgramForms.Control(Of DataGridView)(form, "FiltroDataGridView").ClearSelection()
+                    ProgramForms.Click(form, "BtnOk")
+
+                    Assert.Empty(dialogs.Messages)
+                    Assert.Equal(0, ProgramForms.Control(Of DataGridView)(form, "ResumoVendasDataGridView").Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LetrasCreatesABill()
         ProgramForms.RunSta(
             Sub()

@@ -47,6 +47,36 @@ Public Class SqlDialectTests
             End Sub)
     End Sub
 
+    ' A note line of 345 x 1255 is found when only the height column's filter holds 345.
+    <Fact>
+    Public Sub FrmStockFiltersByHeightAlone()
+        ProgramForms.RunSta(
+            Sub()
+                StockAndTaxTests.StockNoteSetup()
+                TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo, ModoCalculo, Existencias, Med_Y, Med_X, Tipo_Prod_1, Tipo_Prod_2, Tipo_Prod_3, Tipo_Prod_4, Tipo_Prod_6) VALUES ('VIDRO', 'Vidro 8', 1, 1, 0, 1255, 345, 1, 0, 0, 0, 0)")
+                ProgramForms.LoggedIn()
+                Using form = ProgramForms.Create("FrmStockManual")
+                    ProgramForms.Answering({DialogResult.Yes, DialogResult.OK},
+                        Sub()
+                            form.Show()
+                            Application.DoEvents()
+                            ProgramForms.Control(Of ComboBox)(form, "CmbPlace").SelectedIndex = 0
+                            Dim grid = ProgramForms.Control(Of DataGridView)(form, "DgvData")
+                            grid.Rows.Add("vidro", 1255, 345, Nothing, Nothing, "+", 2D, "Contagem")
+                            ProgramForms.Invoke(form, "DgvData_CellValidated", grid, New DataGridViewCellEventArgs(0, 0))
+                            ProgramForms.Click(form, "BtnSubmit")
+                        End Sub)
+                End Using
+                Using dialogs As New Dialogs(), form As New Brirobex.FrmStock()
+                    form.Show()
+                    Ui.Pump()
+
+                    Dim table = CType(ProgramForms.Invoke(form, "LoadStockHeader", Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 345, Nothing), DataTable)
+                    Assert.Equal({"NS A/1"}, table.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Code"))))
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub DocumentosOpensWithItsExportStatus()
         ProgramForms.RunSta(

@@ -60,4 +60,51 @@ Public Class StockAndTaxTests
                 Assert.Equal(0, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM StockHeader")))
             End Sub)
     End Sub
+
+    ' Two glass panes of 1000 x 500, 8 mm, put in the waste place.
+    <Fact>
+    Public Sub AWasteLineIsSavedAsGarbage()
+        ProgramForms.RunSta(
+            Sub()
+                StockNoteSetup()
+                TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo, ModoCalculo, Existencias, Med_Y, Med_X, Espessura, Tipo_Prod_1, Tipo_Prod_2, Tipo_Prod_3, Tipo_Prod_4, Tipo_Prod_6) VALUES ('VIDRO', 'Vidro 8', 1, 1, 0, 1000, 500, 8, 1, 0, 0, 0, 0)")
+                ProgramForms.LoggedIn()
+                Using form = ProgramForms.Create("FrmStockManual")
+                    Dim messages = ProgramForms.Answering({DialogResult.Yes, DialogResult.OK},
+                        Sub()
+                            form.Show()
+                            Application.DoEvents()
+                            ProgramForms.Control(Of ComboBox)(form, "CmbPlace").SelectedIndex = 1
+                            Dim grid = ProgramForms.Control(Of DataGridView)(form, "DgvData")
+                            grid.Rows.Add("vidro", 1000, 500, Nothing, Nothing, "+", 2D, "Partido")
+                            ProgramForms.Invoke(form, "DgvData_CellValidated", grid, New DataGridViewCellEventArgs(0, 0))
+                            ProgramForms.Click(form, "BtnSubmit")
+                        End Sub)
+
+                    Assert.Contains("Criada Nota de Stock NS A/1.", messages)
+                    Assert.Equal(2D, Convert.ToDecimal(TestDatabase.Scalar("SELECT Garbage FROM StockBody WHERE ProductCode = 'VIDRO' AND StockTypeID = 'L=LL.ACE'")))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SubmittingAnEmptyNoteSavesNothing()
+        ProgramForms.RunSta(
+            Sub()
+                StockNoteSetup()
+                ProgramForms.LoggedIn()
+                Using form = ProgramForms.Create("FrmStockManual")
+                    Dim messages = ProgramForms.Answering({DialogResult.Yes, DialogResult.OK},
+                        Sub()
+                            form.Show()
+                            Application.DoEvents()
+                            ProgramForms.Control(Of ComboBox)(form, "CmbPlace").SelectedIndex = 0
+                            ProgramForms.Click(form, "BtnSubmit")
+                        End Sub)
+
+                    Assert.DoesNotContain("Criada Nota de Stock NS A/1.", messages)
+                    Assert.Equal(0, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM StockHeader")))
+                End Using
+            End Sub)
+    End Sub
 End Class
