@@ -1,5 +1,5 @@
-' Manual stock note (FrmStockManual), the SAF-T (PT) export (FrmSaft10401) and the AT stock file
-' (ComunicaStocks), through the forms' own code.
+' Manual stock note (FrmStockManual), the profile drawing of a document line (Draw_Perfil), the
+' SAF-T (PT) export (FrmSaft10401) and the AT stock file (ComunicaStocks), through the forms' own code.
 Public Class StockAndTaxTests
 
     Public Sub New()
@@ -104,6 +104,95 @@ Public Class StockAndTaxTests
 
                     Assert.DoesNotContain("Criada Nota de Stock NS A/1.", messages)
                     Assert.Equal(0, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM StockHeader")))
+                End Using
+            End Sub)
+    End Sub
+
+    ' A decorative profile with the metres given available, and the order (type 3) line 7 it is drawn for.
+    Private Shared Sub ProfileSetup(available As Decimal)
+        TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Tipo_Prod_5, Existencias, Existen_Dispon) VALUES ('PRF', 'Perfil decorativo', 1, 1, " & available & ", " & available & ")")
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_WORK_CB (CodDocumento) VALUES ('ENC 1')")
+        TestDatabase.Execute("UPDATE CONFIGURACOES SET Desconto_Topos_RT = 0, Desconto_Topos_INC = 0, Desconta_Topos_Perfil = 0")
+    End Sub
+
+    ' Opens the profile drawing of line 7 (quantity 2, a 1000 x 500 pane), sets the horizontal bars
+    ' (each a 1000 mm piece) and clicks OK, declining the printout; returns the dialog's result.
+    Private Shared Function DrawProfile(bars As Integer, messages As List(Of String)) As DialogResult
+        ProgramForms.LoggedIn()
+        Using form As New Brirobex.Draw_Perfil(1000, 500, 0, 0, 1, "1", "3", "ENC 1", "7", "2", "PRF", 1, False, False)
+            messages.AddRange(ProgramForms.Answering({DialogResult.OK, DialogResult.No},
+                Sub()
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Control(Of NumericUpDown)(form, "NPerfilAlt").Value = bars
+                    ProgramForms.Click(form, "btnOK")
+                    Ui.Pump()
+                End Sub))
+            Return form.DialogResult
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' A drawing of 2 m for a line of quantity 2 needs 4 m: with 3 m available it is refused, stays
+    ''' open and books nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub AProfileDrawingBeyondTheStockForTheLineQuantityIsRefused()
+        ProgramForms.RunSta(
+            Sub()
+                ProfileSetup(3D)
+                Dim messages As New List(Of String)
+
+                Assert.NotEqual(DialogResult.OK, DrawProfile(2, messages))
+
+                Assert.Contains(messages, Function(m) m.StartsWith("Não tem perfil disponivel"))
+                Assert.Equal(3D, Convert.ToDecimal(TestDatabase.Scalar("SELECT Existen_Dispon FROM PRODUTOS WHERE Codigo = 'PRF'")))
+                Assert.Equal(0, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM PERFIL_VD_DOCUMENTO")))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A saved drawing (2 m x 2 booked, 4 m left) redrawn at 4 m x 2 needs 8 m against the 4 m left
+    ''' and the 2 m given back: the change is refused and the stock stays as booked.
+    ''' </summary>
+    <Fact>
+    Public Sub ARedrawnProfileBeyondTheStockForTheLineQuantityIsRefused()
+        ProgramForms.RunSta(
+            Sub()
+                ProfileSetup(8D)
+                Dim messages As New List(Of String)
+                Assert.Equal(DialogResult.OK, DrawProfile(2, messages))
+                Assert.Equal(4D, Convert.ToDecimal(TestDatabase.Scalar("SELECT Existen_Dispon FROM PRODUTOS WHERE Codigo = 'PRF'")))
+
+                Assert.NotEqual(DialogResult.OK, DrawProfile(4, messages))
+
+                Assert.Contains(messages, Function(m) m.StartsWith("Não tem perfil disponivel"))
+                Assert.Equal(4D, Convert.ToDecimal(TestDatabase.Scalar("SELECT Existen_Dispon FROM PRODUTOS WHERE Codigo = 'PRF'")))
+                Assert.Equal(2, Convert.ToInt32(TestDatabase.Scalar("SELECT Quant_A FROM PERFIL_VD_DOCUMENTO WHERE Codigo = 7")))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The drawing simulator (no document) asks to check the sizes when a pasted size is not a whole
+    ''' number, instead of failing in the click.
+    ''' </summary>
+    <Fact>
+    Public Sub TheProfileSimulatorRefusesAPastedSizeThatIsNotANumber()
+        ProgramForms.RunSta(
+            Sub()
+                ProfileSetup(0D)
+                ProgramForms.LoggedIn()
+                Using form As New Brirobex.Draw_Perfil(1000, 1000, 0, 0, 1, "0", "3", "Cod Doc", "Linha Doc", "1", "", 1, False, True)
+                    Dim messages = ProgramForms.Answering(DialogResult.OK,
+                        Sub()
+                            form.Show()
+                            Ui.Pump()
+                            ProgramForms.Control(Of TextBox)(form, "txtLargura").Text = "1200 mm"
+                            ProgramForms.Control(Of TextBox)(form, "txtAltura").Text = "800"
+                            ProgramForms.Click(form, "Button1")
+                        End Sub)
+
+                    Assert.Equal({"Verificar medidas do vidro!"}, messages)
                 End Using
             End Sub)
     End Sub
