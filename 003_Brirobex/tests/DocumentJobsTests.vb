@@ -99,6 +99,32 @@ Public Class DocumentJobsTests
             End Sub)
     End Sub
 
+    ' Ten lines or more: the cutting guide prints line 10 after line 9, not after line 1.
+    <Fact>
+    Public Sub TheCuttingGuideOfAnInvoicePrintsItsLinesInOrder()
+        For linha = 2 To 10
+            TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Area_Unit, Area, Preco_M2, Preco_Unit, Preco_Total, Taxa_Iva, Valor_Iva, BLOQUEIA_EXPORTACOES, Tipo_Doc) " &
+                                 "VALUES (1, " & linha & ", 'FL4', 'Float 4mm', 'VS', 2, 1000, 500, 0.5, 1, 20, 10, 20, 23, 4.6, 0, 12)")
+        Next
+        ProgramForms.RunSta(
+            Sub()
+                Using form = InvoicesEditor()
+                    Dim lines As New List(Of DataRow)
+                    Using replies As New Replies(Function(text) If(text.StartsWith("Deseja imprimir"), "No", Nothing),
+                                                 Function(f)
+                                                     If f.Text <> "Factura_A_SL" Then Return False
+                                                     lines = PreviewRows(f, "DOCUMENTO_LN")
+                                                     f.Close()
+                                                     Return True
+                                                 End Function)
+                        ProgramForms.Click(form, "SemLogotipoToolStripMenuItem2")
+                    End Using
+
+                    Assert.Equal(Enumerable.Range(1, 10).Select(Function(n) n & ".a"), lines.Select(Function(r) CStr(r("Linha"))))
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub TheDocumentListReportListsTheDocumentsShown()
         ProgramForms.RunSta(

@@ -66,6 +66,7 @@ Public Class SharedModuleTests
     <InlineData("NumeroToDollarKZ", "1234.01", "mil duzentos e trinta e quatro dólares e um cêntimo")>
     <InlineData("NumeroToReal", "14.16", "quatorze reais e dezesseis centavos")>
     <InlineData("NumeroToDollar", "1250.05", "One Thousand, Two Hundred Fifty Dollars and Five Cents")>
+    <InlineData("NumeroToDollar", "-12.50", "-Twelve Dollars and Fifty Cents")>
     Public Sub AmountInWords(moduleName As String, amount As String, words As String)
         Dim m = GetType(Funcoes_Partilhadas).Assembly.GetType("Brirobex." & moduleName)
         Dim value = Decimal.Parse(amount, Globalization.CultureInfo.InvariantCulture)
