@@ -482,6 +482,7 @@ Partial Friend Class Optimizacao
         End Try
 
         DGSubMoldes.DataSource = SelectMoldesLN_DataSet.Tables("TABELA_MOLDES_LN")
+        Return True
     End Function
 
     Private Function LigaMaquinaCorte() As Boolean
@@ -651,7 +652,7 @@ Partial Friend Class Optimizacao
             NumLinha = Linha
             InicioNumLinha = InStr(NewVidro, "/")
             EspacoAPartirInicio = InStr(NewVidro, " ")
-            CodVidro = NewVidro.Substring(0, (EspacoAPartirInicio - 1))
+            If EspacoAPartirInicio > 0 Then CodVidro = NewVidro.Substring(0, (EspacoAPartirInicio - 1))
 
             'Separar numero da linha no codigo vidro
             NewVidro = NewVidro.Substring(InicioNumLinha, NewVidro.Length - InicioNumLinha)
