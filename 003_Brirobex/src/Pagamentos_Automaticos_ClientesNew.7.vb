@@ -167,6 +167,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                 ' Cancelling the return dialog jumps to JustExit. Nothing is logged and no
                 ' transaction has been started.
                 If Not DialogResult.OK = return_form.ShowDialog() Then
+                    return_form.Dispose()
                     GoTo JustExit
                 End If
                 ' get return values 
@@ -210,6 +211,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                 returns_table_dict = _pagamentoAutoCliCb.GetDevolucoesList
 
                 If IsNothing(returns_table_dict) Then
+                    RollbackTransaction()
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao obter lista de devoluções do pagamento!")
                     MessageBox.Show("Erro ao obter lista de devoluções do pagamento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
@@ -226,6 +228,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                 Next
 
                 If returns_table_dict_active.Count > 0 Then
+                    RollbackTransaction()
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Existe mais que uma devolução ativa para este pagamento!")
                     MessageBox.Show("Erro: Existe mais que uma devolução ativa para este pagamento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
@@ -234,6 +237,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                 settled_returns_table_dict = _pagamentoAutoCliCb.GetLiquidacaoDevolucoesList
 
                 If IsNothing(settled_returns_table_dict) Then
+                    RollbackTransaction()
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao obter lista de liquidação de devoluções do pagamento!")
                     MessageBox.Show("Erro ao obter lista de liquidação de devoluções do pagamento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
@@ -247,6 +251,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                 Next
 
                 If returns_table_dict_active.Count = 0 And settled_returns_table_dict_active.Count > 0 Then
+                    RollbackTransaction()
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Existem liquidações ativas sem devolução ativa para este pagamento!")
                     MessageBox.Show("Erro: Existem liquidações ativas sem devolução ativa para este pagamento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
@@ -263,12 +268,14 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                 Next
 
                 If total_returns_table_value > _pagamentoAutoCliCb.GrandTotal Then
+                    RollbackTransaction()
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao obter lista de liquidação de devoluções do pagamento!")
                     MessageBox.Show("Erro ao obter lista de liquidação de devoluções do pagamento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
                 End If
 
                 If total_settled_returns_table_value > total_returns_table_value Then
+                    RollbackTransaction()
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - O valor das liquidações de devolução é superior ao valor das devoluções do pagamento!")
                     MessageBox.Show("Erro: O valor das liquidações de devolução é superior ao valor das devoluções do pagamento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
@@ -278,6 +285,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
 
                 If returns_table_dict_active.Count > 0 Then
                     If Not returns_table_dict_active.First.Value.VPendente = total_diff Then
+                        RollbackTransaction()
                         Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - O saldo de devolução é diferente do valor pendente da devolução!")
                         MessageBox.Show("O saldo de devolução é diferente do valor pendente da devolução!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Exit Sub
@@ -290,16 +298,19 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
 
                 Dim serial_for_dp As SerialTable = GetSerialForDP()
                 If IsNothing(serial_for_dp) Then
+                    RollbackTransaction()
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Série de documento não definida!!")
                     MessageBox.Show("Série de documento não definida!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
                 End If
                 If IsNothing(serial_for_dp.ID) Then
+                    RollbackTransaction()
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Série de documento não definida!")
                     MessageBox.Show("Série de documento não definida!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
                 End If
                 If String.IsNullOrWhiteSpace(serial_for_dp.Code) Then
+                    RollbackTransaction()
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Série de documento não definida!")
                     MessageBox.Show("Série de documento não definida!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
@@ -399,7 +410,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                     End If
                 End With
 
-                ' A commit failure is only logged; no message is shown to the user.
+                ' CommitTransaction shows a commit failure and always ends the transaction.
                 If CommitTransaction() = False Then
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao submeter Transação!")
                     Exit Sub
