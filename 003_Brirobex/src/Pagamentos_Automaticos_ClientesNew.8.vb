@@ -37,10 +37,11 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
             ' Only the Cod_Letra and Modificado column names are passed, so an edit does not
             ' touch the amounts or the numbering.
             If _pagamentoAutoCliCb.Save("Cod_Letra", "Modificado") = False Then
-                TstPagamentos.Enabled = False
+                TstPagamentos.Enabled = True
 
                 Funcoes_Partilhadas.Escreve_Log(My.Forms.Principal.lblUser.Text & " : " & DateTime.Now.ToShortDateString() & " - " & DateTime.Now.ToLongTimeString() & " @ " & Me.Text & " - ERRO - Erro ao atualizar pagamento!")
                 MessageBox.Show("Erro ao atualizar pagamento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Return
             End If
 
             Funcoes_Partilhadas.Escreve_Log(My.Forms.Principal.lblUser.Text & " : " & DateTime.Now.ToShortDateString() & " - " & DateTime.Now.ToLongTimeString() & " @ " & Me.Text & " - ATUALIZADO - Pagamento " & _pagamentoAutoCliCb.Codigo & " Gravado!")

@@ -25,7 +25,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
             _pagamentoAutoFornCb.Modificado = Principal.lblUser.Text & " : " & Date.Now.Date.Day.ToString() & "/" & Date.Now.Date.Month.ToString() & "/" & Date.Now.Date.Year.ToString() & " - " & Date.Now.Hour.ToString() & ":" & Date.Now.Minute.ToString.PadLeft(2, "0")
 
             If _pagamentoAutoFornCb.Save(New String() {"Cod_Letra", "Modificado"}) = False Then
-                TstPagamentos.Enabled = False
+                TstPagamentos.Enabled = True
                 Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao atualizar pagamento!")
                 MessageBox.Show("Erro ao atualizar pagamento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
