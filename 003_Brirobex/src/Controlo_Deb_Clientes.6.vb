@@ -476,8 +476,8 @@ Partial Public Class Controlo_Deb_Clientes 'Extrato de Valores
     End Function
 
     ''' <summary>
-    ''' An error returns "", and that includes a NULL EMAIL that fails the String conversion. An
-    ''' unknown code returns Nothing, which the caller turns into "".
+    ''' An error returns "" after a warning; a NULL EMAIL returns "". An unknown code returns
+    ''' Nothing, which the caller turns into "".
     ''' </summary>
     Private Function _Get_Cliente_EMAILNOTIFICAR(ByVal CodDoc As String)
         Dim conn As SqlClient.SqlConnection = Nothing
@@ -494,9 +494,11 @@ Partial Public Class Controlo_Deb_Clientes 'Extrato de Valores
                 .Connection = conn
             End With
             conn.Open()
-            strSQL = ObjCmd.ExecuteScalar()
+            Dim valor As Object = ObjCmd.ExecuteScalar()
+            If Not IsDBNull(valor) Then strSQL = valor
         Catch ex As Exception
             strSQL = ""
+            MessageBox.Show("Erro ao obter email de notificação do cliente!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Finally
             conn.Close()
         End Try

@@ -116,7 +116,7 @@ EndSubrr:
                 .CommandType = CommandType.Text
 
                 ' The subquery must yield at most one row. More than one raises an SQL error,
-                ' which is caught and gives an empty string.
+                ' which is caught, shown and gives an empty string.
                 .CommandText = "SELECT EMAIL FROM CLIENTES " & _
                                 "WHERE CODIGO_MANUAL = (SELECT COD_CLIENTE FROM PAGAMENTO_AUTO_CLI_CB WHERE CODIGO = @CodDoc)"
                 .Parameters.AddWithValue("@CodDoc", If(CodDoc, String.Empty))
@@ -126,12 +126,13 @@ EndSubrr:
 
             cn.Open()
 
-            ' A NULL EMAIL cannot convert to String and also ends as an empty string. No row at
-            ' all returns Nothing. Failures here show no message.
-            str = cmd.ExecuteScalar
+            ' A NULL EMAIL ends as an empty string. No row at all returns Nothing.
+            Dim valor As Object = cmd.ExecuteScalar
+            If Not IsDBNull(valor) Then str = valor
 
         Catch ex As Exception
             str = ""
+            MessageBox.Show("Erro ao obter email de notificação do cliente!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             GoTo EndSub
         Finally
             cn.Close()

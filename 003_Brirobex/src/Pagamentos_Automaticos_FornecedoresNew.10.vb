@@ -51,15 +51,18 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
             conn = New SqlConnection(connString)
             Dim cmd As New SqlCommand()
             cmd.CommandType = CommandType.Text
-            ' No matching document or supplier gives no row, and CStr then yields "".
+            ' No matching document or supplier gives no row, and CStr then yields "". A NULL
+            ' EMAIL also stays "".
             cmd.CommandText = "SELECT EMAIL FROM FORNECEDORES WHERE CODIGO_MANUAL = (SELECT Cod_Fornecedor FROM PAGAMENTO_AUTO_FORN_CB WHERE CODIGO = @CodDoc)"
             ' Nothing becomes "" so the parameter always has a value.
             cmd.Parameters.AddWithValue("@CodDoc", If(CodDoc, ""))
             cmd.Connection = conn
             conn.Open()
-            email = CStr(cmd.ExecuteScalar())
+            Dim valor As Object = cmd.ExecuteScalar()
+            If Not IsDBNull(valor) Then email = CStr(valor)
         Catch ex As Exception
             email = ""
+            BrirobexComponents.MessageBox.Show("Erro ao obter email de notificação do fornecedor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
             conn.Close()
         End Try
@@ -88,10 +91,11 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
         Else
             Dim seriesValidas As New Dictionary(Of String, Model.SerialTable)
             For Each serie As Model.SerialTable In series.Values
-                Dim dataAtual As DateTime = serie.GetDate().Value
-                If IsNothing(dataAtual) Then
+                Dim dataSerie = serie.GetDate()
+                If IsNothing(dataSerie) Then
                     Return Nothing
                 End If
+                Dim dataAtual As DateTime = dataSerie.Value
                 ' Stretches the end date to 23:59:59 so the series stays valid for its whole last
                 ' day; an end of day X at 00:00 becomes X at 23:59:59. This changes the loaded
                 ' series object itself.
