@@ -110,7 +110,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
                                                 " END AS 'Tipo'" & _
                                         " FROM " & _
                                         pagamentoAutoFornCbTable.TableName & _
-                                        " WHERE YEAR(Data_Emissao) = @Data_Emissao_Year" & _
+        If(year Is Nothing, " WHERE 1 = 1", " WHERE YEAR(Data_Emissao) = @Data_Emissao_Year") & _
         If(month Is Nothing OrElse month = 0, "", " AND MONTH(Data_Emissao) = @Data_Emissao_Month") & _
                                    ") p" & _
                                    " LEFT OUTER JOIN fornecedores c" & _
@@ -158,6 +158,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
         ' The toolbar is disabled before the transaction starts so no other toolbar action can run
         ' while the cancellation is in progress.
         Me.TstPagamentos.Enabled = False
+        Try
         Dim transactionStarted = BeginTransaction()
         If (transactionStarted = False) Then
             Return
@@ -205,7 +206,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
         _pagamentoAutoFornCb.PaymentStatusDate = Me._pagamentoAutoFornCb.GetDate()
         _pagamentoAutoFornCb.PaymentStatusReason = Nothing
         _pagamentoAutoFornCb.PaymentStatusSourceID = Principal.lblUser.Text
-        Dim updateFaturaCb = _pagamentoAutoFornCb.Save(New String() {"PaymentStatus"})
+        Dim updateFaturaCb = _pagamentoAutoFornCb.Save(New String() {"PaymentStatus", "PaymentStatusDate", "PaymentStatusReason", "PaymentStatusSourceID"})
         If (updateFaturaCb = False) Then
             RollbackTransaction()
             Escreve_Log( _
@@ -224,6 +225,9 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
             ChangeFormMode(FormModeEnum.Master, Nothing)
             Me.TstPagamentos.Enabled = True
         End If
+        Finally
+            Me.TstPagamentos.Enabled = True
+        End Try
     End Sub
 #End Region
 
