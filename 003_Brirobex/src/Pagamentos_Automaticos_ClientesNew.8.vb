@@ -819,7 +819,8 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
                                 ' The Try ignores any error from setting the year index, so a
                                 ' year missing from the list cannot stop the steps after a
                                 ' commit that has already happened.
-                                CmbPagamentosAnosFilter.SelectedIndex = CmbPagamentosAnosFilter.Items.IndexOf(_pagamentosFilterAno.ToString())
+                                Dim anoIndex As Integer = CmbPagamentosAnosFilter.Items.IndexOf(_pagamentosFilterAno.ToString())
+                                If anoIndex >= 0 Then CmbPagamentosAnosFilter.SelectedIndex = anoIndex
                             Catch
                             End Try
 

@@ -299,7 +299,8 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
                     ' below fails.
                     CmbPagamentosAnosFilter.SelectedIndex = 0
                     Try
-                        CmbPagamentosAnosFilter.SelectedIndex = CmbPagamentosAnosFilter.Items.IndexOf(_pagamentosFilterAno.ToString)
+                        Dim anoIndex As Integer = CmbPagamentosAnosFilter.Items.IndexOf(_pagamentosFilterAno.ToString)
+                        If anoIndex >= 0 Then CmbPagamentosAnosFilter.SelectedIndex = anoIndex
                     Catch
                     End Try
 
