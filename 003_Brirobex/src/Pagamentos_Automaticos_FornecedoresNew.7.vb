@@ -220,6 +220,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
                     ' check below sees what was stored, not the cached copy.
                     Dim doc As New Model.DocumentoCbTable(_modelContext, cod_doc, Nothing)
                     If doc.Refresh() = False Then
+                        RollbackTransaction()
                         Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao ler documento a pagamento!")
                         MessageBox.Show("Erro ao ler documento a pagamento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Return False
@@ -228,6 +229,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
                     ' Exact decimal comparison: the stored pending amount must equal pagar to the
                     ' last digit.
                     If (doc.VPendente <> pagar) Then
+                        RollbackTransaction()
                         Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - valor pendente de documento a pagamento diferente de valor pendente calculado!")
                         MessageBox.Show("Erro: valor pendente de documento a pagamento diferente de valor pendente calculado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Return False
