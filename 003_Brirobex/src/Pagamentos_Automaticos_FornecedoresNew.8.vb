@@ -85,6 +85,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
             Catch
                 Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - " & "Ficheiro de relatório não encontrado!")
                 BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                report1.Dispose()
                 Exit Sub
             End Try
 
@@ -114,6 +115,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
             Catch ex As Exception
                 Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - " & "Campos do relatório não encontrados!")
                 BrirobexComponents.MessageBox.Show("Campos do relatório não encontrados!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                report1.Dispose()
                 Exit Sub
             End Try
 
@@ -167,6 +169,8 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
                 report1.Print()
             End If
 
+            report1.Dispose()
+
         End If
 
     End Sub
@@ -193,7 +197,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
             Exit Sub
         End If
 
-        docString &= docString.Remove(docString.Length - 1, 1)
+        docString = docString.Remove(docString.Length - 1, 1)
 
         Dim report1 As New Report
 
@@ -206,6 +210,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
         Catch
             Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - " & "Ficheiro de relatório não encontrado!")
             BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            report1.Dispose()
             Exit Sub
         End Try
 
@@ -225,12 +230,15 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
         Catch ex As Exception
             Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - " & "Campos de relátório não encontrados!")
             BrirobexComponents.MessageBox.Show("Campos de relátório não encontrados!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            report1.Dispose()
             Exit Sub
         End Try
 
         FastReport.Utils.Config.PreviewSettings.Buttons = FastReport.PreviewButtons.All
 
         report1.Show()
+
+        report1.Dispose()
 
     End Sub
 #End Region
