@@ -328,8 +328,8 @@ Partial Public Class Controlo_Deb_Clientes 'Extrato de Valores
     End Function
 
     ''' <summary>
-    ''' This follows the port's fallback pattern. A NULL column or a failed query keeps False, and a
-    ''' missing row also yields False.
+    ''' A NULL column or a failed query keeps False after a warning, and a missing row also yields
+    ''' False.
     ''' </summary>
     Private Function _Get_Notify_SSL() As Boolean
         Dim conn As SqlClient.SqlConnection = Nothing
@@ -352,6 +352,7 @@ Partial Public Class Controlo_Deb_Clientes 'Extrato de Valores
             conn.Open()
             strSQL = ObjCmd.ExecuteScalar()
         Catch ex As Exception
+            MessageBox.Show("Erro ao verificar SSL do servidor email de notificação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Finally
             conn.Close()
         End Try

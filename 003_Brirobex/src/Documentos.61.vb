@@ -175,7 +175,7 @@ Partial Public Class Documentos
     End Function
 
     ''' <summary>
-    ''' Errors are swallowed and False is returned, so a failed lookup means no SSL.
+    ''' On an error a warning is shown and False is returned, so a failed lookup means no SSL.
     ''' </summary>
     Private Function Get_Notify_SSL() As Boolean
         Dim sqlConnection As SqlClient.SqlConnection = Nothing
@@ -198,6 +198,7 @@ Partial Public Class Documentos
             sqlConnection.Open()
             UseSSL = cmd.ExecuteScalar
         Catch ex As Exception
+            BrirobexComponents.MessageBox.Show("Erro ao verificar SSL do servidor email de notificação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
             sqlConnection.Close()
         End Try

@@ -457,7 +457,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
     End Function
 
     ''' <summary>
-    ''' Same source choice. Errors and a missing row both give False, i.e. no SSL.
+    ''' Same source choice. Errors (after a warning) and a missing row both give False, i.e. no SSL.
     ''' </summary>
     Private Function _Get_Notify_SSL() As Boolean
         ' ObjectCommand object to launch it
@@ -481,6 +481,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
             _objectConnection.Open()
             retorno = CType(comDim.ExecuteScalar(), Boolean)
         Catch
+            MessageBox.Show("Erro ao verificar SSL do servidor email de notificação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
             _objectConnection.Close()
         End Try

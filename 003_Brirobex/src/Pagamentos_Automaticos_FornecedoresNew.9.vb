@@ -202,6 +202,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
             Catch ex As Exception
                 Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Text & " - " & "Erro ao Enviar Documento por Email - atualizar metadados do anexo - " & ex.Message)
                 MessageBox.Show("Erro ao atualizar metadados do anexo!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                _attachment.Dispose()
                 Exit Sub
             End Try
 
@@ -220,11 +221,13 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
                 If DestinatarioMail.Length = 0 Then
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Text & " - " & "Erro ao Enviar Documento por Email - Endereço de Email Vazio.")
                     MessageBox.Show("Endereço de Email Vazio!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    _attachment.Dispose()
                     Exit Sub
                 End If
                 If Not _ValidateEmail(DestinatarioMail) Then
                     Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Text & " - " & "Erro ao Enviar Documento por Email - Endereço de Email inválido.")
                     MessageBox.Show("Endereço de Email inválido!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    _attachment.Dispose()
                     Exit Sub
                 End If
 
@@ -259,9 +262,13 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
                     MessageBox.Show("Erro ao enviar email para (" + DestinatarioMail + ")!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
                 End Try
+                msg.Attachments.Clear()
+                msg.Dispose()
+                sc.Dispose()
 
             Next
 
+            _attachment.Dispose()
             Try
                 ' The temp PDF is removed after all sends. Failure is ignored.
                 File.Delete(archive)
@@ -280,8 +287,8 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
 
                 ' A single failure with no success adds nothing to the error already shown.
                 If _succEmail.Count = 0 Then
-                ElseIf _succEmail.Count = 1 Then
-                    MessageBox.Show(_failEmail.Item(0) + " - Erro!" + ControlChars.CrLf + _succEmail.Item(0) + " - Sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Else
+                    MessageBox.Show(_failEmail.Item(0) + " - Erro!" + ControlChars.CrLf + String.Join(" - Sucesso!" & ControlChars.CrLf, _succEmail) + " - Sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If
 
             Else
@@ -371,7 +378,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
 
     Private Function _Get_Notify_SSL() As Boolean
         Dim SQLConn As SqlClient.SqlConnection = Nothing
-        ' False is kept when the query throws, and there is no warning.
+        ' False is kept when the query throws, after a warning.
         Dim _ssl As Boolean = False
         Dim _BrirobexConnectionString As String = My.Settings.BrirobexConnectionString
 
@@ -395,6 +402,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
             _ssl = comm.ExecuteScalar()
 
         Catch ex As Exception
+            MessageBox.Show("Erro ao verificar SSL do servidor email de notificação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Finally
             SQLConn.Close()
         End Try
