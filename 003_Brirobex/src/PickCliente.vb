@@ -115,8 +115,8 @@ Public Class PickCliente
                     CLIENTESDataGridView.Columns(2).Width = 100
                     ' NIF is the header in every language.
                     CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                Catch
-
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case "14", "15", "16", "17", "18", "20", "21", "22", "23", "24", "25"
                 Select My.Settings.idioma
@@ -179,7 +179,8 @@ Public Class PickCliente
                     End Select
                     CLIENTESDataGridView.Columns(2).Width = 100
                     CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                Catch
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
         End Select
     End Sub
@@ -189,6 +190,7 @@ Public Class PickCliente
     ''' and close, so the outcome is the same whichever arrives first.
     ''' </summary>
     Private Sub CLIENTESDataGridView_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles CLIENTESDataGridView.CellContentDoubleClick
+        If e.RowIndex < 0 OrElse CLIENTESDataGridView.CurrentRow Is Nothing Then Exit Sub
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -199,6 +201,7 @@ Public Class PickCliente
     ''' through that Friend field.
     ''' </summary>
     Private Sub CLIENTESDataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles CLIENTESDataGridView.CellDoubleClick
+        If e.RowIndex < 0 OrElse CLIENTESDataGridView.CurrentRow Is Nothing Then Exit Sub
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -255,7 +258,9 @@ Public Class PickCliente
                         End Select
                         CLIENTESDataGridView.Columns(2).Width = 100
                         CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                    Catch
+                    Catch ex As Exception
+                        CLIENTESDataGridView.DataSource = Nothing
+                        MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 Else
                     ' The four checks are separate Ifs, not ElseIf. The menu click handlers keep
@@ -307,8 +312,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                     ' Name is the starting mode, because the designer has this item checked.
@@ -357,8 +363,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
 
@@ -404,8 +411,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                     If TelefoneToolStripMenuItem1.Checked = True Then
@@ -452,8 +460,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                 End If
@@ -502,8 +511,9 @@ Public Class PickCliente
                         End Select
                         CLIENTESDataGridView.Columns(2).Width = 100
                         CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                    Catch
-
+                    Catch ex As Exception
+                        CLIENTESDataGridView.DataSource = Nothing
+                        MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 Else
                     If CódigoToolStripMenuItem1.Checked = True Then
@@ -550,8 +560,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                     If NomeToolStripMenuItem1.Checked = True Then
@@ -596,8 +607,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
 
@@ -645,8 +657,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                     If TelefoneToolStripMenuItem1.Checked = True Then
@@ -691,8 +704,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                 End If
