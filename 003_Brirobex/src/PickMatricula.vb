@@ -45,7 +45,7 @@ Public Class PickMatricula
         End Select
 
 
-        ' Errors are swallowed, and the dialog then opens with an empty grid.
+        ' Errors are reported to the user, and the dialog then closes with DialogResult Cancel.
         Try
             Dim conexao As String
             conexao = My.Settings.BrirobexConnectionString
@@ -63,8 +63,9 @@ Public Class PickMatricula
             DataGridView2.Columns(0).HeaderText = "Matricula"
             DataGridView2.Columns(1).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             DataGridView2.Columns(1).HeaderText = "Descrição"
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.DialogResult = DialogResult.Cancel
         End Try
     End Sub
 End Class
