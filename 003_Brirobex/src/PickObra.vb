@@ -34,8 +34,8 @@ Public Class PickObra
         End Select
 
 
-        ' Any failure while loading, such as an unreachable server, is swallowed and leaves the
-        ' grid empty.
+        ' Any failure while loading, such as an unreachable server, is reported to the user and
+        ' leaves the grid empty.
         Try
             Dim conexao As String
             conexao = My.Settings.BrirobexConnectionString
@@ -56,8 +56,8 @@ Public Class PickObra
             OBRASDataGridView.Columns(0).HeaderText = "Código"
             OBRASDataGridView.Columns(1).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             OBRASDataGridView.Columns(1).HeaderText = "Titulo"
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
