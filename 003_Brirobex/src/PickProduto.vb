@@ -82,7 +82,7 @@ Public Class PickProduto
             End Select
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -90,6 +90,7 @@ Public Class PickProduto
     Private Sub PRODUTOSDataGridView_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles PRODUTOSDataGridView.CellContentDoubleClick
         ' ShowDialog returns this value to the caller, and the grid's current row is the chosen
         ' product.
+        If e.RowIndex < 0 OrElse PRODUTOSDataGridView.Rows(e.RowIndex).IsNewRow Then Exit Sub
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -99,6 +100,7 @@ Public Class PickProduto
     ''' confirms it.
     ''' </summary>
     Private Sub PRODUTOSDataGridView_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles PRODUTOSDataGridView.CellDoubleClick
+        If e.RowIndex < 0 OrElse PRODUTOSDataGridView.Rows(e.RowIndex).IsNewRow Then Exit Sub
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -153,7 +155,7 @@ Public Class PickProduto
                 End Select
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
         Else
 
@@ -208,7 +210,7 @@ Public Class PickProduto
                     End Select
 
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message)
                 End Try
 
             End If
@@ -262,7 +264,7 @@ Public Class PickProduto
                     End Select
 
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message)
                 End Try
 
             End If
@@ -271,14 +273,16 @@ Public Class PickProduto
     End Sub
 
     ''' <summary>
-    ''' CheckOnClick has already toggled the clicked item, so clearing the other one keeps the two
-    ''' search modes exclusive.
+    ''' CheckOnClick has already toggled the clicked item, so it is checked again and the other one
+    ''' is cleared, which keeps the two search modes exclusive with one always active.
     ''' </summary>
     Private Sub CódigoToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles CódigoToolStripMenuItem1.Click
+        CódigoToolStripMenuItem1.Checked = True
         DescricaoToolStripMenuItem1.Checked = False
     End Sub
 
     Private Sub DescricaoToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles DescricaoToolStripMenuItem1.Click
+        DescricaoToolStripMenuItem1.Checked = True
         CódigoToolStripMenuItem1.Checked = False
     End Sub
 End Class
