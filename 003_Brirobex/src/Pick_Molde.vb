@@ -7,7 +7,9 @@ Public Class Pick_Molde
     Private Sub Pick_Molde_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         Dim bmp As New Bitmap(Picture1.Width, Picture1.Height)
+        Dim oldImage As Image = Picture1.Image
         Picture1.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         ' ClearBeforeFill is set in the designer, so each Fill replaces the rows rather than
         ' appending duplicates.
@@ -33,7 +35,9 @@ Public Class Pick_Molde
         Principal.Refresh()
 
         Dim bmp As New Bitmap(Picture1.Width, Picture1.Height)
+        Dim oldImage As Image = Picture1.Image
         Picture1.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         TABELA_MOLDES_CBTableAdapter.Fill(BrirobexDataSet.TABELA_MOLDES_CB)
 
@@ -61,9 +65,10 @@ Public Class Pick_Molde
         Dim cx As Double
         Dim cy As Double
 
+        Dim g As Graphics = Nothing
         Try
             Dim bmp As New Bitmap(Picture1.Width, Picture1.Height)
-            Dim g As Graphics = Graphics.FromImage(bmp)
+            g = Graphics.FromImage(bmp)
 
             Dim scale1 As Single
             Dim scale2 As Single
@@ -101,7 +106,7 @@ Public Class Pick_Molde
                     left = CInt(CInt(MrgEsqTextBox.Text) * scale)
                     right = CInt(CInt(MrgDirTextBox.Text) * scale)
                     Dim rectCircle As New Rectangle(left, top, Diametro, Diametro)
-                    Dim rectQuad As New Rectangle(0, 0, CInt(CDbl(AlturaTextBox.Text) * scale), CInt(CDbl(BaseTextBox.Text) * scale))
+                    Dim rectQuad As New Rectangle(0, 0, CInt(CDbl(BaseTextBox.Text) * scale), CInt(CDbl(AlturaTextBox.Text) * scale))
                     g.FillRectangle(Brushes.White, rectQuad)
                     g.DrawEllipse(Pens.Blue, rectCircle)
                     g.DrawRectangle(Pens.Black, rectQuad)
@@ -117,7 +122,7 @@ Public Class Pick_Molde
                     left = CInt(CInt(MrgEsqTextBox.Text) * scale)
                     right = CInt(CInt(MrgDirTextBox.Text) * scale)
                     Dim rectCircle As New Rectangle(left, top, Diametro, Diametro)
-                    Dim rectQuad As New Rectangle(0, 0, CInt(CDbl(AlturaTextBox.Text) * scale), CInt(CDbl(BaseTextBox.Text) * scale))
+                    Dim rectQuad As New Rectangle(0, 0, CInt(CDbl(BaseTextBox.Text) * scale), CInt(CDbl(AlturaTextBox.Text) * scale))
                     g.FillRectangle(Brushes.White, rectQuad)
                     g.DrawEllipse(Pens.Blue, rectCircle)
                     g.DrawRectangle(Pens.Black, rectQuad)
@@ -226,7 +231,7 @@ Public Class Pick_Molde
                         Dim ptC As New PointF(w - right - 5, h - 5 - bottom)
                         Dim ptD As New PointF(w - right - 5, h - altDir + top)
                         Dim pts() As PointF = {ptA, ptB, ptC, ptD}
-                        Dim rectQuad As New Rectangle(0, 0, CInt(Val(BaseTextBox.Text)), CInt(Val(AlturaTextBox.Text)))
+                        Dim rectQuad As New Rectangle(0, 0, CInt(Val(BaseTextBox.Text) * scale), CInt(Val(AlturaTextBox.Text) * scale))
                         g.FillRectangle(Brushes.White, rectQuad)
                         g.DrawPolygon(Pens.Blue, pts)
                         g.DrawRectangle(Pens.Black, rectQuad)
@@ -255,10 +260,10 @@ Public Class Pick_Molde
                     g.DrawRectangle(Pens.Black, rectEllipse)
                     g.DrawEllipse(Pens.Blue, rectEllipse)
                 Case 11, 12 ' ANGULO
-                    bottom = CInt(MrgBotTextBox.Text)
-                    top = CInt(MrgTopTextBox.Text)
-                    left = CInt(MrgEsqTextBox.Text)
-                    right = CInt(MrgDirTextBox.Text)
+                    bottom = CInt(CInt(MrgBotTextBox.Text) * scale)
+                    top = CInt(CInt(MrgTopTextBox.Text) * scale)
+                    left = CInt(CInt(MrgEsqTextBox.Text) * scale)
+                    right = CInt(CInt(MrgDirTextBox.Text) * scale)
                     Dim largura As Double = CDbl(LblAltura.Text)
                     Dim alturaVidro As Double = CDbl(LblLargura.Text)
                     Dim d As Double
@@ -282,7 +287,7 @@ Public Class Pick_Molde
                     Dim P As Double = cx
                     Dim Q As Double = w
                     Dim cx2 As Double = P + (Q - P) / 2 - r
-                    Dim Rect As New Rectangle(CInt(cx - (r - (a / 2)) + left), CInt(cy + top), CInt(w + (r - (a / 2)) * 2 + left + right), CInt(h + (r - (a / 2)) * 2 + top + bottom))
+                    Dim Rect As New Rectangle(CInt(cx - (r - (a / 2)) * scale + left), CInt(cy + top), CInt(w + (r - (a / 2)) * scale * 2 + left + right), CInt(h + (r - (a / 2)) * scale * 2 + top + bottom))
                     Dim mang1 As New Single
                     Dim mang2 As New Single
                     mang1 = 180 + d
@@ -316,7 +321,7 @@ Public Class Pick_Molde
                     Dim x2 As New Single
                     x1 = 180
                     x2 = 180
-                    Dim rectFundo As New Rectangle(0, 0, w - 1, CInt((CInt(AlturaTextBox.Text) * scale + CInt(MrgTopTextBox.Text) * scale + CInt(MrgTopTextBox.Text) * scale) / 2))
+                    Dim rectFundo As New Rectangle(0, 0, w - 1, CInt((CInt(AlturaTextBox.Text) * scale + CInt(MrgTopTextBox.Text) * scale + CInt(MrgBotTextBox.Text) * scale) / 2))
                     g.FillRectangle(Brushes.White, rectFundo)
                     g.DrawRectangle(Pens.Black, rectFundo)
                     ' Starting at 180° and sweeping 180° clockwise, with y pointing down, traces
@@ -402,7 +407,7 @@ Public Class Pick_Molde
                         If Z > 0 Then
                             rretEsq = New Rectangle(CInt(0 - Diametro - catZ), CInt(-delz + k), Diametro * 2, Diametro * 2)
                             Dim r1 As Single = CSng((-Zdir * 180) / Math.PI)
-                            Dim r2 As Single = CSng(((Zdir - Z * 180) / Math.PI))
+                            Dim r2 As Single = CSng((((Zdir - Z) * 180) / Math.PI))
 
                             Dim rectFundo1 As New Rectangle(0, 0, wQuad + left + right, CInt(k + topRaio))
                             g.FillRectangle(Brushes.White, rectFundo1)
@@ -413,7 +418,7 @@ Public Class Pick_Molde
                             rretEsq = New Rectangle(CInt(0 - Diametro - catZ), CInt(k), Diametro * 2, Diametro * 2)
 
                             Dim r1 As Single = CSng((-Zdir * 180) / Math.PI)
-                            Dim r2 As Single = CSng(((-(Zdir - Z * 180)) / Math.PI))
+                            Dim r2 As Single = CSng(((-(Zdir - Z) * 180) / Math.PI))
 
                             Dim rectFundo1 As New Rectangle(0, 0, wQuad + left + right, CInt(k + topRaio))
                             g.FillRectangle(Brushes.White, rectFundo1)
@@ -472,7 +477,7 @@ Public Class Pick_Molde
                         Dim ptC As New PointF(altDir, Altura)
                         Dim ptD As New PointF(0, Altura)
                         Dim pts() As PointF = {ptA, ptB, ptC, ptD}
-                        Dim rectQuad As New Rectangle(0, 0, CInt(CInt(BaseTextBox.Text) * scale), Altura + left + right)
+                        Dim rectQuad As New Rectangle(0, 0, CInt(CInt(BaseTextBox.Text) * scale), Altura + top + bottom)
                         g.FillRectangle(Brushes.White, rectQuad)
                         g.DrawPolygon(Pens.Blue, pts)
                         g.DrawRectangle(Pens.Black, rectQuad)
@@ -598,8 +603,12 @@ Public Class Pick_Molde
 
             ' The bitmap is shown only after all drawing succeeds. Any exception leaves the
             ' previous preview on screen.
+            Dim oldImage As Image = Picture1.Image
             Picture1.Image = bmp
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         Catch
+        Finally
+            If g IsNot Nothing Then g.Dispose()
         End Try
 
     End Sub
