@@ -45,6 +45,7 @@ Partial Public Class Principal
                 Case Else
                     MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Select
+            report1.Dispose()
             Exit Sub
         End Try
 
@@ -75,19 +76,21 @@ Partial Public Class Principal
         Escreve_Log(lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - Click: " & ButtonX36.Text)
         Dim errbackup As Boolean = False
         Dim tempbackup As String = String.Empty
+        Dim backupDate As DateTime = DateTime.Now
+        Dim conn As SqlClient.SqlConnection = Nothing
 
         Try
 
             ' The application menu is collapsed before the save dialog opens.
             Office2007StartButton2.Expanded = False
 
-            Dim day As String = DateTime.Now.Day.ToString
+            Dim day As String = backupDate.Day.ToString
 
             If day.Length = 1 Then
                 day = "0" & day
             End If
 
-            Dim month As String = DateTime.Now.Month.ToString
+            Dim month As String = backupDate.Month.ToString
 
             If month.Length = 1 Then
                 month = "0" & month
@@ -95,7 +98,7 @@ Partial Public Class Principal
 
             ' The suggested name is "I" plus two-digit day, two-digit month and four-digit year.
             ' Day 5 of month 3 gives "I0503" followed by the year and ".bak".
-            SaveFileDialog1.FileName = "I" & day & month & DateTime.Now.Year.ToString & ".bak"
+            SaveFileDialog1.FileName = "I" & day & month & backupDate.Year.ToString & ".bak"
 
             ' Cancelling leaves before any connection is opened, so nothing is written on the
             ' server.
@@ -105,7 +108,7 @@ Partial Public Class Principal
 
             tempbackup = SaveFileDialog1.FileName
 
-            Dim conn As New SqlClient.SqlConnection(My.Settings.BrirobexConnectionString) ''connecção com o SERVER
+            conn = New SqlClient.SqlConnection(My.Settings.BrirobexConnectionString) ''connecção com o SERVER
 
             Dim cmdbackup As New SqlClient.SqlCommand
 
@@ -127,7 +130,7 @@ Partial Public Class Principal
             cmd.CommandType = CommandType.StoredProcedure
             cmd.Connection = conn
 
-            Dim filename As String = strdirlocal & "I" & day & month & DateTime.Now.Year.ToString & ".bak"
+            Dim filename As String = strdirlocal & "I" & day & month & backupDate.Year.ToString & ".bak"
 
             ' This parameter holds at most 20 characters, and SqlClient cuts a longer input string
             ' to that size. The directory plus the 13-character file name must fit, or the server
@@ -142,6 +145,7 @@ Partial Public Class Principal
 
         Catch ex As Exception
             errbackup = True
+            If conn IsNot Nothing Then conn.Dispose()
             Select Case My.Settings.idioma
                 Case "it-IT"
                     MessageBox.Show("Errore durante il backup!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -172,21 +176,26 @@ Partial Public Class Principal
 
             Dim vdir As String
 
-            connori.Open()
+            Try
+                connori.Open()
 
-            vdir = CStr(cmdori.ExecuteScalar())
-
-            connori.Close()
+                vdir = CStr(cmdori.ExecuteScalar())
+            Catch ex As Exception
+                MessageBox.Show(ex.ToString, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            Finally
+                connori.Close()
+            End Try
 
             ' This name must match the one given to the stored procedure. It is rebuilt from the
-            ' clock here, not reused from the backup step.
-            Dim day As String = DateTime.Now.Day.ToString
+            ' date captured before the backup step.
+            Dim day As String = backupDate.Day.ToString
 
             If day.Length = 1 Then
                 day = "0" & day
             End If
 
-            Dim month As String = DateTime.Now.Month.ToString
+            Dim month As String = backupDate.Month.ToString
 
             If month.Length = 1 Then
                 month = "0" & month
@@ -197,18 +206,18 @@ Partial Public Class Principal
                 ' PBACKUP. Both settings must name the same folder, each ending in a path
                 ' separator. The copy overwrites the file the user chose, then the server-side
                 ' copy is deleted.
-                My.Computer.FileSystem.CopyFile(vdir & "I" & day & month & DateTime.Now.Year.ToString & ".bak", tempbackup, True)
+                My.Computer.FileSystem.CopyFile(vdir & "I" & day & month & backupDate.Year.ToString & ".bak", tempbackup, True)
                 Application.DoEvents()
-                My.Computer.FileSystem.DeleteFile(vdir & "I" & day & month & DateTime.Now.Year.ToString & ".bak")
+                My.Computer.FileSystem.DeleteFile(vdir & "I" & day & month & backupDate.Year.ToString & ".bak")
                 Application.DoEvents()
             Catch es As Exception
                 Try
                     ' The second attempt looks for the same name ending in ".b". That is the form
                     ' the name takes when the 20-character parameter cuts off the extension. Any
                     ' failure here is shown in full and suppresses the success message.
-                    My.Computer.FileSystem.CopyFile(vdir & "I" & day & month & DateTime.Now.Year.ToString & ".b", tempbackup, True)
+                    My.Computer.FileSystem.CopyFile(vdir & "I" & day & month & backupDate.Year.ToString & ".b", tempbackup, True)
                     Application.DoEvents()
-                    My.Computer.FileSystem.DeleteFile(vdir & "I" & day & month & DateTime.Now.Year.ToString & ".b")
+                    My.Computer.FileSystem.DeleteFile(vdir & "I" & day & month & backupDate.Year.ToString & ".b")
                     Application.DoEvents()
                 Catch ex As Exception
                     MessageBox.Show(ex.ToString, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
