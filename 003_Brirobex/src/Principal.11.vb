@@ -59,8 +59,9 @@ Partial Public Class Principal
 
         Else
 
-            Dim U As New Draw_Perfil(1000, 1000, 0, 0, 1, "0", "3", "Cod Doc", "Linha Doc", 1, "", 1, False, True)
-            U.ShowDialog()
+            Using U As New Draw_Perfil(1000, 1000, 0, 0, 1, "0", "3", "Cod Doc", "Linha Doc", 1, "", 1, False, True)
+                U.ShowDialog()
+            End Using
 
         End If
 
