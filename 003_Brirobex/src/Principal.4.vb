@@ -5,7 +5,13 @@ Imports System.Xml
 Partial Public Class Principal
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
 
+    Private emFecho As Boolean
+
     Private Sub Principal_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+
+        ' A close raised again by Application.Exit while this handler is still running is skipped.
+        If emFecho Then Return
+        emFecho = True
 
         ' Closing already confirmed or forced: log the exit and remove the user's ON_USERS2 row
         ' without asking.
@@ -136,6 +142,8 @@ Partial Public Class Principal
             End Select
 
         End If
+
+        emFecho = False
 
     End Sub
 
