@@ -289,11 +289,9 @@ Partial Public Class Principal
             ButtonItem108.Enabled = False
         End If
 
-        ' The production module check also overwrites ButtonX27 and ButtonX28, replacing the
-        ' administrator-name rule set earlier.
+        ' With the production module ButtonX27 and ButtonX28 keep the administrator-name rule set
+        ' earlier; without it they are disabled.
         If Verifica_Modulo_Producao() = True Then
-            ButtonX28.Enabled = True
-            ButtonX27.Enabled = True
             ButtonX26.Enabled = True
         Else
             ButtonX28.Enabled = False
