@@ -152,6 +152,7 @@ Partial Public Class Principal
                     BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Select
             ' Leaving here skips the preview entirely.
+            report.Dispose()
             Exit Sub
         End Try
 
