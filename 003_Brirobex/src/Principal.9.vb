@@ -194,6 +194,7 @@ Partial Public Class Principal
                 AddChildForm(Of Brirobex.FrmAuditarDocs)(sender, True, Nothing)
             End If
         End If
+        dialogBox.Dispose()
     End Sub
 
     Private Sub BtnDatabaseVerify_Click(sender As System.Object, e As System.EventArgs) Handles BtnDatabaseVerify.Click
@@ -306,13 +307,14 @@ Partial Public Class Principal
                 Case Else
                     BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Select
+            FRX.Dispose()
             Exit Sub
         End Try
         ' This is set through the Config type rather than on FRX, so it applies to every report
         ' previewed afterwards in the process, not only this one.
         FastReport.Utils.Config.PreviewSettings.Buttons = 8191
         FRX.Show()
-        ' Dispose runs only after Show returns. It is never reached from the catch path.
+        ' Dispose runs only after Show returns.
         FRX.Dispose()
     End Sub
 
