@@ -181,13 +181,13 @@ Partial Public Class Produtos
             ' Pelicula
             If PeliculaTextBox.Text.Trim().Length = 0 Then
                 MessageBox.Show("Tem que especificar o valor da Película para o Artigo.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Espessura2TextBox.Focus()
+                PeliculaTextBox.Focus()
                 Exit Sub
             End If
 
             If Not IsNumeric(PeliculaTextBox.Text.Trim()) Then
                 MessageBox.Show("Tem que especificar o valor válido da Película para o Artigo.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Espessura2TextBox.Focus()
+                PeliculaTextBox.Focus()
                 Exit Sub
             End If
 
@@ -201,11 +201,6 @@ Partial Public Class Produtos
         Dim rowid As Long = -1
         Dim codigo = String.Empty
 
-        ' These are set before the measure and duplicate checks below, so they stay set even
-        ' when one of those checks exits without saving.
-        EditReg = False
-        MenuStrip2.Enabled = True
-
         Calcula_Preco_Peso()
 
         CodigoTextBox.Text = CodigoTextBox.Text.ToUpper
@@ -218,8 +213,19 @@ Partial Public Class Produtos
         rowid = CLng(Cod_AutoTextBox.Text.Trim())
         codigo = CodigoTextBox.Text
 
-        ' An empty box becomes 0. Outside the types 1+2+3 case the measures are not validated
-        ' above.
+        If Med_YTextBox.Text.Trim().Length > 0 AndAlso Not IsNumeric(Med_YTextBox.Text.Trim()) Then
+            MessageBox.Show("Tem que especificar uma Medida Y válida para o Artigo.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Med_YTextBox.Focus()
+            Exit Sub
+        End If
+
+        If Med_XTextBox.Text.Trim().Length > 0 AndAlso Not IsNumeric(Med_XTextBox.Text.Trim()) Then
+            MessageBox.Show("Tem que especificar uma Medida X válida para o Artigo.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Med_XTextBox.Focus()
+            Exit Sub
+        End If
+
+        ' An empty box becomes 0.
         Dim novaMedY As Decimal = CDec(If(Med_YTextBox.Text.Trim().Length = 0, 0, Med_YTextBox.Text.Trim()))
         Dim novaMedX As Decimal = CDec(If(Med_XTextBox.Text.Trim().Length = 0, 0, Med_XTextBox.Text.Trim()))
 
@@ -276,6 +282,11 @@ Partial Public Class Produtos
 
             Exit Sub
         End If
+
+        ' These are set after the measure and duplicate checks above, so a check that exits
+        ' without saving leaves the form in edit mode.
+        EditReg = False
+        MenuStrip2.Enabled = True
 
         ' Cleared before the update, so any later save of this record goes through the measure
         ' check as an existing product.
