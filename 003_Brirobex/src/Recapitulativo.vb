@@ -36,16 +36,16 @@ Public Class Recapitulativo
         ' The range starts at midnight and, below, ends at 23:59:59, so both chosen days are
         ' included whole.
         Me.DataInicial.Value = New Date(Me.DataInicial.Value.Year, Me.DataInicial.Value.Month, Me.DataInicial.Value.Day, 0, 0, 0)
-        ' The implicit Date-to-String conversion uses the current culture, not the picker's
-        ' CustomFormat. CONVERT style 105 reads dd-mm-yyyy, so the culture must produce
+        ' The date is written out as dd-MM-yyyy with the invariant culture, not the picker's
+        ' CustomFormat. CONVERT style 105 reads dd-mm-yyyy, so the text is always
         ' day-month-year.
-        Dim dataIni As String = Me.DataInicial.Value
+        Dim dataIni As String = Me.DataInicial.Value.ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         Me.DataInicial.CustomFormat = "dd-MM-yyyy"
 
         Me.DataFinal.Format = DateTimePickerFormat.Custom
         Me.DataFinal.CustomFormat = "dd-MM-yyyy HH:mm:ss"
         Me.DataFinal.Value = New Date(Me.DataFinal.Value.Year, Me.DataFinal.Value.Month, Me.DataFinal.Value.Day, 23, 59, 59)
-        Dim dataFine As String = Me.DataFinal.Value
+        Dim dataFine As String = Me.DataFinal.Value.ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         Me.DataFinal.CustomFormat = "dd-MM-yyyy"
 
         Dim da As New SqlClient.SqlDataAdapter("SELECT Cod_Cliente, Nome_Cliente, SUM(GrandTotal) AS GrandTotal FROM RECAPITULATIVO_CLI WHERE " & _
@@ -86,6 +86,7 @@ Public Class Recapitulativo
 
         Catch
             MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            report.Dispose()
             Exit Sub
         End Try
 
