@@ -16,7 +16,7 @@ Public Class StockController
         _username = username
     End Sub
 
-    Public Function CreateNSE(Optional ByVal documentoCb As Model.DocumentoCbTable = Nothing, Optional ByVal nst As Object = Nothing, Optional ByVal errorMessage As String = "") As Boolean
+    Public Function CreateNSE(Optional ByVal documentoCb As Model.DocumentoCbTable = Nothing, Optional ByVal nst As Object = Nothing, Optional ByRef errorMessage As String = "") As Boolean
         ' Exactly one source document is accepted. Supplying none, or supplying both, returns
         ' False.
         If IsNothing(documentoCb) And IsNothing(nst) Then
