@@ -155,7 +155,7 @@ Partial Public Class StockDocImportClass
 
         Dim isSuccess As Boolean
 
-        Dim data As DataTable = _modelContext.ExecuteReader(sql, sqlCmdParamsValues, isSuccess)
+        Dim data As DataTable = modelContext.ExecuteReader(sql, sqlCmdParamsValues, isSuccess)
 
         If Not isSuccess Then
             ex = New Exception("Erro a ler registos de Stock")
@@ -250,7 +250,7 @@ Partial Public Class StockDocImportClass
                     End If
                 End If
 
-                If product.Save("Existencias") = False Then
+                If product.Save("Existencias") = False OrElse (garbage > 0 AndAlso productType <> "VS" AndAlso product.Save("Lixo") = False) Then
                     ex = New Exception("Erro ao gravar existências do produto (" & product.EntityId & " | " & product.EntityId2 & ")!")
                     Return False
                 End If
@@ -273,7 +273,7 @@ Partial Public Class StockDocImportClass
                     sqlCmdParamsValues.Last.Key.Scale = 3
                     sqlCmdParamsValues.Add(New SqlParameter("@ProductCode", SqlDbType.VarChar, 50), productCode)
 
-                    _modelContext.ExecuteNonQuery(sql, sqlCmdParamsValues, isSuccess)
+                    modelContext.ExecuteNonQuery(sql, sqlCmdParamsValues, isSuccess)
 
                     If Not isSuccess Then
                         ex = New Exception("Erro a actualizar registos de Stock (desperdícios)")
@@ -306,7 +306,7 @@ Partial Public Class StockDocImportClass
             sqlCmdParamsValues.Add(New SqlParameter("@ID", SqlDbType.BigInt), DocID)
         End If
 
-        _modelContext.ExecuteNonQuery(sql, sqlCmdParamsValues, isSuccess)
+        modelContext.ExecuteNonQuery(sql, sqlCmdParamsValues, isSuccess)
 
         If Not isSuccess Then
             ex = New Exception("Erro a actualizar registos de Stock")
@@ -332,7 +332,7 @@ Partial Public Class StockDocImportClass
             sqlCmdParamsValues.Add(New SqlParameter("@ID", SqlDbType.BigInt), DocID)
         End If
 
-        _modelContext.ExecuteNonQuery(sql, sqlCmdParamsValues, isSuccess)
+        modelContext.ExecuteNonQuery(sql, sqlCmdParamsValues, isSuccess)
 
         If Not isSuccess Then
             ex = New Exception("Erro a actualizar registos de Stock")
