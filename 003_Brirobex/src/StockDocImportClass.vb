@@ -441,7 +441,7 @@ Partial Public Class StockDocImportClass
                     Exit Function
                 End If
 
-                If (If(IsNothing(dataRow.Item("ProductCode")), String.Empty, dataRow.Item("ProductCode")).Trim = String.Empty) Then
+                If (If(IsNothing(dataRow.Item("ProductCode")) OrElse IsDBNull(dataRow.Item("ProductCode")), String.Empty, dataRow.Item("ProductCode")).Trim = String.Empty) Then
                     ex = New Exception("Importação de Stock sem Código de Produto!")
                     Start = False
                     Exit Function
@@ -456,7 +456,7 @@ Partial Public Class StockDocImportClass
                 End If
 
                 'OP_GLASS added to keep Stock by Glass Type
-                If (If(IsNothing(dataRow.Item("StockTypeID")), String.Empty, dataRow.Item("StockTypeID")).Trim = String.Empty) Then
+                If (If(IsNothing(dataRow.Item("StockTypeID")) OrElse IsDBNull(dataRow.Item("StockTypeID")), String.Empty, dataRow.Item("StockTypeID")).Trim = String.Empty) Then
                     ex = New Exception("Importação de Stock sem Tipo de Stock [" & dataRow.Item("ProductCode") & "]!")
                     Start = False
                     Exit Function
@@ -469,7 +469,7 @@ Partial Public Class StockDocImportClass
                 End If
 
                 'OP_GLASS added to keep Product Type
-                If (If(IsNothing(dataRow.Item("ProductType")), String.Empty, dataRow.Item("ProductType")).Trim = String.Empty) Then
+                If (If(IsNothing(dataRow.Item("ProductType")) OrElse IsDBNull(dataRow.Item("ProductType")), String.Empty, dataRow.Item("ProductType")).Trim = String.Empty) Then
                     ex = New Exception("Importação de Stock sem Tipo de Produto [" & dataRow.Item("ProductCode") & "]!")
                     Start = False
                     Exit Function
