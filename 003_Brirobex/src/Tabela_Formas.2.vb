@@ -3,8 +3,8 @@ Partial Public Class Tabela_Formas
 
     ''' <summary>
     ''' Each shape choice first locks all nine measurement and margin fields, then its case unlocks
-    ''' the ones that shape lets the user edit, fills in defaults and redraws. AlturaTextBox and the
-    ''' two side labels are not part of this reset, so they keep whatever the last shape set.
+    ''' the ones that shape lets the user edit, fills in defaults and redraws. AlturaTextBox is not
+    ''' part of this reset, so it keeps whatever the last shape set.
     ''' </summary>
     Private Sub DataRepeater1_CurrentItemIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles DataRepeater1.CurrentItemIndexChanged
 
@@ -17,6 +17,8 @@ Partial Public Class Tabela_Formas
         MrgEsqTextBox.ReadOnly = True
         MrgDirTextBox.ReadOnly = True
         MrgBotTextBox.ReadOnly = True
+        AltEsqLabel.Text = "Altura Esq:"
+        AltDirLabel.Text = "Altura Dir:"
 
         ' The shape is picked by the text of the first control in the selected repeater item. A
         ' name not listed here leaves every field locked and nothing is redrawn.
@@ -154,7 +156,7 @@ Partial Public Class Tabela_Formas
                 AltEsqTextBox.ReadOnly = False
                 AltDirTextBox.ReadOnly = False
                 ' For Losango the two side-height fields hold the entry and exit angles instead,
-                ' each 45 by default. No other case changes these labels back.
+                ' each 45 by default. Other shapes get the original captions back from the reset above.
                 AltEsqLabel.Text = "Ang. Entrada"
                 AltDirLabel.Text = "Ang. Saida"
                 BaseTextBox.ReadOnly = True
