@@ -316,7 +316,8 @@ Partial Public Class Tabela_Formas
                 MrgBotTextBox.ReadOnly = True
                 AlturaTextBox.ReadOnly = True
                 BaseTextBox.Text = Principal.Vidro_Largura
-                AltDirTextBox.Text = Principal.Vidro_Altura
+                AltEsqTextBox.Text = Principal.Vidro_Largura
+                AltDirTextBox.Text = Principal.Vidro_Largura
                 DiametroTextBox.Text = Principal.Vidro_Altura
             ElseIf cod = "20" Then
                 FlechaTextBox.ReadOnly = True
