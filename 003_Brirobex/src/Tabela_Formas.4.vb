@@ -152,22 +152,22 @@ Partial Public Class Tabela_Formas
                 MrgDirTextBox.Text = CType(MrgDirTextBox.Text, Integer) - CType(MrgEsqTextBox.Text, Integer) + CType(MrgDirTextBox.Text, Integer)
 
                 ' If the left margin leaves no room, the right margin is pinned to 0. The left
-                ' margin is then recomputed as Principal.Vidro_Altura minus the diameter.
+                ' margin is then recomputed as Principal.Vidro_Largura minus the diameter.
                 If CType(MrgDirTextBox.Text, Integer) < 0 Then
-                    MrgEsqTextBox.Text = CType(Principal.Vidro_Altura, Integer) - CType(DiametroTextBox.Text, Integer)
+                    MrgEsqTextBox.Text = CType(Principal.Vidro_Largura, Integer) - CType(DiametroTextBox.Text, Integer)
                     MrgDirTextBox.Text = 0
-                    MrgEsqTextBox.Text = CType(Principal.Vidro_Altura, Integer) - CType(DiametroTextBox.Text, Integer)
+                    MrgEsqTextBox.Text = CType(Principal.Vidro_Largura, Integer) - CType(DiametroTextBox.Text, Integer)
                 End If
                 ' The base is the diameter plus both side margins.
                 BaseTextBox.Text = CType(DiametroTextBox.Text, Integer) + CType(MrgEsqTextBox.Text, Integer) + CType(MrgDirTextBox.Text, Integer)
             Case Is = 6 'Triangulo
-                ' For the triangle, the right margin is what Principal.Vidro_Altura leaves after
+                ' For the triangle, the right margin is what Principal.Vidro_Largura leaves after
                 ' the base and the left margin. If that is negative, it is pinned to 0 and the
                 ' left margin takes the rest.
-                MrgDirTextBox.Text = CType(Principal.Vidro_Altura, Integer) - CType(BaseTextBox.Text, Integer) - CType(MrgEsqTextBox.Text, Integer)
+                MrgDirTextBox.Text = CType(Principal.Vidro_Largura, Integer) - CType(BaseTextBox.Text, Integer) - CType(MrgEsqTextBox.Text, Integer)
                 If CType(MrgDirTextBox.Text, Integer) < 0 Then
                     MrgDirTextBox.Text = 0
-                    MrgEsqTextBox.Text = CType(Principal.Vidro_Altura, Integer) - CType(BaseTextBox.Text, Integer)
+                    MrgEsqTextBox.Text = CType(Principal.Vidro_Largura, Integer) - CType(BaseTextBox.Text, Integer)
                 End If
             Case Is = 8
             Case Is = 10
