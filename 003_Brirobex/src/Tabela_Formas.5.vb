@@ -270,7 +270,9 @@ Partial Public Class Tabela_Formas
       ' Shape 20 lets any key through and turns dots already typed into commas. The key being
       ' pressed is not yet part of Text.
       If CType(DataRepeater2.CurrentItem, Control).Controls(3).Text = 20 Then
+         Dim Pos As Integer = AltEsqTextBox.SelectionStart
          AltEsqTextBox.Text = AltEsqTextBox.Text.Replace(".", ",")
+         AltEsqTextBox.SelectionStart = Pos
       Else
          If Not Char.IsNumber(e.KeyChar) And Not Char.IsControl(e.KeyChar) Then e.Handled = True
       End If
