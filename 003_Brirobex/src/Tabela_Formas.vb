@@ -48,10 +48,10 @@ Partial Public Class Tabela_Formas
 
         If Principal.Vidro_Altura <> Principal.Vidro_Largura Then
             MrgDirTextBox.ReadOnly = False
-            If Principal.Vidro_Altura - Principal.Vidro_Altura < 0 Then
-                MrgDirTextBox.Text = (Principal.Vidro_Altura - Principal.Vidro_Altura)
+            If Principal.Vidro_Altura - Principal.Vidro_Largura < 0 Then
+                MrgDirTextBox.Text = (Principal.Vidro_Largura - Principal.Vidro_Altura)
             Else
-                MrgDirTextBox.Text = (Principal.Vidro_Altura - Principal.Vidro_Altura)
+                MrgDirTextBox.Text = (Principal.Vidro_Altura - Principal.Vidro_Largura)
             End If
         End If
 
