@@ -171,16 +171,15 @@ Partial Public Class Tabelaformas3
 
                 '********************************** DIAMETRO **********************************
                 If Codigo = "1" Or Codigo = "2" Or Codigo = "3" Or Codigo = "4" Then
-                    ' Centres the cut-out with the top margin rounded down. The bottom margin uses
-                    ' MrgTop as read above, not the value just written. For example, with Altura
-                    ' 1001 and Diametro 300 the top is 350 and the bottom is 701 - MrgTop, which
-                    ' is 351 only if MrgTop was already 350.
+                    ' Centres the cut-out with the top margin rounded down. The bottom margin takes
+                    ' the rest. For example, with Altura 1001 and Diametro 300 the top is 350 and
+                    ' the bottom is 351.
                     TxtTop.Text = Int((Altura - Diametro) / 2)
-                    TxtBot.Text = (Altura - (Diametro)) - MrgTop
+                    TxtBot.Text = (Altura - (Diametro)) - Int((Altura - Diametro) / 2)
                     ' Works like the top and bottom pair: the left side is rounded down and the
-                    ' right side subtracts MrgEsq as read at the start of Medidas.
+                    ' right side takes the rest.
                     TxtEsq.Text = Int((Base - (Diametro)) / 2)
-                    TxtDir.Text = (Base - (Diametro)) - MrgEsq
+                    TxtDir.Text = (Base - (Diametro)) - Int((Base - (Diametro)) / 2)
                     AltDir = Altura
                     AltEsq = Altura
                     '********************************** CAPELA ***************************
