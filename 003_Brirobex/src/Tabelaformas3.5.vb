@@ -23,7 +23,7 @@ Partial Public Class Tabelaformas3
         ' The bitmap always matches the picture box size, not the scaled piece, so anything drawn
         ' past BaseF or Alt still lands on the bitmap.
         Dim newImage = New Bitmap(Me.Picture1.Width, Me.Picture1.Height)
-        Dim gfx = Graphics.FromImage(newImage)
+        Using gfx As Graphics = Graphics.FromImage(newImage)
         ' The area inside the piece stays transparent. The two white fills below cover only what
         ' lies right of and below it.
         gfx.Clear(Color.Transparent)
@@ -140,9 +140,9 @@ Partial Public Class Tabelaformas3
                     np = (x + ((y - x) / 2)) - qr
 
 
-                    ' The circle's bounding box starts qr - x2/2 left of the picture and is
-                    ' widened by twice that, so the chord spans the picture width.
-                    r = New Rectangle(-(qr - (x2 / 2)), MargemTopo, scw + ((qr - (x2 / 2)) * 2), sh + ((qr - (x2 / 2)) * 2))
+                    ' The circle's bounding box is a square of side twice the scaled radius,
+                    ' starting the scaled qr - x2/2 left of the picture, so the chord starts at x 0.
+                    r = New Rectangle(-(Rio - (x2 * screenScale / 2)), MargemTopo, Rio * 2, Rio * 2)
                     Dim st As Single
                     Dim ext As Single
                     ' GDI+ angles run clockwise from the +x axis. Starting at 180 + b and sweeping
@@ -264,14 +264,14 @@ Partial Public Class Tabelaformas3
                             Dim ss As Single
                             Dim ee As Single
                             ss = (-(hp * 180 / Math.PI))
-                            ee = ((hp - Cl * 180) / Math.PI)
+                            ee = ((hp - Cl) * 180 / Math.PI)
                             gfx.DrawArc(Pens.Blue, r, ss, ee)
                         Else
                             r = New Rectangle(-Rio - LL, MargemTopo, Rio * 2, Rio * 2)
                             Dim ss As Single
                             Dim ee As Single
                             ss = (-(hp * 180 / Math.PI))
-                            ee = (-((hp - Cl * 180) / Math.PI))
+                            ee = (-((hp - Cl) * 180) / Math.PI)
                             gfx.DrawArc(Pens.Blue, r, ss, ee)
                         End If
                     Else
@@ -733,6 +733,7 @@ SKIPBASE:
             Next
 
         End If
+        End Using
 
 
         Try
