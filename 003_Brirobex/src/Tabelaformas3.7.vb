@@ -88,8 +88,14 @@ Partial Public Class Tabelaformas3
             TxtAltura.Text = "0"
             TxtAltura.SelectAll()
         End If
-        ' Each mould type brings its own fields into line with the height and width. Altura and
-        ' Base here are the values last stored by the KeyPress handlers.
+        If IsNumeric(TxtAltura.Text) = True Then
+            If CDbl(TxtAltura.Text) > 6000 Then
+                TxtAltura.Text = 6000
+            End If
+            Altura = CDbl(TxtAltura.Text)
+        End If
+        ' Each mould type brings its own fields into line with the height and width. Altura is
+        ' read from the box just above, and Base is the value last stored for the width.
         Select Case Tipo_Molde
             Case 1
                 ' The diameter is the smaller side, so 800 by 600 gives 600.
@@ -172,6 +178,12 @@ Partial Public Class Tabelaformas3
         If TxtLargura.Text.Length = 0 Then
             TxtLargura.Text = "0"
             TxtLargura.SelectAll()
+        End If
+        If IsNumeric(TxtLargura.Text) = True Then
+            If CDbl(TxtLargura.Text) > 6000 Then
+                TxtLargura.Text = 6000
+            End If
+            Base = CDbl(TxtLargura.Text)
         End If
         Select Case Tipo_Molde
             Case 1
@@ -445,10 +457,20 @@ Partial Public Class Tabelaformas3
             M18_Altura2.Text = "0"
             M18_Altura2.SelectAll()
         End If
+        If IsNumeric(M18_Altura1.Text) = True Then
+            AltEsq = CDbl(M18_Altura1.Text)
+        Else
+            M18_Altura1.Text = 0
+        End If
         If IsNumeric(M18_Altura2.Text) = True Then
             AltDir = CDbl(M18_Altura2.Text)
         Else
             M18_Altura2.Text = 0
+        End If
+        If CInt(M18_Altura1.Text) > CInt(M18_Altura2.Text) Then
+            TxtAltura.Text = M18_Altura1.Text
+        Else
+            TxtAltura.Text = M18_Altura2.Text
         End If
         TextaVal()
     End Sub
