@@ -268,7 +268,11 @@ Partial Public Class Tabelaformas3
         ' Top margin is the overall height minus this height. For example, TxtAltura 1000 and
         ' M13_Altura 300 give 700. Both texts must be numeric, because the subtraction converts
         ' them directly. Writing TxtTop runs its handler, which then recomputes the bottom margin.
-        TxtTop.Text = TxtAltura.Text - M13_Altura.Text
+        If IsNumeric(M13_Altura.Text) Then
+            If IsNumeric(TxtAltura.Text) Then TxtTop.Text = TxtAltura.Text - M13_Altura.Text
+        Else
+            M13_Altura.Text = 0
+        End If
         TextaVal()
     End Sub
 
@@ -463,13 +467,17 @@ Partial Public Class Tabelaformas3
         ' A minus sign cannot be typed, so a negative value only arrives from the opposite box's
         ' subtraction. It is clamped to 0. The bottom box is written first, so its handler runs
         ' while this box still holds the negative text.
-        If CInt(TxtTop.Text) < 0 Then
-            TxtBot.Text = CInt(TxtTop.Text) - CInt(TxtBot.Text)
-            TxtTop.Text = 0
-        End If
-        MrgTop = TxtTop.Text
+        Try
+            If CInt(TxtTop.Text) < 0 Then
+                TxtBot.Text = CInt(TxtTop.Text) - CInt(TxtBot.Text)
+                TxtTop.Text = 0
+            End If
+            MrgTop = TxtTop.Text
 
-        TxtBot.Text = Altura - Diametro - MrgTop
+            TxtBot.Text = Altura - Diametro - MrgTop
+        Catch
+            Exit Sub
+        End Try
 
         ' Draw receives the overall size as text. Any exception it throws is dropped, leaving the
         ' preview as it was while the margins are still updated.
@@ -536,12 +544,16 @@ Partial Public Class Tabelaformas3
         If TxtEsq.Text.Length = 0 Then
             TxtEsq.Text = "0" : TxtEsq.SelectAll()
         End If
-        If CInt(TxtEsq.Text) < 0 Then
-            TxtDir.Text = CInt(TxtEsq.Text) - CInt(TxtDir.Text)
-            TxtEsq.Text = 0
-        End If
-        MrgEsq = TxtEsq.Text
-        TxtDir.Text = Base - Diametro - MrgEsq
+        Try
+            If CInt(TxtEsq.Text) < 0 Then
+                TxtDir.Text = CInt(TxtEsq.Text) - CInt(TxtDir.Text)
+                TxtEsq.Text = 0
+            End If
+            MrgEsq = TxtEsq.Text
+            TxtDir.Text = Base - Diametro - MrgEsq
+        Catch
+            Exit Sub
+        End Try
         Try
             Draw(TxtLargura.Text, TxtAltura.Text)
         Catch
@@ -566,13 +578,17 @@ Partial Public Class Tabelaformas3
         If TxtBot.Text.Length = 0 Then
             TxtBot.Text = "0" : TxtBot.SelectAll()
         End If
-        If CInt(TxtBot.Text) < 0 Then
-            TxtTop.Text = CInt(TxtBot.Text) - CInt(TxtTop.Text)
-            TxtBot.Text = 0
-        End If
+        Try
+            If CInt(TxtBot.Text) < 0 Then
+                TxtTop.Text = CInt(TxtBot.Text) - CInt(TxtTop.Text)
+                TxtBot.Text = 0
+            End If
 
-        MrgBot = TxtBot.Text
-        TxtTop.Text = Altura - Diametro - MrgBot
+            MrgBot = TxtBot.Text
+            TxtTop.Text = Altura - Diametro - MrgBot
+        Catch
+            Exit Sub
+        End Try
 
 
         Try
