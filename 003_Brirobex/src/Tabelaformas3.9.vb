@@ -13,10 +13,11 @@ Partial Public Class Tabelaformas3
         Dim CodMolde As String
         Dim Erro As Boolean = False
         Dim UltimoCodigo As String = ""
+        Dim trans As SqlTransaction = Nothing
 
-        ' InputBox returns an empty string on Cancel, and the save still goes ahead with that
-        ' description.
+        ' InputBox returns an empty string on Cancel; nothing is saved then.
         CodMolde = InputBox("Insira a Descrição do Molde", Application.ProductName)
+        If CodMolde = "" Then Exit Sub
 
 
         Try
@@ -43,18 +44,20 @@ Partial Public Class Tabelaformas3
             End With
 
             conec.Open()
+            trans = conec.BeginTransaction()
+            cms.Transaction = trans
 
             If cms.ExecuteNonQuery = 0 Then
             End If
 
             With cms
                 .CommandType = CommandType.Text
-                .CommandText = "Select top(1) Codigo_Auto from TABELA_MOLDES_CB order by codigo_auto desc"
+                .CommandText = "Select @@IDENTITY"
                 .Connection = conec
             End With
 
-            ' The highest Codigo_Auto is taken as the key of the header just inserted, and every
-            ' line row below is tied to it through @Codigo.
+            ' The identity generated on this connection is taken as the key of the header just
+            ' inserted, and every line row below is tied to it through @Codigo.
             UltimoCodigo = cms.ExecuteScalar()
 
             ' With no grid rows, only the header is written.
@@ -83,20 +86,27 @@ Partial Public Class Tabelaformas3
 
             Next
 
+            trans.Commit()
+
         Catch ex As Exception
+            If trans IsNot Nothing Then
+                Try
+                    trans.Rollback()
+                Catch
+                End Try
+            End If
             BrirobexComponents.MessageBox.Show("Erro ao Gravar Forma!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Erro = True
             Exit Sub
         Finally
-            ' Finally also runs after the Exit Sub in Catch, so the form closes and CodMolde is
-            ' set even when the save fails. UltimoCodigo is then whatever was read before the
-            ' error, or empty.
+            ' Finally also runs after the Exit Sub in Catch; the form closes and CodMolde is
+            ' set only when the save succeeds.
             conec.Close()
             If Erro = False Then
                 BrirobexComponents.MessageBox.Show("Forma gravada com sucesso!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Principal.CodMolde = UltimoCodigo
+                Me.Close()
             End If
-            Principal.CodMolde = UltimoCodigo
-            Me.Close()
 
 
         End Try
@@ -125,8 +135,8 @@ Partial Public Class Tabelaformas3
             Ang = Math.Round(Sin(Ang), 3, MidpointRounding.AwayFromZero)
             TxtAltura.Text = M20_Med_Entrada.Text * Ang
         Else
-            ' This writes to the angle box, not to the entry box being edited.
-            M20_AngEnt.Text = 0
+            ' An entry that is not a number is reset to 0.
+            M20_Med_Entrada.Text = 0
         End If
         TextaVal()
     End Sub
