@@ -38,14 +38,15 @@ Partial Public Class Tabelas_Precos
         ' The value is rounded before the confirmation, so the shown percentage is the one
         ' applied. For example, 12.345 becomes 12.35 and -12.345 becomes -12.35.
         Valor = Math.Round(Valor, 2, MidpointRounding.AwayFromZero)
+        If Valor = 0 Then Return
 
         Dim Msg As String = "Confirma que Pretende " & If(Valor < 0, "REDUZIR", "AUMENTAR") & " o Preço Duplo dos artigos da tabela " & TableDescription & " para a categoria " & vbCrLf & _parentNodeText & " em " & Valor & "%?" & vbCrLf & "Este procedimento é irreversível!"
         If BrirobexComponents.MessageBox.Show(Msg, Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Return
 
         ' This single server time is the log ID, shared by every line logged in this run.
-        Dim CurrentDate As Date = _modelContext.GetDate.Value
+        Dim CurrentDate As Date = If(_modelContext.GetDate, Date.MinValue)
 
-        If IsNothing(CurrentDate) Then BrirobexComponents.MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error) : Return
+        If CurrentDate = Date.MinValue Then BrirobexComponents.MessageBox.Show("Erro ao obter data do servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error) : Return
 
         Dim IsSuccess As Boolean
 
@@ -85,6 +86,7 @@ Partial Public Class Tabelas_Precos
 
         Msg = String.Empty
         Dim logMsg As String = String.Empty
+        Dim pendingLogs As New List(Of String)()
 
         For Each dr As DataRow In Table.Rows
             ' One bad row aborts the whole batch, even a row whose price would have been skipped.
@@ -168,8 +170,8 @@ Partial Public Class Tabelas_Precos
 
                     ' The log shows the price as read, the signed percentage and the new price,
                     ' followed by the user shown on the main form.
-                    logMsg = "Alteração de Preço Duplo: ID=" & CurrentDate.ToString("yyyyMMddHHmmss") & " => " & CodigoProduto & " - " & descricaoProduto & " => [" & dr("Preco_Duplo") & "] " & If(Valor < 0, "-", "+") & " [" & Valor & " %]" & " = " & "[" & novoPreco & "] por {" & Principal.lblUser.Text & "}"
-                    Escreve_Log(logMsg)
+                    logMsg = "Alteração de Preço Duplo: ID=" & CurrentDate.ToString("yyyyMMddHHmmss") & " => " & CodigoProduto & " - " & descricaoProduto & " => [" & dr("Preco_Duplo") & "] " & If(Valor < 0, "-", "+") & " [" & Math.Abs(Valor) & " %]" & " = " & "[" & novoPreco & "] por {" & Principal.lblUser.Text & "}"
+                    pendingLogs.Add(logMsg)
 
                     ' The summary lists only changed rows. If none changed, the message is empty.
                     Msg &= logMsg & vbCrLf
@@ -183,6 +185,10 @@ Partial Public Class Tabelas_Precos
             BrirobexComponents.MessageBox.Show("Erro ao submeter Transação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return
         End If
+
+        For Each logLine As String In pendingLogs
+            Escreve_Log(logLine)
+        Next
 
         BrirobexComponents.MessageBox.Show(Msg, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
