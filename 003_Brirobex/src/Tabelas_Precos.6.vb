@@ -40,6 +40,7 @@ Partial Public Class Tabelas_Precos
 
         ' Duas casas decimais
         valPrTo = Math.Round(valPrTo, 2, MidpointRounding.AwayFromZero)
+        If valPrTo = 0 Then Exit Sub
 
         ' Confirma
         Dim strQuestion As String = "Confirma que Pretende " & If(valPrTo < 0, "REDUZIR", "AUMENTAR") & " o Preço Chapa dos artigos da tabela " & tableName & " para a categoria " & vbCrLf & _parentNodeText & " em " & valPrTo & "%?" & vbCrLf & "Este procedimento é irreversível!"
@@ -98,6 +99,7 @@ Partial Public Class Tabelas_Precos
 
         strQuestion = String.Empty
         Dim strLog As String = String.Empty
+        Dim pendingLogs As New List(Of String)()
 
         ' Every exit inside this loop rolls back first. Either all products of the category change
         ' together or none do.
@@ -220,10 +222,9 @@ Partial Public Class Tabelas_Precos
                         "ID=" & updateDate.ToString("yyyyMMddHHmmss") & " => " & _
                         productCode & " - " & productDesc & " => " & _
                         "[" & dr("Preco_Chapa") & "] " & _
-                        If(valPrTo < 0, "-", "+") & " [" & valPrTo & " %]" & " = " & "[" & newPrice & "]" & _
+                        If(valPrTo < 0, "-", "+") & " [" & Math.Abs(valPrTo) & " %]" & " = " & "[" & newPrice & "]" & _
                         " por {" & Principal.lblUser.Text & "}"
-                    ' Grava LOG
-                    Funcoes_Partilhadas.Escreve_Log(strLog)
+                    pendingLogs.Add(strLog)
 
                     ' strQuestion is reused to collect the log lines. The summary is shown only
                     ' after a successful commit.
@@ -244,6 +245,11 @@ Partial Public Class Tabelas_Precos
             BrirobexComponents.MessageBox.Show("Erro ao submeter Transação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
+
+        ' Grava LOG
+        For Each logLine As String In pendingLogs
+            Funcoes_Partilhadas.Escreve_Log(logLine)
+        Next
 
         ' Confirma
         BrirobexComponents.MessageBox.Show(strQuestion, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
