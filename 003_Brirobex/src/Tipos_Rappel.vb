@@ -26,7 +26,12 @@ Public Class Tipos_Rappel
         ' removed rows to the database.
         Me.Validate()
         Me.TIPO_RAPPELBindingSource.EndEdit()
-        Me.TIPO_RAPPELTableAdapter.Update(Me.BrirobexDataSet.TIPO_RAPPEL)
+        Try
+            Me.TIPO_RAPPELTableAdapter.Update(Me.BrirobexDataSet.TIPO_RAPPEL)
+        Catch ex As Exception
+            BrirobexComponents.MessageBox.Show("Erro ao gravar os dados!" & vbCrLf & ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End Try
 
         ' Edit mode hides the grid, so saving shows it again and restores the browse buttons.
         Me.TIPO_RAPPELDataGridView.Visible = True
@@ -310,10 +315,11 @@ Public Class Tipos_Rappel
             End If
 
         Catch ex As Exception
+            BrirobexComponents.MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
-        ' Reached after a match, or after an exception that was swallowed with num_rows still 0.
-        ' Only a match re-applies the level 3 lock after the fill.
+        ' Reached after a match, or after an error with num_rows still 0. Only a match re-applies
+        ' the level 3 lock after the fill.
         If num_rows >= 1 Then
             Select Case Principal.User_Level.Text.Substring(0, 1)
                 Case 3
@@ -330,9 +336,11 @@ Public Class Tipos_Rappel
     ' BOTÃO PARA PESQUISA POR VALOR DESCONTO EXACTO
     Private Sub DescontoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescontoToolStripMenuItem1.Click
 
-        ' The reply is converted to Double on assignment, before the Try below. If idioma is none
+        ' The reply is converted to Double on assignment, inside the Try below. If idioma is none
         ' of the four cases, Desconto stays 0.
         Dim Desconto As Double
+        Dim num_rows As Integer
+        Try
         Select Case My.Settings.idioma
 
             Case "it-IT"
@@ -345,8 +353,6 @@ Public Class Tipos_Rappel
                 Desconto = InputBox("Introduza o valor exacto da taxa de desconto a localizar : ", "Brirobex")
         End Select
 
-        Dim num_rows As Integer
-        Try
             Me.TIPO_RAPPELTableAdapter.FillByDescIgual(Me.BrirobexDataSet.TIPO_RAPPEL, Desconto)
             num_rows = Me.TIPO_RAPPELDataGridView.RowCount
             If num_rows < 1 Then
@@ -375,6 +381,7 @@ Public Class Tipos_Rappel
                 Exit Sub
             End If
         Catch ex As Exception
+            BrirobexComponents.MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         If num_rows >= 1 Then
@@ -409,7 +416,7 @@ Public Class Tipos_Rappel
         Try
             ' CDbl follows the current culture, so under pt-PT "2,5" reads as 2.5. A reply that is
             ' empty or not a number throws inside the Try. The table then keeps its previous rows
-            ' and no message is shown.
+            ' and an error message is shown.
             Me.TIPO_RAPPELTableAdapter.FillByDescMenor(Me.BrirobexDataSet.TIPO_RAPPEL, CDbl(DescontoLimite))
             num_rows = Me.TIPO_RAPPELDataGridView.RowCount
             If num_rows < 1 Then
@@ -439,6 +446,7 @@ Public Class Tipos_Rappel
                 Exit Sub
             End If
         Catch ex As Exception
+            BrirobexComponents.MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         If num_rows >= 1 Then
@@ -471,7 +479,7 @@ Public Class Tipos_Rappel
 
         Try
             ' Same rules as the search for lower discounts: the reply is converted with CDbl in
-            ' the current culture, and a failed conversion is swallowed.
+            ' the current culture, and a failed conversion shows an error message.
             Me.TIPO_RAPPELTableAdapter.FillByDescMaior(Me.BrirobexDataSet.TIPO_RAPPEL, CDbl(DescontoLimite))
             num_rows = Me.TIPO_RAPPELDataGridView.RowCount
 
@@ -499,6 +507,7 @@ Public Class Tipos_Rappel
                 Exit Sub
             End If
         Catch ex As Exception
+            BrirobexComponents.MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         If num_rows >= 1 Then
