@@ -24,7 +24,16 @@ Public Class Tipos_Transformacoes
 
         ' Only TIPOS_TRANSFORM is written, through its own table adapter's inserts, updates and
         ' deletes.
-        Me.TIPOS_TRANSFORMTableAdapter.Update(Me.BrirobexDataSet.TIPOS_TRANSFORM)
+        Try
+
+            Me.TIPOS_TRANSFORMTableAdapter.Update(Me.BrirobexDataSet.TIPOS_TRANSFORM)
+
+        Catch ex As Exception
+
+            MessageBox.Show("Erro ao gravar os dados!" & vbCrLf & ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+
+        End Try
 
         Me.TIPOS_TRANSFORMBindingNavigatorSaveItem.Enabled = False
 
