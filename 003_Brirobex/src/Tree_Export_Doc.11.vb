@@ -428,7 +428,7 @@ Partial Public Class Tree_Export_Doc
         End If
 
 
-        sSQL = "UPDATE DocumentExport SET DLinesCount = @DLinesCount WHERE DLineID = @LastDocumentID"
+        sSQL = "UPDATE DocumentExport SET DLinesCount = @DLinesCount WHERE SLineId IS NULL AND DLineId IS NULL AND DId = @LastDocumentID"
 
         oDocsParameters = New Dictionary(Of SqlParameter, Object)
         oDocsParameters.Add(New SqlParameter("@DLinesCount", SqlDbType.SmallInt), oLinesCount)
