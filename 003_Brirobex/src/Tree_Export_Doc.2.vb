@@ -241,7 +241,7 @@ Partial Public Class Tree_Export_Doc
                     BrirobexComponents.MessageBox.Show("Documento exportado com sucesso com o(s) código(s) " & String.Join(", ", Me._dataExported.ToArray), Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf Me._tpExportacao = "COPIA" Then
                     ' A copy reports only the first code in _dataExported.
-                    BrirobexComponents.MessageBox.Show("Documento copiado com sucesso com o código " & Me._dataExported.First, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    BrirobexComponents.MessageBox.Show("Documento copiado com sucesso com o código " & Me._dataExported.First, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ElseIf Me._tpExportacao = "AGRUPA" Then
                     BrirobexComponents.MessageBox.Show("Documentos agrupados com sucesso com o(s) código(s) " & String.Join(", ", Me._dataExported.ToArray), Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
