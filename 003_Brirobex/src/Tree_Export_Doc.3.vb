@@ -168,26 +168,21 @@ Partial Public Class Tree_Export_Doc
                         End If
                     End If
 
-                    ' When grouping, the quote-closing check runs only for the last key, so only
-                    ' that origin's unexported lines are counted; without grouping, every key is
-                    ' checked.
-                    If (Not groupDocumentsAnswer) Or (groupDocumentsAnswer And docKey Is _dataToExport.Keys.Last) Then
-                        If _tpDocOrigem = 12 Then
-                            ' Se ja não restam linhas para exportar, altera estado do orçamento
-                            Dim countLines As Object = GetDocumentUnexportedLinesCount(docKey, New String() {"ORC"})
-                            ' A count of -1 means the count itself failed. A count of 0 means no
-                            ' quote lines are left, so the quote is set to Aceite.
-                            If countLines = -1 Then
-                                message = "Erro contar número de linhas por exportar do documento!"
+                    If _tpDocOrigem = 12 Then
+                        ' Se ja não restam linhas para exportar, altera estado do orçamento
+                        Dim countLines As Object = GetDocumentUnexportedLinesCount(docKey, New String() {"ORC"})
+                        ' A count of -1 means the count itself failed. A count of 0 means no
+                        ' quote lines are left, so the quote is set to Aceite.
+                        If countLines = -1 Then
+                            message = "Erro contar número de linhas por exportar do documento!"
+                            messageIcon = MessageBoxIcon.Error
+                            Return -1
+                        End If
+                        If countLines = 0 Then
+                            If Not EstOrcamentoAceiteUpdate(docKey) Then
+                                message = "Erro ao marcar estado de orçamento para Aceite!"
                                 messageIcon = MessageBoxIcon.Error
                                 Return -1
-                            End If
-                            If countLines = 0 Then
-                                If Not EstOrcamentoAceiteUpdate(docKey) Then
-                                    message = "Erro ao marcar estado de orçamento para Aceite!"
-                                    messageIcon = MessageBoxIcon.Error
-                                    Return -1
-                                End If
                             End If
                         End If
                     End If
