@@ -615,7 +615,7 @@ Partial Public Class Tree_Export_Doc
         ' the trailing SELECT's value becomes scalarResult, which is stored in _codDocAuto and
         ' used to address the supplier update below.
         sqlStr += "    Codigo = @CodDocSelec" + vbNewLine
-        sqlStr += "SELECT IDENT_CURRENT('Documento_Cb')"
+        sqlStr += "IF @@ROWCOUNT = 1 SELECT SCOPE_IDENTITY()"
 
         sqlParams = New Dictionary(Of SqlParameter, Object)
         sqlParams.Add(New SqlParameter("@NewCodDocumento", SqlDbType.VarChar, 20), newDocCode)
