@@ -752,10 +752,9 @@ Partial Public Class Tree_Export_Doc
                     strSql &= InsertFieldUtilSQL(.Cells(139).Value, ",", vbNewLine, GetType(String))
                     strSql &= InsertFieldUtilSQL(.Cells(140).Value, ",", vbNewLine, GetType(String))
 
-                    ' The new line's id is read back in the same batch with IDENT_CURRENT, which
-                    ' returns the last identity value generated for DOCUMENTO_LN. That value
-                    ' becomes CodDocExportado and links every child record exported below.
-                    strSql &= ") SELECT IDENT_CURRENT('DOCUMENTO_LN')" & vbNewLine
+                    ' SCOPE_IDENTITY gives the id of the line this INSERT wrote. It becomes
+                    ' CodDocExportado and links every child record exported below.
+                    strSql &= ") SELECT SCOPE_IDENTITY()" & vbNewLine
 
                 End With
 
@@ -821,8 +820,7 @@ Partial Public Class Tree_Export_Doc
                 End If
 
                 'Tratar do stock na exportacao
-                'Nota: se for uma exportacao parcial, a exportacao e' salva mas o stock nao e', por isso nao desconta nada
-                'Pode ser necessario alterar este comportamento no futuro
+                ' A line exported in part before moves only the quantity left.
                 If Not _stockManagementV2.Equals(True) Then
 
                     Dim codProduto As String = GridLinhas.Rows(i).Cells(1).Value.ToString
@@ -830,7 +828,7 @@ Partial Public Class Tree_Export_Doc
                     ' stock helpers as text.
                     Dim altura As String = If(IsDBNull(GridLinhas.Rows(i).Cells(3).Value), 0, CInt(GridLinhas.Rows(i).Cells(3).Value).ToString)
                     Dim largura As String = If(IsDBNull(GridLinhas.Rows(i).Cells(4).Value), 0, CInt(GridLinhas.Rows(i).Cells(4).Value).ToString)
-                    Dim quantidade As String = GridLinhas.Rows(i).Cells(2).Value.ToString
+                    Dim quantidade As String = _quantOriginal.ToString
 
                     ' Stock rules in EXPORTA, by document type. Origin 3, 5 or 6 into 1, 7, 8, 9,
                     ' 20 or 21 lowers physical stock. Origin 23 into 14, 16, 20 or 22 raises
