@@ -432,6 +432,8 @@ NextLnDocIteration:
                         message = "Não pode exportar mais que um documento sempre que exista um processo de adiantamento!"
                     ElseIf _tpExportacao = "AGRUPA" Then
                         message = "Não pode agrupar documentos sempre que exista um processo de adiantamento!"
+                    Else
+                        message = "Não pode copiar mais que um documento sempre que exista um processo de adiantamento!"
                     End If
                     messageIcon = MessageBoxIcon.Exclamation
                     SetupExport = False
