@@ -5,6 +5,14 @@ Imports Brirobex.Model
 Partial Public Class Tree_Export_Doc
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    Private _docCbNodeFont As Font
+    Private _docLnNodeFont As Font
+
+    Private Sub ReleaseNodeFonts(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Disposed
+        If _docCbNodeFont IsNot Nothing Then _docCbNodeFont.Dispose()
+        If _docLnNodeFont IsNot Nothing Then _docLnNodeFont.Dispose()
+    End Sub
+
     ''' <summary>
     ''' This rebuilds the tree for the years chosen in the two combos. It returns True only when
     ''' every row loaded and passed validation. Invalid years, parameter or query errors, or any bad
@@ -28,6 +36,7 @@ Partial Public Class Tree_Export_Doc
         ' not repaint one by one.
         TreeListView.BeginUpdate()
         TreeListView.SuspendLayout()
+        Try
 
         'Verificar se foi definido o Filtro
         If (Not IsNumeric(ToolStripComboBoxAno1.SelectedItem)) Or (Not IsNumeric(ToolStripComboBoxAno2.SelectedItem)) Then
@@ -336,7 +345,8 @@ Partial Public Class Tree_Export_Doc
             TreeListView.Nodes.Add(DocCB_Node)
 
             'Configurar o estilo do item
-            DocCB_Node.Font = New Font(TreeListView.Font, FontStyle.Bold)
+            If _docCbNodeFont Is Nothing Then _docCbNodeFont = New Font(TreeListView.Font, FontStyle.Bold)
+            DocCB_Node.Font = _docCbNodeFont
             DocCB_Node.ForeColor = Color.Black
 
             Dim docCb_QuantityDelivered As Decimal = Decimal.Zero
@@ -483,7 +493,8 @@ Partial Public Class Tree_Export_Doc
                 DocCB_Node.Nodes.Add(DocLN_Node)
 
                 'Mudar o estilo de Letra
-                DocLN_Node.Font = New Font(TreeListView.Font, FontStyle.Regular)
+                If _docLnNodeFont Is Nothing Then _docLnNodeFont = New Font(TreeListView.Font, FontStyle.Regular)
+                DocLN_Node.Font = _docLnNodeFont
 
                 'Mudar a cor de Letra
                 If docCb_LineQty = Decimal.Zero Then
@@ -533,8 +544,10 @@ Partial Public Class Tree_Export_Doc
 
         Next
 
-        TreeListView.ResumeLayout()
-        TreeListView.EndUpdate()
+        Finally
+            TreeListView.ResumeLayout()
+            TreeListView.EndUpdate()
+        End Try
         TreeListView.Scrollable = True
 
         Return True
