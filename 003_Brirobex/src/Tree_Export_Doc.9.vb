@@ -235,7 +235,7 @@ Partial Public Class Tree_Export_Doc
 
         End If
 
-        cmdStr += "    AND de.SLineId = @Id"
+        If Not ({3, 4, 6}.Contains(sourceDocType) AndAlso {5}.Contains(destinationDocType)) Then cmdStr += "    AND de.SLineId = @Id"
         queryParams.Add(New SqlClient.SqlParameter("@Id",
                                                    SqlDbType.BigInt), documentLineID)
 
