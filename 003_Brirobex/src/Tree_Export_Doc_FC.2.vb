@@ -88,7 +88,7 @@ Partial Public Class Tree_Export_Doc_FC
             Dim DSet As New DataSet
             ' Only these destination codes replace the initial Top 1 queries and run Fill. For any
             ' other code nothing is filled, so table "DOCUMENTO_CB" does not exist, the relation
-            ' below throws, and the empty Catch leaves the tree as it was.
+            ' below throws, and the Catch empties the tree and reports it.
             Select Case DocDestino
                 ' Factura
                 Case "1"
@@ -123,12 +123,12 @@ Partial Public Class Tree_Export_Doc_FC
                     ' Venda a Dinheiro
                 Case "13"
                     Cabe.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Nome_Cliente, CONVERT(nvarchar(10), DataEmissao, 105) AS DataEmissao FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_VND_FC = '0' AND EMITIR = '1' ORDER BY CODIGO_AUTO DESC"
-                    Linha.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Descricao, TpProd, Linha, Quantidade, Largura, Altura, VLargura, VAltura FROM dbo.DOCUMENTO_LN WHERE EXPORT_GTO = '0' AND CODIGO IN (SELECT CODIGO_AUTO FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_VND_FC = '0' AND EMITIR = '1')"
+                    Linha.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Descricao, TpProd, Linha, Quantidade, Largura, Altura, VLargura, VAltura FROM dbo.DOCUMENTO_LN WHERE EXPORT_VND = '0' AND CODIGO IN (SELECT CODIGO_AUTO FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_VND_FC = '0' AND EMITIR = '1')"
                     Cabe.Fill(DSet, "DOCUMENTO_CB")
                     Linha.Fill(DSet, "DOCUMENTO_LN")
                 Case "45"
                     Cabe.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Nome_Cliente, CONVERT(nvarchar(10), DataEmissao, 105) AS DataEmissao FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_VND_FC = '0' AND EMITIR = '1' ORDER BY CODIGO_AUTO DESC"
-                    Linha.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Descricao, TpProd, Linha, Quantidade, Largura, Altura, VLargura, VAltura FROM dbo.DOCUMENTO_LN WHERE EXPORT_GTO = '0' AND CODIGO IN (SELECT CODIGO_AUTO FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_VND_FC = '0' AND EMITIR = '1')"
+                    Linha.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Descricao, TpProd, Linha, Quantidade, Largura, Altura, VLargura, VAltura FROM dbo.DOCUMENTO_LN WHERE EXPORT_VND = '0' AND CODIGO IN (SELECT CODIGO_AUTO FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_VND_FC = '0' AND EMITIR = '1')"
                     Cabe.Fill(DSet, "DOCUMENTO_CB")
                     Linha.Fill(DSet, "DOCUMENTO_LN")
             End Select
@@ -166,15 +166,18 @@ Partial Public Class Tree_Export_Doc_FC
             Next
 
             Me.TreeListView.CheckBoxes = False
-            ' Needs at least one header row. With none, Nodes(0) throws and the empty Catch ends
-            ' the fill here.
-            Me.TreeListView.Nodes(0).Checked = True
+            ' Only checked when at least one header row exists.
+            If Me.TreeListView.Nodes.Count > 0 Then
+                Me.TreeListView.Nodes(0).Checked = True
+            End If
 
             Me.TreeListView.EndUpdate()
 
         Catch
+            Me.TreeListView.Nodes.Clear()
+            BrirobexComponents.MessageBox.Show("Erro ao pesquisar os documentos!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
-        ' Runs whether or not the fill succeeded, because the Catch swallows every error.
+        ' Runs whether or not the fill succeeded.
         Tipo_Pesquisa = 0
         Return 0
 
