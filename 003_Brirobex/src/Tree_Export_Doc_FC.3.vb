@@ -40,9 +40,8 @@ Partial Public Class Tree_Export_Doc_FC
             DsQuery = New DataSet()
 
             ' DocDestino is a String compared with numeric cases, so VB converts it to a number
-            ' first and "1" matches Case 1. Text that is not a number throws, and the empty Catch
-            ' swallows it. A number with no case fills no tables, so the relation step fails and
-            ' the tree keeps its previous contents, because Clear runs later.
+            ' first and "1" matches Case 1. Text that is not a number throws. A number with no case
+            ' fills no tables, so the relation step fails; a failure empties the tree and is reported.
             Select Case DocDestino
                 Case 1 'Factura
                     ' CONVERT style 105 gives day-month-year with dashes. The 10-character
@@ -78,7 +77,7 @@ Partial Public Class Tree_Export_Doc_FC
 
                 Case 13 'Venda a Dinheiro
                     DaDoc.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Nome_Cliente, CONVERT(nvarchar(10), DataEmissao, 105) AS DataEmissao FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_VND_FC = '0' AND COD_CLIENTE = @CodCliente  AND EMITIR = '1' ORDER BY CODIGO_AUTO DESC"
-                    DaLin.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Descricao, TpProd, Linha, Quantidade, Largura, Altura, VLargura, VAltura FROM dbo.DOCUMENTO_LN WHERE EXPORT_GTO = '0' AND CODIGO IN (SELECT CODIGO_AUTO FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_VND_FC = '0' AND COD_CLIENTE = @CodCliente AND EMITIR = '1' )"
+                    DaLin.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Descricao, TpProd, Linha, Quantidade, Largura, Altura, VLargura, VAltura FROM dbo.DOCUMENTO_LN WHERE EXPORT_VND = '0' AND CODIGO IN (SELECT CODIGO_AUTO FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_VND_FC = '0' AND COD_CLIENTE = @CodCliente AND EMITIR = '1' )"
 
                     DaDoc.Fill(DsQuery, "DOCUMENTO_CB")
                     DaLin.Fill(DsQuery, "DOCUMENTO_LN")
@@ -92,7 +91,6 @@ Partial Public Class Tree_Export_Doc_FC
                 DsQuery.Tables("DOCUMENTO_CB").Columns("Codigo_Auto"), _
                 DsQuery.Tables("DOCUMENTO_LN").Columns("Codigo"))
 
-            ' Clearing comes after the relation is built, so a failed load never empties the tree.
             TreeListView.Nodes.Clear()
 
             TreeListView.BeginUpdate()
@@ -133,6 +131,8 @@ Partial Public Class Tree_Export_Doc_FC
             TreeListView.EndUpdate()
 
         Catch
+            TreeListView.Nodes.Clear()
+            BrirobexComponents.MessageBox.Show("Erro ao pesquisar os documentos!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
         ' This runs after the Try block, so it is set whether or not the tree was filled.
@@ -175,7 +175,7 @@ Partial Public Class Tree_Export_Doc_FC
             DsQuery = New DataSet()
 
             ' DocDestino follows the same rules as in the code-based search: it is converted to a
-            ' number, and an unmatched or non-numeric value leaves the tree unchanged.
+            ' number, and an unmatched or non-numeric value empties the tree and reports the error.
             Select Case DocDestino
                 Case 1 'Factura
                     DaDoc.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Nome_Cliente, CONVERT(nvarchar(10), DataEmissao, 105) AS DataEmissao FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_FT_FC = '0' AND NOME_CLIENTE LIKE '%' + @NomeCliente + '%'  AND EMITIR = '1' ORDER BY CODIGO_AUTO DESC"
@@ -207,7 +207,7 @@ Partial Public Class Tree_Export_Doc_FC
 
                 Case 13 'Venda a Dinheiro
                     DaDoc.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Nome_Cliente, CONVERT(nvarchar(10), DataEmissao, 105) AS DataEmissao FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_VND_FC = '0' AND NOME_CLIENTE LIKE '%' + @NomeCliente + '%'  AND EMITIR = '1' ORDER BY CODIGO_AUTO DESC"
-                    DaLin.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Descricao, TpProd, Linha, Quantidade, Largura, Altura, VLargura, VAltura FROM dbo.DOCUMENTO_LN WHERE EXPORT_GTO = '0' AND CODIGO IN (SELECT CODIGO_AUTO FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_VND_FC = '0' AND NOME_CLIENTE LIKE '%' + @NomeCliente + '%' AND EMITIR = '1' )"
+                    DaLin.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Descricao, TpProd, Linha, Quantidade, Largura, Altura, VLargura, VAltura FROM dbo.DOCUMENTO_LN WHERE EXPORT_VND = '0' AND CODIGO IN (SELECT CODIGO_AUTO FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_VND_FC = '0' AND NOME_CLIENTE LIKE '%' + @NomeCliente + '%' AND EMITIR = '1' )"
 
                     DaDoc.Fill(DsQuery, "DOCUMENTO_CB")
                     DaLin.Fill(DsQuery, "DOCUMENTO_LN")
@@ -253,6 +253,8 @@ Partial Public Class Tree_Export_Doc_FC
             TreeListView.EndUpdate()
 
         Catch
+            TreeListView.Nodes.Clear()
+            BrirobexComponents.MessageBox.Show("Erro ao pesquisar os documentos!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
         Tipo_Pesquisa = 2
