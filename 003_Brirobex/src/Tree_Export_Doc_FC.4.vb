@@ -150,7 +150,7 @@ Partial Public Class Tree_Export_Doc_FC
                                                "ORDER BY CODIGO_AUTO DESC"
 
                     LN.SelectCommand.CommandText = "SELECT Codigo_Auto, Codigo, Descricao, TpProd, Linha, Quantidade, Largura, Altura, VLargura, VAltura " & _
-                                               "FROM dbo.DOCUMENTO_LN WHERE EXPORT_GTO = '0' AND " & _
+                                               "FROM dbo.DOCUMENTO_LN WHERE EXPORT_VND = '0' AND " & _
                                                "CODIGO IN (" & _
                                                "SELECT CODIGO_AUTO " & _
                                                "FROM dbo.DOCUMENTO_CB WHERE TIPO_DOC = @TipoDoc AND EXPORT_VND_FC = '0' " & _
