@@ -360,7 +360,7 @@ Public Partial Class FrmSimpleMasterDetail
                     ' In Pick mode a successful save keeps the detail view open.
                     If _formMode = FormModeEnum.Management Then
                         _viewMode = ViewModeEnum.Master
-                        _dataMode = DataModeEnum.Detail
+                        _dataMode = DataModeEnum.List
                         ApplyViewMode()
                         ApplyDataMode()
                         ListAction()
@@ -481,8 +481,8 @@ Public Partial Class FrmSimpleMasterDetail
         Dim count As Integer = 0
         ' The count is reset first so a failed query never leaves an old figure showing.
         LblMasterCount.Text = "0"
-        If CmbRows.Text.Trim.Length <> 0 AndAlso IsNumeric(CmbRows.Text.Trim) Then
-            Dim num As Integer = CInt(CDec(CmbRows.Text.Trim))
+        Dim num As Integer = 0
+        If CmbRows.Text.Trim.Length <> 0 AndAlso IsNumeric(CmbRows.Text.Trim) AndAlso Integer.TryParse(CmbRows.Text.Trim, num) Then
             ' The row limit is spliced into the SQL only when the text is a plain whole number
             ' below 2000. The round-trip check rejects forms like "50.0" or " 1e2". For example,
             ' "100" turns "SELECT a FROM t" into "SELECT TOP (100) a FROM t", while any other item
@@ -637,6 +637,7 @@ Public Partial Class FrmSimpleMasterDetail
         If Not _modelContext.Open Then
             MessageAndLog(_locRM.GetString("Error_Accessing_Database"), MessageBoxIcon.Error)
             Me.Close()
+            Exit Sub
         End If
         ListAction()
 
