@@ -39,7 +39,9 @@ Partial Public Class fmOptiview
             Dim goNext As Boolean = False
             If (Controls.Item(k).Name.Length > 6) Then
                 If String.Compare((Controls.Item(k).Name.ToString().Substring(0, 7)), "GLabel_") = 0 Then
-                    Controls.Remove(Controls.Item(k))
+                    Dim removido As Control = Controls.Item(k)
+                    Controls.Remove(removido)
+                    removido.Dispose()
                 Else
                     k = k + 1
                     goNext = True
@@ -78,7 +80,7 @@ Partial Public Class fmOptiview
         Dim ratio As Single = ratio_l
         If ratio > ratio_w Then ratio = ratio_w
         If ratio > ratio_l Then ratio = ratio_l
-        lblLenxWid.Text = Length + Sheet.getEsbY & " x " & Width + Sheet.getEsbY
+        lblLenxWid.Text = Length + Sheet.getEsbX & " x " & Width + Sheet.getEsbY
         Sheet_g.DrawRectangle(myPen, 0, 0, Length * ratio, Width * ratio)
 
         Dim nrof_cuts As Integer = Sheet.getNoCuttings
@@ -169,6 +171,7 @@ Partial Public Class fmOptiview
             If wh <> 0 And ww <> 0 Then
                 Dim br As Brush = New System.Drawing.Drawing2D.LinearGradientBrush(rect, Cor_Vidro_Inicio, Cor_Vidro_Fim, System.Drawing.Drawing2D.LinearGradientMode.Vertical)
                 Sheet_g.FillRectangle(br, rect)
+                br.Dispose()
             End If
             '----------------------------------------------------------------
             text_size = Sheet_g.MeasureString(i.ToString(), font_Pos)
@@ -184,8 +187,8 @@ Partial Public Class fmOptiview
             Dim Height_M As Double = 9 * Altura / 119.750000536442
             Dim Width_Pos As Double = 12 * Largura / 119.750000536442
             Dim Width_M As Double = 9 * Largura / 119.750000536442
-            Dim Font_Pos_Height As Integer = Math.Round((Height_Pos + Width_Pos) / 2, 0, MidpointRounding.AwayFromZero)
-            Dim Font_M_Height As Integer = Math.Round((Height_M + Width_M) / 2, 0, MidpointRounding.AwayFromZero)
+            Dim Font_Pos_Height As Integer = Math.Max(1.0, Math.Round((Height_Pos + Width_Pos) / 2, 0, MidpointRounding.AwayFromZero))
+            Dim Font_M_Height As Integer = Math.Max(1.0, Math.Round((Height_M + Width_M) / 2, 0, MidpointRounding.AwayFromZero))
             Dim font_Pos_l As New Font(fontName, Font_Pos_Height, System.Drawing.FontStyle.Bold)
             Dim font_M_l As New Font(fontName, Font_M_Height, System.Drawing.FontStyle.Regular)
             ''------------------------------------------------------------------------------------------------------------------------------------ 
@@ -202,6 +205,7 @@ Partial Public Class fmOptiview
                 Dim Qtd As String = InfoLinhasVidros(Obra).ActualTotal(i).ToString()
                 text_size = Sheet_g.MeasureString(Qtd, Font1)
                 Sheet_g.DrawString(Qtd, Font1, Brushes.DarkBlue, CSng(tx), CSng(by - text_size.Height))
+                Font1.Dispose()
             End If
             If MostraFimPedido = True Then
                 Dim Font1 As New Font("Arial", 12.0!, FontStyle.Bold)
@@ -210,6 +214,7 @@ Partial Public Class fmOptiview
                 Dim Fim_Ped1 As String = InfoLinhasVidros(Obra).InicioFim(i).ToString()
                 ' The "+" mark is drawn at 22 pt in the bottom-right corner. Any other mark is
                 ' drawn at 30 pt and centred vertically on the bottom edge.
+                Font1.Dispose()
                 If String.Compare(Fim_Ped1, "+", False) = 0 Then
                     Font1 = New Font("Arial", 22.0!, FontStyle.Bold)
                 Else
@@ -221,6 +226,7 @@ Partial Public Class fmOptiview
                 Else
                     Sheet_g.DrawString(Fim_Ped1, Font1, Brushes.DarkBlue, CSng(bx - text_size.Width + 5), CSng(by - (text_size.Height / 2)))
                 End If
+                Font1.Dispose()
             End If
             ' The DXF lookup runs as a chain: order code to header id, header id and line to line
             ' id, and then a DxfDraw row whose Id equals that line id. Each query returns 0 when
@@ -965,6 +971,8 @@ Partial Public Class fmOptiview
                 End Select
 
             End If
+            font_Pos_l.Dispose()
+            font_M_l.Dispose()
         Next
 
         'RETALHOS ******************************************************************************************************************************************************************
@@ -1007,6 +1015,7 @@ Partial Public Class fmOptiview
                     wasteBrush = New System.Drawing.Drawing2D.HatchBrush(System.Drawing.Drawing2D.HatchStyle.DashedUpwardDiagonal, Color.DarkGray, Color.White)
                 End If
                 Sheet_g.FillRectangle(wasteBrush, rect1w)
+                wasteBrush.Dispose()
             End If
 
             'Draw the waste field in the wastelist
@@ -1044,6 +1053,7 @@ Partial Public Class fmOptiview
             ' Cut lines use the same flip and scale as the panes, so they land on the pane edges.
             Sheet_g.DrawLine(cutpen, tx * ratio, (Sheet.getWidth - ty) * ratio, bx * ratio, (Sheet.getWidth - by) * ratio)
         Next
+        cutpen.Dispose()
 
         For Each a_sn As String In X_In_Sheet_coll
 
@@ -1123,8 +1133,8 @@ Partial Public Class fmOptiview
                         Dim Height_M As Double = 9 * Altura_G / 119.750000536442
                         Dim Width_Pos As Double = 18 * Largura_G / 119.750000536442
                         Dim Width_M As Double = 9 * Largura_G / 119.750000536442
-                        Dim Font_Pos_Height As Integer = Math.Round((Height_Pos + Width_Pos) / 2, 0, MidpointRounding.AwayFromZero)
-                        Dim Font_M_Height As Integer = Math.Round((Height_M + Width_M) / 2, 0, MidpointRounding.AwayFromZero)
+                        Dim Font_Pos_Height As Integer = Math.Max(1.0, Math.Round((Height_Pos + Width_Pos) / 2, 0, MidpointRounding.AwayFromZero))
+                        Dim Font_M_Height As Integer = Math.Max(1.0, Math.Round((Height_M + Width_M) / 2, 0, MidpointRounding.AwayFromZero))
                         Dim font_Pos_l As New Font(fontName, Font_Pos_Height, System.Drawing.FontStyle.Bold)
                         Dim font_M_l As New Font(fontName, Font_M_Height, System.Drawing.FontStyle.Regular)
                         Dim CALayout_caption As New WindowsControlLibrary1.RotatingLabel
@@ -1191,8 +1201,8 @@ Partial Public Class fmOptiview
                                 Dim Width_Pos_O As Double = 18 * Largura_M / 119.750000536442
                                 Dim Width_M_O As Double = 12 * Largura_M / 119.750000536442
 
-                                Dim font_Pos_Height_O As Integer = Math.Round((Height_Pos_O + Width_Pos_O) / 2, 0, MidpointRounding.AwayFromZero)
-                                Dim font_M_Height_O As Integer = Math.Round((Height_M_O + Width_M_O) / 2, 0, MidpointRounding.AwayFromZero)
+                                Dim font_Pos_Height_O As Integer = Math.Max(1.0, Math.Round((Height_Pos_O + Width_Pos_O) / 2, 0, MidpointRounding.AwayFromZero))
+                                Dim font_M_Height_O As Integer = Math.Max(1.0, Math.Round((Height_M_O + Width_M_O) / 2, 0, MidpointRounding.AwayFromZero))
                                 Dim font_Pos_O As New Font(fontName_O, font_Pos_Height_O, FontStyle.Bold)
                                 Dim font_M_O As New Font(fontName_O, font_M_Height_O, System.Drawing.FontStyle.Regular)
 
@@ -1227,8 +1237,8 @@ Partial Public Class fmOptiview
                                     Dim Height_M_M1 As Double = 12 * Altura_M1 / 119.750000536442
                                     Dim Width_Pos_M1 As Double = 18 * Largura_M1 / 119.750000536442
                                     Dim Width_M_M1 As Double = 12 * Largura_M1 / 119.750000536442
-                                    Dim font_Pos_Height_M1 As Integer = Math.Round((Height_Pos_M1 + Width_Pos_M1) / 2, 0, MidpointRounding.AwayFromZero)
-                                    Dim font_M_Height_M1 As Integer = Math.Round((Height_M_M1 + Width_M_M1) / 2, 0, MidpointRounding.AwayFromZero)
+                                    Dim font_Pos_Height_M1 As Integer = Math.Max(1.0, Math.Round((Height_Pos_M1 + Width_Pos_M1) / 2, 0, MidpointRounding.AwayFromZero))
+                                    Dim font_M_Height_M1 As Integer = Math.Max(1.0, Math.Round((Height_M_M1 + Width_M_M1) / 2, 0, MidpointRounding.AwayFromZero))
                                     Dim font_Pos_M1 As New Font(fontName_M1, font_Pos_Height_M1, FontStyle.Bold)
                                     Dim font_M_M1 As New Font(fontName_M1, font_M_Height_M1, System.Drawing.FontStyle.Regular)
 
@@ -1259,7 +1269,12 @@ Partial Public Class fmOptiview
         ' Only the panes, offcuts and cut lines are painted into the bitmap. Order, size and
         ' quantity-free labels are separate controls. SendToBack keeps the picture underneath
         ' them.
+        Sheet_g.Dispose()
+        font_Pos.Dispose()
+        font_Num.Dispose()
+        Dim imagemAnterior As Image = Picture1.Image
         Picture1.Image = objBitmap
+        If imagemAnterior IsNot Nothing Then imagemAnterior.Dispose()
         Picture1.SendToBack()
         ' The navigation buttons are disabled when there is a single sheet and are not re-enabled
         ' here.
