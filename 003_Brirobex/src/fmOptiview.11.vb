@@ -51,7 +51,7 @@ Partial Public Class fmOptiview
     End Sub
 
     Private Sub fmOptiview_ResizeBegin(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeBegin
-        For Each Ctrl As Control In Me.Controls
+        For Each Ctrl As Control In New System.Collections.ArrayList(Me.Controls)
 
             ' Names shorter than 7 characters would make Substring(0, 7) throw.
             If (Ctrl.Name.ToString.Length > 6) Then
@@ -120,9 +120,12 @@ Partial Public Class fmOptiview
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         ' Blanks the picture with a white bitmap of the current size before the next drawing.
         Dim bmp = New Bitmap(Picture1.Width, Picture1.Height)
-        Dim g = Graphics.FromImage(bmp)
-        g.Clear(Color.White)
+        Using g = Graphics.FromImage(bmp)
+            g.Clear(Color.White)
+        End Using
+        Dim oldImage = Picture1.Image
         Picture1.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         If My.Settings.Avanco_Chapa = True Then
             btnPrevious.Enabled = True ' activação do botão anterior
