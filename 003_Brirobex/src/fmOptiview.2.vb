@@ -135,7 +135,7 @@ Partial Public Class fmOptiview
       Catch ex As Exception
 
       Finally
-         con.Close()
+         If con IsNot Nothing Then con.Close()
       End Try
 
       ' The result is read once per form instance; changing the setting in the database has no
