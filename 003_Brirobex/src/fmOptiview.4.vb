@@ -31,10 +31,15 @@ Partial Public Class fmOptiview
 
   Me.OptimizacoesTableAdapter.FillByLote(Me.BrirobexDataset.Optimizacoes, CodeLoteV)
   ' A failed fill is ignored, and loading goes on with whatever rows the SheetInfo table already
-  ' holds.
+  ' holds; with none, the form closes.
   Try
       Me.SheetInfoTableAdapter.Fill(Me.BrirobexDataset.SheetInfo)
   Catch x As Exception
+      If Me.BrirobexDataset.SheetInfo.Rows.Count = 0 Then
+          MsgBox("Erro ao carregar informação das chapas!", MsgBoxStyle.Exclamation, Application.ProductName.ToString)
+          Me.Close()
+          Exit Sub
+      End If
   End Try
   Me.CutTableAdapter.Fill(Me.BrirobexDataset.Cut)
   Me.WasteTableAdapter.Fill(Me.BrirobexDataset.Waste)
@@ -77,7 +82,7 @@ Partial Public Class fmOptiview
      Dim z As String = MostrarQTD(idactual)
      InfoLinhasVidros(pc).ActualTotal(i) = z
 
-     j(pecaslin) = inf_vidros(i).CodOP & "/" & inf_vidros(i).CodLinha
+     j(pecaslin) = inf_vidros(idactual).CodOP & "/" & inf_vidros(idactual).CodLinha
      pecaslin = pecaslin + 1
     Next
    End With
@@ -317,8 +322,8 @@ Partial Public Class fmOptiview
                     Current_X = Sheet_Info(Sheet_Number).getLength
                     Next_X = Current_X
                 Else
-                    ' When Is_Left_Machine is True, any call after the first returns -1.
-                    Next_X = -1
+                    ' When Is_Left_Machine is True, later calls scan rightward from Current_X.
+                    GoTo paradireita
                 End If
 
             End If
