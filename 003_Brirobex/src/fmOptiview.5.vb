@@ -147,7 +147,11 @@ Partial Public Class fmOptiview
 
                 ' Falls back to 0 when the grid has no row 0 or the value cannot be read.
                 Try
-                    inf_vidros(Contador2).codMolde = GridFormaLinha.Rows(0).Cells(2).Value.ToString()
+                    If LOTES_LNDataGridView.Rows(i).Cells("Lotes_LN_CodForma").Value = 0 Then
+                        inf_vidros(Contador2).codMolde = 0
+                    Else
+                        inf_vidros(Contador2).codMolde = GridFormaLinha.Rows(0).Cells(2).Value.ToString()
+                    End If
                 Catch
                     inf_vidros(Contador2).codMolde = 0
                 End Try
@@ -179,7 +183,7 @@ Partial Public Class fmOptiview
         ' Row 0 stays blank, so piece k is shown in row k + 1.
         GridFormaLinha.Rows.Add()
 
-        For i = 0 To Contador
+        For i = 0 To Contador - 1
             GridFormaLinha.Rows.Add()
             GridFormaLinha.Rows(i + 1).Cells(0).Value = Lpedidos(i).Linha
             GridFormaLinha.Rows(i + 1).Cells(2).Value = Lpedidos(i).TipoMolde
@@ -244,7 +248,7 @@ Partial Public Class fmOptiview
                 Vidro_Temp = Vidro_Temp.Substring(0, Posicao - 1)
                 Dim charray() As Char = Vidro_Temp.ToCharArray
                 '   char arrays are easier to manipulate  
-                While charray(0) = "0"
+                While charray.Length > 1 AndAlso charray(0) = "0"
                     '   while the first char in charray is a 0  
                     charray = Vidro_Temp.Remove(0, 1)
                     '   reset charray to be more chars from str  
