@@ -55,7 +55,9 @@ Partial Public Class fmOptiview
                 ' Every label this method creates carries the GLabel_ prefix. That prefix is what
                 ' lets the next draw find and drop it.
                 If String.Compare(Me.Controls(Contador).Name.ToString.Substring(0, 7), "GLabel_") = 0 Then
-                    Me.Controls.Remove(Me.Controls(Contador))
+                    Dim _ctl As Control = Me.Controls(Contador)
+                    Me.Controls.Remove(_ctl)
+                    _ctl.Dispose()
                 Else
                     Contador += 1
                     Controles = True
@@ -91,7 +93,7 @@ Partial Public Class fmOptiview
         Dim resolution As Single = x_resolution
         If resolution > y_resolution Then resolution = y_resolution
         If resolution > x_resolution Then resolution = x_resolution
-        lblLenxWid.Text = CStr(Sheet_Length + Sheet.getEsbY) & " x " & CStr(Sheet_Width + Sheet.getEsbY)
+        lblLenxWid.Text = CStr(Sheet_Length + Sheet.getEsbX) & " x " & CStr(Sheet_Width + Sheet.getEsbY)
 
         ' The sheet outline is drawn at the same scale, from the top-left corner.
         _grf.DrawRectangle(Me.myPen, 0, 0, Sheet_Length * resolution, Sheet_Width * resolution)
@@ -161,6 +163,7 @@ Partial Public Class fmOptiview
                 If Sheight <> 0 And Swidth <> 0 Then
                     Dim Barra_Desp_Gradient As New LinearGradientBrush(_Rectangle, Color.WhiteSmoke, Color.DarkBlue, LinearGradientMode.Vertical)
                     _grf.FillRectangle(Barra_Desp_Gradient, _Rectangle)
+                    Barra_Desp_Gradient.Dispose()
                 End If
             End If
 
@@ -172,16 +175,15 @@ Partial Public Class fmOptiview
             Dim font_name As String = "Arial"
 
             ' Font size scales with the piece's pixel size at 12 pt per 119.75 px, averaged across
-            ' both sides. A 200 × 100 px piece gives 20.04 and 10.02, so 15 pt. Font rejects a
-            ' size of 0, which the rounding produces when pixel width plus height is under about
-            ' 10.
+            ' both sides. A 200 × 100 px piece gives 20.04 and 10.02, so 15 pt. Sizes are kept at
+            ' 1 or more, since Font rejects a size of 0.
             Dim font_size_multilinha As Double = (12 * medida_y) / 119.750000536442
             Dim font_size_medida_chapa As Double = (9 * medida_y) / 119.750000536442
             Dim font_size_multilinha_x As Double = (12 * medida_x) / 119.750000536442
             Dim font_size_medida_chapa_x As Double = (9 * medida_x) / 119.750000536442
 
-            Dim _height As Integer = Math.Round((font_size_multilinha + font_size_multilinha_x) / 2, 0, MidpointRounding.AwayFromZero)
-            Dim _width As Integer = Math.Round((font_size_medida_chapa + font_size_medida_chapa_x) / 2, 0, MidpointRounding.AwayFromZero)
+            Dim _height As Integer = Math.Max(1, Math.Round((font_size_multilinha + font_size_multilinha_x) / 2, 0, MidpointRounding.AwayFromZero))
+            Dim _width As Integer = Math.Max(1, Math.Round((font_size_medida_chapa + font_size_medida_chapa_x) / 2, 0, MidpointRounding.AwayFromZero))
 
             Dim _newFont As New Font(font_name, _height, FontStyle.Bold)
             Dim myFont_1 As New Font(font_name, _width, FontStyle.Regular)
@@ -202,7 +204,10 @@ Partial Public Class fmOptiview
                     Me.Controls.Add(L_numero)
                     L_numero.BringToFront()
                 End If
+            Else
+                _newFont.Dispose()
             End If
+            myFont_1.Dispose()
             If Tx >= CInt(Previous_X * resolution) And Bx <= CInt(Current_X * resolution) Then
                 ' ver se utiliza projetos dxf
                 If _configuracoesHasDxf Then
@@ -230,7 +235,8 @@ Partial Public Class fmOptiview
                                 dxf.TabIndex = 5
                                 dxf.LogFilename = Path.Combine(Application.StartupPath, "BrirobexDxf.log")
                                 dxf.DebugMode = True
-                                dxf.SqlConnection = New System.Data.SqlClient.SqlConnection(My.Settings.BrirobexConnectionString)
+                                Dim dxfConn As New System.Data.SqlClient.SqlConnection(My.Settings.BrirobexConnectionString)
+                                dxf.SqlConnection = dxfConn
                                 dxf.GUIMargins = New BrirobexDXFLib.Geom.PointD(0D, 0D)
                                 ' On a failed load a message is shown for this piece and nothing
                                 ' is drawn for it. The loop carries on with the next piece.
@@ -248,6 +254,8 @@ Partial Public Class fmOptiview
                                     _bmp = dxf.getImage()
                                     _grf.DrawImage(_bmp, Sx + mrg_E, SY + mrg_T)
                                 End If
+                                dxf.Dispose()
+                                dxfConn.Dispose()
 
                             End If
                         End If
@@ -595,7 +603,7 @@ Partial Public Class fmOptiview
                             Dim Cam_Altura_1 As Double = Altura_Base_A
                             Dim Cam_Altura_2 As Double = Altura_Base_B
 
-                            Dim cam_val_cx As Double = Cam_Altura_1 - Cam_Altura_2 - mrg_E - mrg_D
+                            Dim cam_val_cx As Double = Cam_Altura_1 - Cam_Altura_2 - mrgE - mrgD
 
                             Dim val_m As Double = ((cam_val_cx * 2) / (2 * cam_base_x))
                             ' val_c and val_d are the same expression, (base² + cx²) / (2·base).
@@ -702,6 +710,7 @@ Partial Public Class fmOptiview
                 End If
             End If
         Next
+        myFont.Dispose()
         ' This is the last index, not a count; the For bound is inclusive.
         Dim NoWastes As Integer = Sheet.getNoWastes - 1
         For Piece_Idx = 0 To NoWastes
@@ -728,6 +737,7 @@ Partial Public Class fmOptiview
                 If Sheight <> 0 And Swidth <> 0 Then
                     Dim Barra_Desp_Gradient As New LinearGradientBrush(_Rectangle, System.Drawing.Color.LightGray, Color.DimGray, LinearGradientMode.Vertical)
                     _grf.FillRectangle(Barra_Desp_Gradient, _Rectangle)
+                    Barra_Desp_Gradient.Dispose()
 
                 End If
             End If
@@ -839,8 +849,8 @@ Partial Public Class fmOptiview
                         Dim Font_Tamanho_longo As Double = (18 * Sx) / 119.750000536442
                         Dim Font_Tamanho_Altura_largo As Double = (9 * Sx) / 119.750000536442
 
-                        Dim Altura As Integer = Math.Round((Font_Tamanho + Font_Tamanho_longo) / 2, 0, MidpointRounding.AwayFromZero) 'Altere 2 ao valor da tela//
-                        Dim Largura As Integer = Math.Round((Font_Tamanho_Altura + Font_Tamanho_Altura_largo) / 2, 0, MidpointRounding.AwayFromZero)
+                        Dim Altura As Integer = Math.Max(1, Math.Round((Font_Tamanho + Font_Tamanho_longo) / 2, 0, MidpointRounding.AwayFromZero)) 'Altere 2 ao valor da tela//
+                        Dim Largura As Integer = Math.Max(1, Math.Round((Font_Tamanho_Altura + Font_Tamanho_Altura_largo) / 2, 0, MidpointRounding.AwayFromZero))
 
                         Dim _Fonte_Media As New Font(Font_Name, Altura, FontStyle.Bold)
                         Dim myFont_numero As New Font(Font_Name, Largura, FontStyle.Regular)
@@ -920,8 +930,8 @@ Partial Public Class fmOptiview
                                 Dim Font_Tamanho_longo_vid_h As Double = (18 * Width_vid) / 119.750000536442
                                 Dim Font_Tamanho_Altura_largo_vid_h As Double = (12 * Width_vid) / 119.750000536442
 
-                                Dim Altura_vid_h As Integer = Math.Round((Font_Tamanho_vid_h + Font_Tamanho_longo_vid_h) / 2, 0, MidpointRounding.AwayFromZero) 'Altere 2 ao valor da tela//
-                                Dim Largura_vid_h As Integer = Math.Round((Font_Tamanho_Altura_vid_h + Font_Tamanho_Altura_largo_vid_h) / 2, 0, MidpointRounding.AwayFromZero)
+                                Dim Altura_vid_h As Integer = Math.Max(1, Math.Round((Font_Tamanho_vid_h + Font_Tamanho_longo_vid_h) / 2, 0, MidpointRounding.AwayFromZero)) 'Altere 2 ao valor da tela//
+                                Dim Largura_vid_h As Integer = Math.Max(1, Math.Round((Font_Tamanho_Altura_vid_h + Font_Tamanho_Altura_largo_vid_h) / 2, 0, MidpointRounding.AwayFromZero))
 
                                 Dim _Fonte_Media_vid_h As New Font(Font_Name_vid_h, Altura_vid_h, FontStyle.Bold)
                                 Dim myFont_numero_vid_h As New Font(Font_Name_vid_h, Largura_vid_h, FontStyle.Regular)
@@ -976,8 +986,8 @@ Partial Public Class fmOptiview
                                     Dim Font_Tamanho_longo_vid_w As Double = (18 * Width_vid_w) / 119.750000536442
                                     Dim Font_Tamanho_Altura_largo_vid_w As Double = (12 * Width_vid_w) / 119.750000536442
 
-                                    Dim Altura_Fonte_vid_w As Integer = Math.Round((Font_Tamanho_vid_w + Font_Tamanho_longo_vid_w) / 2, 0, MidpointRounding.AwayFromZero) 'Altere 2 ao valor da tela//
-                                    Dim Largura_vid_w As Integer = Math.Round((Font_Tamanho_Altura_vid_w + Font_Tamanho_Altura_largo_vid_w) / 2, 0, MidpointRounding.AwayFromZero)
+                                    Dim Altura_Fonte_vid_w As Integer = Math.Max(1, Math.Round((Font_Tamanho_vid_w + Font_Tamanho_longo_vid_w) / 2, 0, MidpointRounding.AwayFromZero)) 'Altere 2 ao valor da tela//
+                                    Dim Largura_vid_w As Integer = Math.Max(1, Math.Round((Font_Tamanho_Altura_vid_w + Font_Tamanho_Altura_largo_vid_w) / 2, 0, MidpointRounding.AwayFromZero))
 
                                     Dim _Fonte_Media_vid_w As New Font(Font_Name_vid_w, Altura_Fonte_vid_w, FontStyle.Bold)
                                     Dim myFont_numero_vid_w As New Font(Font_Name_vid_w, Largura_vid_w, FontStyle.Regular)
@@ -1001,7 +1011,7 @@ Partial Public Class fmOptiview
                                     L_numero_vid_w.Font = myFont_numero_vid_w
 
                                     Dim _Text_Size_1 As New SizeF
-                                    _Text_Size_1 = _grf.MeasureString(Teste_vid_y.ToString, myFont_numero_vid_w)
+                                    _Text_Size_1 = _grf.MeasureString(Teste_vid_x.ToString, myFont_numero_vid_w)
                                     ' The width label is centred horizontally, just above the
                                     ' lower edge.
                                     L_numero_vid_w.Location = New Point(Tx_vid_Min + (Bx_Vid_Max - Tx_vid_Min) / 2 - _Text_Size_1.Width / 2, Sy_vid - _Text_Size_1.Height - 1)
@@ -1018,8 +1028,11 @@ Partial Public Class fmOptiview
                 Next Key
             End If
         Next X
+        _grf.Dispose()
         ' The new bitmap replaces the picture only once everything is drawn.
+        Dim _oldImage As Image = Picture1.Image
         Picture1.Image = _bm
+        If _oldImage IsNot Nothing Then _oldImage.Dispose()
         ' The sheet counter is shown 1-based, as current/total.
         lblchapa.Text = (curentSheet + 1).ToString & "/" & NoUsedSheets.ToString
     End Sub
