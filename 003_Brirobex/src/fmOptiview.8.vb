@@ -214,7 +214,10 @@ Partial Public Class fmOptiview
                 For Each Elemento_X In Keys_In_X_Collection(Chave_X)
 
                     Collection = H_Groups_In_Key_X_Collection(Chave_X).Item(Elemento_X)
-                    Collection_Size = H_Groups_In_Key_X_Size_Collection(Chave_X).Item(Elemento_X)
+                    Collection_Size = New Collection
+                    If H_Groups_In_Key_X_Size_Collection.Contains(Chave_X) AndAlso H_Groups_In_Key_X_Size_Collection(Chave_X).Contains(Elemento_X) Then
+                        Collection_Size = H_Groups_In_Key_X_Size_Collection(Chave_X).Item(Elemento_X)
+                    End If
 
                     j = 1
                     k = 2
