@@ -143,7 +143,7 @@ Partial Public Class fmOptiview
                 Dim divi As Char()
                 divi = OP.ToCharArray
                 ' Leading zeros are stripped so that a segment such as "0042" matches "42".
-                Do While divi(0) = "0"
+                Do While divi.Length > 1 AndAlso divi(0) = "0"
                     divi = OP.Remove(0, 1)
 
                     OP = New String(divi)
