@@ -70,8 +70,7 @@ Public Class FensaRia
 
         Pasta_Destino = String.Empty
         Pasta_Destino = V_Maquinas_Pasta
-        ' SaveFileDialog1 is a field, so the Filter and InitialDirectory set by one export
-        ' carry into the next call that does not reset them.
+        ' SaveFileDialog1 is a field shared by every export, so each one sets its own Filter.
         SaveFileDialog1.InitialDirectory = Pasta_Destino
         SaveFileDialog1.FileName = CodLote
         SaveFileDialog1.Filter = "Ficheiro de Optimização|*.OPT"
@@ -245,6 +244,7 @@ Public Class FensaRia
         Pasta_Destino = V_Maquinas_Pasta
         SaveFileDialog1.InitialDirectory = Pasta_Destino
         SaveFileDialog1.FileName = CodLote
+        SaveFileDialog1.Filter = ""
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             GuardarTB08File = SaveFileDialog1.FileName()
@@ -279,14 +279,14 @@ Public Class FensaRia
                 sw.WriteLine("N01")
                 ' Every coordinate in this format is written multiplied by 10. Example: 1500
                 ' becomes 15000.
-                sw.WriteLine("H" & ((sheet.getWidth + NewPosY) * 10))
-                sw.WriteLine("L" & ((sheet.getLength + NewPosX) * 10))
+                sw.WriteLine("H" & ((sheet.getWidth + NewPosX) * 10))
+                sw.WriteLine("L" & ((sheet.getLength + NewPosY) * 10))
 
                 '//Definições das barras de acabamento da chapa
                 If (NewPosY > 0) Then
                     sw.Write("GX" + (NewPosY * 10).ToString + "Y" + "0")
                     sw.WriteLine()
-                    sw.Write("G1X" + (NewPosY * 10).ToString + "Y" + ((sheet.getWidth + NewPosY) * 10).ToString)
+                    sw.Write("G1X" + (NewPosY * 10).ToString + "Y" + ((sheet.getWidth + NewPosX) * 10).ToString)
                     sw.WriteLine()
                 End If
                 If (NewPosX > 0) Then
@@ -344,6 +344,7 @@ Public Class FensaRia
         Pasta_Destino = V_Maquinas_Pasta
         SaveFileDialog1.InitialDirectory = Pasta_Destino
         SaveFileDialog1.FileName = CodLote
+        SaveFileDialog1.Filter = ""
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             GuardarTB08File = SaveFileDialog1.FileName()
@@ -361,8 +362,8 @@ Public Class FensaRia
                 sw.WriteLine("P" & (i + 1))
                 sw.WriteLine("/ Exported by BrirobexGlass")
                 sw.WriteLine("N1")
-                sw.WriteLine("H " & ((sheet.getWidth + NewPosY) * 10))
-                sw.WriteLine("L " & ((sheet.getLength + NewPosX) * 10))
+                sw.WriteLine("H " & ((sheet.getWidth + NewPosX) * 10))
+                sw.WriteLine("L " & ((sheet.getLength + NewPosY) * 10))
 
                 '//Definições das barras de acabamento da chapa
                 If (NewPosY > 0) Then
@@ -370,7 +371,7 @@ Public Class FensaRia
                     ' as the piece cuts below.
                     sw.Write("G0X" + (NewPosY * 10).ToString + "Y" + "0T90")
                     sw.WriteLine()
-                    sw.Write("G1X" + (NewPosY * 10).ToString + "Y" + ((sheet.getWidth + NewPosY) * 10).ToString)
+                    sw.Write("G1X" + (NewPosY * 10).ToString + "Y" + ((sheet.getWidth + NewPosX) * 10).ToString)
                     sw.WriteLine()
                 End If
                 If (NewPosX > 0) Then
@@ -467,8 +468,10 @@ Public Class FensaRia
 
         SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
         SaveFileDialog1.FileName = CodLote
+        SaveFileDialog1.Filter = ""
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+            Try
 
             '// Guarda CNC no formato .cut
             If output.Trim = "" Then
@@ -539,6 +542,7 @@ Public Class FensaRia
                 If ConfiguracoesHasDxf And DxfSqlConnection IsNot Nothing And DxfLogFilename IsNot Nothing Then
 
                     '// Reset Variaveis
+                    stopDraw = False
                     UnsortedDxfShapes = Nothing
                     SortedDxfShapes = Nothing
                     dxfTempShape = Nothing
@@ -569,9 +573,9 @@ Public Class FensaRia
 
                         '// Chegou .dxf, processa!
                         If dxfParentDraw.IsValid Then
-                            ' stopDraw turns True on the first valid drawing and is not
-                            ' cleared again within this call. It decides every drawing branch
-                            ' that follows.
+                            ' stopDraw turns True on the first valid drawing of the sheet and
+                            ' is cleared again for the next sheet. It decides every drawing
+                            ' branch that follows for this sheet.
                             stopDraw = True
 
                             If UnsortedDxfShapes Is Nothing Then
@@ -710,6 +714,7 @@ Public Class FensaRia
 
                 '// SVG Cut (Horizontal)
                 svgAnimatedCutPathList(i) &= SVGLineShapeBuild(newOffsetY, 0, newOffsetY, sheet.getWidth + newOffsetX)
+                svgAnimatedcutPathIdLast = Nothing
                 svgAnimatedCutPathIdList(i) &= SVGLineAnimatedShapeBuild(newOffsetY, 0, newOffsetY, sheet.getWidth + newOffsetX, "y", 2, "A", svgAnimatedcutPathIdLast)
 
                 ' Seeds the direction choice, so the first piece cut starts from whichever of
@@ -855,6 +860,12 @@ Public Class FensaRia
             ' filename always receives the .cut name, whichever output was chosen.
             filename = SaveFileDialog1.FileName() & ".cut"
             MsgBox("Optimização gravada com sucesso na Pasta : " + SaveFileDialog1.FileName())
+            Finally
+                ' Writers still open when building fails are closed here too.
+                If sw IsNot Nothing Then sw.Close()
+                If sw_svg_list IsNot Nothing Then sw_svg_list.ForEach(Sub(w) w.Close())
+                If sw_svg_animated_list IsNot Nothing Then sw_svg_animated_list.ForEach(Sub(w) w.Close())
+            End Try
         End If
     End Sub
 #End Region
@@ -874,6 +885,7 @@ Public Class FensaRia
         Pasta_Destino = V_Maquinas_Pasta
         SaveFileDialog1.InitialDirectory = Pasta_Destino
         SaveFileDialog1.FileName = CodLote
+        SaveFileDialog1.Filter = ""
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             GuardarTB08File = SaveFileDialog1.FileName()
@@ -910,7 +922,7 @@ Public Class FensaRia
                 Var_CodLote = Var_CodLote & CodLote
 
                 ' Example: sheet index 0 gives "___1".
-                For j = i.ToString().Length To 3
+                For j = (i + 1).ToString().Length To 3
                     Var_Numero = Var_Numero & "_"
                 Next
                 Var_Numero = Var_Numero & i + 1
@@ -956,7 +968,7 @@ Public Class FensaRia
                 sw.WriteLine("EDL172")
                 sw.WriteLine("L918=0")
 
-                If (NewPosX > 0) Then
+                If (NewPosY > 0) Then
                     sw.WriteLine("L6=" + NewPosY.ToString + ".0" + "L7=0.0" + "L8=90" + "L13=" & NewPosY.ToString & ".0" + "L14=" & (sheet.getWidth + NewPosX).ToString & ".0" + "G77H9030")
                 End If
 
@@ -981,8 +993,8 @@ Public Class FensaRia
                 Next
 
                 '// Chapa (2ªBarra)
-                If (NewPosY > 0) Then
-                    sw.WriteLine("L6=" + (0 + NewPosY).ToString + ".0" + "L7=" + NewPosX.ToString + ".0" + "L8=0" + "L13=" + (sheet.getLength + NewPosX).ToString + ".0" + "L14=" + NewPosX.ToString + ".0" + "G77H9030")
+                If (NewPosX > 0) Then
+                    sw.WriteLine("L6=" + (0 + NewPosY).ToString + ".0" + "L7=" + NewPosX.ToString + ".0" + "L8=0" + "L13=" + (sheet.getLength + NewPosY).ToString + ".0" + "L14=" + NewPosX.ToString + ".0" + "G77H9030")
                 End If
 
 
@@ -1284,6 +1296,7 @@ Public Class FensaRia
             SomaLinhas = Ix / 2
             Return NossoCnc
 Ditroca:
+            Return NossoCnc
         End Get
     End Property
 
