@@ -246,6 +246,11 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
             Catch ex As Exception
                 Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "Erro ao Enviar Documento por Email - atualizar metadados do anexo - " & ex.Message)
                 MessageBox.Show("Erro ao atualizar metadados do anexo!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                attachedPdf.Dispose()
+                Try
+                    File.Delete(_pagamentoPdfFileName)
+                Catch
+                End Try
                 Exit Sub
             End Try
 
