@@ -264,9 +264,7 @@ Public Class PickCliente
                     End Try
                 Else
                     ' The four checks are separate Ifs, not ElseIf. The menu click handlers keep
-                    ' at most one mode checked, so at most one query runs per change. Clicking the
-                    ' checked item again unchecks it through CheckOnClick, leaving none checked;
-                    ' then no query runs and the grid keeps its previous rows.
+                    ' exactly one mode checked, so one query runs per change.
                     If CódigoToolStripMenuItem1.Checked = True Then
                         'pesquisa pelo CODIGO_MANUAL               
                         Try
@@ -714,29 +712,33 @@ Public Class PickCliente
     End Sub
 
     ''' <summary>
-    ''' With CheckOnClick set, the clicked item toggles itself, and these handlers only clear the
-    ''' other three. Changing the mode does not rerun the search; the new mode applies from the next
-    ''' change of the text.
+    ''' With CheckOnClick set, the clicked item toggles itself; these handlers check it again and
+    ''' clear the other three. Changing the mode does not rerun the search; the new mode applies
+    ''' from the next change of the text.
     ''' </summary>
     Private Sub CódigoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CódigoToolStripMenuItem1.Click
+        CódigoToolStripMenuItem1.Checked = True
         NomeToolStripMenuItem1.Checked = False
         ContribuinteToolStripMenuItem1.Checked = False
         TelefoneToolStripMenuItem1.Checked = False
     End Sub
 
     Private Sub NomeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NomeToolStripMenuItem1.Click
+        NomeToolStripMenuItem1.Checked = True
         CódigoToolStripMenuItem1.Checked = False
         ContribuinteToolStripMenuItem1.Checked = False
         TelefoneToolStripMenuItem1.Checked = False
     End Sub
 
     Private Sub ContribuinteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContribuinteToolStripMenuItem1.Click
+        ContribuinteToolStripMenuItem1.Checked = True
         NomeToolStripMenuItem1.Checked = False
         CódigoToolStripMenuItem1.Checked = False
         TelefoneToolStripMenuItem1.Checked = False
     End Sub
 
     Private Sub TelefoneToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TelefoneToolStripMenuItem1.Click
+        TelefoneToolStripMenuItem1.Checked = True
         NomeToolStripMenuItem1.Checked = False
         ContribuinteToolStripMenuItem1.Checked = False
         CódigoToolStripMenuItem1.Checked = False
