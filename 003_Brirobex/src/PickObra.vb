@@ -63,20 +63,23 @@ Public Class PickObra
     End Sub
 
     ''' <summary>
-    ''' CheckOnClick has already toggled the clicked item, and these handlers uncheck the other two,
-    ''' so at most one search mode is checked.
+    ''' CheckOnClick has already toggled the clicked item; these handlers check it again and uncheck
+    ''' the other two, so exactly one search mode is checked.
     ''' </summary>
     Private Sub TituloToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TituloToolStripMenuItem.Click
+        TituloToolStripMenuItem.Checked = True
         ResponsávelToolStripMenuItem.Checked = False
         CódigoToolStripMenuItem2.Checked = False
     End Sub
 
     Private Sub ResponsávelToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ResponsávelToolStripMenuItem.Click
+        ResponsávelToolStripMenuItem.Checked = True
         CódigoToolStripMenuItem2.Checked = False
         TituloToolStripMenuItem.Checked = False
     End Sub
 
     Private Sub CódigoToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles CódigoToolStripMenuItem2.Click
+        CódigoToolStripMenuItem2.Checked = True
         TituloToolStripMenuItem.Checked = False
         ResponsávelToolStripMenuItem.Checked = False
     End Sub
@@ -105,8 +108,7 @@ Public Class PickObra
             OBRASDataGridView.Columns(1).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             OBRASDataGridView.Columns(1).HeaderText = "Titulo"
         Else
-            ' Only the first checked mode applies. Clicking the active mode unchecks it, and then
-            ' non-empty text matches no branch and the grid keeps its previous rows.
+            ' Only the first checked mode applies.
             If CódigoToolStripMenuItem2.Checked = True Then
                 Dim conexao As String
                 conexao = My.Settings.BrirobexConnectionString
@@ -163,10 +165,11 @@ Public Class PickObra
     End Sub
 
     ''' <summary>
-    ''' Handles both the content and the cell double-click events. Any cell, header cells included,
-    ''' ends the dialog with OK.
+    ''' Handles both the content and the cell double-click events. Any cell of a row ends the
+    ''' dialog with OK; header cells do not.
     ''' </summary>
     Private Sub OBRASDataGridView_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles OBRASDataGridView.CellContentDoubleClick, OBRASDataGridView.CellDoubleClick
+        If e.RowIndex < 0 OrElse OBRASDataGridView.CurrentRow Is Nothing Then Exit Sub
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
