@@ -14,11 +14,13 @@ Public Class PickMatricula
     ''' same result.
     ''' </summary>
     Private Sub DataGridView2_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellContentDoubleClick
+        If e.RowIndex < 0 OrElse DataGridView2.CurrentRow Is Nothing Then Exit Sub
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
 
     Private Sub DataGridView2_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellDoubleClick
+        If e.RowIndex < 0 OrElse DataGridView2.CurrentRow Is Nothing Then Exit Sub
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
