@@ -704,12 +704,14 @@ Public Class Pick_Molde
     ''' </summary>
     Private Sub TABELA_MOLDES_CBDataGridView_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TABELA_MOLDES_CBDataGridView.CellContentDoubleClick
         'Codigos de Moldes dos Clientes
+        If e.RowIndex < 0 OrElse TABELA_MOLDES_CBDataGridView.CurrentRow Is Nothing Then Exit Sub
 
         Principal.CodMolde = TABELA_MOLDES_CBDataGridView.CurrentRow.Cells("Codigo_Auto").Value
         Me.Close()
     End Sub
 
     Private Sub TABELA_MOLDES_CBDataGridView_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TABELA_MOLDES_CBDataGridView.CellDoubleClick
+        If e.RowIndex < 0 OrElse TABELA_MOLDES_CBDataGridView.CurrentRow Is Nothing Then Exit Sub
         Principal.CodMolde = TABELA_MOLDES_CBDataGridView.CurrentRow.Cells("Codigo_Auto").Value
         ' Only this handler moves focus to Documentos before closing.
         Documentos.Focus()
