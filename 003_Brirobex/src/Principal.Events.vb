@@ -91,6 +91,7 @@ Partial Public Class Principal
                 Case Else
                     BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Select
+            FRX.Dispose()
             Exit Sub
         End Try
         FastReport.Utils.Config.PreviewSettings.Buttons = 8191
