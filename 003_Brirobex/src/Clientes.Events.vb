@@ -245,6 +245,7 @@ Partial Public Class Clientes
             Next
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            report.Dispose()
             Exit Sub
         End Try
         Dim fonte As FastReport.Data.TableDataSource = CType(report.GetDataSource("ADOQuery1"), FastReport.Data.TableDataSource)
