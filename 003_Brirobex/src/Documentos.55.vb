@@ -48,6 +48,7 @@ Partial Public Class Documentos
                     BrirobexComponents.MessageBox.Show("Archivo no encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Select
 
+            rpt.Dispose()
             Exit Sub
         End Try
         Dim dt As TableDataSource
