@@ -322,6 +322,7 @@ Partial Public Class Documentos
                 Case "es-ES"
                     BrirobexComponents.MessageBox.Show("Archivo no encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End Select
+            Item.Dispose()
             Exit Sub
         End Try
         ' The report file must define a table data source named "ADOQuery1", otherwise this cast
