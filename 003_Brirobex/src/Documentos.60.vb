@@ -205,6 +205,7 @@ Partial Public Class Documentos
                 Case "pt-PT"
                     MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Select
+            Report_FR.Dispose()
             Exit Sub
         End Try
 
