@@ -489,6 +489,7 @@ Partial Public Class Documentos
             Next
         Catch
             BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            etiqueta.Dispose()
             Exit Sub
         End Try
         CType(etiqueta.GetDataSource("ADOQuery1"), FastReport.Data.TableDataSource).SelectCommand = sql
