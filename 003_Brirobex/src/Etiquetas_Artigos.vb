@@ -31,6 +31,7 @@ Public Class Etiquetas_Artigos
             Next I
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            report.Dispose()
             Exit Sub
         End Try
 
