@@ -159,6 +159,7 @@ Partial Public Class Fornecedores
             Next
         Catch ex As Exception
             BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            report.Dispose()
             Exit Sub
         End Try
         If codigos IsNot Nothing Then
