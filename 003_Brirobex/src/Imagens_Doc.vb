@@ -415,6 +415,7 @@ Public Class Imagens_Doc
             Next
         Catch
             BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            rel.Dispose()
             Exit Sub
         End Try
 
