@@ -512,6 +512,7 @@ Public Class Imagens_Recebimentos
         Catch ex As Exception
 
             MessageBox.Show("Ficheiro de relatório não encontrado!", System.Windows.Forms.Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            report1.Dispose()
             Exit Sub
 
         End Try
