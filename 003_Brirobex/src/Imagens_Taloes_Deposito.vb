@@ -611,6 +611,7 @@ Public Class Imagens_Taloes_Deposito
         Catch
 
             BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ReportSetting.Dispose()
             Return
 
         End Try
