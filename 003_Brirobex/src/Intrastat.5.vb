@@ -230,6 +230,7 @@ Partial Public Class Intrastat
                     Next
                 Catch
                     BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    FR.Dispose()
                     Exit Sub
                 End Try
 
@@ -272,6 +273,7 @@ Partial Public Class Intrastat
                     Next
                 Catch
                     BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    FR.Dispose()
                     Exit Sub
                 End Try
 
@@ -303,6 +305,7 @@ Partial Public Class Intrastat
                     Next
                 Catch
                     BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    FR.Dispose()
                     Exit Sub
                 End Try
 
@@ -334,6 +337,7 @@ Partial Public Class Intrastat
                     Next
                 Catch
                     BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    FR.Dispose()
                     Exit Sub
                 End Try
 
@@ -368,6 +372,7 @@ Partial Public Class Intrastat
                     Next
                 Catch
                     BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    FR.Dispose()
                     Exit Sub
                 End Try
 
@@ -400,6 +405,7 @@ Partial Public Class Intrastat
                     Next
                 Catch
                     BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    FR.Dispose()
                     Exit Sub
                 End Try
 
