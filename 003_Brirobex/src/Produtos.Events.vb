@@ -270,6 +270,7 @@ Partial Public Class Produtos
             Next
         Catch ex As Exception
             MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            report.Dispose()
             Exit Sub
         End Try
         FastReport.Utils.Config.PreviewSettings.Buttons = CType(8191, FastReport.PreviewButtons)
@@ -446,6 +447,7 @@ Partial Public Class Produtos
             Next
         Catch ex As Exception
             MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            report.Dispose()
             Exit Sub
         End Try
         Dim fonte As FastReport.Data.TableDataSource = CType(report.GetDataSource("ADOQuery1"), FastReport.Data.TableDataSource)
