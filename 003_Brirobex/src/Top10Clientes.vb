@@ -156,6 +156,7 @@ Public Class Top10Clientes
         Catch
             ' Any failure while loading the report is shown as a missing file.
             BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Rpt.Dispose()
             Exit Sub
         End Try
 
@@ -224,6 +225,7 @@ Public Class Top10Clientes
 
         Catch
             BrirobexComponents.MessageBox.Show("Ficheiro de relatório não encontrado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Rpt.Dispose()
             Exit Sub
         End Try
 
