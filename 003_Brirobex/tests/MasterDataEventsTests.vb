@@ -127,3 +127,46 @@ Public Class MasterDataEventsTests
     End Sub
 
 End Class
+
+' The pickers (PickCliente, PickProduto) as the user drives them.
+Public Class PickersTests
+
+    Public Sub New()
+        TestDatabase.Create()
+    End Sub
+
+    <Fact>
+    Public Sub PickClienteIgnoresADoubleClickOnAColumnHeader()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO CLIENTES (Codigo_Manual, Nome_Cliente, Activo) VALUES ('C1', 'Cliente Um', 1)")
+                Using dialogs As New Dialogs(), form As New Brirobex.PickCliente("1")
+                    form.Show()
+                    Ui.Pump()
+                    Dim lista = ProgramForms.Control(Of DataGridView)(form, "CLIENTESDataGridView")
+                    ProgramForms.Invoke(form, "CLIENTESDataGridView_CellDoubleClick", lista, New DataGridViewCellEventArgs(1, -1))
+                    Assert.NotEqual(DialogResult.OK, form.DialogResult)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PickProdutoKeepsTheCheckedSearchModeWhenClickedAgain()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo) VALUES ('VD4', 'Float 4mm', 1); " &
+                                     "INSERT INTO PRODUTOS (Codigo, Descricao, Activo) VALUES ('LM4', 'Laminado 4mm', 1)")
+                Using dialogs As New Dialogs(), form As New Brirobex.PickProduto()
+                    form.Show()
+                    Ui.Pump()
+                    ' The description search is checked at start; clicking it again keeps it.
+                    ProgramForms.Click(form, "DescricaoToolStripMenuItem1")
+                    ProgramForms.Control(Of ToolStripTextBox)(form, "txtPesqProduto").Text = "Lam"
+                    Dim lista = ProgramForms.Control(Of DataGridView)(form, "PRODUTOSDataGridView")
+                    Assert.Equal({"LM4"}, lista.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
+                End Using
+            End Sub)
+    End Sub
+End Class
