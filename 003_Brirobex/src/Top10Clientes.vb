@@ -110,7 +110,7 @@ Public Class Top10Clientes
         DataInicial.Value = New DateTime(DataInicial.Value.Year, DataInicial.Value.Month, _
                                         DataInicial.Value.Day, 0, 0, 0)
         ' CONVERT style 105 reads dd-mm-yyyy, so StartDate and EndDate have to come out day-first.
-        Dim StartDate As String = DataInicial.Value
+        Dim StartDate As String = DataInicial.Value.ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         ' The picker goes back to showing the date only, and mmData later takes DataInicial.Text
         ' in that form.
         DataInicial.CustomFormat = "dd-MM-yyyy"
@@ -120,7 +120,7 @@ Public Class Top10Clientes
         DataFinal.CustomFormat = "dd-MM-yyyy HH:mm:ss"
         DataFinal.Value = New DateTime(DataFinal.Value.Year, DataFinal.Value.Month, _
                                         DataFinal.Value.Day, 23, 59, 59)
-        Dim EndDate As String = DataFinal.Value
+        Dim EndDate As String = DataFinal.Value.ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         DataFinal.CustomFormat = "dd-MM-yyyy"
 
         If CbVendedor.SelectedIndex = 0 Then
@@ -186,7 +186,7 @@ Public Class Top10Clientes
         DataInicial.CustomFormat = "dd-MM-yyyy HH:mm:ss"
         DataInicial.Value = New DateTime(DataInicial.Value.Year, DataInicial.Value.Month, _
                                         DataInicial.Value.Day, 0, 0, 0)
-        Dim StartDate As String = DataInicial.Value
+        Dim StartDate As String = DataInicial.Value.ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         DataInicial.CustomFormat = "dd-MM-yyyy"
 
         'Formatar data final ...
@@ -194,7 +194,7 @@ Public Class Top10Clientes
         DataFinal.CustomFormat = "dd-MM-yyyy HH:mm:ss"
         DataFinal.Value = New DateTime(DataFinal.Value.Year, DataFinal.Value.Month, _
                                         DataFinal.Value.Day, 23, 59, 59)
-        Dim EndDate As String = DataFinal.Value
+        Dim EndDate As String = DataFinal.Value.ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         DataFinal.CustomFormat = "dd-MM-yyyy"
 
         If CbVendedor.SelectedIndex = 0 Then
