@@ -43,6 +43,7 @@ Public Class Lotes_Ops
             Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString() & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - INICIO - Erro ao aceder a base de dados!")
             MessageBox.Show("Erro ao aceder a base de dados!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Me.Close()
+            Exit Sub
         End If
 
         LOTES_CBTableAdapter.Fill(BrirobexDataSet.LOTES_CB)
