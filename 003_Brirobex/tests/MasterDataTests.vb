@@ -125,6 +125,37 @@ Public Class MasterDataTests
             End Sub)
     End Sub
 
+    ''' <summary>A single glass whose width is typed with its unit: refused with a warning, nothing saved.</summary>
+    <Fact>
+    Public Sub ProdutosRefusesAWidthTypedWithItsUnit()
+        ProgramForms.RunSta(
+            Sub()
+                SignIn()
+                TestDatabase.Execute("INSERT INTO CATEGORIAS (Cod_Categoria, Descricao) VALUES (1, 'Vidro'); " &
+                                     "INSERT INTO TIPOS_PRODUTOS (TipoProd) VALUES ('Vidro'); INSERT INTO UMEDIDA (Descricao) VALUES ('m2')")
+                Using dialogs As New Dialogs(), form As New Brirobex.Produtos()
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "BindingNavigatorAddNewItem")
+                    Enter(form, "CodigoTextBox", "VD4")
+                    Enter(form, "DescricaoTextBox", "Float 4mm")
+                    Enter(form, "CategoriaComboBox", "Vidro")
+                    Enter(form, "TipoProdComboBox", "Vidro")
+                    Enter(form, "Tipo_Prod_1CheckBox", True)
+                    Enter(form, "Move_StockCheckBox", False)
+                    Enter(form, "PesoTextBox", "10")
+                    Enter(form, "UM_CompraComboBox", 1)
+                    Enter(form, "UM_VendaComboBox", 1)
+                    Enter(form, "Med_XTextBox", "1000 mm")
+
+                    ProgramForms.Invoke(form, "Gravar_Artigo")
+
+                    Assert.Equal("Tem que especificar uma Medida X válida para o Artigo.", dialogs.Messages.Last())
+                    Assert.Equal(0, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM PRODUTOS")))
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub TabelasPrecosAppliesAPercentageToACategory()
         ProgramForms.RunSta(

@@ -87,6 +87,18 @@ Public Class StockAndTaxTests
             End Sub)
     End Sub
 
+    ' A batch's stock line put 2 in the waste of a glass that now has 7 there: undoing the batch leaves 5.
+    <Fact>
+    Public Sub RevertingABatchTakesItsWasteBack()
+        TestDatabase.Execute("INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Existencias, Lixo) VALUES ('VIDRO', 'Vidro 8', 1, 0, 7); " &
+                             "INSERT INTO StockBody (Type, BatchID, ProductID, ProductType, ProductCode, Garbage) VALUES (1, 3, 1, 'VD', 'VIDRO', 2)")
+        Using context As New Brirobex.Model.ModelContext(TestDatabase.ConnectionString)
+            Assert.True(context.Open())
+            Assert.True(New Brirobex.StockDocImportClass(context).RevertDocument(context, 3))
+        End Using
+        Assert.Equal(5D, Convert.ToDecimal(TestDatabase.Scalar("SELECT Lixo FROM PRODUTOS WHERE Codigo = 'VIDRO'")))
+    End Sub
+
     <Fact>
     Public Sub SubmittingAnEmptyNoteSavesNothing()
         ProgramForms.RunSta(
