@@ -156,4 +156,59 @@ Public Class ShapeTableTests
                 End Using
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TheTrianglesRightMarginIsWhatThePaneWidthLeaves()
+        ProgramForms.RunSta(
+            Sub()
+                TestDatabase.Execute("SET IDENTITY_INSERT MOLDES_LN ON; INSERT INTO MOLDES_LN (Codigo_Auto, CodigoCB, Descricao, Desactivado) VALUES (6, 1, 'Triângulo', 0)")
+                ProgramForms.LoggedIn()
+                ProgramForms.Principal().Vidro_Altura = "600"
+                ProgramForms.Principal().Vidro_Largura = "1000"
+
+                Using form = ProgramForms.Create("Tabela_Formas", "C")
+                    form.Show()
+                    Application.DoEvents()
+                    ProgramForms.Control(Of Microsoft.VisualBasic.PowerPacks.DataRepeater)(form, "DataRepeater2").CurrentItemIndex = 2
+                    ' A base of 800 with a left margin of 100 on the 1000 wide pane.
+                    ProgramForms.Control(Of TextBox)(form, "BaseTextBox").Text = "800"
+                    Dim left = ProgramForms.Control(Of TextBox)(form, "MrgEsqTextBox")
+                    left.Text = "100"
+                    ProgramForms.Invoke(form, "MrgEsqTextBox_KeyUp", left, New KeyEventArgs(Keys.D0))
+
+                    Assert.Equal("100", left.Text)
+                    Assert.Equal("100", ProgramForms.Control(Of TextBox)(form, "MrgDirTextBox").Text)
+                End Using
+            End Sub)
+    End Sub
+End Class
+
+' The mould table (Tabelaformas3, "Formas"), opened for a shape type from TabelaFormas_TipoMolde.
+Public Class MouldTableTests
+
+    Public Sub New()
+        TestDatabase.Create()
+    End Sub
+
+    <Fact>
+    Public Sub LeavingTheHeightBoxSizesTheCircleFromTheTypedHeight()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Using form = ProgramForms.Create("Tabelaformas3", "1")
+                    form.Show()
+                    Application.DoEvents()
+                    ' On a 1000 x 1000 pane the user types 800 as the height and tabs away.
+                    Dim altura = ProgramForms.Control(Of TextBox)(form, "TxtAltura")
+                    altura.Text = ""
+                    For Each c In "800"
+                        ProgramForms.Invoke(form, "TxtAltura_KeyPress", altura, New KeyPressEventArgs(c))
+                        altura.Text &= c
+                    Next
+                    ProgramForms.Invoke(form, "TxtAltura_LostFocus", altura, EventArgs.Empty)
+
+                    Assert.Equal("800", ProgramForms.Control(Of TextBox)(form, "M1_Diametro").Text)
+                End Using
+            End Sub)
+    End Sub
 End Class
