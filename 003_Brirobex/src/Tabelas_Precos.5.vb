@@ -91,6 +91,7 @@ Partial Public Class Tabelas_Precos
         ' Rounding happens after the range check, to two decimals away from zero. For example,
         ' 12.345 becomes 12.35 and -12.345 becomes -12.35.
         percentValue = Math.Round(percentValue, 2, MidpointRounding.AwayFromZero)
+        If percentValue = 0 Then Return
 
         dumpMessage = "Confirma que Pretende " & If(percentValue < 0, "REDUZIR", "AUMENTAR") & _
                             " o Preço Triplo dos artigos da tabela " & tableName & " para a categoria " & vbCrLf & _
@@ -177,6 +178,8 @@ Partial Public Class Tabelas_Precos
         dumpMessage = String.Empty
 
         Dim dumpMessage_2 As String = String.Empty
+
+        Dim pendingLogs As New List(Of String)()
 
         For Each row As DataRow In dumpList.Rows
 
@@ -323,9 +326,9 @@ Partial Public Class Tabelas_Precos
             ' The server date, formatted yyyyMMddHHmmss, serves as a batch ID shared by every line
             ' of this run.
             dumpMessage_2 = "Alteração de Preço Triplo: ID=" & processDate.ToString("yyyyMMddHHmmss") & " => " & _
-                                productCode & " - " & productDescription & " => [" & row("Preco_Triplo") & "] " & If(percentValue < 0, "-", "+") & " [" & percentValue & " %]" & " = " & "[" & newPrice & "]" & " por {" & Principal.lblUser.Text & "}"
+                                productCode & " - " & productDescription & " => [" & row("Preco_Triplo") & "] " & If(percentValue < 0, "-", "+") & " [" & Math.Abs(percentValue) & " %]" & " = " & "[" & newPrice & "]" & " por {" & Principal.lblUser.Text & "}"
 
-            Funcoes_Partilhadas.Escreve_Log(dumpMessage_2)
+            pendingLogs.Add(dumpMessage_2)
 
             ' The summary collects only products that were actually updated.
             dumpMessage += dumpMessage_2 & vbNewLine
@@ -341,6 +344,10 @@ Partial Public Class Tabelas_Precos
 
             Return
         End If
+
+        For Each logLine As String In pendingLogs
+            Funcoes_Partilhadas.Escreve_Log(logLine)
+        Next
 
         BrirobexComponents.MessageBox.Show(dumpMessage, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
