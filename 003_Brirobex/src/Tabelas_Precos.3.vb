@@ -62,6 +62,7 @@ Partial Public Class Tabelas_Precos
         ' Rounding here keeps the percentage shown in the confirmation equal to the one applied.
         ' For example, 12.345 becomes 12.35 and -12.345 becomes -12.35.
         newPriceDifferencePercent = Math.Round(newPriceDifferencePercent, 2, MidpointRounding.AwayFromZero)
+        If newPriceDifferencePercent = 0 Then Return
 
         Dim msg As String = "Confirma que Pretende " & If(newPriceDifferencePercent < 0, "REDUZIR", "AUMENTAR") & " o Preço dos artigos da tabela " & TableDescription & " para a categoria " & vbNewLine & _parentNodeText & " em " & newPriceDifferencePercent & "%?" & vbNewLine & "Este procedimento é irreversível!"
 
@@ -125,6 +126,7 @@ Partial Public Class Tabelas_Precos
 
         msg = String.Empty
         Dim LogEntry As String = String.Empty
+        Dim pendingLogs As New List(Of String)()
 
         ' Any failure inside this loop rolls back the whole transaction and returns, so either
         ' every product in the category gets its new price or none does.
@@ -231,8 +233,8 @@ Partial Public Class Tabelas_Precos
 
                     ' The entry records the old price, the signed percentage, the new price and
                     ' the user shown on the main form.
-                    LogEntry = "Alteração de Preço: ID=" & TimeStamp.ToString("yyyyMMddHHmmss") & " => " & productCode & " - " & productDescription & " => [" & rowProducts.Item("Preco") & "] " & If(newPriceDifferencePercent < 0, "-", "+") & " [" & newPriceDifferencePercent & " %]" & " = " & "[" & adjustedPrice & "] por {" & Principal.lblUser.Text & "}"
-                    Escreve_Log(LogEntry)
+                    LogEntry = "Alteração de Preço: ID=" & TimeStamp.ToString("yyyyMMddHHmmss") & " => " & productCode & " - " & productDescription & " => [" & rowProducts.Item("Preco") & "] " & If(newPriceDifferencePercent < 0, "-", "+") & " [" & Math.Abs(newPriceDifferencePercent) & " %]" & " = " & "[" & adjustedPrice & "] por {" & Principal.lblUser.Text & "}"
+                    pendingLogs.Add(LogEntry)
 
                     msg &= LogEntry & vbNewLine
 
@@ -248,6 +250,10 @@ Partial Public Class Tabelas_Precos
             BrirobexComponents.MessageBox.Show("Erro ao submeter Transação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
+
+        For Each logLine As String In pendingLogs
+            Escreve_Log(logLine)
+        Next
 
         ' The summary lists only the prices that changed. If every row was skipped, the box is
         ' empty.
