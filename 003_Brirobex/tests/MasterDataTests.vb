@@ -188,6 +188,86 @@ Public Class MasterDataTests
             End Sub)
     End Sub
 
+    ''' <summary>A percentage that rounds to 0.00 changes no price (it used to set each one to 0).</summary>
+    <Theory>
+    <InlineData("AlterarPreçoToolStripMenuItem", "Preco")>
+    <InlineData("AlterarPreçoDuploToolStripMenuItem", "Preco_Duplo")>
+    <InlineData("AlterarPreçoTriploToolStripMenuItem", "Preco_Triplo")>
+    <InlineData("AlterarPreçoChapaToolStripMenuItem", "Preco_Chapa")>
+    Public Sub TabelasPrecosKeepsThePricesForAPercentageRoundingToZero(menu As String, column As String)
+        ProgramForms.RunSta(
+            Sub()
+                SignIn()
+                TestDatabase.Execute("INSERT INTO CATEGORIAS (Cod_Categoria, Descricao) VALUES (1, 'Vidro'); " &
+                                     "INSERT INTO PRODUTOS (Codigo, Descricao, Categoria, Activo) VALUES ('VD4', 'Float 4mm', 'Vidro', 1); " &
+                                     "INSERT INTO TBPRECOS_CB (Descricao) VALUES ('Geral'); " &
+                                     "INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco, Preco_Duplo, Preco_Triplo, Preco_Chapa) VALUES (1, 'VD4', 12.5, 12.5, 12.5, 12.5)")
+                Dim percentage = Function(f As Form)
+                                     If f.Text <> "Percentagem" Then Return False
+                                     f.Controls.OfType(Of TextBox)().First().Text = "0.001"
+                                     f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                     Return True
+                                 End Function
+                Using dialogs As New Dialogs(other:=percentage), form As New Brirobex.Tabelas_Precos()
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Invoke(form, "TBPRECOS_CBDataGridView_CellDoubleClick", Nothing, New DataGridViewCellEventArgs(0, 0))
+                    Dim tree = ProgramForms.Control(Of TreeView)(form, "TreeView2")
+                    ProgramForms.Invoke(form, "TreeView2_NodeMouseClick", tree, New TreeNodeMouseClickEventArgs(tree.Nodes(0), MouseButtons.Left, 1, 0, 0))
+                    ProgramForms.Click(form, menu)
+
+                    Assert.Equal(12.5D, Convert.ToDecimal(TestDatabase.Scalar("SELECT " & column & " FROM TBPRECOS_LN WHERE CodProduto = 'VD4'")))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>Duplicating a price table copies its own lines only, not a line that has no table.</summary>
+    <Fact>
+    Public Sub TabelasPrecosDuplicatesATableWithItsOwnLinesOnly()
+        ProgramForms.RunSta(
+            Sub()
+                SignIn()
+                TestDatabase.Execute("INSERT INTO CATEGORIAS (Cod_Categoria, Descricao) VALUES (1, 'Vidro'); " &
+                                     "INSERT INTO TBPRECOS_CB (Descricao) VALUES ('Geral'); " &
+                                     "INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco) VALUES (1, 'VD4', 12.5); " &
+                                     "INSERT INTO TBPRECOS_LN (Id_CB, CodProduto, Preco) VALUES (NULL, 'VD6', 20); " &
+                                     "INSERT INTO NEW_TRANSFORM_CB (Codigo, Descricao, ID_TB_Precos) VALUES ('FURO', 'Furo', 1); " &
+                                     "INSERT INTO NEW_TRANSFORM_LN (CodigoCB, Espessura_Min, Espessura_Max, Valor, ID_TB_Precos) VALUES (1, 4, 6, 2.5, 1)")
+                Using dialogs As New Dialogs(), form As New Brirobex.Tabelas_Precos()
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "DuplicarTabelaToolStripMenuItem")
+
+                    Assert.Equal({"Tabela de preços duplicada com sucesso."}, dialogs.Messages)
+                    Assert.Equal("VD4", TestDatabase.Scalar("SELECT CodProduto FROM TBPRECOS_LN WHERE Id_CB = 2"))
+                    Assert.Equal(1, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM TBPRECOS_LN WHERE Id_CB IS NULL")))
+                    Assert.Equal(1, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM NEW_TRANSFORM_LN l JOIN NEW_TRANSFORM_CB c ON c.ID = l.CodigoCB WHERE c.ID_TB_Precos = 2 AND l.ID_TB_Precos = 2")))
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>Cancelling the search by exact discount of Tipos_Rappel keeps the list.</summary>
+    <Fact>
+    Public Sub TiposRappelSurvivesACancelledDiscountSearch()
+        ProgramForms.RunSta(
+            Sub()
+                SignIn()
+                TestDatabase.Execute("INSERT INTO TIPO_RAPPEL (Codigo, Limite_Inf, Limite_Sup, Desconto) VALUES ('A', 0, 1000, 5)")
+                Dim cancel = Function(f As Form)
+                                 If f.Text <> "Brirobex" Then Return False
+                                 f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Cancel").PerformClick()
+                                 Return True
+                             End Function
+                Using dialogs As New Dialogs(other:=cancel), form As New Brirobex.Tipos_Rappel()
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Click(form, "DescontoToolStripMenuItem1")
+
+                    Assert.Equal(1, ProgramForms.Control(Of DataGridView)(form, "TIPO_RAPPELDataGridView").RowCount)
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub FrmSerialsSavesANewSeries()
         ProgramForms.RunSta(
