@@ -76,6 +76,53 @@ Public Class DocumentJobsTests
             End Sub)
     End Sub
 
+    ' A second quote like the first, both exported whole into one grouped invoice.
+    <Fact>
+    Public Sub TwoQuotesExportedIntoOneGroupedInvoiceAreBothAccepted()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, Pais, Cod_Postal, Emitir, BLOQUEIA_EXPORTACOES, InvoiceStatus, N_Linhas, Moeda, Cambio) " &
+                                     "SELECT 'ORC " & _year & "/2', Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, Pais, Cod_Postal, Emitir, BLOQUEIA_EXPORTACOES, InvoiceStatus, N_Linhas, Moeda, Cambio FROM DOCUMENTO_CB WHERE Codigo_Auto = 1")
+                TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Area_Unit, Area, Preco_M2, Preco_Unit, Preco_Total, Taxa_Iva, Valor_Iva, BLOQUEIA_EXPORTACOES, Tipo_Doc) " &
+                                     "SELECT 2, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Area_Unit, Area, Preco_M2, Preco_Unit, Preco_Total, Taxa_Iva, Valor_Iva, BLOQUEIA_EXPORTACOES, Tipo_Doc FROM DOCUMENTO_LN WHERE Codigo_Auto = 1")
+                ProgramForms.Principal().TpDocOrigem = 12
+                ProgramForms.Principal().TpDocDestino = 1
+                Using replies As New Replies(Function(text) "Yes"), form = ProgramForms.Create("Tree_Export_Doc", "EXPORTA", "ORC " & _year & "/")
+                    form.Show()
+                    Application.DoEvents()
+                    For Each header In CType(ProgramForms.Member(ProgramForms.Member(form, "TreeListView"), "Nodes"), IEnumerable)
+                        header.GetType().GetProperty("Selected").SetValue(header, True)
+                    Next
+                    ProgramForms.Click(form, "btnOK")
+                End Using
+
+                Assert.Equal(1, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM DOCUMENTO_CB WHERE Tipo_Doc = 1")))
+                Assert.Equal(2, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM DOCUMENTO_CB WHERE Tipo_Doc = 12 AND EstOrcamento = 'Aceite'")))
+            End Sub)
+    End Sub
+
+    ' An issued delivery guide whose first line went into a cash sale and second into a works guide.
+    <Fact>
+    Public Sub TheCashSaleListsTheDeliveryGuideLinesNotSoldYet()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, Emitir, InvoiceStatus) VALUES ('GR " & _year & "/1', 7, 'C1', 'Cliente Um', '" & Date.Today.ToString("yyyy-MM-dd") & "', 1, 'N')")
+                TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Export_VND, Export_GTO, Tipo_Doc) VALUES " &
+                                     "(2, 1, 'FL4', 'Float 4mm', 'VS', 1, 1000, 500, 1, 0, 7), (2, 2, 'FL4', 'Float 4mm', 'VS', 1, 1000, 500, 0, 1, 7)")
+                ProgramForms.Principal().TpDocOrigem_FC = 7
+                ProgramForms.Principal().TpDocDestino_FC = 13
+                Using form = ProgramForms.Create("Tree_Export_Doc_FC")
+                    form.Show()
+                    Application.DoEvents()
+                    Dim header = CType(ProgramForms.Member(ProgramForms.Member(form, "TreeListView"), "Nodes"), IEnumerable).Cast(Of Object)().Single()
+                    Dim lines = CType(ProgramForms.Member(header, "Nodes"), IEnumerable).Cast(Of Object)().Select(Function(n) CStr(ProgramForms.Member(n, "Text")))
+                    Assert.Equal({"2"}, lines)
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub AnInvoicePrintedWithoutLogoShowsItsLines()
         ProgramForms.RunSta(

@@ -18,9 +18,10 @@ Public Class StandInJobsTests
     ''' <summary>
     ''' Accepts an issued supplier order of two lines (2 sheets of FL4 and 3 of FL6, the second
     ''' line of the product type given) into a supplier invoice in Tree_Export_Doc, with the
-    ''' supplier's document code and date asked in CodDataDocFor; returns the messages shown.
+    ''' supplier's document code and date asked in CodDataDocFor, after the earlier steps given;
+    ''' returns the messages shown.
     ''' </summary>
-    Private Shared Function AcceptSupplierOrder(secondType As String) As List(Of String)
+    Private Shared Function AcceptSupplierOrder(secondType As String, ParamArray before() As String) As List(Of String)
         ProgramForms.LoggedIn()
         TestDatabase.Execute("INSERT INTO FORNECEDORES (Codigo_Manual, Nome, NIF, Pais, Activo) VALUES ('F1', 'Fornecedor Um', '503504564', 'Portugal', 1)")
         ' Two sheet glasses that move stock, with 5 sheets ordered each.
@@ -30,6 +31,9 @@ Public Class StandInJobsTests
                              "VALUES ('ENC 2026/1', 23, 'F1', 'Fornecedor Um', '" & Date.Today.ToString("yyyy-MM-dd") & "', 'Portugal', 1, 0, 'N', 2, 'EUR', 1)")
         TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Preco_Unit, Preco_Total, Taxa_Iva, BLOQUEIA_EXPORTACOES, Tipo_Doc) VALUES " &
                              "(1, 1, 'FL4', 'Float 4mm', 'VS', 2, 3210, 2250, 10, 20, 23, 0, 23), (1, 2, 'FL6', 'Float 6mm', '" & secondType & "', 3, 3210, 2250, 10, 30, 23, 0, 23)")
+        For Each earlier In before
+            TestDatabase.Execute(earlier)
+        Next
         ProgramForms.Principal().TpDocOrigem = 23
         ProgramForms.Principal().TpDocDestino = 14
         Dim supplierDocument = Function(f As Form)
@@ -60,6 +64,23 @@ Public Class StandInJobsTests
                 Assert.Equal(2, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM DOCUMENTO_LN ln JOIN DOCUMENTO_CB cb ON cb.Codigo_Auto = ln.Codigo WHERE cb.Tipo_Doc = 14 AND cb.CodDocFor = 'FTF 77'")))
                 Assert.Equal({12D, 3D}, Stock("Existencias"))
                 Assert.Equal({3D, 2D}, Stock("Existen_Encom"))
+            End Sub)
+    End Sub
+
+    ' One of the 2 sheets of FL4 was accepted before into supplier invoice FTF 2026/9.
+    <Fact>
+    Public Sub ASupplierOrderAcceptedInPartMovesOnlyTheStockLeft()
+        ProgramForms.RunSta(
+            Sub()
+                Dim messages = AcceptSupplierOrder("VS",
+                    "INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, Emitir, InvoiceStatus) VALUES ('FTF 2026/9', 14, 'F1', 'Fornecedor Um', 1, 'N')",
+                    "INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Tipo_Doc) VALUES (2, 1, 'FL4', 'Float 4mm', 'VS', 1, 3210, 2250, 14)",
+                    "INSERT INTO DocumentExport (ParentId, STypeId, DTypeId, SId, DId, SIssued, SStatus, DStatus, SLineId, DLineId, IsActive, IsDeleted) VALUES " &
+                    "(NULL, 23, 14, 1, 2, 1, 'N', 'N', NULL, NULL, 1, 0), (1, 23, 14, 1, 2, 1, 'N', 'N', 1, 3, 1, 0)")
+
+                Assert.DoesNotContain(messages, Function(m) m.StartsWith("Erro"))
+                Assert.Equal({11D, 3D}, Stock("Existencias"))
+                Assert.Equal({4D, 2D}, Stock("Existen_Encom"))
             End Sub)
     End Sub
 
