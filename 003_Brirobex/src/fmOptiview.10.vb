@@ -713,7 +713,7 @@ Partial Public Class fmOptiview
                         ' root, and Mao2t follows from the linear relation between the two
                         ' offsets. A negative discriminant gives NaN, which then carries into the
                         ' arc angles.
-                        Dim DimorcAltura As Double = OutroCatOposto - OutroCatAdjac - MrgE - MrgD
+                        Dim DimorcAltura As Double = OutroCatOposto - OutroCatAdjac - MrgE_Orig - MrgD_Orig
 
                         Dim ktAltura As Double = 2 * DimorcAltura / (2 * CatetoAdjacente)
                         Dim iiAltura As Double = -(-(CatetoAdjacente * CatetoAdjacente) - (DimorcAltura * DimorcAltura)) / (2 * CatetoAdjacente)
@@ -1107,12 +1107,11 @@ Partial Public Class fmOptiview
 
                             ' Molde_Larg is cut at its own '-' and stripped of leading zeros. For
                             ' example, "7-0045-B/3" gives NumAltura "7", Molde_Larg "45" and V_Alt
-                            ' "3". The loop reads Chars(0) after each removal, so the field needs
-                            ' at least one character other than '0'.
+                            ' "3". A field of zeros only keeps one '0'.
                             If loc_P_C_2 > 0 Then
                                 Molde_Larg = Molde_Larg.Substring(0, loc_P_C_2 - 1)
                                 Dim Chars() As Char = Molde_Larg.ToCharArray
-                                While Chars(0) = "0"
+                                While Chars.Length > 1 AndAlso Chars(0) = "0"
                                     Chars = Molde_Larg.Remove(0, 1).ToCharArray
                                     Molde_Larg = New String(Chars)
                                 End While
