@@ -676,7 +676,7 @@ Partial Friend Class Optimizacao
                 Dim Numeros() As Char = NewVidro.ToCharArray
 
                 ' Leading zeros are dropped so "0012" and "12" produce the same key.
-                Do While Numeros(0) = "0"
+                Do While Numeros.Length > 1 AndAlso Numeros(0) = "0"
                     Numeros = NewVidro.Remove(0, 1)
                     NewVidro = New String(Numeros)
                 Loop
