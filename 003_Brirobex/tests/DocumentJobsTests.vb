@@ -432,6 +432,27 @@ Public Class OptimisationJobsTests
     End Sub
 
     <Fact>
+    Public Sub ASmallPaneAndAnAllZeroOrderNumberOpenInTheCuttingView()
+        ' A 10 x 10 pane is a few pixels on screen, and "AB-000-X" has only zeros between its dashes.
+        TestDatabase.Execute("UPDATE LOTES_LN SET Cod_OP = 'AB-000-X'")
+        TestDatabase.Execute("UPDATE LOTES_LN SET Med_X = 10, Med_Y = 10 WHERE Cod_Linha = '2'")
+        ProgramForms.RunSta(
+            Sub()
+                Using form = OptimisedBatch()
+                    Assert.Empty(ProgramForms.Answering(DialogResult.OK, Sub() ProgramForms.Click(form, "ToolStripButton1")))
+                End Using
+                Using view = New Brirobex.fmOptiview("1")
+                    Dim opening = ProgramForms.Answering(DialogResult.OK, Sub()
+                                                                             view.Show()
+                                                                             Ui.Pump()
+                                                                         End Sub)
+                    Assert.Empty(opening)
+                    Assert.NotNull(ProgramForms.Control(Of PictureBox)(view, "Picture1").Image)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AOneSheetOptimisationIsExportedToAnOptimaFile()
         ProgramForms.RunSta(
             Sub()

@@ -55,4 +55,27 @@ Public Class ExportTests
             Chr(19)}, File.ReadAllLines(filename))
     End Sub
 
+    ''' <summary>
+    ''' The same sheet exported for the Turomas: the header sizes and the left trim cut add each
+    ''' trim to its own axis, as the cuts do.
+    ''' </summary>
+    <Fact>
+    Public Sub Turomas_AddsEachTrimToItsOwnAxis()
+        Dim dir As String = NewFolder()
+        Dim fr As New FensaRia.FensaRia
+        Dim cuts = {New FensaRia.Cut(1000, 0, 1000, 2250, 4)}
+        fr.infoSheet = {New Sheet(0, 3210, 2250, 0.8, 1, cuts, 0, New FensaRia.Piece() {}, 0, New FensaRia.Waste() {}, "", 5, 10)}
+        fr.indexListaDeChapas = {0}
+
+        Dim filename As String = ""
+        Using New DialogDriver()
+            fr.Turomas_Turomas("1/1", dir, "123", 1, 6, "FLOAT6", filename)
+        End Using
+
+        Dim lines As String() = File.ReadAllLines(Path.Combine(dir, "123.R01"))
+        Assert.Contains("H22550", lines)
+        Assert.Contains("L32200", lines)
+        Assert.Contains("G1X100Y22550", lines)
+    End Sub
+
 End Class
