@@ -246,6 +246,11 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
             Catch ex As Exception
                 Funcoes_Partilhadas.Escreve_Log(Principal.lblUser.Text & " : " & Now.ToShortDateString & " - " & Now.ToLongTimeString & " @ " & Me.Text & " - " & "Erro ao Enviar Documento por Email - atualizar metadados do anexo - " & ex.Message)
                 MessageBox.Show("Erro ao atualizar metadados do anexo!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                attachedPdf.Dispose()
+                Try
+                    File.Delete(_pagamentoPdfFileName)
+                Catch
+                End Try
                 Exit Sub
             End Try
 
@@ -457,7 +462,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
     End Function
 
     ''' <summary>
-    ''' Same source choice. Errors and a missing row both give False, i.e. no SSL.
+    ''' Same source choice. Errors (after a warning) and a missing row both give False, i.e. no SSL.
     ''' </summary>
     Private Function _Get_Notify_SSL() As Boolean
         ' ObjectCommand object to launch it
@@ -481,6 +486,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
             _objectConnection.Open()
             retorno = CType(comDim.ExecuteScalar(), Boolean)
         Catch
+            MessageBox.Show("Erro ao verificar SSL do servidor email de notificação!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
             _objectConnection.Close()
         End Try

@@ -115,8 +115,8 @@ Public Class PickCliente
                     CLIENTESDataGridView.Columns(2).Width = 100
                     ' NIF is the header in every language.
                     CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                Catch
-
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             Case "14", "15", "16", "17", "18", "20", "21", "22", "23", "24", "25"
                 Select My.Settings.idioma
@@ -179,7 +179,8 @@ Public Class PickCliente
                     End Select
                     CLIENTESDataGridView.Columns(2).Width = 100
                     CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                Catch
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
         End Select
     End Sub
@@ -189,6 +190,7 @@ Public Class PickCliente
     ''' and close, so the outcome is the same whichever arrives first.
     ''' </summary>
     Private Sub CLIENTESDataGridView_CellContentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles CLIENTESDataGridView.CellContentDoubleClick
+        If e.RowIndex < 0 OrElse CLIENTESDataGridView.CurrentRow Is Nothing Then Exit Sub
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -199,6 +201,7 @@ Public Class PickCliente
     ''' through that Friend field.
     ''' </summary>
     Private Sub CLIENTESDataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles CLIENTESDataGridView.CellDoubleClick
+        If e.RowIndex < 0 OrElse CLIENTESDataGridView.CurrentRow Is Nothing Then Exit Sub
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -255,13 +258,13 @@ Public Class PickCliente
                         End Select
                         CLIENTESDataGridView.Columns(2).Width = 100
                         CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                    Catch
+                    Catch ex As Exception
+                        CLIENTESDataGridView.DataSource = Nothing
+                        MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 Else
                     ' The four checks are separate Ifs, not ElseIf. The menu click handlers keep
-                    ' at most one mode checked, so at most one query runs per change. Clicking the
-                    ' checked item again unchecks it through CheckOnClick, leaving none checked;
-                    ' then no query runs and the grid keeps its previous rows.
+                    ' exactly one mode checked, so one query runs per change.
                     If CódigoToolStripMenuItem1.Checked = True Then
                         'pesquisa pelo CODIGO_MANUAL               
                         Try
@@ -307,8 +310,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                     ' Name is the starting mode, because the designer has this item checked.
@@ -357,8 +361,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
 
@@ -404,8 +409,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                     If TelefoneToolStripMenuItem1.Checked = True Then
@@ -452,8 +458,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                 End If
@@ -502,8 +509,9 @@ Public Class PickCliente
                         End Select
                         CLIENTESDataGridView.Columns(2).Width = 100
                         CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                    Catch
-
+                    Catch ex As Exception
+                        CLIENTESDataGridView.DataSource = Nothing
+                        MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 Else
                     If CódigoToolStripMenuItem1.Checked = True Then
@@ -550,8 +558,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                     If NomeToolStripMenuItem1.Checked = True Then
@@ -596,8 +605,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
 
@@ -645,8 +655,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                     If TelefoneToolStripMenuItem1.Checked = True Then
@@ -691,8 +702,9 @@ Public Class PickCliente
                             End Select
                             CLIENTESDataGridView.Columns(2).Width = 100
                             CLIENTESDataGridView.Columns(2).HeaderText = "NIF"
-                        Catch
-
+                        Catch ex As Exception
+                            CLIENTESDataGridView.DataSource = Nothing
+                            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                 End If
@@ -700,29 +712,33 @@ Public Class PickCliente
     End Sub
 
     ''' <summary>
-    ''' With CheckOnClick set, the clicked item toggles itself, and these handlers only clear the
-    ''' other three. Changing the mode does not rerun the search; the new mode applies from the next
-    ''' change of the text.
+    ''' With CheckOnClick set, the clicked item toggles itself; these handlers check it again and
+    ''' clear the other three. Changing the mode does not rerun the search; the new mode applies
+    ''' from the next change of the text.
     ''' </summary>
     Private Sub CódigoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CódigoToolStripMenuItem1.Click
+        CódigoToolStripMenuItem1.Checked = True
         NomeToolStripMenuItem1.Checked = False
         ContribuinteToolStripMenuItem1.Checked = False
         TelefoneToolStripMenuItem1.Checked = False
     End Sub
 
     Private Sub NomeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NomeToolStripMenuItem1.Click
+        NomeToolStripMenuItem1.Checked = True
         CódigoToolStripMenuItem1.Checked = False
         ContribuinteToolStripMenuItem1.Checked = False
         TelefoneToolStripMenuItem1.Checked = False
     End Sub
 
     Private Sub ContribuinteToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContribuinteToolStripMenuItem1.Click
+        ContribuinteToolStripMenuItem1.Checked = True
         NomeToolStripMenuItem1.Checked = False
         CódigoToolStripMenuItem1.Checked = False
         TelefoneToolStripMenuItem1.Checked = False
     End Sub
 
     Private Sub TelefoneToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TelefoneToolStripMenuItem1.Click
+        TelefoneToolStripMenuItem1.Checked = True
         NomeToolStripMenuItem1.Checked = False
         ContribuinteToolStripMenuItem1.Checked = False
         CódigoToolStripMenuItem1.Checked = False

@@ -14,11 +14,13 @@ Public Class PickMatricula
     ''' same result.
     ''' </summary>
     Private Sub DataGridView2_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellContentDoubleClick
+        If e.RowIndex < 0 OrElse DataGridView2.CurrentRow Is Nothing Then Exit Sub
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
 
     Private Sub DataGridView2_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellDoubleClick
+        If e.RowIndex < 0 OrElse DataGridView2.CurrentRow Is Nothing Then Exit Sub
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
@@ -45,7 +47,7 @@ Public Class PickMatricula
         End Select
 
 
-        ' Errors are swallowed, and the dialog then opens with an empty grid.
+        ' Errors are reported to the user, and the dialog then closes with DialogResult Cancel.
         Try
             Dim conexao As String
             conexao = My.Settings.BrirobexConnectionString
@@ -63,8 +65,9 @@ Public Class PickMatricula
             DataGridView2.Columns(0).HeaderText = "Matricula"
             DataGridView2.Columns(1).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             DataGridView2.Columns(1).HeaderText = "Descrição"
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.DialogResult = DialogResult.Cancel
         End Try
     End Sub
 End Class
