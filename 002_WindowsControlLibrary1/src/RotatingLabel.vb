@@ -50,7 +50,6 @@ Public Class RotatingLabel
             bPaintOnce = False
 
 
-            Dim g As Graphics = e.Graphics
             Dim drawBrush As New SolidBrush(Me.ForeColor)
             Dim textWidth As Double = e.Graphics.MeasureString(Me.Text, Me.Font).Width
             Dim textHeight As Double = e.Graphics.MeasureString(Me.Text, Me.Font).Height
