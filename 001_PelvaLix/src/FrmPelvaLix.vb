@@ -700,7 +700,7 @@ Public Class FrmPelvaLix
         Dim dbConnectionString As String = String.Empty
 
         ' set connection string
-        dbConnectionString = My.Settings.ConnectionString.ToString()
+        dbConnectionString = My.Settings.ConnectionString
 
         ' replace valid connection string separator
         dbConnectionString = dbConnectionString.Replace(" = ", "=").Replace(" =", "=").Replace("= ", "=").Trim()
