@@ -971,11 +971,11 @@ Public Class DatabaseUpdater
     Private Sub BuildUpdateBatches(ByVal id As String, ByVal sqls() As String, ByRef dbConn As SqlConnection, ByRef dbTrans As SqlTransaction)
         ' The upper bound is Length - 1, so a 279-statement array gives 279 commands, indexes 0 to
         ' 278.
-        Dim sqls2(sqls.Length - 1) As SqlCommand
+        Dim sqlCommands(sqls.Length - 1) As SqlCommand
 
         For ix As Integer = 0 To sqls.Length - 1
-            sqls2(ix) = New SqlCommand
-            With sqls2(ix)
+            sqlCommands(ix) = New SqlCommand
+            With sqlCommands(ix)
                 .CommandType = CommandType.Text
                 .CommandText = sqls(ix)
                 .Connection = dbConn
@@ -984,6 +984,6 @@ Public Class DatabaseUpdater
         Next
         ' Dictionary.Add throws ArgumentException if the id is already registered, so each batch
         ' id can be built only once per instance.
-        _dicUpdateBatches.Add(id, sqls2)
+        _dicUpdateBatches.Add(id, sqlCommands)
     End Sub
 End Class
