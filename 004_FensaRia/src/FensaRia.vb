@@ -432,7 +432,7 @@ Public Class FensaRia
         Dim newOffsetY As Integer = 0
         Dim newOffsetX As Integer = 0
 
-        Dim stopDraw As Boolean = False
+        Dim sheetHasDxf As Boolean = False
 
         Dim UnsortedDxfShapes As Dictionary(Of Integer, DxfMachineDraw) = Nothing
         Dim SortedDxfShapes As Dictionary(Of Integer, DxfMachineDraw) = Nothing
@@ -542,7 +542,7 @@ Public Class FensaRia
                 If ConfiguracoesHasDxf And DxfSqlConnection IsNot Nothing And DxfLogFilename IsNot Nothing Then
 
                     '// Reset Variaveis
-                    stopDraw = False
+                    sheetHasDxf = False
                     UnsortedDxfShapes = Nothing
                     SortedDxfShapes = Nothing
                     dxfTempShape = Nothing
@@ -573,10 +573,10 @@ Public Class FensaRia
 
                         '// Chegou .dxf, processa!
                         If dxfParentDraw.IsValid Then
-                            ' stopDraw turns True on the first valid drawing of the sheet and
+                            ' sheetHasDxf turns True on the first valid drawing of the sheet and
                             ' is cleared again for the next sheet. It decides every drawing
                             ' branch that follows for this sheet.
-                            stopDraw = True
+                            sheetHasDxf = True
 
                             If UnsortedDxfShapes Is Nothing Then
                                 '// Guarda cada dxf a exportar num Dictionary, PARA ORDENAR
@@ -636,7 +636,7 @@ Public Class FensaRia
                         End If
                     Next
 
-                    If stopDraw Then
+                    If sheetHasDxf Then
                         ' "D" orders the shapes by descending distance of their centre from
                         ' the origin, farthest first.
                         SortedDxfShapes = SortDxfShapes(UnsortedDxfShapes, "D"c)
@@ -670,7 +670,7 @@ Public Class FensaRia
                 cnc &= "M96" + Environment.NewLine
 
                 '// SE TIVER GEOMETRIAS DXF ANTES DE COMEÇAR A FAZER CORTES, que teja puxadas também nas outras chapas
-                If stopDraw Then
+                If sheetHasDxf Then
                     '// MUDANÇA DE REFERENCIA DE CORTES PARA SER UM OUTRO DESENHO
                     cnc &= "G77N" & CStr(10 + dxfTempShape.Count * 2) & "N" & CStr(12 + dxfTempShape.Count * 2) & Environment.NewLine
                 Else
@@ -683,7 +683,7 @@ Public Class FensaRia
 
                 cnc &= "N6G77H9101" + Environment.NewLine
                 cnc &= "M02" + Environment.NewLine
-                If stopDraw Then
+                If sheetHasDxf Then
                     Dim DxfShape As DxfMachineDraw = Nothing
                     ' Only the first shape in sorted order writes the change of shape
                     ' reference.
@@ -693,7 +693,7 @@ Public Class FensaRia
                     Next
                 End If
 
-                If stopDraw Then
+                If sheetHasDxf Then
                     '//********************************************************************
                     '//-----------------EXISTE DXF ------------------
                     '//********************************************************************
@@ -785,7 +785,7 @@ Public Class FensaRia
 
 
                 '// SE TIVER GEOMETRIAS DXF DEPOIS DE CORTES, que terão que ser puxadas depois de os fazer!
-                If stopDraw Then
+                If sheetHasDxf Then
                     Dim DxfShape As DxfMachineDraw = Nothing
                     For Each DxfShape In SortedDxfShapes.Values
                         cnc &= DxfShape.ToCNC("ShapeListOfCuts", Nothing)
@@ -814,7 +814,7 @@ Public Class FensaRia
                     Next
                 End If
 
-                If stopDraw Then
+                If sheetHasDxf Then
                     '//********************************************************************
                     '//-----------------EXISTE DXF------------------
                     '//********************************************************************
