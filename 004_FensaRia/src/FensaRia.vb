@@ -61,8 +61,8 @@ Public Class FensaRia
 
         ' lblchapa must contain "/" preceded by an integer; without "/" the Remove call
         ' throws. Example: "3/7" gives nuchapa 2.
-        Dim j1 As Integer = lblchapa.ToString().IndexOf("/")
-        Dim nuchapa As Integer = Int(lblchapa.ToString().Remove(j1)) - 1
+        Dim j1 As Integer = lblchapa.IndexOf("/")
+        Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
 
 
         Dim GuardarTB08File As String = ""
@@ -234,8 +234,8 @@ Public Class FensaRia
         Dim i, j As Integer
         Dim espx, esxp As String
 
-        Dim j1 As Integer = lblchapa.ToString().IndexOf("/")
-        Dim nuchapa As Integer = Int(lblchapa.ToString().Remove(j1)) - 1
+        Dim j1 As Integer = lblchapa.IndexOf("/")
+        Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
 
         Dim GuardarTB08File As String = ""
 
@@ -333,8 +333,8 @@ Public Class FensaRia
 
         Dim i, j As Integer
 
-        Dim j1 As Integer = lblchapa.ToString().IndexOf("/")
-        Dim nuchapa As Integer = Int(lblchapa.ToString().Remove(j1)) - 1
+        Dim j1 As Integer = lblchapa.IndexOf("/")
+        Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
 
 
         Dim GuardarTB08File As String = ""
@@ -654,7 +654,7 @@ Public Class FensaRia
                 varN4 = "N4E30004=0" + StrDup(12, " ")
                 ' Padded right to 16 with spaces. Longer codes are kept whole, unlike in
                 ' Bavelloni_REV372PR, which cuts them to 16.
-                varN5 = "N5(" + Chapa_CodChapa.ToString.PadRight(16, " "c) + ")"
+                varN5 = "N5(" + Chapa_CodChapa.PadRight(16, " "c) + ")"
 
                 ' Every sheet is appended to the same cnc string as its own block, opened by
                 ' "%" and the 1-based sheet number.
@@ -876,8 +876,8 @@ Public Class FensaRia
         Dim i, j As Integer
         Dim nuchapa As Integer
 
-        Dim j1 As Integer = lblchapa.ToString().IndexOf("/")
-        nuchapa = Int(lblchapa.ToString().Remove(j1)) - 1
+        Dim j1 As Integer = lblchapa.IndexOf("/")
+        nuchapa = Int(lblchapa.Remove(j1)) - 1
         Dim GuardarTB08File As String = ""
         Dim Pasta_Destino As String = String.Empty
 
@@ -942,14 +942,14 @@ Public Class FensaRia
 
                 ' The plate code always takes 16 characters: padded with spaces, or cut to its
                 ' first 16.
-                If (Chapa_CodChapa.ToString().Length < 16) Then
-                    Var_Codigo = Chapa_CodChapa.ToString()
+                If (Chapa_CodChapa.Length < 16) Then
+                    Var_Codigo = Chapa_CodChapa
 
-                    For j = Chapa_CodChapa.ToString().Length To 15
+                    For j = Chapa_CodChapa.Length To 15
                         Var_Codigo = Var_Codigo & " "
                     Next
                 Else
-                    Var_Codigo = Chapa_CodChapa.ToString().Substring(0, 16)
+                    Var_Codigo = Chapa_CodChapa.Substring(0, 16)
                 End If
 
                 sw.WriteLine("N5(" & Var_Codigo & ")")
@@ -1021,8 +1021,8 @@ Public Class FensaRia
         Dim i, j As Integer
         Dim espx As String
 
-        Dim j1 As Integer = lblchapa.ToString().IndexOf("/")
-        Dim nuchapa As Integer = Int(lblchapa.ToString().Remove(j1)) - 1
+        Dim j1 As Integer = lblchapa.IndexOf("/")
+        Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
 
 
         Dim GuardarTB08File As String = ""
