@@ -53,7 +53,6 @@ Public Class FensaRia
 #Region "Optima Save"
     Public Sub Optima_Optima(ByVal lblchapa As String, ByVal V_Maquinas_Pasta As String, ByVal CodLote As String, ByVal NoUsedSheets As Integer, ByVal Chapa_Espessura As Integer, ByVal Chapa_CodChapa As String, ByVal Descricao_Vidro As String, ByVal LowE As Boolean, ByVal Versao As String, Optional ByRef filename As String = "")
         Dim sheet As SheetInfo = Nothing
-        Dim Pasta_Destino As String = String.Empty
         Dim piece As Cut
 
         Dim i, j As Integer
@@ -68,10 +67,8 @@ Public Class FensaRia
         Dim GuardarTB08File As String = ""
 
 
-        Pasta_Destino = String.Empty
-        Pasta_Destino = V_Maquinas_Pasta
         ' SaveFileDialog1 is a field shared by every export, so each one sets its own Filter.
-        SaveFileDialog1.InitialDirectory = Pasta_Destino
+        SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
         SaveFileDialog1.FileName = CodLote
         SaveFileDialog1.Filter = "Ficheiro de Optimização|*.OPT"
 
@@ -228,7 +225,6 @@ Public Class FensaRia
 #Region "Turomas Save"
     Public Sub Turomas_Turomas(ByVal lblchapa As String, ByVal V_Maquinas_Pasta As String, ByVal CodLote As String, ByVal NoUsedSheets As Integer, ByVal Chapa_Espessura As Integer, ByVal Chapa_CodChapa As String, Optional ByRef filename As String = "")
         Dim sheet As SheetInfo = Nothing
-        Dim Pasta_Destino As String = String.Empty
         Dim piece As Cut
 
         Dim i, j As Integer
@@ -240,9 +236,7 @@ Public Class FensaRia
         Dim GuardarTB08File As String = ""
 
 
-        Pasta_Destino = String.Empty
-        Pasta_Destino = V_Maquinas_Pasta
-        SaveFileDialog1.InitialDirectory = Pasta_Destino
+        SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
         SaveFileDialog1.FileName = CodLote
         SaveFileDialog1.Filter = ""
 
@@ -328,7 +322,6 @@ Public Class FensaRia
 #Region "Tecnometal Save"
     Public Sub TecnoMetal(ByVal lblchapa As String, ByVal V_Maquinas_Pasta As String, ByVal CodLote As String, ByVal NoUsedSheets As Integer, ByVal Chapa_Espessura As Integer, ByVal Chapa_CodChapa As String, Optional ByRef filename As String = "")
         Dim sheet As SheetInfo = Nothing
-        Dim Pasta_Destino As String = String.Empty
         Dim piece As Cut
 
         Dim i, j As Integer
@@ -340,9 +333,7 @@ Public Class FensaRia
         Dim GuardarTB08File As String = ""
 
 
-        Pasta_Destino = String.Empty
-        Pasta_Destino = V_Maquinas_Pasta
-        SaveFileDialog1.InitialDirectory = Pasta_Destino
+        SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
         SaveFileDialog1.FileName = CodLote
         SaveFileDialog1.Filter = ""
 
@@ -879,11 +870,8 @@ Public Class FensaRia
         Dim j1 As Integer = lblchapa.IndexOf("/")
         nuchapa = Int(lblchapa.Remove(j1)) - 1
         Dim GuardarTB08File As String = ""
-        Dim Pasta_Destino As String = String.Empty
 
-        Pasta_Destino = String.Empty
-        Pasta_Destino = V_Maquinas_Pasta
-        SaveFileDialog1.InitialDirectory = Pasta_Destino
+        SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
         SaveFileDialog1.FileName = CodLote
         SaveFileDialog1.Filter = ""
 
@@ -1015,7 +1003,6 @@ Public Class FensaRia
 #Region "Intermac Save"
     Public Sub Intermac_Intermac(ByVal lblchapa As String, ByVal V_Maquinas_Pasta As String, ByVal CodLote As String, ByVal NoUsedSheets As Integer, ByVal Chapa_Espessura As Integer, ByVal Chapa_CodChapa As String, ByVal Descricao_Vidro As String, ByVal LowE As Boolean, ByVal Versao As String, Optional ByRef filename As String = "")
         Dim sheet As SheetInfo = Nothing
-        Dim Pasta_Destino As String = String.Empty
         Dim piece As Cut
 
         Dim i, j As Integer
@@ -1028,9 +1015,7 @@ Public Class FensaRia
         Dim GuardarTB08File As String = ""
 
 
-        Pasta_Destino = String.Empty
-        Pasta_Destino = V_Maquinas_Pasta
-        SaveFileDialog1.InitialDirectory = Pasta_Destino
+        SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
         SaveFileDialog1.FileName = CodLote
         SaveFileDialog1.Filter = "Ficheiro de Optimização|*.CNI"
 
