@@ -64,7 +64,6 @@ Public Class FensaRia
         Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
 
 
-        Dim GuardarTB08File As String = ""
 
 
         ' SaveFileDialog1 is a field shared by every export, so each one sets its own Filter.
@@ -74,10 +73,9 @@ Public Class FensaRia
 
         ' Cancelling the dialog writes nothing and leaves filename unchanged.
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            GuardarTB08File = SaveFileDialog1.FileName()
 
             i = 0
-            Dim sw As New StreamWriter(GuardarTB08File, False, System.Text.Encoding.ASCII)
+            Dim sw As New StreamWriter(SaveFileDialog1.FileName(), False, System.Text.Encoding.ASCII)
 
             sw.WriteLine("[OPT_Header]")
             sw.WriteLine("OPTCutVersion=5.0")
@@ -233,7 +231,6 @@ Public Class FensaRia
         Dim j1 As Integer = lblchapa.IndexOf("/")
         Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
 
-        Dim GuardarTB08File As String = ""
 
 
         SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
@@ -241,11 +238,10 @@ Public Class FensaRia
         SaveFileDialog1.Filter = ""
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            GuardarTB08File = SaveFileDialog1.FileName()
 
             i = 0
             ' ".R01" is appended to whatever name the dialog returns.
-            Dim sw As New StreamWriter(GuardarTB08File & ".R01", False, System.Text.Encoding.ASCII)
+            Dim sw As New StreamWriter(SaveFileDialog1.FileName() & ".R01", False, System.Text.Encoding.ASCII)
 
             For i = 0 To NoUsedSheets - 1
                 sheet = infoSheet(indexListaDeChapas(i))
@@ -330,7 +326,6 @@ Public Class FensaRia
         Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
 
 
-        Dim GuardarTB08File As String = ""
 
 
         SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
@@ -338,10 +333,9 @@ Public Class FensaRia
         SaveFileDialog1.Filter = ""
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            GuardarTB08File = SaveFileDialog1.FileName()
 
             i = 0
-            Dim sw As New StreamWriter(GuardarTB08File & ".R01", False, System.Text.Encoding.ASCII)
+            Dim sw As New StreamWriter(SaveFileDialog1.FileName() & ".R01", False, System.Text.Encoding.ASCII)
 
             For i = 0 To NoUsedSheets - 1
                 sheet = infoSheet(indexListaDeChapas(i))
@@ -869,20 +863,18 @@ Public Class FensaRia
 
         Dim j1 As Integer = lblchapa.IndexOf("/")
         nuchapa = Int(lblchapa.Remove(j1)) - 1
-        Dim GuardarTB08File As String = ""
 
         SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
         SaveFileDialog1.FileName = CodLote
         SaveFileDialog1.Filter = ""
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            GuardarTB08File = SaveFileDialog1.FileName()
 
             '//***************************************************
             '// Inicializa Stream para ficheiro ...
             '//***************************************************
             i = 0
-            Dim sw As New StreamWriter(GuardarTB08File & ".opt", False, System.Text.Encoding.ASCII)
+            Dim sw As New StreamWriter(SaveFileDialog1.FileName() & ".opt", False, System.Text.Encoding.ASCII)
             For i = 0 To NoUsedSheets - 1
                 sheet = infoSheet(indexListaDeChapas(i))
                 '//Definições da chapa
@@ -1012,7 +1004,6 @@ Public Class FensaRia
         Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
 
 
-        Dim GuardarTB08File As String = ""
 
 
         SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
@@ -1020,10 +1011,9 @@ Public Class FensaRia
         SaveFileDialog1.Filter = "Ficheiro de Optimização|*.CNI"
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            GuardarTB08File = SaveFileDialog1.FileName()
 
             i = 0
-            Dim sw As New StreamWriter(GuardarTB08File, False, System.Text.Encoding.ASCII)
+            Dim sw As New StreamWriter(SaveFileDialog1.FileName(), False, System.Text.Encoding.ASCII)
 
             sw.WriteLine("[Header]")
             sw.WriteLine("OTDCutVersion=2.10")
