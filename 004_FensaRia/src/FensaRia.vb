@@ -56,7 +56,6 @@ Public Class FensaRia
         Dim piece As Cut
 
         Dim i, j As Integer
-        Dim espx As String
 
         ' lblchapa must contain "/" preceded by an integer; without "/" the Remove call
         ' throws. Example: "3/7" gives nuchapa 2.
@@ -210,8 +209,7 @@ Public Class FensaRia
                     piece = sheet.getCut(j)
                     ' Piece coordinates are shifted by the trims: X by the Y trim and Y by the
                     ' X trim.
-                    espx = "x=" + (piece.getTx + NewPosY).ToString + ".0 y=" + (piece.getTy + NewPosX).ToString + ".0 X=" + (piece.getBx + NewPosY).ToString + ".0 Y=" + (piece.getBy + NewPosX).ToString + ".0"
-                    sw.WriteLine(espx)
+                    sw.WriteLine("x=" + (piece.getTx + NewPosY).ToString + ".0 y=" + (piece.getTy + NewPosX).ToString + ".0 X=" + (piece.getBx + NewPosY).ToString + ".0 Y=" + (piece.getBy + NewPosX).ToString + ".0")
                 Next
             Next
             sw.Close()
@@ -226,7 +224,6 @@ Public Class FensaRia
         Dim piece As Cut
 
         Dim i, j As Integer
-        Dim espx, esxp As String
 
         Dim j1 As Integer = lblchapa.IndexOf("/")
         Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
@@ -295,11 +292,9 @@ Public Class FensaRia
                 '//Definições dos cortes da chapa
                 For j = 0 To noCuts - 1
                     piece = sheet.getCut(j)
-                    espx = "GX" + ((piece.getTx + NewPosY) * 10).ToString + "Y" + ((piece.getTy + NewPosX) * 10).ToString
-                    esxp = "G1X" + ((piece.getBx + NewPosY) * 10).ToString + "Y" + ((piece.getBy + NewPosX) * 10).ToString
-                    sw.Write(espx)
+                    sw.Write("GX" + ((piece.getTx + NewPosY) * 10).ToString + "Y" + ((piece.getTy + NewPosX) * 10).ToString)
                     sw.WriteLine()
-                    sw.Write(esxp)
+                    sw.Write("G1X" + ((piece.getBx + NewPosY) * 10).ToString + "Y" + ((piece.getBy + NewPosX) * 10).ToString)
                     sw.WriteLine()
                 Next
                 sw.Write(Chr(3))
@@ -373,8 +368,6 @@ Public Class FensaRia
                 '//Definições dos cortes da chapa
                 For j = 0 To noCuts - 1
                     piece = sheet.getCut(j)
-                    Dim espx As String
-                    Dim esxp As String
                     Dim tes As String
                     ' T90 marks a cut whose X is constant and T0 every other cut. Only the G0
                     ' move line carries the code.
@@ -384,11 +377,9 @@ Public Class FensaRia
                         tes = "T0"
                     End If
 
-                    espx = "G0X" + ((piece.getTx + NewPosY) * 10).ToString + "Y" + ((piece.getTy + NewPosX) * 10).ToString + tes
-                    esxp = "G1X" + ((piece.getBx + NewPosY) * 10).ToString + "Y" + ((piece.getBy + NewPosX) * 10).ToString
-                    sw.Write(espx)
+                    sw.Write("G0X" + ((piece.getTx + NewPosY) * 10).ToString + "Y" + ((piece.getTy + NewPosX) * 10).ToString + tes)
                     sw.WriteLine()
-                    sw.Write(esxp)
+                    sw.Write("G1X" + ((piece.getBx + NewPosY) * 10).ToString + "Y" + ((piece.getBy + NewPosX) * 10).ToString)
                     sw.WriteLine()
 
                 Next
@@ -998,7 +989,6 @@ Public Class FensaRia
         Dim piece As Cut
 
         Dim i, j As Integer
-        Dim espx As String
 
         Dim j1 As Integer = lblchapa.IndexOf("/")
         Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
@@ -1179,8 +1169,7 @@ Public Class FensaRia
                 '//Definições dos cortes da chapa
                 For j = 0 To noCuts - 1
                     piece = sheet.getCut(j)
-                    espx = "x=" + (piece.getTx + NewPosY).ToString + ".000 y=" + (piece.getTy + NewPosX).ToString + ".000 X=" + (piece.getBx + NewPosY).ToString + ".000 Y=" + (piece.getBy + NewPosX).ToString + ".000"
-                    sw.WriteLine(espx)
+                    sw.WriteLine("x=" + (piece.getTx + NewPosY).ToString + ".000 y=" + (piece.getTy + NewPosX).ToString + ".000 X=" + (piece.getBx + NewPosY).ToString + ".000 Y=" + (piece.getBy + NewPosX).ToString + ".000")
                 Next
             Next
             sw.Close()
