@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-' Settings and access filters that Principal_Load reads (Principal.5.vb) and writes into lblSeller
+' Settings and access filters that Principal_Load reads (Principal.Load.vb) and writes into lblSeller
 ' and lblClientsGroup, which Clientes, Documentos, Controlo_Deb_Clientes, Top10Clientes and the
 ' payments forms read back: "0" lifts the row filter, an empty text keeps everything filtered.
 Partial Public Class Principal

@@ -1,4 +1,4 @@
-' InitializeComponent of Principal, which Principal.3.vb's constructor calls: it creates the fields
+' InitializeComponent of Principal, which Principal.Constructor.vb's constructor calls: it creates the fields
 ' that the Principal*.Designer.vb and Principal*.vb files declare and lays out the ribbon (one tab
 ' strip, one RibbonPanel per RibbonTabItem, RibbonBars holding the ButtonItems), the application
 ' menu and its backstage pages (SuperTabControl1 with the ButtonX items) and the status strip.
