@@ -170,7 +170,7 @@ Partial Public Class Principal
         End If
 
 
-        If CStr(GetContabilidade()) = "Infologia" Then
+        If GetContabilidade() = "Infologia" Then
             ButtonX22.Enabled = True
         Else
             ButtonX22.Enabled = False
