@@ -53,8 +53,8 @@ Partial Public Class Draw_Perfil
         Corte_Recto = String.Empty
         Corte_Incl = String.Empty
 
-        Dim QuantPerfil As String = CStr(GetPerfilDisponivel(CStr(Me.Cod_PerfilComboBox.SelectedValue)))
-        Dim QuantPerfilTotal As String = CStr(GetPerfilFisico(CStr(Me.Cod_PerfilComboBox.SelectedValue)))
+        Dim QuantPerfil As String = GetPerfilDisponivel(CStr(Me.Cod_PerfilComboBox.SelectedValue))
+        Dim QuantPerfilTotal As String = GetPerfilFisico(CStr(Me.Cod_PerfilComboBox.SelectedValue))
         Dim QuantInicial As String = Quant_Inicial
 
         ' Available stock plus the quantity booked before is compared with the new total booked
@@ -164,7 +164,7 @@ Partial Public Class Draw_Perfil
             oCmd.ExecuteNonQuery()
 
             'repoem perfil na tabela dos produtos
-            Dim QtdPerfilDoc As Double = Math.Round(CDbl(QuantidadeAtual) * Val(QuantVD.Replace(",", ".")), 3, MidpointRounding.AwayFromZero)
+            Dim QtdPerfilDoc As Double = Math.Round(QuantidadeAtual * Val(QuantVD.Replace(",", ".")), 3, MidpointRounding.AwayFromZero)
 
             ' Stock moves in two steps per column: the quantity booked before (Quant_Inicial) is
             ' added back, then the new total is taken off. QtdPerfilDoc is the drawing length

@@ -55,7 +55,7 @@ Partial Public Class Draw_Perfil
         Dim ConnectionString As String = My.Settings.BrirobexConnectionString
         Dim Cruzetas_A As String = String.Empty
         Dim Cruzetas_B As String = String.Empty
-        Dim Quantidade_Perfis_Disponiveis As String = CType(GetPerfilDisponivel(CType(Cod_PerfilComboBox.SelectedValue, String)), String)
+        Dim Quantidade_Perfis_Disponiveis As String = GetPerfilDisponivel(CType(Cod_PerfilComboBox.SelectedValue, String))
         Dim Quantidade_Perfis_Total As String = GetPerfilFisico(CType(Cod_PerfilComboBox.SelectedValue, String))
         ' The stock check runs only for these document types. Other types save without checking.
         Select Case TipoDoc
