@@ -1,5 +1,5 @@
-' Validation and loaders of AtQrCode that _loadAndValidateDatabase (AtQrCode.2) calls, in the
-' manner of _validateDocumentoCb and _loadDatabasePais.
+' Validation and loaders of AtQrCode that _loadAndValidateDatabase (AtQrCode.SaveMessageToDatabase)
+' calls, in the manner of _validateDocumentoCb and _loadDatabasePais.
 Partial Public Class AtQrCode
 
     ''' <summary>

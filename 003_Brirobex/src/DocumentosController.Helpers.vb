@@ -2,7 +2,8 @@ Imports System.Data.SqlClient
 Imports Brirobex.Model
 
 ' Helpers of DocumentosController that its issue, credit-note and external-code code calls
-' (DocumentosController.2/4/5/11, Documentos.58).
+' (DocumentosController.EmitirDocumento, .EmitirDocumentoValidation, .EmitirDocumentoCreateNCA and
+' .AdicionarCodigoExternoCliente, Documentos.58).
 Partial Public Class DocumentosController
 
     Private Const ColunasDocFinalCb As String = "Codigo,Cod_Cliente,Data_Pedido,Data_Entrega,Requisicao,Area_Total,N_Linhas,Total_PC,Modificado,Observacoes,Nome_Cliente,CBarras,Peso_Total,OPrinted,Valor_Base,Descontos,CstTransp,ValorTotal,ValorIva,AgrvEnergetico,GrandTotal,Desconto_PP,PercentDescontoPP,ValorDescPP,PercentDescontoGlobal,DescontosGlobais,DataEmissao,CodRecibo,Export_GRM,CodGRM,Export_FT,CodFT,Export_GT,CodGT,Export_GTO,CodGTO,Export_OP,CodOP,Export_OPNC,CodOPNC,Export_OPM,CodOPM,Total_VD,Cod_Obra,Viatura,Local_Carga,Local_Descarga,Data_Carga,Hora_Carga,Nome,Morada,Localidade,Cod_Postal,Cidade,Pais,Mesmo_Destino,Tipo_Doc,Criado,CodOrc,Export_ORC,CodOPMT,Export_OPMT,CodNTD,Export_NTD,CodNTC,Export_NTC,CodVND,Export_VND,Pronto,Executing,Optimizado,AreaOptz,CodDEV,Export_DEV,CodEMP,Export_EMP,CodENC,Export_ENC,Liquidado,CodDocFor,DataDocFor,Vendedor,ExportCont,Emitir,Area_Total_Optz,Peso_Total_Optz,Cod_NC,Export_NC,Total_ML,Data_Conclusao,Export_FT_FC,CodFT_FC,Export_GRM_FC,CodGRM_FC,Export_GT_FC,CodGT_FC,Export_GTO_FC,CodGTO_FC,Export_VND_FC,CodVND_FC,InvoiceStatus,Hash,HashControl,Contencioso,VPendente,DataVencimento,Export_XML,RIsencao,NIF,SentAT,Serie,ATDocCodeID,Percent_Retencao,Valor_Retencao,Total_Sem_Retencao,Cambio,Moeda,MoedaSec,intNumero,Cond_Pagamento,HashText,RSHA1,Export_FTA,CodFTA,Export_NTCA,CodNTCA,GrandTotal3D,DownPaymentHeaderID,DownPaymentHeaderCode,DownPaymentBodyID,ATCUD,TempCode,AddressTo_Name,AddressTo_Detail,AddressTo_City,AddressTo_PostalCode,AddressTo_Country,CodFR,Export_FR,Extenso"
