@@ -465,7 +465,7 @@ Partial Public Class DocumentosController
                         ' A header's code column can list several destination documents separated
                         ' by ", ". Only this document's code is removed; the others remain.
                         docMov.CodFT = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodFT), "", docMov.CodFT),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         ' If the list has nothing left but blanks, it is stored as Nothing. This
                         ' way "no exports" is always null in the column, never an empty string.
                         docMov.CodFT = If(docMov.CodFT.Trim.Length > 0, docMov.CodFT, Nothing)
@@ -476,7 +476,7 @@ Partial Public Class DocumentosController
                     Case "Export_OP"
                         docMov.Export_OP = False
                         docMov.CodOP = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodOP), "", docMov.CodOP),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodOP = If(docMov.CodOP.Trim.Length > 0, docMov.CodOP, Nothing)
                         If docMov.Save("Export_OP", "CodOP", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #2!"
@@ -485,7 +485,7 @@ Partial Public Class DocumentosController
                     Case "Export_OPM"
                         docMov.Export_OPM = False
                         docMov.CodOPM = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodOPM), "", docMov.CodOPM),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodOPM = If(docMov.CodOPM.Trim.Length > 0, docMov.CodOPM, Nothing)
                         If docMov.Save("Export_OPM", "CodOPM", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #3!"
@@ -494,7 +494,7 @@ Partial Public Class DocumentosController
                     Case "Export_OPNC"
                         docMov.Export_OPNC = False
                         docMov.CodOPNC = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodOPNC), "", docMov.CodOPNC),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodOPNC = If(docMov.CodOPNC.Trim.Length > 0, docMov.CodOPNC, Nothing)
                         If docMov.Save("Export_OPNC", "CodOPNC", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #4!"
@@ -503,7 +503,7 @@ Partial Public Class DocumentosController
                     Case "Export_OPMT"
                         docMov.Export_OPMT = False
                         docMov.CodOPMT = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodOPMT), "", docMov.CodOPMT),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodOPMT = If(docMov.CodOPMT.Trim.Length > 0, docMov.CodOPMT, Nothing)
                         If docMov.Save("Export_OPMT", "CodOPMT", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #5!"
@@ -512,7 +512,7 @@ Partial Public Class DocumentosController
                     Case "Export_GRM"
                         docMov.Export_GRM = False
                         docMov.CodGRM = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodGRM), "", docMov.CodGRM),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodGRM = If(docMov.CodGRM.Trim.Length > 0, docMov.CodGRM, Nothing)
                         If docMov.Save("Export_GRM", "CodGRM", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #6!"
@@ -521,7 +521,7 @@ Partial Public Class DocumentosController
                     Case "Export_GT"
                         docMov.Export_GT = False
                         docMov.CodGT = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodGT), "", docMov.CodGT),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodGT = If(docMov.CodGT.Trim.Length > 0, docMov.CodGT, Nothing)
                         If docMov.Save("Export_GT", "CodGT", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #7!"
@@ -530,7 +530,7 @@ Partial Public Class DocumentosController
                     Case "Export_GTO"
                         docMov.Export_GTO = False
                         docMov.CodGTO = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodGTO), "", docMov.CodGTO),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodGTO = If(docMov.CodGTO.Trim.Length > 0, docMov.CodGTO, Nothing)
                         If docMov.Save("Export_GTO", "CodGTO", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #8!"
@@ -539,7 +539,7 @@ Partial Public Class DocumentosController
                     Case "Export_NTD"
                         docMov.Export_NTD = False
                         docMov.CodNTD = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodNTD), "", docMov.CodNTD),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodNTD = If(docMov.CodNTD.Trim.Length > 0, docMov.CodNTD, Nothing)
                         If docMov.Save("Export_NTD", "CodNTD", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #9!"
@@ -548,7 +548,7 @@ Partial Public Class DocumentosController
                     Case "Export_NTC"
                         docMov.Export_NTC = False
                         docMov.CodNTC = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodNTC), "", docMov.CodNTC),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodNTC = If(docMov.CodNTC.Trim.Length > 0, docMov.CodNTC, Nothing)
                         If docMov.Save("Export_NTC", "CodNTC", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #10!"
@@ -557,7 +557,7 @@ Partial Public Class DocumentosController
                     Case "Export_ORC"
                         docMov.Export_ORC = False
                         docMov.CodOrc = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodOrc), "", docMov.CodOrc),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodOrc = If(docMov.CodOrc.Trim.Length > 0, docMov.CodOrc, Nothing)
                         If docMov.Save("Export_ORC", "CodORC", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #11!"
@@ -566,7 +566,7 @@ Partial Public Class DocumentosController
                     Case "Export_VND"
                         docMov.Export_VND = False
                         docMov.CodVND = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodVND), "", docMov.CodVND),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodVND = If(docMov.CodVND.Trim.Length > 0, docMov.CodVND, Nothing)
                         If docMov.Save("Export_VND", "CodVND", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #12!"
@@ -575,7 +575,7 @@ Partial Public Class DocumentosController
                     Case "Export_DEV"
                         docMov.Export_DEV = False
                         docMov.CodDEV = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodDEV), "", docMov.CodDEV),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodDEV = If(docMov.CodDEV.Trim.Length > 0, docMov.CodDEV, Nothing)
                         If docMov.Save("Export_DEV", "CodDEV", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #13!"
@@ -584,7 +584,7 @@ Partial Public Class DocumentosController
                     Case "Export_EMP"
                         docMov.Export_EMP = False
                         docMov.CodEMP = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodEMP), "", docMov.CodEMP),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodEMP = If(docMov.CodEMP.Trim.Length > 0, docMov.CodEMP, Nothing)
                         If docMov.Save("Export_EMP", "CodEMP", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #14!"
@@ -593,7 +593,7 @@ Partial Public Class DocumentosController
                     Case "Export_ENC"
                         docMov.Export_ENC = False
                         docMov.CodENC = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodENC), "", docMov.CodENC),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodENC = If(docMov.CodENC.Trim.Length > 0, docMov.CodENC, Nothing)
                         If docMov.Save("Export_ENC", "CodENC", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #15!"
@@ -602,7 +602,7 @@ Partial Public Class DocumentosController
                     Case "Export_NC"
                         docMov.Export_NC = False
                         docMov.Cod_NC = Documentos.RemoveCodeFromList(If(IsNothing(docMov.Cod_NC), "", docMov.Cod_NC),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.Cod_NC = If(docMov.Cod_NC.Trim.Length > 0, docMov.Cod_NC, Nothing)
                         If docMov.Save("Export_NC", "Cod_NC", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #16!"
@@ -611,7 +611,7 @@ Partial Public Class DocumentosController
                     Case "Export_NTCA"
                         docMov.Export_NTCA = False
                         docMov.CodNTCA = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodNTCA), "", docMov.CodNTCA),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodNTCA = If(docMov.CodNTCA.Trim.Length > 0, docMov.CodNTCA, Nothing)
                         If docMov.Save("Export_NTCA", "CodNTCA", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #17!"
@@ -620,7 +620,7 @@ Partial Public Class DocumentosController
                     Case "Export_FTA"
                         docMov.Export_FTA = False
                         docMov.CodFTA = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodFTA), "", docMov.CodFTA),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodFTA = If(docMov.CodFTA.Trim.Length > 0, docMov.CodFTA, Nothing)
                         If docMov.Save("Export_FTA", "CodFTA", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #18!"
@@ -629,7 +629,7 @@ Partial Public Class DocumentosController
                     Case "Export_FR"
                         docMov.Export_FR = False
                         docMov.CodFR = Documentos.RemoveCodeFromList(If(IsNothing(docMov.CodFR), "", docMov.CodFR),
-                            CStr(documentoCb.Codigo))
+                            documentoCb.Codigo)
                         docMov.CodFR = If(docMov.CodFR.Trim.Length > 0, docMov.CodFR, Nothing)
                         If docMov.Save("Export_FR", "CodFR", "BLOQUEIA_EXPORTACOES") = False Then
                             errorMessage = "Erro ao gravar estado de exportação do documento de origem #19!"
