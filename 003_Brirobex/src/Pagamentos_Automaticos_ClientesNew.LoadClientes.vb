@@ -89,7 +89,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
             "SELECT Codigo, CAST(Cod_Cliente AS INT) AS Cod_Cliente, Nome_Cliente, Data_Emissao, Desconto, GrandTotal, PaymentStatus, Codigo_Auto, " &
             "CASE WHEN Numerario = 1 THEN 'N' Else Case When Cheque = 1 Then 'C' ELSE CASE WHEN Transferencia = 1 THEN 'T' ELSE CASE WHEN Letras = 1 THEN 'L' ELSE CASE WHEN Debito = 1 THEN 'D' ELSE CASE WHEN ENCCONTAS = 1 THEN 'E' ELSE CASE WHEN PgPConta = 1 THEN 'P' ELSE CASE WHEN Multibanco = 1 THEN 'M' ELSE 'O' END END END END END END END END AS 'Tipo' " &
             "FROM " & auxpagamento.TableName & " " &
-            "WHERE 1 = 1" & CStr(If(year.HasValue, " AND YEAR(Data_Emissao) = @Data_Emissao_Year", "")) & CStr(If(month.GetValueOrDefault() = 0, "", " AND MONTH(Data_Emissao) = @Data_Emissao_Month")) &
+            "WHERE 1 = 1" & If(year.HasValue, " AND YEAR(Data_Emissao) = @Data_Emissao_Year", "") & If(month.GetValueOrDefault() = 0, "", " AND MONTH(Data_Emissao) = @Data_Emissao_Month") &
             ") p " &
             "LEFT OUTER JOIN clientes c ON p.Cod_Cliente = c.Codigo_Manual " &
             "LEFT OUTER JOIN documento_cb dcb ON p.Codigo = dcb.CodPagamento AND dcb.Tipo_Doc = " & CStr(28) & " AND dcb.InvoiceStatus <> 'A' AND dcb.VPendente > 0 AND dcb.Liquidado = 0 " &
