@@ -173,7 +173,7 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
         Dim _watermark As New FastReport.Watermark()
         _watermark.Enabled = True
         _watermark.ImageSize = WatermarkImageSize.Stretch
-        _watermark.Image = (CType(Funcoes_Partilhadas.Get_Imagem_Doc(), System.Drawing.Image))
+        _watermark.Image = Funcoes_Partilhadas.Get_Imagem_Doc()
         ' The watermark goes only on the template's first page object, which must be a ReportPage.
         CType(_report.Pages(0), ReportPage).Watermark = _watermark
 
