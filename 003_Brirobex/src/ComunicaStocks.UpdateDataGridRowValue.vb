@@ -114,7 +114,7 @@ Partial Public Class ComunicaStocks
     ''' </summary>
     Public Function UpdateDataGridRowValue(ByVal rowIndex As Integer, ByVal value As Decimal) As Boolean
         ' OBTER DATA DE SERVIDOR
-        Dim serverDate As Date? = CType(_modelContext.GetDate(), Date?)
+        Dim serverDate As Date? = _modelContext.GetDate()
         If IsNothing(serverDate) Then
             BrirobexComponents.MessageBox.Show("Erro ao obter data de servidor!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return False
