@@ -9,14 +9,14 @@ Partial Public Class FrmSaft10401
     ''' and returns Nothing, as does a Nothing list; no rows give an empty dictionary.
     ''' </summary>
     Private Function LoadTaxCountryRegionPostalCodeList() As Dictionary(Of String, Integer())
-        Dim DictionaryTiposIvaTable As New EntityContext(Of TiposIvaTable)(_modelContext, New TiposIvaTable(_modelContext, Nothing, Nothing))
+        Dim EntityContextTiposIva As New EntityContext(Of TiposIvaTable)(_modelContext, New TiposIvaTable(_modelContext, Nothing, Nothing))
         Dim Criteria As Dictionary(Of String, Object) = Nothing
 
         Dim Orders As Dictionary(Of String, String) = Nothing
 
         Dim Groups As Dictionary(Of String, String) = Nothing
 
-        Dim DictionaryTiposIvaTableCollection As Dictionary(Of String, TiposIvaTable) = DictionaryTiposIvaTable.List(Criteria, Orders)
+        Dim DictionaryTiposIvaTableCollection As Dictionary(Of String, TiposIvaTable) = EntityContextTiposIva.List(Criteria, Orders)
 
         If IsNothing(DictionaryTiposIvaTableCollection) Then
             Return Nothing
@@ -100,11 +100,11 @@ Partial Public Class FrmSaft10401
     ''' empty.
     ''' </summary>
     Private Function LoadEmpresa() As EmpresaTable
-        Dim DictionaryEmpresaTable As New EntityContext(Of EmpresaTable)(_modelContext, New EmpresaTable(_modelContext, Nothing, Nothing))
+        Dim EntityContextEmpresa As New EntityContext(Of EmpresaTable)(_modelContext, New EmpresaTable(_modelContext, Nothing, Nothing))
         Dim Criteria As Dictionary(Of String, Object) = Nothing
         Dim Orders As Dictionary(Of String, String) = Nothing
         Dim Groups As Dictionary(Of String, String) = Nothing
-        Dim DictionaryEmpresaTableCollection As Dictionary(Of String, EmpresaTable) = DictionaryEmpresaTable.List(Criteria, Orders)
+        Dim DictionaryEmpresaTableCollection As Dictionary(Of String, EmpresaTable) = EntityContextEmpresa.List(Criteria, Orders)
         If IsNothing(DictionaryEmpresaTableCollection) Then
             Return Nothing
         Else
