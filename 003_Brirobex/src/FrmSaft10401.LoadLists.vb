@@ -141,8 +141,7 @@ Partial Public Class FrmSaft10401
             {"DataEmissao", "ASC"}
         }
         Dim Groups As Dictionary(Of String, String) = Nothing
-        Dim DictionaryDocFinalCbCollection As Dictionary(Of String, DocFinalCbTable) = EntityContextDocFinalCb.List(Criteria, Orders)
-        Return DictionaryDocFinalCbCollection
+        Return EntityContextDocFinalCb.List(Criteria, Orders)
     End Function
 
     Private Function LoadPagamentoAutoCliCbList() As Dictionary(Of String, PagamentoAutoCliCbTable)
@@ -155,8 +154,7 @@ Partial Public Class FrmSaft10401
             {"Data_Emissao", "ASC"}
         }
         Dim Groups As Dictionary(Of String, String) = Nothing
-        Dim DictionaryPagamentoAutoCliCbCollection As Dictionary(Of String, PagamentoAutoCliCbTable) = EntityContextPagamentoAutoCliCb.List(Criteria, Orders)
-        Return DictionaryPagamentoAutoCliCbCollection
+        Return EntityContextPagamentoAutoCliCb.List(Criteria, Orders)
     End Function
 
 #End Region
