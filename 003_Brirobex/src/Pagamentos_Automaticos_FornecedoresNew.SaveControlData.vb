@@ -171,9 +171,9 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
                     ' VRemanescente 40. For a credit note pagar is 0, so a pagamento of -30 gives
                     ' VPendente -30.
                     linha.VPendente = pagar + pagamento + desconto
-                    linha.VDesconto = CDec(desconto)
-                    linha.VPago = CDec(pagamento)
-                    linha.VRemanescente = CDec(pagar)
+                    linha.VDesconto = desconto
+                    linha.VPago = pagamento
+                    linha.VRemanescente = pagar
                     linha.CodDocFor = _documentoCbPorLiquidarList(cod_doc.ToString).CodDocFor
                     linha.DataDocFor = _documentoCbPorLiquidarList(cod_doc.ToString).DataDocFor
 
@@ -194,7 +194,7 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
 
                         _documentoCbPorLiquidarList(cod_doc.ToString).PagoPor = Principal.lblUser.Text
 
-                        _documentoCbPorLiquidarList(cod_doc.ToString).VPendente = CDec(pagar)
+                        _documentoCbPorLiquidarList(cod_doc.ToString).VPendente = pagar
                         ' Liquidado is only ever set to True here, never cleared. Its value as
                         ' loaded is still written, because it is in the Save field list.
                         If pagar = 0 Then _documentoCbPorLiquidarList(cod_doc.ToString).Liquidado = True
