@@ -10,7 +10,7 @@ Partial Public Class Documentos
     ''' types 14–18 and 20–24. Anything else leaves the database untouched.
     ''' </summary>
     Private Sub Actualiza_Preco_Especial(ByVal CodCliente As String, ByVal CodProd As String, ByVal Preco As String)
-        If CType(TpProdTextBox.Text, String) = "PC" Or CType(TpProdTextBox.Text, String) = "VS" Or CType(TProd, String) = "PC" Or CType(TProd, String) = "VS" Then
+        If TpProdTextBox.Text = "PC" Or TpProdTextBox.Text = "VS" Or TProd = "PC" Or TProd = "VS" Then
 
             Dim connection As SqlConnection = Nothing
             Dim command As SqlCommand
