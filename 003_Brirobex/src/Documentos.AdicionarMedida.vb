@@ -684,9 +684,9 @@ Partial Public Class Documentos
         ' Update DocumentoLnTable row header
         '
         ' Altura
-        oDocumentLine.Altura = CInt(newHeight)
+        oDocumentLine.Altura = newHeight
         ' Largura
-        oDocumentLine.Largura = CInt(newWidth)
+        oDocumentLine.Largura = newWidth
         ' Area Unit
         oDocumentLine.Area_Unit = CDec(newHeight * newWidth) / 1000000
         ' Area

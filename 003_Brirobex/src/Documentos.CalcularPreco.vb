@@ -88,7 +88,7 @@ Partial Public Class Documentos
             ' is written back into MdCalcComboBox. Unchecked, the combo's current value is used,
             ' so it must have a selection.
             ModoCalculo = CInt(GetModoCalculo(CStr(Vd1.SelectedValue)))
-            MdCalcComboBox.SelectedValue = CInt(ModoCalculo)
+            MdCalcComboBox.SelectedValue = ModoCalculo
         Else
             ModoCalculo = CInt(MdCalcComboBox.SelectedValue.ToString)
         End If

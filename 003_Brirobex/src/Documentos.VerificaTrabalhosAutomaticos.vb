@@ -295,7 +295,7 @@ Partial Public Class Documentos
         'VERIFICA SE O TRABALHO É CALCULADO POR METRO CORRIDO
         'VOLUME, QUANTIDADE, UNIDADE OU AREA!
 
-        Preco_Trabalho = CDbl(PrecoP)
+        Preco_Trabalho = PrecoP
 
         Dim DobrarSTR As String = String.Empty
         Dim ArestaSTR As String = String.Empty
@@ -374,7 +374,7 @@ Partial Public Class Documentos
                 CMLG = Math.Round(((CDbl(LarguraTextBox.Text) * CDbl(NArestasLargNumericUpDown.Value.ToString)) + (CDbl(AlturaTextBox.Text) * CDbl(NArestasAltNumericUpDown.Value.ToString))) / 1000, 3, MidpointRounding.AwayFromZero)
             End If
             QtTrab = CMLG
-            PRECO = Math.Round(CDbl(PrecoP) * CMLG * QuantTrb, 3, MidpointRounding.AwayFromZero)
+            PRECO = Math.Round(PrecoP * CMLG * QuantTrb, 3, MidpointRounding.AwayFromZero)
         Else
             ' The area always uses the rounded-up dimensions, whatever the rounding settings, e.g.
             ' 1240 x 800 / 1000000 = 0.992.
@@ -394,15 +394,15 @@ Partial Public Class Documentos
             ' multiplies by the line quantity.
             Select Case ModoCalculo
                 Case 1 'PESO
-                    PRECO = Math.Round(CDbl(PrecoP) * CDbl(Peso_TLTextBox.Text) * QuantTrb, 3, MidpointRounding.AwayFromZero)
+                    PRECO = Math.Round(PrecoP * CDbl(Peso_TLTextBox.Text) * QuantTrb, 3, MidpointRounding.AwayFromZero)
                     QtTrab = CDbl(Peso_TLTextBox.Text)
 
                 Case 2 'UNIDADE
-                    PRECO = Math.Round(CDbl(PrecoP) * QuantTrb * CDbl(QuantidadeTextBox.Text), 3, MidpointRounding.AwayFromZero)
+                    PRECO = Math.Round(PrecoP * QuantTrb * CDbl(QuantidadeTextBox.Text), 3, MidpointRounding.AwayFromZero)
                     QtTrab = QuantTrb
 
                 Case 3 'AREA
-                    PRECO = Math.Round(CDbl(PrecoP) * AreaVidro * QuantTrb, 3, MidpointRounding.AwayFromZero)
+                    PRECO = Math.Round(PrecoP * AreaVidro * QuantTrb, 3, MidpointRounding.AwayFromZero)
                     QtTrab = AreaVidro
 
                 Case 4 'CM
@@ -413,7 +413,7 @@ Partial Public Class Documentos
                         CMLG = Math.Round(((CDbl(LarguraTextBox.Text) * 2) + (CDbl(AlturaTextBox.Text) * 2)) / 1000, 3, MidpointRounding.AwayFromZero)
                     End If
                     QtTrab = CMLG
-                    PRECO = Math.Round(CDbl(PrecoP) * CMLG * QuantTrb, 3, MidpointRounding.AwayFromZero)
+                    PRECO = Math.Round(PrecoP * CMLG * QuantTrb, 3, MidpointRounding.AwayFromZero)
             End Select
         End If
 
