@@ -338,7 +338,7 @@ Partial Public Class Documentos
                     Dim CustoTr As String = "0"
 
                     If Dialogo.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                        CustoTr = Dialogo.TextBox1.Text.ToString
+                        CustoTr = Dialogo.TextBox1.Text
                     Else
                         Exit Sub
                     End If

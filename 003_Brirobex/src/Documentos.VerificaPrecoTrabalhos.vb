@@ -181,7 +181,7 @@ Partial Public Class Documentos
                     Dim T1 As New EspessuraVidro(CodProd)
 
                     If T1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                        EspessuraVidroCorte = T1.TextBox1.Text.ToString
+                        EspessuraVidroCorte = T1.TextBox1.Text
                         Executa_Query_Sem_Retorno_Sem_OK("UPDATE PRODUTOS SET ESPESSURA = " & EspessuraVidroCorte.ToString.Replace(",", ".") & " WHERE CODIGO = '" & CodProd.ToString.Replace("'", "''") & "'", "", "Erro ao actualizar espessura do vidro na ficha do artigo!")
                     End If
                     T1.Dispose()
@@ -227,7 +227,7 @@ Partial Public Class Documentos
                             PrecoPedido = True
 
                             If T1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                                valor_trabalho = T1.TextBox1.Text.ToString
+                                valor_trabalho = T1.TextBox1.Text
                             Else
                                 valor_trabalho = 0
                             End If
@@ -269,7 +269,7 @@ Partial Public Class Documentos
                                 Dim T1 As New PrecoTrans(EspessuraVidroCorte, CodProd, CodWorks)
 
                                 If T1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                                    valor_trabalho = T1.TextBox1.Text.ToString
+                                    valor_trabalho = T1.TextBox1.Text
                                 Else
                                     valor_trabalho = 0
                                 End If

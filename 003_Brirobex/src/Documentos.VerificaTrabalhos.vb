@@ -203,7 +203,7 @@ Partial Public Class Documentos
                 EspDlg = New EspessuraVidro(CodProd)
 
                 If EspDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                    Espessura = EspDlg.TextBox1.Text.ToString
+                    Espessura = EspDlg.TextBox1.Text
                     Funcoes_Partilhadas.Executa_Query_Sem_Retorno_Sem_OK("UPDATE PRODUTOS SET ESPESSURA = " & Espessura.ToString(Globalization.CultureInfo.InvariantCulture) & " WHERE CODIGO = '" & CodProd.ToString.Replace("'", "''") & "'", "", "Erro ao actualizar espessura do vidro na ficha do artigo!")
                 End If
                 EspDlg.Dispose()
@@ -261,7 +261,7 @@ Partial Public Class Documentos
                         PrecoPedido = True
                         Dim Trab_AS As New PrecoTrans(Espessura, CodProd, CodWorks)
                         If Trab_AS.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                            Preco = Trab_AS.TextBox1.Text.ToString
+                            Preco = Trab_AS.TextBox1.Text
                         Else
                             Preco = 0
                         End If
@@ -291,8 +291,8 @@ Partial Public Class Documentos
                 If Preco = 0 And Not PrecoPedido Then
                     Dim Trab_AS As New PrecoTrans(Espessura, CodProd, CodWorks)
                     If Trab_AS.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                        If IsNumeric(Trab_AS.TextBox1.Text.ToString) Then
-                            Preco = Trab_AS.TextBox1.Text.ToString
+                        If IsNumeric(Trab_AS.TextBox1.Text) Then
+                            Preco = Trab_AS.TextBox1.Text
                         Else
                             Preco = 0
                         End If

@@ -149,7 +149,7 @@ Partial Public Class Documentos
             If Espessura.ToString.Replace(",", ".") = 0 Then
                 Dim frmEsp As New EspessuraVidro(CodProd)
                 If frmEsp.ShowDialog() = DialogResult.OK Then
-                    Espessura = frmEsp.TextBox1.Text.ToString
+                    Espessura = frmEsp.TextBox1.Text
                     Funcoes_Partilhadas.Executa_Query_Sem_Retorno_Sem_OK("UPDATE PRODUTOS SET ESPESSURA = " & Espessura.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE CODIGO = '" & Replace(CodProd.ToString, "'", "''") & "'", "", "Erro ao actualizar espessura do vidro na ficha do artigo!")
                 End If
                 frmEsp.Dispose()
@@ -185,7 +185,7 @@ Partial Public Class Documentos
                         PrecoPedido = True
                         Dim FrmPT As New PrecoTrans(Espessura, CodProd, CodWorks)
                         If FrmPT.ShowDialog() = DialogResult.OK Then
-                            PrecoP = FrmPT.TextBox1.Text.ToString
+                            PrecoP = FrmPT.TextBox1.Text
                         Else
                             PrecoP = 0
                         End If
@@ -207,7 +207,7 @@ Partial Public Class Documentos
                 If PrecoP = 0 And Not PrecoPedido Then 'aqui alterado a 2012.04.17 (Verifica se o preco é = 0, se for abre para inserir preco)
                     Dim FrmPT As New PrecoTrans(Espessura, CodProd, CodWorks)
                     If FrmPT.ShowDialog() = DialogResult.OK Then
-                        PrecoP = FrmPT.TextBox1.Text.ToString
+                        PrecoP = FrmPT.TextBox1.Text
                     Else
                         PrecoP = 0
                     End If
