@@ -214,7 +214,7 @@ Partial Public Class Documentos
     ''' of day from what is left; the return value is always 0.
     ''' </summary>
     Private Function PlannData_m2()
-        Dim anterior, namble, atual As Double
+        Dim anterior, diasOcupados, atual As Double
         Dim DiaTotalCapacidade As Integer = 0
         Dim m2Date As Double = 0
         Dim m2Hoje As Double = 0
@@ -241,22 +241,22 @@ Partial Public Class Documentos
         ' gives 2; 60 earlier plus 70 gives 1; 60 plus 30 gives 0. A document exactly equal to
         ' capacity with nothing earlier matches no branch and keeps 0.
         If anterior = 0 And atual < DiaTotalCapacidade Then
-            namble = 0
+            diasOcupados = 0
         ElseIf anterior = 0 And atual > DiaTotalCapacidade Then
             ' \ rounds both operands to whole numbers before dividing, so 199.6 \ 100 gives 2, not
             ' 1.
-            namble = atual \ DiaTotalCapacidade
+            diasOcupados = atual \ DiaTotalCapacidade
         ElseIf anterior > 0 Then
             If anterior + atual > DiaTotalCapacidade Then
-                namble = (anterior + atual) \ DiaTotalCapacidade
+                diasOcupados = (anterior + atual) \ DiaTotalCapacidade
             Else
-                namble = 0
+                diasOcupados = 0
             End If
         End If
 
         m2Atual = (atual Mod DiaTotalCapacidade) * horaDiaVidro / DiaTotalCapacidade
         m2Atual = Math.Round(m2Atual, 2, MidpointRounding.AwayFromZero)
-        Data_EntregaDateTimePicker.Value = DateAdd(DateInterval.Day, CInt(namble), Data_EntregaDateTimePicker.Value)
+        Data_EntregaDateTimePicker.Value = DateAdd(DateInterval.Day, CInt(diasOcupados), Data_EntregaDateTimePicker.Value)
 
         ' With nothing earlier today, the load already due on the delivery date is not read and
         ' that day counts as empty.
@@ -269,7 +269,7 @@ Partial Public Class Documentos
         ' Load over capacity is reduced by the days already added: capacity 100, 230 due and 2
         ' days gives 30.
         If m2Date > DiaTotalCapacidade Then
-            m2Date = m2Date - (DiaTotalCapacidade * namble)
+            m2Date = m2Date - (DiaTotalCapacidade * diasOcupados)
         End If
 
         m2Hoje = 0
