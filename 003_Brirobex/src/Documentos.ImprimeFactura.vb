@@ -82,9 +82,7 @@ Partial Public Class Documentos
     Private Function Get_Codigo_Documento(ByVal TipoDoc As String)
         'vai a tabela TIPOS DOCUMENTOS buscar nome da tabela associada ao tipo documento (coluna contador)
 
-        Dim ret As String = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT CONTADOR FROM TIPOS_DOCUMENTOS WHERE CODIGO = '" & Replace(TipoDoc, "'", "''") & "'", "", "Erro ao verificar codigo do documento!", "")
-
-        Return ret
+        Return Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT CONTADOR FROM TIPOS_DOCUMENTOS WHERE CODIGO = '" & Replace(TipoDoc, "'", "''") & "'", "", "Erro ao verificar codigo do documento!", "")
     End Function
 
     ''' <summary>
@@ -93,17 +91,13 @@ Partial Public Class Documentos
     Private Function GetDescricaoMolde(ByVal CodMolde As String)
         'retorna a descriçao do molde
 
-        Dim ret As String = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT DESCRICAO FROM TABELA_MOLDES_CB WHERE CODIGO_AUTO = '" & Replace(CodMolde, "'", "''") & "'", "", "Erro ao verificar descrição do molde!", "Sem molde")
-
-        Return ret
+        Return Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT DESCRICAO FROM TABELA_MOLDES_CB WHERE CODIGO_AUTO = '" & Replace(CodMolde, "'", "''") & "'", "", "Erro ao verificar descrição do molde!", "Sem molde")
     End Function
 
     Private Function Get_Abrv_Documento(ByVal TipoDoc As String)
         'vai a tabela TIPOS DOCUMENTOS buscar a abreviatura do tipo documento (coluna abreviatura)
 
-        Dim ret As String = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT ABREVIATURA FROM TIPOS_DOCUMENTOS WHERE CODIGO = '" & Replace(TipoDoc, "'", "''") & "'", "", "Erro ao verificar abreviatura do documento!", "")
-
-        Return ret
+        Return Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT ABREVIATURA FROM TIPOS_DOCUMENTOS WHERE CODIGO = '" & Replace(TipoDoc, "'", "''") & "'", "", "Erro ao verificar abreviatura do documento!", "")
     End Function
 
     '---------------------------------------------------------------------------------

@@ -326,10 +326,7 @@ Partial Public Class Documentos
     ''' </summary>
     Private Function Verifica_Exportado_XML(ByVal CodDocX As String)
 
-        Dim mValor As Boolean
-        mValor = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Boolean("SELECT EXPORT_XML FROM DOCUMENTO_CB where CODIGO = '" + CodDocX.Replace("'", "''") + "'", "", "Erro ao verificar documento exportado!", False)
-
-        Return mValor
+        Return Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Boolean("SELECT EXPORT_XML FROM DOCUMENTO_CB where CODIGO = '" + CodDocX.Replace("'", "''") + "'", "", "Erro ao verificar documento exportado!", False)
     End Function
 
 End Class
