@@ -60,12 +60,12 @@ Partial Public Class Documentos
     Private Function Verifica_Contacto_Cliente(CodCli As String, CodCon As String)
         ' Both values are trimmed and have quotes doubled before going into the literals. A
         ' contact with a null NOME yields a single space, not an empty string.
-        Return CStr(Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT ISNULL(NOME,' ') FROM CONTACTOS WHERE CODIGO = '" & Trim(CodCon).Replace("'", "''") & "' AND ID_CLI = '" & Trim(CodCli).Replace("'", "''") & "'", "", "Erro ao verificar contacto de cliente!", ""))
+        Return Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT ISNULL(NOME,' ') FROM CONTACTOS WHERE CODIGO = '" & Trim(CodCon).Replace("'", "''") & "' AND ID_CLI = '" & Trim(CodCli).Replace("'", "''") & "'", "", "Erro ao verificar contacto de cliente!", "")
     End Function
 
 
     Private Function Verifica_Contacto_Fornecedor(CodCli As String, CodCon As String)
-        Return CStr(Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT ISNULL(NOME,' ') FROM CONTACTOS WHERE CODIGO = '" & Trim(CodCon).Replace("'", "''") & "' AND ID_FOR = '" & Trim(CodCli).Replace("'", "''") & "'", "", "Erro ao verificar contacto de cliente!", ""))
+        Return Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT ISNULL(NOME,' ') FROM CONTACTOS WHERE CODIGO = '" & Trim(CodCon).Replace("'", "''") & "' AND ID_FOR = '" & Trim(CodCli).Replace("'", "''") & "'", "", "Erro ao verificar contacto de cliente!", "")
     End Function
 
     Private Sub AnexarImagemAoDocumentoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AnexarImagemAoDocumentoToolStripMenuItem.Click

@@ -149,7 +149,7 @@ Partial Public Class Documentos
                     Case "1", "2", "3", "4", "5", "6", "7", "8", "9", "12", "13", "19", "21", "33", "34", "45"
                         ' Counts this customer's unpaid, issued documents of types 1, 10, 13 and
                         ' 45 that are not status 'A' and are past their due date.
-                        If CInt(Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Integer("SELECT COUNT(*) FROM DOCUMENTO_CB WHERE Cod_Cliente = '" & Cod_ClienteTextBox.Text.Replace("'", "''") & "' AND Liquidado = 0 and tipo_doc in ('1','10','13','45') and EMITIR = 1 AND InvoiceStatus <> 'A' AND DataVencimento <  (select getdate())", "", "Erro ao verificar recibos em atraso!", 0)) > 0 Then
+                        If Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Integer("SELECT COUNT(*) FROM DOCUMENTO_CB WHERE Cod_Cliente = '" & Cod_ClienteTextBox.Text.Replace("'", "''") & "' AND Liquidado = 0 and tipo_doc in ('1','10','13','45') and EMITIR = 1 AND InvoiceStatus <> 'A' AND DataVencimento <  (select getdate())", "", "Erro ao verificar recibos em atraso!", 0) > 0 Then
                             'Mostra aviso
                             Dim message As String = String.Empty
                             ' An unlisted language leaves the message empty, and the toast still

@@ -45,9 +45,9 @@ Partial Public Class Documentos
     Private Function Get_Valor_Total_Serviços()
         ' ISNULL turns a document with no service lines into 0. The header is found by its Codigo
         ' text and then matched on Codigo_Auto.
-        Return CDbl(Executa_Query_Retorna_Scalar_Double("SELECT ISNULL(SUM(PRECO_TOTAL),'0') FROM DOCUMENTO_LN WHERE CODIGO = " & _
+        Return Executa_Query_Retorna_Scalar_Double("SELECT ISNULL(SUM(PRECO_TOTAL),'0') FROM DOCUMENTO_LN WHERE CODIGO = " & _
                                                           "(SELECT CODIGO_AUTO FROM DOCUMENTO_CB WHERE CODIGO = '" & Replace(CodigoTextBox2.Text, "'", "''") & "') AND Cod_Prod IN (SELECT Codigo FROM PRODUTOS WHERE " & _
-                                                          "TipoProd = 'Serviço')", "", "Erro ao verificar valor de serviços!", 0.0))
+                                                          "TipoProd = 'Serviço')", "", "Erro ao verificar valor de serviços!", 0.0)
     End Function
 
 
@@ -277,84 +277,84 @@ Partial Public Class Documentos
     End Sub
 
     Private Function Get_Arredonda_CM()
-        Return CBool(Executa_Query_Retorna_Scalar_Boolean("SELECT ArredondaCM from Configuracoes", "", "Erro ao verificar arredondamento ao cm!", False))
+        Return Executa_Query_Retorna_Scalar_Boolean("SELECT ArredondaCM from Configuracoes", "", "Erro ao verificar arredondamento ao cm!", False)
     End Function
 
     Private Function Get_Arredonda_CM_Works()
-        Return CBool(Executa_Query_Retorna_Scalar_Boolean("SELECT ArredondaCMWorks from Configuracoes", "", "Erro ao verificar arredondamento ao cm nos trabalhos!", False))
+        Return Executa_Query_Retorna_Scalar_Boolean("SELECT ArredondaCMWorks from Configuracoes", "", "Erro ao verificar arredondamento ao cm nos trabalhos!", False)
 
     End Function
 
     Private Function Ver_Prazo_Cond_Pagamento(Descric As String)
         ' Looks the payment term up by its description text, not by its code.
-        Return CInt(Executa_Query_Retorna_Scalar_Integer("SELECT Prazo1 FROM Cond_Pagamento WHERE Descricao = '" & Replace(Descric, "'", "''") & "'", "", "Erro ao verificar prazo de pagamento!", 0))
+        Return Executa_Query_Retorna_Scalar_Integer("SELECT Prazo1 FROM Cond_Pagamento WHERE Descricao = '" & Replace(Descric, "'", "''") & "'", "", "Erro ao verificar prazo de pagamento!", 0)
     End Function
 
     Private Function Get_Cond_Pagamento_Cliente(CodCliente As String)
         ' Returns the payment code stored on the client. Ver_Cond_Pagamento_Cliente returns that
         ' code's description instead.
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT Pagamento FROM Clientes WHERE Codigo_Manual = '" & Replace(CodCliente, "'", "''") & "'", "", "Erro ao verificar condições de pagamento do cliente!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT Pagamento FROM Clientes WHERE Codigo_Manual = '" & Replace(CodCliente, "'", "''") & "'", "", "Erro ao verificar condições de pagamento do cliente!", "")
     End Function
 
     Private Function Get_Cond_Pagamento_Fornecedor(CodFornecedor As String)
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT Pagamento FROM Fornecedores WHERE Codigo_Manual = '" & Replace(CodFornecedor, "'", "''") & "'", "", "Erro ao verificar condições de pagamento do fornecedor!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT Pagamento FROM Fornecedores WHERE Codigo_Manual = '" & Replace(CodFornecedor, "'", "''") & "'", "", "Erro ao verificar condições de pagamento do fornecedor!", "")
     End Function
 
     Private Function Get_Moeda_Cliente(CodCliente As String)
         ' Unlike the payment and VAT lookups, currency lookups show no error message on failure.
-        Return CStr(Executa_Query_Retorna_Scalar_String_No_ErrorMsg("SELECT Moeda FROM Clientes WHERE Codigo_Manual = '" & Replace(CodCliente, "'", "''") & "'", "", "", "EUR"))
+        Return Executa_Query_Retorna_Scalar_String_No_ErrorMsg("SELECT Moeda FROM Clientes WHERE Codigo_Manual = '" & Replace(CodCliente, "'", "''") & "'", "", "", "EUR")
     End Function
 
     Private Function Get_Moeda_Fornecedor(CodFornecedor As String)
-        Return CStr(Executa_Query_Retorna_Scalar_String_No_ErrorMsg("SELECT Moeda FROM Fornecedores WHERE Codigo_Manual = '" & Replace(CodFornecedor, "'", "''") & "'", "", "", "EUR"))
+        Return Executa_Query_Retorna_Scalar_String_No_ErrorMsg("SELECT Moeda FROM Fornecedores WHERE Codigo_Manual = '" & Replace(CodFornecedor, "'", "''") & "'", "", "", "EUR")
     End Function
 
     Private Function Get_Taxa_Iva_Cliente(CodCliente As String)
         ' Clients keep their VAT in Tipo_Iva, while suppliers keep it in Regime_Iva.
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT Tipo_Iva FROM Clientes WHERE Codigo_Manual = '" & Replace(CodCliente, "'", "''") & "'", "", "Erro ao verificar taxa iva do cliente!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT Tipo_Iva FROM Clientes WHERE Codigo_Manual = '" & Replace(CodCliente, "'", "''") & "'", "", "Erro ao verificar taxa iva do cliente!", "")
     End Function
 
     Private Function Get_Ano_Documento(CodDocumento As String)
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT YEAR(DATAEMISSAO) as Ano FROM DOCUMENTO_CB WHERE Codigo = '" & Replace(CodDocumento, "'", "''") & "'", "", "Erro ao verificar ano do documento!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT YEAR(DATAEMISSAO) as Ano FROM DOCUMENTO_CB WHERE Codigo = '" & Replace(CodDocumento, "'", "''") & "'", "", "Erro ao verificar ano do documento!", "")
     End Function
 
     Private Function Get_Data_Documento(CodDocumento As String)
         ' Style 103 formats the date as dd/mm/yyyy.
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT CONVERT(CHAR(10),DataEmissao,103) from DOCUMENTO_CB WHERE Codigo = '" & Replace(CodDocumento, "'", "''") & "'", "", "Erro ao verificar data do documento!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT CONVERT(CHAR(10),DataEmissao,103) from DOCUMENTO_CB WHERE Codigo = '" & Replace(CodDocumento, "'", "''") & "'", "", "Erro ao verificar data do documento!", "")
     End Function
 
 
     Private Function Get_Taxa_Iva_Fornecedor(CodFornecedor As String)
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT Regime_Iva FROM Fornecedores WHERE Codigo_Manual = '" & Replace(CodFornecedor, "'", "''") & "'", "", "Erro ao verificar taxa de iva do fornecedor!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT Regime_Iva FROM Fornecedores WHERE Codigo_Manual = '" & Replace(CodFornecedor, "'", "''") & "'", "", "Erro ao verificar taxa de iva do fornecedor!", "")
     End Function
 
     Private Function Get_Grupo_Contab_Prod(CodProduto As String)
         ' TOP 1 keeps the result to a single value even when several products share the code.
-        Return CStr(Executa_Query_Retorna_Scalar_String_No_ErrorMsg("SELECT Top 1 GrupoContab FROM Produtos WHERE Codigo = '" & Replace(CodProduto, "'", "''") & "'", "", "", ""))
+        Return Executa_Query_Retorna_Scalar_String_No_ErrorMsg("SELECT Top 1 GrupoContab FROM Produtos WHERE Codigo = '" & Replace(CodProduto, "'", "''") & "'", "", "", "")
     End Function
 
 
     Private Function Ver_Cond_Pagamento_Fornecedor(CodFornecedor As String)
 
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT Descricao FROM Cond_Pagamento WHERE Codigo = (SELECT Pagamento FROM FORNECEDORES WHERE Codigo_Manual = '" & Replace(CodFornecedor, "'", "''") & "')", "", "Erro ao verificar condições de pagamento do fornecedor!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT Descricao FROM Cond_Pagamento WHERE Codigo = (SELECT Pagamento FROM FORNECEDORES WHERE Codigo_Manual = '" & Replace(CodFornecedor, "'", "''") & "')", "", "Erro ao verificar condições de pagamento do fornecedor!", "")
 
     End Function
 
     Private Function Ver_Cond_Pagamento_Cliente(CodCliente As String)
 
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT Descricao FROM Cond_Pagamento WHERE Codigo = (SELECT Pagamento FROM CLIENTES WHERE Codigo_Manual = '" & Replace(CodCliente, "'", "''") & "')", "", "Erro ao verificar condições de pagamento do cliente!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT Descricao FROM Cond_Pagamento WHERE Codigo = (SELECT Pagamento FROM CLIENTES WHERE Codigo_Manual = '" & Replace(CodCliente, "'", "''") & "')", "", "Erro ao verificar condições de pagamento do cliente!", "")
 
     End Function
 
     Private Function Ver_Config_Abrv()
 
-        Return CBool(Executa_Query_Retorna_Scalar_Boolean("SELECT Ins_Abrev_Docs FROM Configuracoes", "", "Erro ao verificar configuração da abreviatura do código do documento!", True))
+        Return Executa_Query_Retorna_Scalar_Boolean("SELECT Ins_Abrev_Docs FROM Configuracoes", "", "Erro ao verificar configuração da abreviatura do código do documento!", True)
     End Function
 
 
     Private Function Ver_Config_InsAno()
 
-        Return CBool(Executa_Query_Retorna_Scalar_Boolean("SELECT Ins_Ano_Docs FROM Configuracoes", "", "Erro ao verificar ano do codigo!", True))
+        Return Executa_Query_Retorna_Scalar_Boolean("SELECT Ins_Ano_Docs FROM Configuracoes", "", "Erro ao verificar ano do codigo!", True)
 
     End Function
 
@@ -406,7 +406,7 @@ Partial Public Class Documentos
     Private Function Verifica_Obra(CodObra As String)
 
         ' Only open works count (Fechada = '0'). A closed or unknown code gives an empty title.
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT Titulo FROM OBRAS WHERE CodManual = '" & Replace(CodObra.ToString, "'", "''") & "' AND Fechada = '0'", "", "Erro ao verificar titulo de obra!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT Titulo FROM OBRAS WHERE CodManual = '" & Replace(CodObra.ToString, "'", "''") & "' AND Fechada = '0'", "", "Erro ao verificar titulo de obra!", "")
 
     End Function
 
@@ -467,7 +467,7 @@ Partial Public Class Documentos
     Private Function Verifica_Perfil_Existe(CodLinha As String)
 
         ' Zero means the line has no profile rows.
-        Return CInt(Executa_Query_Retorna_Scalar_Integer("SELECT COUNT(*) FROM PERFIL_VD_DOCUMENTO WHERE Codigo = '" & Replace(CodLinha, "'", "''") & "'", "", " Erro ao verificar existencia de perfil!", 0))
+        Return Executa_Query_Retorna_Scalar_Integer("SELECT COUNT(*) FROM PERFIL_VD_DOCUMENTO WHERE Codigo = '" & Replace(CodLinha, "'", "''") & "'", "", " Erro ao verificar existencia de perfil!", 0)
 
     End Function
 
@@ -475,7 +475,7 @@ Partial Public Class Documentos
         ' Total length of the line's profiles is the sum of quantity times measure over columns a
         ' to d, divided by 1000. For example, 2×1500 + 1×600 = 3600 gives 3.6. When the line has
         ' no profile rows, SUM returns NULL.
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT SUM((quant_a*med_a)+(quant_b*med_b)+(quant_c*med_c)+(quant_d*med_d))/1000 FROM PERFIL_VD_DOCUMENTO WHERE Codigo = '" & Replace(CodLinha, "'", "''") & "'", "", "Erro ao verificar quantidade de perfil da linha!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT SUM((quant_a*med_a)+(quant_b*med_b)+(quant_c*med_c)+(quant_d*med_d))/1000 FROM PERFIL_VD_DOCUMENTO WHERE Codigo = '" & Replace(CodLinha, "'", "''") & "'", "", "Erro ao verificar quantidade de perfil da linha!", "")
     End Function
 
     ''' <summary>

@@ -240,7 +240,7 @@ Partial Public Class Documentos
 
     Private Function Verifica_CGuias_wbs()
         Dim sSql As String = "SELECT CGUIASWBS FROM CONFIGURACOES"
-        Verifica_CGuias_wbs = CBool(Executa_Query_Retorna_Scalar_Boolean(sSql, "", "Erro ao verificar modo de comunicação de guias à AT!", False))
+        Verifica_CGuias_wbs = Executa_Query_Retorna_Scalar_Boolean(sSql, "", "Erro ao verificar modo de comunicação de guias à AT!", False)
     End Function
 
     Private Sub CopiarDocumentoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopiarDocumentoToolStripMenuItem.Click
@@ -269,7 +269,7 @@ Partial Public Class Documentos
 
     Private Function Get_Comunica_Guias_Curso()
         Dim sSql As String = "SELECT CGUIAS_ON FROM CONFIGURACOES"
-        Get_Comunica_Guias_Curso = CBool(Executa_Query_Retorna_Scalar_Boolean(sSql, "", "Erro ao verificar comunicação de guias à AT em curso!", True))
+        Get_Comunica_Guias_Curso = Executa_Query_Retorna_Scalar_Boolean(sSql, "", "Erro ao verificar comunicação de guias à AT em curso!", True)
     End Function
 
     ''' <summary>
@@ -277,7 +277,7 @@ Partial Public Class Documentos
     ''' </summary>
     Private Function Verifica_Doc_Enviado_AT(ByVal CodDoc As String)
         Dim sSql As String = "SELECT SENTAT FROM DOCFINAL_CB WHERE CODIGO = '" & Replace(CodDoc, "'", "''") & "'"
-        Verifica_Doc_Enviado_AT = CBool(Executa_Query_Retorna_Scalar_Boolean(sSql, "", "Erro ao verificar documento enviado à AT!", True))
+        Verifica_Doc_Enviado_AT = Executa_Query_Retorna_Scalar_Boolean(sSql, "", "Erro ao verificar documento enviado à AT!", True)
     End Function
 
     Private Sub AlterarDadosDeEnvioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlterarDadosDeEnvioToolStripMenuItem.Click

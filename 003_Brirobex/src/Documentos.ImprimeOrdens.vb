@@ -119,26 +119,26 @@ Partial Class Documentos
     Private Function Verifica_Seccao_Duplo()
         Dim strScalar As String = "SELECT PDUPLO FROM CONFIGURACOES"
         ' If the query fails the default is False, so the section counts as disabled.
-        Return CBool(Executa_Query_Retorna_Scalar_Boolean(strScalar, "", "Erro ao verificar impressão da secção de vidro duplo!", False))
+        Return Executa_Query_Retorna_Scalar_Boolean(strScalar, "", "Erro ao verificar impressão da secção de vidro duplo!", False)
     End Function
 
     Private Function Verifica_Seccao_Tempera()
         Dim strScalar As String = "SELECT PTEMPERA FROM CONFIGURACOES"
-        Return CBool(Executa_Query_Retorna_Scalar_Boolean(strScalar, "", "Erro ao verificar impressão da secção de tempera!", False))
+        Return Executa_Query_Retorna_Scalar_Boolean(strScalar, "", "Erro ao verificar impressão da secção de tempera!", False)
     End Function
 
     Private Function ContaLinhasDuplo()
 
         Dim strScalar As String = "SELECT count(*) FROM DOCUMENTO_LN WHERE CODIGO IN (SELECT CODIGO_AUTO FROM DOCUMENTO_CB WHERE Codigo LIKE ('" & DOCUMENTO_CBDataGridView.Rows(Nrow).Cells("CodDoc").Value.ToString().Replace("'", "''") & "')) AND TPPROD IN ('VD')"
         ' On error the count is 0, so no double-glazing order prints.
-        Return CInt(Executa_Query_Retorna_Scalar_Integer(strScalar, "", "Erro ao verificar linhas de vidro duplo!", 0))
+        Return Executa_Query_Retorna_Scalar_Integer(strScalar, "", "Erro ao verificar linhas de vidro duplo!", 0)
 
     End Function
 
     Private Function ContaLinhasTempera()
 
         Dim strScalar As String = "SELECT count(*) FROM dbo.DOCUMENTO_LN WHERE (Codigo IN (SELECT Codigo_Auto FROM dbo.DOCUMENTO_CB WHERE (Codigo LIKE '" & DOCUMENTO_CBDataGridView.Rows(Nrow).Cells("CodDoc").Value.ToString().Replace("'", "''") & "'))) AND (Codigo_Auto IN (SELECT CodLinhaDocumento FROM dbo.DOCUMENTO_WORK_LN WHERE (Codwork = 'TEMPVS') OR (Codwork = 'TEMPVD') UNION ALL SELECT CodLinhaDocumento FROM dbo.DOCUMENTO_WORK_LN_2 WHERE (Codwork = 'TEMPVS') OR (Codwork = 'TEMPVD') UNION ALL SELECT CodLinhaDocumento FROM dbo.DOCUMENTO_WORK_LN_3 WHERE (Codwork = 'TEMPVS') OR (Codwork = 'TEMPVD')))"
-        Return CInt(Executa_Query_Retorna_Scalar_Integer(strScalar, "", "Erro ao verificar linhas de vidro com tempera!", 0))
+        Return Executa_Query_Retorna_Scalar_Integer(strScalar, "", "Erro ao verificar linhas de vidro com tempera!", 0)
 
     End Function
 

@@ -20,33 +20,33 @@ Partial Public Class Documentos
 
         ' ISNULL makes a document with no AT code come back as the text 'VAZIO' instead of null,
         ' so callers compare against that literal.
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT ISNULL(ATDocCodeID,'VAZIO') FROM DOCUMENTO_CB WHERE Codigo = '" & Replace(CodDocumento, "'", "''") & "'", "", "Erro ao verificar código AT do documento!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT ISNULL(ATDocCodeID,'VAZIO') FROM DOCUMENTO_CB WHERE Codigo = '" & Replace(CodDocumento, "'", "''") & "'", "", "Erro ao verificar código AT do documento!", "")
 
     End Function
 
     Public Function Verifica_Empresa()
 
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT COMPANYNAME FROM EMPRESA", "", "Erro ao verificar empresa actual!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT COMPANYNAME FROM EMPRESA", "", "Erro ao verificar empresa actual!", "")
 
     End Function
 
     Public Function Verifica_Ano_Doc(ByVal CodDocumento As String)
 
         ' The year comes back as text, not a number.
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT YEAR(DATAEMISSAO) FROM DOCUMENTO_CB WHERE Codigo = '" & Replace(CodDocumento, "'", "''") & "'", "", "Erro ao verificar data do documento!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT YEAR(DATAEMISSAO) FROM DOCUMENTO_CB WHERE Codigo = '" & Replace(CodDocumento, "'", "''") & "'", "", "Erro ao verificar data do documento!", "")
 
     End Function
 
     Public Function Verifica_Doc_Impresso(ByVal CodDocumento As String)
 
         ' CBool turns the scalar result into a Boolean; False is passed as the last argument.
-        Return CBool(Executa_Query_Retorna_Scalar_Boolean("SELECT OPRINTED FROM DOCUMENTO_CB WHERE Codigo = '" & Replace(CodDocumento, "'", "''") & "'", "", "Erro ao verificar documento impresso!", False))
+        Return Executa_Query_Retorna_Scalar_Boolean("SELECT OPRINTED FROM DOCUMENTO_CB WHERE Codigo = '" & Replace(CodDocumento, "'", "''") & "'", "", "Erro ao verificar documento impresso!", False)
 
     End Function
 
     Public Function Get_Documento_Anulado(ByVal CodDocumento As String)
 
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT INVOICESTATUS FROM DOCUMENTO_CB WHERE Codigo = '" & Replace(CodDocumento, "'", "''") & "'", "", "Erro ao verificar estado do documento!", ""))
+        Return Executa_Query_Retorna_Scalar_String("SELECT INVOICESTATUS FROM DOCUMENTO_CB WHERE Codigo = '" & Replace(CodDocumento, "'", "''") & "'", "", "Erro ao verificar estado do documento!", "")
 
     End Function
 

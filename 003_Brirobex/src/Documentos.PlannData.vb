@@ -318,7 +318,7 @@ Partial Public Class Documentos
     ''' </summary>
     Private Function Get_Total_M2_Dia()
         '23/07/2012
-        Get_Total_M2_Dia = CDbl(Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Double("SELECT C_VIDRO_DUP FROM CAPACIDADES_PROD", "", "Erro ao verificar quantidade de vidro a cortar no documento x!", 0))
+        Get_Total_M2_Dia = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Double("SELECT C_VIDRO_DUP FROM CAPACIDADES_PROD", "", "Erro ao verificar quantidade de vidro a cortar no documento x!", 0)
     End Function
 
     ''' <summary>

@@ -591,7 +591,7 @@ Partial Public Class Documentos
     ''' must convert it back before testing it.
     ''' </summary>
     Private Function Verifica_Descontos_Totais()
-        Return CBool(Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Boolean("SELECT DESCONTOSTOTAIS FROM CONFIGURACOES", "", _
-        "Erro ao verificar descontos sobre total de linha!", False))
+        Return Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Boolean("SELECT DESCONTOSTOTAIS FROM CONFIGURACOES", "", _
+        "Erro ao verificar descontos sobre total de linha!", False)
     End Function
 End Class

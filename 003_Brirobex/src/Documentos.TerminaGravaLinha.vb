@@ -6,7 +6,7 @@ Partial Public Class Documentos
     ''' Quotes in the code and client are doubled so they stay inside the SQL literals.
     ''' </summary>
     Private Function Get_Tipo_Transformação(ByVal CodTR As String)
-        Return CStr(Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT TIPOTR FROM NEW_TRANSFORM_CB WHERE CODIGO = '" & Replace(CodTR, "'", "''") & "'  AND ID_TB_PRECOS = (SELECT TB_PRECOS FROM CLIENTES WHERE CODIGO_MANUAL = '" & Cod_ClienteTextBox.Text.Replace("'", "''") & "')", "", "Erro ao verificar tipo de transformação!", "")).ToUpper
+        Return Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT TIPOTR FROM NEW_TRANSFORM_CB WHERE CODIGO = '" & Replace(CodTR, "'", "''") & "'  AND ID_TB_PRECOS = (SELECT TB_PRECOS FROM CLIENTES WHERE CODIGO_MANUAL = '" & Cod_ClienteTextBox.Text.Replace("'", "''") & "')", "", "Erro ao verificar tipo de transformação!", "").ToUpper
     End Function
 
     Private Sub Termina_Grava_Linha()
@@ -280,7 +280,7 @@ Partial Public Class Documentos
 
                 ' A description is looked up only within the client's own price table, so the same
                 ' text can map to different codes for different clients.
-                VarCodTr = CStr(Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("Select Codigo from new_transform_cb where descricao = '" & Dado.Replace("'", "''") & "' and ID_TB_PRECOS = (SELECT TB_PRECOS FROM CLIENTES WHERE CODIGO_MANUAL = '" & Cod_ClienteTextBox.Text.Replace("'", "''") & "')", "", "Erro ao verificar código do trabalho!", ""))
+                VarCodTr = Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("Select Codigo from new_transform_cb where descricao = '" & Dado.Replace("'", "''") & "' and ID_TB_PRECOS = (SELECT TB_PRECOS FROM CLIENTES WHERE CODIGO_MANUAL = '" & Cod_ClienteTextBox.Text.Replace("'", "''") & "')", "", "Erro ao verificar código do trabalho!", "")
 
                 Dim CORTE As String = String.Empty
                 Dim DOBRAGEM As String = String.Empty

@@ -433,7 +433,7 @@ Partial Public Class Documentos
     ''' tables.
     ''' </summary>
     Private Function Get_Descricao_Trabalho(ByVal CodWorkk As String)
-        Return CStr(Executa_Query_Retorna_Scalar_String("SELECT DESCRICAO FROM NEW_TRANSFORM_CB where CODIGO = '" & Replace(CodWorkk, "'", "''") & "' AND ID_TB_PRECOS = (SELECT TB_PRECOS FROM CLIENTES WHERE CODIGO_MANUAL = '" & Cod_ClienteTextBox.Text.Replace("'", "''") & "')", "", "Erro ao verificar descrição do trabalho!", " "))
+        Return Executa_Query_Retorna_Scalar_String("SELECT DESCRICAO FROM NEW_TRANSFORM_CB where CODIGO = '" & Replace(CodWorkk, "'", "''") & "' AND ID_TB_PRECOS = (SELECT TB_PRECOS FROM CLIENTES WHERE CODIGO_MANUAL = '" & Cod_ClienteTextBox.Text.Replace("'", "''") & "')", "", "Erro ao verificar descrição do trabalho!", " ")
     End Function
 
 #End Region

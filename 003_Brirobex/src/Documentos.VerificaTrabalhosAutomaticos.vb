@@ -422,26 +422,26 @@ Partial Public Class Documentos
     End Function
 
     Private Function Verifica_Preco_Fixo_Desconto(ByVal CodW As String, ByVal CodC As String)
-        Return CBool(Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Boolean("SELECT PRECO FROM DESCONTOS_CLIENTES_WORKS WHERE CODCLI = '" & Replace(CodC, "'", "''") & "' AND CODWORK = '" & Replace(CodW, "'", "''") & "'", "", "Erro ao verificar preço fixo sobre trabalhos!", False))
+        Return Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Boolean("SELECT PRECO FROM DESCONTOS_CLIENTES_WORKS WHERE CODCLI = '" & Replace(CodC, "'", "''") & "' AND CODWORK = '" & Replace(CodW, "'", "''") & "'", "", "Erro ao verificar preço fixo sobre trabalhos!", False)
     End Function
 
     Private Function Get_Largura(ByVal Linha As String)
-        Return CStr(Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT LARGURA FROM DOCUMENTO_LN WHERE CODIGO_AUTO = '" & Replace(Linha, "'", "''") & "'", "", "Erro ao verificar a largura!", ""))
+        Return Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT LARGURA FROM DOCUMENTO_LN WHERE CODIGO_AUTO = '" & Replace(Linha, "'", "''") & "'", "", "Erro ao verificar a largura!", "")
     End Function
 
     Private Function Get_Altura(ByVal Linha As String)
-        Return CStr(Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT ALTURA FROM DOCUMENTO_LN WHERE CODIGO_AUTO = '" & Replace(Linha, "'", "''") & "'", "", "Erro ao verificar a altura!", ""))
+        Return Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_String("SELECT ALTURA FROM DOCUMENTO_LN WHERE CODIGO_AUTO = '" & Replace(Linha, "'", "''") & "'", "", "Erro ao verificar a altura!", "")
     End Function
 
     ''' <summary>
     ''' A missing discount counts as 0.
     ''' </summary>
     Private Function Calcula_Desconto_Sobre_Works(ByVal CodW As String, ByVal CodC As String)
-        Return CDbl(Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Double("SELECT ISNULL(DESCONTO,0) FROM DESCONTOS_CLIENTES_WORKS WHERE CODCLI = '" & Replace(CodC, "'", "''") & "' AND CODWORK = '" & Replace(CodW, "'", "''") & "'", "", "Erro ao verificar desconto do cliente sobre trabalhos!", 0))
+        Return Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Double("SELECT ISNULL(DESCONTO,0) FROM DESCONTOS_CLIENTES_WORKS WHERE CODCLI = '" & Replace(CodC, "'", "''") & "' AND CODWORK = '" & Replace(CodW, "'", "''") & "'", "", "Erro ao verificar desconto do cliente sobre trabalhos!", 0)
     End Function
 
     Private Function Verifica_Agrava_Works()
-        Return CBool(Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Boolean("SELECT AGRAVAWORKS FROM CONFIGURACOES", "", "Erro ao verificar permissão de agravamento de trabalhos!", False))
+        Return Funcoes_Partilhadas.Executa_Query_Retorna_Scalar_Boolean("SELECT AGRAVAWORKS FROM CONFIGURACOES", "", "Erro ao verificar permissão de agravamento de trabalhos!", False)
     End Function
 
 End Class
