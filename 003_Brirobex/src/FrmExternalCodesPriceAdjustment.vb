@@ -918,11 +918,11 @@ Public Class FrmExternalCodesPriceAdjustment
                 End If
 
                 Dim _rowAmount As Decimal = _Row.Cells(11).Value
-                ' _rowGlassCount reads column 9 (AreaTotal) and _rowArea reads column 10
-                ' (GlassCount). As a result the "per glass" mode below scales by GlassCount and
-                ' the "per M2" mode scales by AreaTotal.
-                Dim _rowGlassCount As Decimal = If(Not IsNumeric(_Row.Cells(9).Value), 0, _Row.Cells(9).Value)
-                Dim _rowArea As Decimal = If(Not IsNumeric(_Row.Cells(10).Value), 0, _Row.Cells(10).Value)
+                ' _rowArea reads column 9 (AreaTotal) and _rowGlassCount reads column 10
+                ' (GlassCount). The "per glass" mode below scales by GlassCount and the "per M2"
+                ' mode scales by AreaTotal.
+                Dim _rowArea As Decimal = If(Not IsNumeric(_Row.Cells(9).Value), 0, _Row.Cells(9).Value)
+                Dim _rowGlassCount As Decimal = If(Not IsNumeric(_Row.Cells(10).Value), 0, _Row.Cells(10).Value)
                 Dim _rowOperand As Decimal = 0
                 Dim _rowNewPrice As Decimal = 0
 
@@ -932,9 +932,9 @@ Public Class FrmExternalCodesPriceAdjustment
                 If RadPriceAdjustmentCE.Checked Then
                     _rowOperand = _priceAdjustment
                 ElseIf RadPriceGlassAdjustmentGlass.Checked Then
-                    _rowOperand = _priceAdjustment * _rowArea
-                ElseIf RadPriceGlassAdjustmentGlassM2.Checked Then
                     _rowOperand = _priceAdjustment * _rowGlassCount
+                ElseIf RadPriceGlassAdjustmentGlassM2.Checked Then
+                    _rowOperand = _priceAdjustment * _rowArea
                 Else
                     MessageBox.Show("Sem Tipo de Aumento de Preço definido!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit Sub
