@@ -101,7 +101,7 @@ Public Class Contactos
                 'TODOS OS CONTACTOS
                 Me.CONTACTOSTableAdapter.Fill(Me.BrirobexDataset.CONTACTOS)
             Case Else
-                If CodInicial.Substring(0, 1).ToString = "C" Then
+                If CodInicial.Substring(0, 1) = "C" Then
                     Me.CONTACTOSTableAdapter.FillByCodCli(Me.BrirobexDataset.CONTACTOS, CodInicial.Substring(1, CodInicial.Length - 1))
                 Else
                     Me.CONTACTOSTableAdapter.FillByCodFor(Me.BrirobexDataset.CONTACTOS, CodInicial.Substring(1, CodInicial.Length - 1))
@@ -119,7 +119,7 @@ Public Class Contactos
                 'TODOS OS CONTACTOS
                 Me.CONTACTOSTableAdapter.Fill(Me.BrirobexDataset.CONTACTOS)
             Case Else
-                If CodInicial.Substring(0, 1).ToString = "C" Then
+                If CodInicial.Substring(0, 1) = "C" Then
                     Me.CONTACTOSTableAdapter.FillByCodCli(Me.BrirobexDataset.CONTACTOS, CodInicial.Substring(1, CodInicial.Length - 1))
                 Else
                     Me.CONTACTOSTableAdapter.FillByCodFor(Me.BrirobexDataset.CONTACTOS, CodInicial.Substring(1, CodInicial.Length - 1))
@@ -145,7 +145,7 @@ Public Class Contactos
             Case Is = "Todos"
 
             Case Else
-                If CodInicial.Substring(0, 1).ToString = "C" Then
+                If CodInicial.Substring(0, 1) = "C" Then
                     Id_CliTextBox.Text = CodInicial.Substring(1, CodInicial.Length - 1)
                 Else
                     Id_ForTextBox.Text = CodInicial.Substring(1, CodInicial.Length - 1)
@@ -192,7 +192,7 @@ Public Class Contactos
                     cmd.Parameters.AddWithValue("@Codigo", CodigoTextBox.Text)
                     cmd.Connection = cnn
                 Case Else
-                    If CodInicial.Substring(0, 1).ToString = "C" Then
+                    If CodInicial.Substring(0, 1) = "C" Then
                         With cmd
                             .CommandType = CommandType.Text
                             .CommandText = "SELECT COUNT(*) FROM CONTACTOS WHERE CODIGO = @Codigo AND ID_CLI = @IdCli"
@@ -376,7 +376,7 @@ Public Class Contactos
                         Me.CONTACTOSTableAdapter.FillByCodigo(Me.BrirobexDataset.CONTACTOS, "%" & ToolStripTextBox1.Text & "%")
                     End If
                 Case Else
-                    If CodInicial.Substring(0, 1).ToString = "C" Then
+                    If CodInicial.Substring(0, 1) = "C" Then
                         If ToolStripTextBox1.Text.Length = 0 Then
                             Me.CONTACTOSTableAdapter.FillByCodCli(Me.BrirobexDataset.CONTACTOS, CodInicial.Substring(1, CodInicial.Length - 1))
                         Else
@@ -400,7 +400,7 @@ Public Class Contactos
                         Me.CONTACTOSTableAdapter.FillByNome(Me.BrirobexDataset.CONTACTOS, "%" & ToolStripTextBox1.Text & "%")
                     End If
                 Case Else
-                    If CodInicial.Substring(0, 1).ToString = "C" Then
+                    If CodInicial.Substring(0, 1) = "C" Then
                         If ToolStripTextBox1.Text.Length = 0 Then
                             Me.CONTACTOSTableAdapter.FillByCodCli(Me.BrirobexDataset.CONTACTOS, CodInicial.Substring(1, CodInicial.Length - 1))
                         Else

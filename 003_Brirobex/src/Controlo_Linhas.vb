@@ -112,7 +112,7 @@ Public Class Controlo_Linhas
                 ' ToString of DataEmissao must give at least 10 characters, the date part. A
                 ' shorter value, such as a NULL date, throws and ends the fill in the Catch.
                 Dim paperNode As New DevComponents.AdvTree.Node(Row1("Codigo").ToString & vbTab & "          " & _
-                    Row1("DataEmissao").ToString.Substring(0, 10).ToString & "          " & Row1("Nome_Cliente").ToString, BlackStyle)
+                    Row1("DataEmissao").ToString.Substring(0, 10) & "          " & Row1("Nome_Cliente").ToString, BlackStyle)
                 AdvTree1.Nodes.Add(paperNode)
 
                 Dim I As Integer = 0
@@ -315,7 +315,7 @@ Public Class Controlo_Linhas
             Try
             For Each Row1 As DataRow In DataSet1.Tables("DOCUMENTO_CB").Rows
                 Dim paperNode As New DevComponents.AdvTree.Node(Row1("Codigo").ToString & vbTab & "          " & _
-                    Row1("DataEmissao").ToString.Substring(0, 10).ToString & "          " & Row1("Nome_Cliente").ToString, BlackStyle)
+                    Row1("DataEmissao").ToString.Substring(0, 10) & "          " & Row1("Nome_Cliente").ToString, BlackStyle)
                 AdvTree1.Nodes.Add(paperNode)
 
                 Dim I As Integer = 0
@@ -459,7 +459,7 @@ Public Class Controlo_Linhas
             Try
             For Each Row1 As DataRow In DataSet1.Tables("DOCUMENTO_CB").Rows
                 Dim paperNode As New DevComponents.AdvTree.Node(Row1("Codigo").ToString & vbTab & "          " & _
-                    Row1("DataEmissao").ToString.Substring(0, 10).ToString & "          " & Row1("Nome_Cliente").ToString, BlackStyle)
+                    Row1("DataEmissao").ToString.Substring(0, 10) & "          " & Row1("Nome_Cliente").ToString, BlackStyle)
                 AdvTree1.Nodes.Add(paperNode)
 
                 Dim I As Integer = 0
@@ -598,7 +598,7 @@ Public Class Controlo_Linhas
             Try
             For Each Row1 As DataRow In DataSet1.Tables("DOCUMENTO_CB").Rows
                 Dim paperNode As New DevComponents.AdvTree.Node(Row1("Codigo").ToString & vbTab & "          " & _
-                    Row1("DataEmissao").ToString.Substring(0, 10).ToString & "          " & Row1("Nome_Cliente").ToString, BlackStyle)
+                    Row1("DataEmissao").ToString.Substring(0, 10) & "          " & Row1("Nome_Cliente").ToString, BlackStyle)
                 AdvTree1.Nodes.Add(paperNode)
 
                 Dim I As Integer = 0

@@ -701,7 +701,7 @@ Public Class FrmDownPayments
             ' The "&" is doubled after truncating, so the name is cut to 39 characters but its
             ' text grows by one character per "&". DrawText is called without NoPrefix and draws
             ' each "&&" as one "&".
-            nodeHeaderText = nodeHeaderText & " " & (CStr(rowHeaderItem("CustomerName"))).PadRight(39, CChar(" ")).Substring(0, 39).ToString.Replace("&", "&&")
+            nodeHeaderText = nodeHeaderText & " " & (CStr(rowHeaderItem("CustomerName"))).PadRight(39, CChar(" ")).Substring(0, 39).Replace("&", "&&")
 
             ' Dates use the current culture's ToString and keep only the first 10 characters. For
             ' a dd/MM/yyyy culture this drops the time.

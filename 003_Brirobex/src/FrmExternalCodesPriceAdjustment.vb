@@ -832,7 +832,7 @@ Public Class FrmExternalCodesPriceAdjustment
             Exit Sub
         End If
 
-        _priceAdjustment = Math.Round(CType(_priceAdjustment, Decimal), 2, MidpointRounding.AwayFromZero)
+        _priceAdjustment = Math.Round(_priceAdjustment, 2, MidpointRounding.AwayFromZero)
 
         GrpOperationType.Enabled = True
 
@@ -963,7 +963,7 @@ Public Class FrmExternalCodesPriceAdjustment
                 ' Rounded to two decimals, half away from zero, to match the DECIMAL(10,2) sent on
                 ' submit, so 52.345 becomes 52.35. No floor is applied here; Submit rejects any
                 ' result of 0 or below.
-                _rowNewPrice = Math.Round(CType(_rowNewPrice, Decimal), 2, MidpointRounding.AwayFromZero)
+                _rowNewPrice = Math.Round(_rowNewPrice, 2, MidpointRounding.AwayFromZero)
 
                 _Row.Cells(13).Value = _rowNewPrice
             End If

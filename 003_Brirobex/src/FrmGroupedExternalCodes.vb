@@ -817,7 +817,7 @@ Public Class FrmGroupedExternalCodes
             If LstExternalCodes.SelectedIndex >= 0 Then
                 ' A right-click selects the entry under the pointer before opening the menu, and
                 ' CInt turns the trimmed text into a plain number.
-                TSTBQuantity.Text = LstExternalCodes.GetItemText(LstExternalCodes.SelectedItem).ToString.Split("|")(0).Trim
+                TSTBQuantity.Text = LstExternalCodes.GetItemText(LstExternalCodes.SelectedItem).Split("|")(0).Trim
                 TSTBQuantity.Text = CInt(TSTBQuantity.Text)
                 CmsExternalCodes.Show(LstExternalCodes, loc)
             End If
@@ -848,7 +848,7 @@ Public Class FrmGroupedExternalCodes
 
     Private Sub TSTBQuantity_KeyDown(sender As Object, e As KeyEventArgs) Handles TSTBQuantity.KeyDown
         If e.KeyCode = Keys.Enter Then
-            Dim selectedItem = LstExternalCodes.GetItemText(LstExternalCodes.SelectedItem).ToString.Trim
+            Dim selectedItem = LstExternalCodes.GetItemText(LstExternalCodes.SelectedItem).Trim
             Dim code = selectedItem.Split("|")(2).Trim
             Dim price = selectedItem.Split("|")(1).Trim
             Dim quantity = TSTBQuantity.Text.Trim
@@ -856,7 +856,7 @@ Public Class FrmGroupedExternalCodes
             ' entry unchanged and the menu open. Zero or negative values become 1, so "-5" is
             ' stored as 1.
             If quantity.Trim.Length > 3 Then Exit Sub
-            If quantity.Trim.IndexOf(CStr(".")) <> -1 Or quantity.Trim.IndexOf(CStr(",")) <> -1 Then Exit Sub
+            If quantity.Trim.IndexOf(".") <> -1 Or quantity.Trim.IndexOf(",") <> -1 Then Exit Sub
             If IsNumeric(quantity) = False Then Exit Sub
 
             If CInt(quantity) < 1 Then

@@ -317,7 +317,7 @@ Public Class FrmTraceDocumentosV2
                                                             strLnCodta = ImpCQnSplit(1).Trim.PadRight(13, " "c).Substring(0, 13)
                                                             strLnQta = ImpCQnSplit(0).Trim.PadRight(10, " "c).Substring(0, 10)
                                                         End If
-                                                        strTitulo = StrDup(10, " ") + strLnCodta + " # " + If(Not IsNothing(V.Linha), V.Linha.ToString.PadLeft(3, " "c), "???") + StrDup(16, " ") + " <- " + If(IsNothing(strLnQta), "??????????", strLnQta.ToString.Trim.PadLeft(10, " "c).Substring(0, 10))
+                                                        strTitulo = StrDup(10, " ") + strLnCodta + " # " + If(Not IsNothing(V.Linha), V.Linha.ToString.PadLeft(3, " "c), "???") + StrDup(16, " ") + " <- " + If(IsNothing(strLnQta), "??????????", strLnQta.Trim.PadLeft(10, " "c).Substring(0, 10))
                                                         Dim lvD = New WinControls.ListView.TreeListNode(strTitulo)
                                                         Dim myDoc As New Model.DocumentoCbTable(_modelContext, , strLnCodta)
                                                         myDoc.Init()
