@@ -50,7 +50,7 @@ Partial Public Class DocumentoCbTable
     ''' </summary>
     Public Shared ReadOnly TipoDocumentosFornecedor As List(Of Integer) = New List(Of Integer) From {
         TipoDocumento.NotaCreditoFornecedor, TipoDocumento.GuiaDevolucaoFornecedor, TipoDocumento.Encomenda_Fornecedor,
-        TipoDocumento.GuiaMovimentacaoAtivosPropriosFornecedor, 14, 16, 17, 21, 22, 24, 25}
+        TipoDocumento.GuiaMovimentacaoAtivosPropriosFornecedor, LetraDocumento.FaturaCompraConsumo, LetraDocumento.GuiaRemessa, 17, 21, LetraDocumento.GuiasTransporteFornecedor, LetraDocumento.FaturaCompraConsumoRecibo, 25}
 #End Region
 
 #Region "Properties"
