@@ -147,11 +147,11 @@ Namespace Model
             End If
 
             Dim clsList As New EntityContext(Of TbPrecosLnTable)(ModelContext, New TbPrecosLnTable(ModelContext))
-            Dim tgLst As New Dictionary(Of String, Object)
+            Dim filters As New Dictionary(Of String, Object)
 
-            tgLst.Add("Id_CB", EntityId)
+            filters.Add("Id_CB", EntityId)
 
-            Return clsList.List(tgLst, Nothing, Nothing)
+            Return clsList.List(filters, Nothing, Nothing)
 
         End Function
 
@@ -166,12 +166,12 @@ Namespace Model
             End If
 
             Dim clsList As New EntityContext(Of TbPrecosLnTable)(ModelContext, New TbPrecosLnTable(ModelContext))
-            Dim tgLst As New Dictionary(Of String, Object)
+            Dim filters As New Dictionary(Of String, Object)
 
-            tgLst.Add("Id_CB", EntityId)
-            tgLst.Add("CodProduto", produto.EntityId2)
+            filters.Add("Id_CB", EntityId)
+            filters.Add("CodProduto", produto.EntityId2)
 
-            Dim result As Dictionary(Of String, TbPrecosLnTable) = clsList.List(tgLst, Nothing, Nothing)
+            Dim result As Dictionary(Of String, TbPrecosLnTable) = clsList.List(filters, Nothing, Nothing)
 
             ' There are three outcomes: Nothing when the list call gives Nothing, a blank
             ' initialised line when no row matches, and otherwise one of the matches.
