@@ -39,15 +39,15 @@ Public Class ModelContext
   Public ReadOnly Property ConnectionState As Integer
     Get
       If IsNothing(_sqlConnection) Then
-        Return -1
+        Return EnumModelContextState.Closed
       End If
       Select Case _sqlConnection.State
         Case System.Data.ConnectionState.Closed, System.Data.ConnectionState.Broken
-          Return -1
+          Return EnumModelContextState.Closed
         Case System.Data.ConnectionState.Connecting
-          Return 0
+          Return EnumModelContextState.Connecting
         Case System.Data.ConnectionState.Open, System.Data.ConnectionState.Executing, System.Data.ConnectionState.Fetching
-          Return 1
+          Return EnumModelContextState.Open
       End Select
     End Get
   End Property
@@ -95,13 +95,13 @@ Public Class ModelContext
   End Sub
 
   Public Function Open() As Boolean
-    If (ConnectionState = 1) Then
+    If (ConnectionState = EnumModelContextState.Open) Then
       Return True
     End If
     If IsNothing(_sqlConnection) Then
       Return False
     End If
-    If (ConnectionState = -1) Then
+    If (ConnectionState = EnumModelContextState.Closed) Then
       Try
         _sqlConnection.Open()
         Return True
@@ -109,14 +109,14 @@ Public Class ModelContext
         _lastException = ex
         Return False
       End Try
-    ElseIf (ConnectionState = 0) Then
+    ElseIf (ConnectionState = EnumModelContextState.Connecting) Then
       ' Waits once, blocking the calling thread for 5 seconds, then fails unless the connection
       ' has opened meanwhile.
       Threading.Thread.Sleep(5000)
-      If (ConnectionState = -1) Or (ConnectionState = 0) Then
+      If (ConnectionState = EnumModelContextState.Closed) Or (ConnectionState = EnumModelContextState.Connecting) Then
         _lastException = New Exception("Connection opening taking too long!")
         Return False
-      ElseIf (ConnectionState = 1) Then
+      ElseIf (ConnectionState = EnumModelContextState.Open) Then
         Return True
       End If
     End If
@@ -134,14 +134,14 @@ Public Class ModelContext
   End Sub
 
   Public Function Close() As Boolean
-    If (ConnectionState = -1) Then
+    If (ConnectionState = EnumModelContextState.Closed) Then
       Return True
     End If
     If IsNothing(_sqlConnection) Then
       Return False
     End If
-    If (ConnectionState = 0) Or _
-       (ConnectionState = 1) Then
+    If (ConnectionState = EnumModelContextState.Connecting) Or _
+       (ConnectionState = EnumModelContextState.Open) Then
       ' A pending transaction is rolled back before the connection closes.
       If IsInTransaction Then
         RollbackTransaction()
@@ -157,7 +157,7 @@ Public Class ModelContext
   End Function
 
   Public Function BeginTransaction() As Boolean
-    If Not (ConnectionState = 1) Then
+    If Not (ConnectionState = EnumModelContextState.Open) Then
       _lastException = New Exception("Connection is closed!")
       Return False
     End If
@@ -177,7 +177,7 @@ Public Class ModelContext
   End Function
 
   Public Function CommitTransaction() As Boolean
-    If Not (ConnectionState = 1) Then
+    If Not (ConnectionState = EnumModelContextState.Open) Then
       _lastException = New Exception("Connection is closed!")
       Return False
     End If
@@ -201,7 +201,7 @@ Public Class ModelContext
   End Function
 
   Public Function RollbackTransaction() As Boolean
-    If Not (ConnectionState = 1) Then
+    If Not (ConnectionState = EnumModelContextState.Open) Then
       _lastException = New Exception("Connection is closed!")
       Return False
     End If
@@ -268,7 +268,7 @@ Public Class ModelContext
       Case "W"c
         returnValue = -1L
     End Select
-    If (ConnectionState <> 1) Then
+    If (ConnectionState <> EnumModelContextState.Open) Then
       _lastException = New Exception("Connection is closed!")
       isSuccess = False
       Return returnValue
