@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports MessageBox = BrirobexComponents.MessageBox
 
-' Members that Gravar_Artigo (Produtos.3.vb) calls: the automatic weight, the price-table lines of
+' Members that Gravar_Artigo (Produtos.GravarArtigo.vb) calls: the automatic weight, the price-table lines of
 ' the saved product and the category tree.
 Partial Public Class Produtos
     Inherits DevComponents.DotNetBar.Office2007Form

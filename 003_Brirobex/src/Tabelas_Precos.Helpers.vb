@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ' The second category/product tree (TreeView2) that the price-table grid's double-click refreshes
-' (Tabelas_Precos.2.vb); its clicks act as TreeView1's do.
+' (Tabelas_Precos.Tabelas.vb); its clicks act as TreeView1's do.
 Partial Public Class Tabelas_Precos
     Inherits DevComponents.DotNetBar.Office2007Form
 
