@@ -93,7 +93,7 @@ Partial Public Class FrmDPDownPaymentInvoice
                     ' A line counts only when it is the default, active and not deleted. Exit For
                     ' leaves just the inner loop, so a later matching series replaces an earlier
                     ' one.
-                    If (documentType.IsDefault = True AndAlso documentType.DocTypeID = 31 AndAlso documentType.IsActive = True AndAlso documentType.IsDeleted = False) Then
+                    If (documentType.IsDefault = True AndAlso documentType.DocTypeID = TipoDocFaturaAdiantamento AndAlso documentType.IsActive = True AndAlso documentType.IsDeleted = False) Then
                         CmbDocumentSerie.SelectedValue = serial.ID
                         Exit For
                     End If

@@ -296,7 +296,7 @@ Partial Public Class FrmDPDownPaymentInvoice
                         For Each _line As SerialDocTypeTable In _lines.Values
                             ' A series qualifies only through an active, non-deleted line for
                             ' document type 31. Exit For keeps it from being added twice.
-                            If _line.DocTypeID = 31 And _line.IsActive And Not _line.IsDeleted Then
+                            If _line.DocTypeID = TipoDocFaturaAdiantamento And _line.IsActive And Not _line.IsDeleted Then
                                 _listSeries.Add(_serial.ID, _serial)
                                 Exit For
                             End If
