@@ -85,7 +85,7 @@ Partial Public Class FrmDPDownPaymentInvoice
             .Zona_Cliente = _downPaymentHeader.ZoneID
             .Vendedor = _downPaymentHeader.SellerID
             .Cod_Obra = _downPaymentHeader.ConstructionCode
-            .Taxa_Iva = Convert.ToInt32(Math.Truncate(CDec(_vatType.Taxa))).ToString
+            .Taxa_Iva = Convert.ToInt32(Math.Truncate(_vatType.Taxa)).ToString
             .RIsencao = _downPaymentHeader.TaxExemptionDescription
             .Local_Carga = "N/ Instalações"
             .Local_Descarga = "V/ Instalações"
@@ -169,7 +169,7 @@ Partial Public Class FrmDPDownPaymentInvoice
                 erro = "ValorIva"
             ElseIf If(.GrandTotal3D, 0D) <> If(.ValorTotal, 0D) + If(.ValorIva, 0D) Then
                 erro = "GrandTotal3D"
-            ElseIf .Taxa_Iva <> Convert.ToInt32(Math.Truncate(CDec(_vatType.Taxa))).ToString Then
+            ElseIf .Taxa_Iva <> Convert.ToInt32(Math.Truncate(_vatType.Taxa)).ToString Then
                 erro = "Taxa_Iva"
             End If
         End With
