@@ -26,7 +26,7 @@ Partial Public Class FrmDPProcess
 
                 Exit Sub
 
-            ElseIf (CStr(TmpFrm.OBRASDataGridView.CurrentRow.Cells(0).Value.ToString.Trim) = "0" Or CStr(TmpFrm.OBRASDataGridView.CurrentRow.Cells(0).Value.ToString.Trim) = "") Then
+            ElseIf (TmpFrm.OBRASDataGridView.CurrentRow.Cells(0).Value.ToString.Trim = "0" Or TmpFrm.OBRASDataGridView.CurrentRow.Cells(0).Value.ToString.Trim = "") Then
 
                 Escreve_Log(Principal.lblUser.Text & " : " & Date.Now.ToShortDateString & " - " & Date.Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao obter código de obra (vazio)!")
                 BrirobexComponents.MessageBox.Show("Erro ao obter código de obra (vazio)!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -37,7 +37,7 @@ Partial Public Class FrmDPProcess
 
             ' Read before the picker is disposed, since the grid belongs to it; unlike the
             ' customer code it is not trimmed.
-            TmpId = CStr(TmpFrm.OBRASDataGridView.CurrentRow.Cells(0).Value.ToString)
+            TmpId = TmpFrm.OBRASDataGridView.CurrentRow.Cells(0).Value.ToString
 
             TmpFrm.Close()
             TmpFrm.Dispose()
@@ -79,8 +79,8 @@ Partial Public Class FrmDPProcess
 
                 Exit Sub
 
-            ElseIf CStr(TmpFrm.CLIENTESDataGridView.CurrentRow.Cells(0).Value.ToString.Trim) = "0" _
-                Or CStr(TmpFrm.CLIENTESDataGridView.CurrentRow.Cells(0).Value.ToString.Trim) = "" Then
+            ElseIf TmpFrm.CLIENTESDataGridView.CurrentRow.Cells(0).Value.ToString.Trim = "0" _
+                Or TmpFrm.CLIENTESDataGridView.CurrentRow.Cells(0).Value.ToString.Trim = "" Then
 
                 Escreve_Log(Principal.lblUser.Text & " : " & Date.Now.ToShortDateString & " - " & Date.Now.ToLongTimeString & " @ " & Me.Text & " - ERRO - Erro ao obter código de cliente (vazio)!")
                 BrirobexComponents.MessageBox.Show("Erro ao obter código de cliente (vazio)!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -89,7 +89,7 @@ Partial Public Class FrmDPProcess
 
             End If
 
-            TmpId = CStr(TmpFrm.CLIENTESDataGridView.CurrentRow.Cells(0).Value.ToString.Trim)
+            TmpId = TmpFrm.CLIENTESDataGridView.CurrentRow.Cells(0).Value.ToString.Trim
 
             TmpFrm.Close()
             TmpFrm.Dispose()
