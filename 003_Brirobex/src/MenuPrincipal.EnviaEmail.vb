@@ -107,14 +107,14 @@ Partial Public Class MenuPrincipal
 
         Dim emailexport = New FastReport.Export.Email.EmailExport
         ' Each mail setting is a separate scalar query on CONFIGURACOES.
-        emailexport.Account.Host = CStr(Executa_Query_Retorna_Scalar_String("SELECT SMTP FROM CONFIGURACOES", "", "Erro ao verificar servidor email de envio de notificação!", ""))
-        emailexport.Account.Address = CStr(Executa_Query_Retorna_Scalar_String("SELECT FROMEMAIL FROM CONFIGURACOES", "", "Erro ao verificar email de envio de email de notificação!", ""))
-        emailexport.Account.UserName = CStr(Executa_Query_Retorna_Scalar_String("SELECT USERNAME FROM CONFIGURACOES", "", "Erro ao verificar utilizador de email de notificação!", ""))
-        emailexport.Account.Password = CStr(Executa_Query_Retorna_Scalar_String("SELECT USERPASS FROM CONFIGURACOES", "", "Erro ao verificar password email de notificação!", ""))
+        emailexport.Account.Host = Executa_Query_Retorna_Scalar_String("SELECT SMTP FROM CONFIGURACOES", "", "Erro ao verificar servidor email de envio de notificação!", "")
+        emailexport.Account.Address = Executa_Query_Retorna_Scalar_String("SELECT FROMEMAIL FROM CONFIGURACOES", "", "Erro ao verificar email de envio de email de notificação!", "")
+        emailexport.Account.UserName = Executa_Query_Retorna_Scalar_String("SELECT USERNAME FROM CONFIGURACOES", "", "Erro ao verificar utilizador de email de notificação!", "")
+        emailexport.Account.Password = Executa_Query_Retorna_Scalar_String("SELECT USERPASS FROM CONFIGURACOES", "", "Erro ao verificar password email de notificação!", "")
         ' The port and SSL setting are fixed here and are not read from CONFIGURACOES.
         emailexport.Account.Port = 25
         emailexport.Account.EnableSSL = False
-        emailexport.Address = CStr(Executa_Query_Retorna_Scalar_String("SELECT EMAILNOTIFICAR FROM CONFIGURACOES", "", "Erro ao verificar email de notificação!", ""))
+        emailexport.Address = Executa_Query_Retorna_Scalar_String("SELECT EMAILNOTIFICAR FROM CONFIGURACOES", "", "Erro ao verificar email de notificação!", "")
         emailexport.Subject = "Notificação de letras em vencimento"
 
         ' When both counts are zero, no branch runs and MessageBody keeps its default. Only the
@@ -222,13 +222,13 @@ Partial Public Class MenuPrincipal
         Relatorio.Export(Targetpdf_Hoje, "LetrasFor.pdf")
 
         Dim emailexport = New FastReport.Export.Email.EmailExport
-        emailexport.Account.Host = CStr(Executa_Query_Retorna_Scalar_String("SELECT SMTP FROM CONFIGURACOES", "", "Erro ao verificar servidor email de envio de notificação!", ""))
-        emailexport.Account.Address = CStr(Executa_Query_Retorna_Scalar_String("SELECT FROMEMAIL FROM CONFIGURACOES", "", "Erro ao verificar email de envio de email de notificação!", ""))
-        emailexport.Account.UserName = CStr(Executa_Query_Retorna_Scalar_String("SELECT USERNAME FROM CONFIGURACOES", "", "Erro ao verificar utilizador de email de notificação!", ""))
-        emailexport.Account.Password = CStr(Executa_Query_Retorna_Scalar_String("SELECT USERPASS FROM CONFIGURACOES", "", "Erro ao verificar password email de notificação!", ""))
+        emailexport.Account.Host = Executa_Query_Retorna_Scalar_String("SELECT SMTP FROM CONFIGURACOES", "", "Erro ao verificar servidor email de envio de notificação!", "")
+        emailexport.Account.Address = Executa_Query_Retorna_Scalar_String("SELECT FROMEMAIL FROM CONFIGURACOES", "", "Erro ao verificar email de envio de email de notificação!", "")
+        emailexport.Account.UserName = Executa_Query_Retorna_Scalar_String("SELECT USERNAME FROM CONFIGURACOES", "", "Erro ao verificar utilizador de email de notificação!", "")
+        emailexport.Account.Password = Executa_Query_Retorna_Scalar_String("SELECT USERPASS FROM CONFIGURACOES", "", "Erro ao verificar password email de notificação!", "")
         emailexport.Account.Port = 25
         emailexport.Account.EnableSSL = False
-        emailexport.Address = CStr(Executa_Query_Retorna_Scalar_String("SELECT EMAILNOTIFICAR FROM CONFIGURACOES", "", "Erro ao verificar email de notificação!", ""))
+        emailexport.Address = Executa_Query_Retorna_Scalar_String("SELECT EMAILNOTIFICAR FROM CONFIGURACOES", "", "Erro ao verificar email de notificação!", "")
         emailexport.Subject = "Notificação de letras a reformar"
 
         ' When both counts are zero, the body is left unset and the mail is still sent.
@@ -306,13 +306,13 @@ Partial Public Class MenuPrincipal
         Relatorio.Export(Targetpdf_Hoje, "Cheques.pdf")
 
         Dim emailexport = New FastReport.Export.Email.EmailExport
-        emailexport.Account.Host = CStr(Executa_Query_Retorna_Scalar_String("SELECT SMTP FROM CONFIGURACOES", "", "Erro ao verificar servidor email de envio de notificação!", ""))
-        emailexport.Account.Address = CStr(Executa_Query_Retorna_Scalar_String("SELECT FROMEMAIL FROM CONFIGURACOES", "", "Erro ao verificar email de envio de email de notificação!", ""))
-        emailexport.Account.UserName = CStr(Executa_Query_Retorna_Scalar_String("SELECT USERNAME FROM CONFIGURACOES", "", "Erro ao verificar utilizador de email de notificação!", ""))
-        emailexport.Account.Password = CStr(Executa_Query_Retorna_Scalar_String("SELECT USERPASS FROM CONFIGURACOES", "", "Erro ao verificar password email de notificação!", ""))
+        emailexport.Account.Host = Executa_Query_Retorna_Scalar_String("SELECT SMTP FROM CONFIGURACOES", "", "Erro ao verificar servidor email de envio de notificação!", "")
+        emailexport.Account.Address = Executa_Query_Retorna_Scalar_String("SELECT FROMEMAIL FROM CONFIGURACOES", "", "Erro ao verificar email de envio de email de notificação!", "")
+        emailexport.Account.UserName = Executa_Query_Retorna_Scalar_String("SELECT USERNAME FROM CONFIGURACOES", "", "Erro ao verificar utilizador de email de notificação!", "")
+        emailexport.Account.Password = Executa_Query_Retorna_Scalar_String("SELECT USERPASS FROM CONFIGURACOES", "", "Erro ao verificar password email de notificação!", "")
         emailexport.Account.Port = 25
         emailexport.Account.EnableSSL = False
-        emailexport.Address = CStr(Executa_Query_Retorna_Scalar_String("SELECT EMAILNOTIFICAR FROM CONFIGURACOES", "", "Erro ao verificar email de notificação!", ""))
+        emailexport.Address = Executa_Query_Retorna_Scalar_String("SELECT EMAILNOTIFICAR FROM CONFIGURACOES", "", "Erro ao verificar email de notificação!", "")
         emailexport.Subject = "Notificação de cheques a depositar"
 
         emailexport.MessageBody = "  " + Chr(10) + Chr(13) + "Existem cheques a depositar..." + Chr(10) + Chr(13) + "Consultar relatório em anexo para mais informações." + Chr(10) + Chr(13) + Chr(10) + Chr(13) + "Email enviado automaticamente pelo software BrirobexGlass"

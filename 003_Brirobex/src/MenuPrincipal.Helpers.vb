@@ -149,13 +149,13 @@ Partial Public Class MenuPrincipal
         Relatorio.Export(Targetpdf, "ChequesFor.pdf")
 
         Dim emailexport = New FastReport.Export.Email.EmailExport
-        emailexport.Account.Host = CStr(Executa_Query_Retorna_Scalar_String("SELECT SMTP FROM CONFIGURACOES", "", "Erro ao verificar servidor email de envio de notificação!", ""))
-        emailexport.Account.Address = CStr(Executa_Query_Retorna_Scalar_String("SELECT FROMEMAIL FROM CONFIGURACOES", "", "Erro ao verificar email de envio de email de notificação!", ""))
-        emailexport.Account.UserName = CStr(Executa_Query_Retorna_Scalar_String("SELECT USERNAME FROM CONFIGURACOES", "", "Erro ao verificar utilizador de email de notificação!", ""))
-        emailexport.Account.Password = CStr(Executa_Query_Retorna_Scalar_String("SELECT USERPASS FROM CONFIGURACOES", "", "Erro ao verificar password email de notificação!", ""))
+        emailexport.Account.Host = Executa_Query_Retorna_Scalar_String("SELECT SMTP FROM CONFIGURACOES", "", "Erro ao verificar servidor email de envio de notificação!", "")
+        emailexport.Account.Address = Executa_Query_Retorna_Scalar_String("SELECT FROMEMAIL FROM CONFIGURACOES", "", "Erro ao verificar email de envio de email de notificação!", "")
+        emailexport.Account.UserName = Executa_Query_Retorna_Scalar_String("SELECT USERNAME FROM CONFIGURACOES", "", "Erro ao verificar utilizador de email de notificação!", "")
+        emailexport.Account.Password = Executa_Query_Retorna_Scalar_String("SELECT USERPASS FROM CONFIGURACOES", "", "Erro ao verificar password email de notificação!", "")
         emailexport.Account.Port = 25
         emailexport.Account.EnableSSL = False
-        emailexport.Address = CStr(Executa_Query_Retorna_Scalar_String("SELECT EMAILNOTIFICAR FROM CONFIGURACOES", "", "Erro ao verificar email de notificação!", ""))
+        emailexport.Address = Executa_Query_Retorna_Scalar_String("SELECT EMAILNOTIFICAR FROM CONFIGURACOES", "", "Erro ao verificar email de notificação!", "")
         emailexport.Subject = "Notificação de cheques a descontar"
         emailexport.MessageBody = "  " + Chr(10) + Chr(13) + "Existem cheques a descontar..." + Chr(10) + Chr(13) + "Consultar relatório em anexo para mais informações."
         emailexport.Export = Targetpdf
