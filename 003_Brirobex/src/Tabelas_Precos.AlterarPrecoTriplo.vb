@@ -231,9 +231,9 @@ Partial Public Class Tabelas_Precos
             Dim productDescription As String = row("Descricao")
             Dim productPrice As Decimal = row("Preco_Triplo")
 
-            Dim diffReduce As Decimal = CDec(0)
-            Dim diffIncrease As Decimal = CDec(0)
-            Dim newPrice As Decimal = CDec(0)
+            Dim diffReduce As Decimal = 0
+            Dim diffIncrease As Decimal = 0
+            Dim newPrice As Decimal = 0
 
             If productPrice < 0 Then
 
