@@ -103,7 +103,6 @@ Partial Public Class Configuracoes
         End If
 
         ''Pasta reports
-        Dim tst As String = Principal.stsBDados.Text
         If Principal.stsBDados.Text.Replace("Brirobex - ", "") = "VPN" Then
             My.Settings.Reports = LocReportsTextBox.Text
         ElseIf Principal.stsBDados.Text.Replace("Brirobex - ", "").StartsWith("Local") Then
@@ -274,7 +273,6 @@ Partial Public Class Configuracoes
         End If
 
         ''Pasta reports
-        Dim tst As String = Principal.stsBDados.Text
         If Principal.stsBDados.Text.Replace("Brirobex - ", "") = "VPN" Then
             My.Settings.Reports = LocReportsTextBox.Text
         ElseIf Principal.stsBDados.Text.Replace("Brirobex - ", "").StartsWith("Local") Then
