@@ -287,7 +287,7 @@ Partial Public Class StockDocImportClass
                     Try
                         componentPiecesID = CLng(stockOutIDsMainPartComponents(0))
                         componentPiecesQty = CInt(stockOutIDsMainPartComponents(1))
-                    Catch ex42 As Exception
+                    Catch exParse As Exception
                         ex = New Exception("Erro ao obter informações de OFM (stockOutIDsMainParts (invalid parameter types #2))!")
                         Return False
                     End Try
@@ -333,7 +333,7 @@ Partial Public Class StockDocImportClass
                             componentPiecesWidth = CLng(stockInIDsMainPartComponents(0))
                             componentPiecesHeight = CLng(stockInIDsMainPartComponents(1))
                             componentPiecesQty = CInt(stockInIDsMainPartComponents(2))
-                        Catch ex43 As Exception
+                        Catch exParse As Exception
                             ex = New Exception("Erro ao obter informações de OFM (stockInMainParts (invalid parameter types #2))!")
                             Return False
                         End Try
@@ -379,7 +379,7 @@ Partial Public Class StockDocImportClass
                             componentPiecesWidth = CLng(stockGarbageIDsMainPartComponents(0))
                             componentPiecesHeight = CLng(stockGarbageIDsMainPartComponents(1))
                             componentPiecesQty = CInt(stockGarbageIDsMainPartComponents(2))
-                        Catch ex43 As Exception
+                        Catch exParse As Exception
                             ex = New Exception("Erro ao obter informações de OFM (stockGarbageMainParts (invalid parameter types #2))!")
                             Return False
                         End Try
