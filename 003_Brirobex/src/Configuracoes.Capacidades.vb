@@ -242,7 +242,7 @@ Partial Public Class Configuracoes
         Try
             ' If no item is selected, SelectedItems(0) throws, and the "not found" message is
             ' shown as well.
-            mReport.Load(My.Settings.Reports.ToString & "\" & ListView1.SelectedItems(0).Text.ToString)
+            mReport.Load(My.Settings.Reports.ToString & "\" & ListView1.SelectedItems(0).Text)
             ' Every connection in the report file is pointed at the application's database, so the
             ' designer does not use the connection saved in the file.
             For i As Integer = 0 To mReport.Dictionary.Connections.Count - 1
@@ -279,8 +279,8 @@ Partial Public Class Configuracoes
                 For Each foundFile As String In System.IO.Directory.GetFiles(My.Settings.Reports.ToString & "\")
                     lastM = System.IO.File.GetLastWriteTime(foundFile).ToString()
                     fname = foundFile
-                    ListView1.Items.Add(fname.Substring(fname.LastIndexOf("\"c) + 1), fname.ToString)
-                    ListView1.Items(i).SubItems.Add(lastM.ToString)
+                    ListView1.Items.Add(fname.Substring(fname.LastIndexOf("\"c) + 1), fname)
+                    ListView1.Items(i).SubItems.Add(lastM)
                     i += 1
                 Next
             Catch ex As Exception
