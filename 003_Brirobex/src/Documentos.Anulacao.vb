@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 
-' Checks and actions of the document deletion (Documentos.26): whether a document was exported
+' Checks and actions of the document deletion (Documentos.DeleteFactura): whether a document was exported
 ' onward or paid, the voiding of an issued document and the deletion of one that was not issued.
-' The export checks follow Verifica_ORC_Exportada (Documentos.23): each counts the documents of
+' The export checks follow Verifica_ORC_Exportada (Documentos.Exportadas): each counts the documents of
 ' that code exported to any type other than their own.
 Partial Public Class Documentos
 

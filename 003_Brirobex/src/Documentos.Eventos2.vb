@@ -555,7 +555,7 @@ Partial Public Class Documentos
 
     ''' <summary>
     ''' Opens the profile drawing of an offset (decalado) pane for the current line and keeps the
-    ''' profile chosen, as the profile job of Documentos.58 does.
+    ''' profile chosen, as the profile job of Documentos.CodigosExternos does.
     ''' </summary>
     Private Sub btnPerfilDec_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPerfilDec.Click
         If Not EditReg OrElse Val(LarguraTextBox.Text) <= 0 OrElse Val(AlturaTextBox.Text) <= 0 Then Exit Sub

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ' Glass pricing, surcharges and product look-ups of the document editor: the helpers that the
-' price, weight and line code of Documentos call (Documentos.13/14/15/20/28/32/33/34/54).
+' price, weight and line code of Documentos call (Documentos.PrecoBaseAgravamentos/DescricaoLinha/CalculaPeso/PrecoUnit/PrecoVSArea/CalcularPreco/VerificaTrabalhos/VerificaTrabalhosAutomaticos/VerificaPrecoTrabalhos).
 Partial Public Class Documentos
 
 #Region "Acesso a dados"

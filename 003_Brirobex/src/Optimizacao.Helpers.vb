@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports FensaRia
 
-' Drawing, export and stock helpers of the optimisation form that Optimizacao.3/4/5/7/8/9/10/11
+' Drawing, export and stock helpers of the optimisation form that Optimizacao.Start/Campos/Imprimir/OnFinish/BotteroModulinea/BotteroBKM/GravarOpt/InserirOptimizacoes
 ' call.
 Partial Class Optimizacao
 
