@@ -44,10 +44,10 @@ Partial Public Class Clientes
 
             ' 0 is not found (orange), 1 is found (green), -1 is invalid (red), and any other
             ' value is an error shown with its exception.
-            If ret = 0 Then
+            If ret = ESTADO_NIF.NAO_ENCONTRADO Then
                 NIFTextBox.BackColor = Color.Orange
                 BrirobexComponents.MessageBox.Show("NIF não encontrado na base de dados!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            ElseIf ret = 1 Then
+            ElseIf ret = ESTADO_NIF.ENCONTRADO Then
                 NIFTextBox.BackColor = Color.LightGreen
                 ' Lookup data fills only empty fields; values already typed are kept.
                 If Nome_ClienteTextBox.Text.Trim.Length = 0 Then Nome_ClienteTextBox.Text = sNomeFirma
@@ -71,7 +71,7 @@ Partial Public Class Clientes
                 End If
 
                 Cod_PostalMaskedTextBox.TextMaskFormat = MaskFormat.IncludeLiterals
-            ElseIf ret = -1 Then
+            ElseIf ret = ESTADO_NIF.INVALIDO Then
                 NIFTextBox.BackColor = Color.Red
                 BrirobexComponents.MessageBox.Show("NIF Inválido!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Stop)
             Else
