@@ -53,34 +53,28 @@ Public Class FensaRia
 #Region "Optima Save"
     Public Sub Optima_Optima(ByVal lblchapa As String, ByVal V_Maquinas_Pasta As String, ByVal CodLote As String, ByVal NoUsedSheets As Integer, ByVal Chapa_Espessura As Integer, ByVal Chapa_CodChapa As String, ByVal Descricao_Vidro As String, ByVal LowE As Boolean, ByVal Versao As String, Optional ByRef filename As String = "")
         Dim sheet As SheetInfo = Nothing
-        Dim Pasta_Destino As String = String.Empty
         Dim piece As Cut
 
         Dim i, j As Integer
-        Dim espx As String
 
         ' lblchapa must contain "/" preceded by an integer; without "/" the Remove call
         ' throws. Example: "3/7" gives nuchapa 2.
-        Dim j1 As Integer = lblchapa.ToString().IndexOf("/")
-        Dim nuchapa As Integer = Int(lblchapa.ToString().Remove(j1)) - 1
+        Dim j1 As Integer = lblchapa.IndexOf("/")
+        Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
 
 
-        Dim GuardarTB08File As String = ""
 
 
-        Pasta_Destino = String.Empty
-        Pasta_Destino = V_Maquinas_Pasta
         ' SaveFileDialog1 is a field shared by every export, so each one sets its own Filter.
-        SaveFileDialog1.InitialDirectory = Pasta_Destino
+        SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
         SaveFileDialog1.FileName = CodLote
         SaveFileDialog1.Filter = "Ficheiro de Optimização|*.OPT"
 
         ' Cancelling the dialog writes nothing and leaves filename unchanged.
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            GuardarTB08File = SaveFileDialog1.FileName()
 
             i = 0
-            Dim sw As New StreamWriter(GuardarTB08File, False, System.Text.Encoding.ASCII)
+            Dim sw As New StreamWriter(SaveFileDialog1.FileName(), False, System.Text.Encoding.ASCII)
 
             sw.WriteLine("[OPT_Header]")
             sw.WriteLine("OPTCutVersion=5.0")
@@ -215,8 +209,7 @@ Public Class FensaRia
                     piece = sheet.getCut(j)
                     ' Piece coordinates are shifted by the trims: X by the Y trim and Y by the
                     ' X trim.
-                    espx = "x=" + (piece.getTx + NewPosY).ToString + ".0 y=" + (piece.getTy + NewPosX).ToString + ".0 X=" + (piece.getBx + NewPosY).ToString + ".0 Y=" + (piece.getBy + NewPosX).ToString + ".0"
-                    sw.WriteLine(espx)
+                    sw.WriteLine("x=" + (piece.getTx + NewPosY).ToString + ".0 y=" + (piece.getTy + NewPosX).ToString + ".0 X=" + (piece.getBx + NewPosY).ToString + ".0 Y=" + (piece.getBy + NewPosX).ToString + ".0")
                 Next
             Next
             sw.Close()
@@ -228,30 +221,24 @@ Public Class FensaRia
 #Region "Turomas Save"
     Public Sub Turomas_Turomas(ByVal lblchapa As String, ByVal V_Maquinas_Pasta As String, ByVal CodLote As String, ByVal NoUsedSheets As Integer, ByVal Chapa_Espessura As Integer, ByVal Chapa_CodChapa As String, Optional ByRef filename As String = "")
         Dim sheet As SheetInfo = Nothing
-        Dim Pasta_Destino As String = String.Empty
         Dim piece As Cut
 
         Dim i, j As Integer
-        Dim espx, esxp As String
 
-        Dim j1 As Integer = lblchapa.ToString().IndexOf("/")
-        Dim nuchapa As Integer = Int(lblchapa.ToString().Remove(j1)) - 1
-
-        Dim GuardarTB08File As String = ""
+        Dim j1 As Integer = lblchapa.IndexOf("/")
+        Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
 
 
-        Pasta_Destino = String.Empty
-        Pasta_Destino = V_Maquinas_Pasta
-        SaveFileDialog1.InitialDirectory = Pasta_Destino
+
+        SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
         SaveFileDialog1.FileName = CodLote
         SaveFileDialog1.Filter = ""
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            GuardarTB08File = SaveFileDialog1.FileName()
 
             i = 0
             ' ".R01" is appended to whatever name the dialog returns.
-            Dim sw As New StreamWriter(GuardarTB08File & ".R01", False, System.Text.Encoding.ASCII)
+            Dim sw As New StreamWriter(SaveFileDialog1.FileName() & ".R01", False, System.Text.Encoding.ASCII)
 
             For i = 0 To NoUsedSheets - 1
                 sheet = infoSheet(indexListaDeChapas(i))
@@ -305,11 +292,9 @@ Public Class FensaRia
                 '//Definições dos cortes da chapa
                 For j = 0 To noCuts - 1
                     piece = sheet.getCut(j)
-                    espx = "GX" + ((piece.getTx + NewPosY) * 10).ToString + "Y" + ((piece.getTy + NewPosX) * 10).ToString
-                    esxp = "G1X" + ((piece.getBx + NewPosY) * 10).ToString + "Y" + ((piece.getBy + NewPosX) * 10).ToString
-                    sw.Write(espx)
+                    sw.Write("GX" + ((piece.getTx + NewPosY) * 10).ToString + "Y" + ((piece.getTy + NewPosX) * 10).ToString)
                     sw.WriteLine()
-                    sw.Write(esxp)
+                    sw.Write("G1X" + ((piece.getBx + NewPosY) * 10).ToString + "Y" + ((piece.getBy + NewPosX) * 10).ToString)
                     sw.WriteLine()
                 Next
                 sw.Write(Chr(3))
@@ -328,29 +313,24 @@ Public Class FensaRia
 #Region "Tecnometal Save"
     Public Sub TecnoMetal(ByVal lblchapa As String, ByVal V_Maquinas_Pasta As String, ByVal CodLote As String, ByVal NoUsedSheets As Integer, ByVal Chapa_Espessura As Integer, ByVal Chapa_CodChapa As String, Optional ByRef filename As String = "")
         Dim sheet As SheetInfo = Nothing
-        Dim Pasta_Destino As String = String.Empty
         Dim piece As Cut
 
         Dim i, j As Integer
 
-        Dim j1 As Integer = lblchapa.ToString().IndexOf("/")
-        Dim nuchapa As Integer = Int(lblchapa.ToString().Remove(j1)) - 1
+        Dim j1 As Integer = lblchapa.IndexOf("/")
+        Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
 
 
-        Dim GuardarTB08File As String = ""
 
 
-        Pasta_Destino = String.Empty
-        Pasta_Destino = V_Maquinas_Pasta
-        SaveFileDialog1.InitialDirectory = Pasta_Destino
+        SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
         SaveFileDialog1.FileName = CodLote
         SaveFileDialog1.Filter = ""
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            GuardarTB08File = SaveFileDialog1.FileName()
 
             i = 0
-            Dim sw As New StreamWriter(GuardarTB08File & ".R01", False, System.Text.Encoding.ASCII)
+            Dim sw As New StreamWriter(SaveFileDialog1.FileName() & ".R01", False, System.Text.Encoding.ASCII)
 
             For i = 0 To NoUsedSheets - 1
                 sheet = infoSheet(indexListaDeChapas(i))
@@ -388,8 +368,6 @@ Public Class FensaRia
                 '//Definições dos cortes da chapa
                 For j = 0 To noCuts - 1
                     piece = sheet.getCut(j)
-                    Dim espx As String
-                    Dim esxp As String
                     Dim tes As String
                     ' T90 marks a cut whose X is constant and T0 every other cut. Only the G0
                     ' move line carries the code.
@@ -399,11 +377,9 @@ Public Class FensaRia
                         tes = "T0"
                     End If
 
-                    espx = "G0X" + ((piece.getTx + NewPosY) * 10).ToString + "Y" + ((piece.getTy + NewPosX) * 10).ToString + tes
-                    esxp = "G1X" + ((piece.getBx + NewPosY) * 10).ToString + "Y" + ((piece.getBy + NewPosX) * 10).ToString
-                    sw.Write(espx)
+                    sw.Write("G0X" + ((piece.getTx + NewPosY) * 10).ToString + "Y" + ((piece.getTy + NewPosX) * 10).ToString + tes)
                     sw.WriteLine()
-                    sw.Write(esxp)
+                    sw.Write("G1X" + ((piece.getBx + NewPosY) * 10).ToString + "Y" + ((piece.getBy + NewPosX) * 10).ToString)
                     sw.WriteLine()
 
                 Next
@@ -432,7 +408,7 @@ Public Class FensaRia
         Dim newOffsetY As Integer = 0
         Dim newOffsetX As Integer = 0
 
-        Dim stopDraw As Boolean = False
+        Dim sheetHasDxf As Boolean = False
 
         Dim UnsortedDxfShapes As Dictionary(Of Integer, DxfMachineDraw) = Nothing
         Dim SortedDxfShapes As Dictionary(Of Integer, DxfMachineDraw) = Nothing
@@ -542,7 +518,7 @@ Public Class FensaRia
                 If ConfiguracoesHasDxf And DxfSqlConnection IsNot Nothing And DxfLogFilename IsNot Nothing Then
 
                     '// Reset Variaveis
-                    stopDraw = False
+                    sheetHasDxf = False
                     UnsortedDxfShapes = Nothing
                     SortedDxfShapes = Nothing
                     dxfTempShape = Nothing
@@ -573,10 +549,10 @@ Public Class FensaRia
 
                         '// Chegou .dxf, processa!
                         If dxfParentDraw.IsValid Then
-                            ' stopDraw turns True on the first valid drawing of the sheet and
+                            ' sheetHasDxf turns True on the first valid drawing of the sheet and
                             ' is cleared again for the next sheet. It decides every drawing
                             ' branch that follows for this sheet.
-                            stopDraw = True
+                            sheetHasDxf = True
 
                             If UnsortedDxfShapes Is Nothing Then
                                 '// Guarda cada dxf a exportar num Dictionary, PARA ORDENAR
@@ -636,7 +612,7 @@ Public Class FensaRia
                         End If
                     Next
 
-                    If stopDraw Then
+                    If sheetHasDxf Then
                         ' "D" orders the shapes by descending distance of their centre from
                         ' the origin, farthest first.
                         SortedDxfShapes = SortDxfShapes(UnsortedDxfShapes, "D"c)
@@ -654,7 +630,7 @@ Public Class FensaRia
                 varN4 = "N4E30004=0" + StrDup(12, " ")
                 ' Padded right to 16 with spaces. Longer codes are kept whole, unlike in
                 ' Bavelloni_REV372PR, which cuts them to 16.
-                varN5 = "N5(" + Chapa_CodChapa.ToString.PadRight(16, " "c) + ")"
+                varN5 = "N5(" + Chapa_CodChapa.PadRight(16, " "c) + ")"
 
                 ' Every sheet is appended to the same cnc string as its own block, opened by
                 ' "%" and the 1-based sheet number.
@@ -670,7 +646,7 @@ Public Class FensaRia
                 cnc &= "M96" + Environment.NewLine
 
                 '// SE TIVER GEOMETRIAS DXF ANTES DE COMEÇAR A FAZER CORTES, que teja puxadas também nas outras chapas
-                If stopDraw Then
+                If sheetHasDxf Then
                     '// MUDANÇA DE REFERENCIA DE CORTES PARA SER UM OUTRO DESENHO
                     cnc &= "G77N" & CStr(10 + dxfTempShape.Count * 2) & "N" & CStr(12 + dxfTempShape.Count * 2) & Environment.NewLine
                 Else
@@ -683,7 +659,7 @@ Public Class FensaRia
 
                 cnc &= "N6G77H9101" + Environment.NewLine
                 cnc &= "M02" + Environment.NewLine
-                If stopDraw Then
+                If sheetHasDxf Then
                     Dim DxfShape As DxfMachineDraw = Nothing
                     ' Only the first shape in sorted order writes the change of shape
                     ' reference.
@@ -693,7 +669,7 @@ Public Class FensaRia
                     Next
                 End If
 
-                If stopDraw Then
+                If sheetHasDxf Then
                     '//********************************************************************
                     '//-----------------EXISTE DXF ------------------
                     '//********************************************************************
@@ -785,7 +761,7 @@ Public Class FensaRia
 
 
                 '// SE TIVER GEOMETRIAS DXF DEPOIS DE CORTES, que terão que ser puxadas depois de os fazer!
-                If stopDraw Then
+                If sheetHasDxf Then
                     Dim DxfShape As DxfMachineDraw = Nothing
                     For Each DxfShape In SortedDxfShapes.Values
                         cnc &= DxfShape.ToCNC("ShapeListOfCuts", Nothing)
@@ -814,7 +790,7 @@ Public Class FensaRia
                     Next
                 End If
 
-                If stopDraw Then
+                If sheetHasDxf Then
                     '//********************************************************************
                     '//-----------------EXISTE DXF------------------
                     '//********************************************************************
@@ -876,25 +852,20 @@ Public Class FensaRia
         Dim i, j As Integer
         Dim nuchapa As Integer
 
-        Dim j1 As Integer = lblchapa.ToString().IndexOf("/")
-        nuchapa = Int(lblchapa.ToString().Remove(j1)) - 1
-        Dim GuardarTB08File As String = ""
-        Dim Pasta_Destino As String = String.Empty
+        Dim j1 As Integer = lblchapa.IndexOf("/")
+        nuchapa = Int(lblchapa.Remove(j1)) - 1
 
-        Pasta_Destino = String.Empty
-        Pasta_Destino = V_Maquinas_Pasta
-        SaveFileDialog1.InitialDirectory = Pasta_Destino
+        SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
         SaveFileDialog1.FileName = CodLote
         SaveFileDialog1.Filter = ""
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            GuardarTB08File = SaveFileDialog1.FileName()
 
             '//***************************************************
             '// Inicializa Stream para ficheiro ...
             '//***************************************************
             i = 0
-            Dim sw As New StreamWriter(GuardarTB08File & ".opt", False, System.Text.Encoding.ASCII)
+            Dim sw As New StreamWriter(SaveFileDialog1.FileName() & ".opt", False, System.Text.Encoding.ASCII)
             For i = 0 To NoUsedSheets - 1
                 sheet = infoSheet(indexListaDeChapas(i))
                 '//Definições da chapa
@@ -942,14 +913,14 @@ Public Class FensaRia
 
                 ' The plate code always takes 16 characters: padded with spaces, or cut to its
                 ' first 16.
-                If (Chapa_CodChapa.ToString().Length < 16) Then
-                    Var_Codigo = Chapa_CodChapa.ToString()
+                If (Chapa_CodChapa.Length < 16) Then
+                    Var_Codigo = Chapa_CodChapa
 
-                    For j = Chapa_CodChapa.ToString().Length To 15
+                    For j = Chapa_CodChapa.Length To 15
                         Var_Codigo = Var_Codigo & " "
                     Next
                 Else
-                    Var_Codigo = Chapa_CodChapa.ToString().Substring(0, 16)
+                    Var_Codigo = Chapa_CodChapa.Substring(0, 16)
                 End If
 
                 sw.WriteLine("N5(" & Var_Codigo & ")")
@@ -1015,30 +986,24 @@ Public Class FensaRia
 #Region "Intermac Save"
     Public Sub Intermac_Intermac(ByVal lblchapa As String, ByVal V_Maquinas_Pasta As String, ByVal CodLote As String, ByVal NoUsedSheets As Integer, ByVal Chapa_Espessura As Integer, ByVal Chapa_CodChapa As String, ByVal Descricao_Vidro As String, ByVal LowE As Boolean, ByVal Versao As String, Optional ByRef filename As String = "")
         Dim sheet As SheetInfo = Nothing
-        Dim Pasta_Destino As String = String.Empty
         Dim piece As Cut
 
         Dim i, j As Integer
-        Dim espx As String
 
-        Dim j1 As Integer = lblchapa.ToString().IndexOf("/")
-        Dim nuchapa As Integer = Int(lblchapa.ToString().Remove(j1)) - 1
-
-
-        Dim GuardarTB08File As String = ""
+        Dim j1 As Integer = lblchapa.IndexOf("/")
+        Dim nuchapa As Integer = Int(lblchapa.Remove(j1)) - 1
 
 
-        Pasta_Destino = String.Empty
-        Pasta_Destino = V_Maquinas_Pasta
-        SaveFileDialog1.InitialDirectory = Pasta_Destino
+
+
+        SaveFileDialog1.InitialDirectory = V_Maquinas_Pasta
         SaveFileDialog1.FileName = CodLote
         SaveFileDialog1.Filter = "Ficheiro de Optimização|*.CNI"
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            GuardarTB08File = SaveFileDialog1.FileName()
 
             i = 0
-            Dim sw As New StreamWriter(GuardarTB08File, False, System.Text.Encoding.ASCII)
+            Dim sw As New StreamWriter(SaveFileDialog1.FileName(), False, System.Text.Encoding.ASCII)
 
             sw.WriteLine("[Header]")
             sw.WriteLine("OTDCutVersion=2.10")
@@ -1204,8 +1169,7 @@ Public Class FensaRia
                 '//Definições dos cortes da chapa
                 For j = 0 To noCuts - 1
                     piece = sheet.getCut(j)
-                    espx = "x=" + (piece.getTx + NewPosY).ToString + ".000 y=" + (piece.getTy + NewPosX).ToString + ".000 X=" + (piece.getBx + NewPosY).ToString + ".000 Y=" + (piece.getBy + NewPosX).ToString + ".000"
-                    sw.WriteLine(espx)
+                    sw.WriteLine("x=" + (piece.getTx + NewPosY).ToString + ".000 y=" + (piece.getTy + NewPosX).ToString + ".000 X=" + (piece.getBx + NewPosY).ToString + ".000 Y=" + (piece.getBy + NewPosX).ToString + ".000")
                 Next
             Next
             sw.Close()
