@@ -1,9 +1,9 @@
 Imports System.Data.SqlClient
 
-' Checks and actions of the document deletion (Documentos.DeleteFactura): whether a document was exported
-' onward or paid, the voiding of an issued document and the deletion of one that was not issued.
-' The export checks follow Verifica_ORC_Exportada (Documentos.Exportadas): each counts the documents of
-' that code exported to any type other than their own.
+' Checks and actions of the document deletion (Documentos.DeleteFactura): whether a document was
+' exported onward or paid, the voiding of an issued document and the deletion of one that was not
+' issued. The export checks follow Verifica_ORC_Exportada (Documentos.Exportadas): each counts the
+' documents of that code exported to any type other than their own.
 Partial Public Class Documentos
 
     Private Shared ReadOnly ExportFlags() As String = {"GRM", "GT", "GTO", "OP", "OPNC", "OPM", "OPMT", "NTD", "NTC", "VND", "FR", "DEV", "EMP", "ENC", "FT", "NC", "FTA", "NTCA"}

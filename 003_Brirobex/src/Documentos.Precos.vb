@@ -1,7 +1,9 @@
 Imports System.Data.SqlClient
 
-' Glass pricing, surcharges and product look-ups of the document editor: the helpers that the
-' price, weight and line code of Documentos call (Documentos.PrecoBaseAgravamentos/DescricaoLinha/CalculaPeso/PrecoUnit/PrecoVSArea/CalcularPreco/VerificaTrabalhos/VerificaTrabalhosAutomaticos/VerificaPrecoTrabalhos).
+' Glass pricing, surcharges and product look-ups of the document editor: the helpers that the price,
+' weight and line code of Documentos call (Documentos.PrecoBaseAgravamentos, .DescricaoLinha,
+' .CalculaPeso, .PrecoUnit, .PrecoVSArea, .CalcularPreco, .VerificaTrabalhos,
+' .VerificaTrabalhosAutomaticos, .VerificaPrecoTrabalhos).
 Partial Public Class Documentos
 
 #Region "Acesso a dados"

@@ -1,5 +1,6 @@
 ' Jobs (DOCUMENTO_WORK_LN, _LN_2, _LN_3) of the document lines: the insert helpers that
-' Documentos.GravaLinha/AdicionarTrabalho/TrabalhosAutomaticos/CodigosExternos/CmbSerial call, in the manner of Inserir_Dobragem and Inserir_Work_Molde.
+' Documentos.GravaLinha, .AdicionarTrabalho, .TrabalhosAutomaticos, .CodigosExternos, .CmbSerial call,
+' in the manner of Inserir_Dobragem and Inserir_Work_Molde.
 Partial Public Class Documentos
 
     ''' <summary>

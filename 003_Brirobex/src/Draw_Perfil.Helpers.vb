@@ -1,6 +1,7 @@
 Imports System.Data.SqlClient
 
-' Stock look-ups of the profile drawing that Draw_Perfil.CriarNovoPerfil/ActualizarPerfil call before saving a drawing.
+' Stock look-ups of the profile drawing that Draw_Perfil.CriarNovoPerfil, .ActualizarPerfil call
+' before saving a drawing.
 Partial Public Class Draw_Perfil
 
     Private Function Get_Stock_Perfil(ByVal coluna As String, ByVal CodPerfil As String) As String

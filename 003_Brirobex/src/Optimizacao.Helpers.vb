@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 Imports FensaRia
 
-' Drawing, export and stock helpers of the optimisation form that Optimizacao.Start/Campos/Imprimir/OnFinish/BotteroModulinea/BotteroBKM/GravarOpt/InserirOptimizacoes
-' call.
+' Drawing, export and stock helpers of the optimisation form that Optimizacao.Start, .Campos,
+' .Imprimir, .OnFinish, .BotteroModulinea, .BotteroBKM, .GravarOpt, .InserirOptimizacoes call.
 Partial Class Optimizacao
 
 #Region "Ecrã"

@@ -1,6 +1,6 @@
 ' Click handlers of the ribbon and backstage items that Principal declares and gates in
-' SecurityAppSection (Principal.SecurityAppSection.vb) but that had none: each opens what its permission key names,
-' the way its sibling items do.
+' SecurityAppSection (Principal.SecurityAppSection.vb) but that had none: each opens what its
+' permission key names, the way its sibling items do.
 Partial Public Class Principal
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
 

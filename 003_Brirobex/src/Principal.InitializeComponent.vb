@@ -1,6 +1,6 @@
-' InitializeComponent of Principal, which Principal.Constructor.vb's constructor calls: it creates the fields
-' that the Principal*.Designer.vb and Principal*.vb files declare and lays out the ribbon (one tab
-' strip, one RibbonPanel per RibbonTabItem, RibbonBars holding the ButtonItems), the application
+' InitializeComponent of Principal, which Principal.Constructor.vb's constructor calls: it creates the
+' fields that the Principal*.Designer.vb and Principal*.vb files declare and lays out the ribbon (one
+' tab strip, one RibbonPanel per RibbonTabItem, RibbonBars holding the ButtonItems), the application
 ' menu and its backstage pages (SuperTabControl1 with the ButtonX items) and the status strip.
 ' Captions come from each item's permission key (SecurityAppSection). Generated from the declarations.
 Partial Class Principal

@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 Imports MessageBox = BrirobexComponents.MessageBox
 
-' Members that Gravar_Artigo (Produtos.GravarArtigo.vb) calls: the automatic weight, the price-table lines of
-' the saved product and the category tree.
+' Members that Gravar_Artigo (Produtos.GravarArtigo.vb) calls: the automatic weight, the price-table
+' lines of the saved product and the category tree.
 Partial Public Class Produtos
     Inherits DevComponents.DotNetBar.Office2007Form
 

@@ -1,10 +1,10 @@
 Imports System.Data.SqlClient
 
-' Pieces of the shape editor that its Designer and code call and no file held: the component
-' container and constructor (Pick_Molde opens it with "C" for a template or "S" for a
-' parametric shape), the preview (Draw) and the handlers of its size, cut and save controls, in
-' the manner of the margin handlers of Tabela_Formas.Desenha/Textaval and of Tabelaformas3. The handlers do
-' nothing while InitializeComponent fills the controls; Load draws the first preview.
+' Pieces of the shape editor that its Designer and code call and no file held: the component container
+' and constructor (Pick_Molde opens it with "C" for a template or "S" for a parametric shape), the
+' preview (Draw) and the handlers of its size, cut and save controls, in the manner of the margin
+' handlers of Tabela_Formas.Desenha, .Textaval and of Tabelaformas3. The handlers do nothing while
+' InitializeComponent fills the controls; Load draws the first preview.
 Partial Public Class Tabela_Formas
 
     Private components As System.ComponentModel.IContainer

@@ -1,5 +1,5 @@
-' Template selection of the shape editor, called when the current template of DataRepeater1
-' changes (Tabelaformas3.Load/Gravar).
+' Template selection of the shape editor, called when the current template of DataRepeater1 changes
+' (Tabelaformas3.Load, .Gravar).
 Partial Public Class Tabelaformas3
 
     ''' <summary>

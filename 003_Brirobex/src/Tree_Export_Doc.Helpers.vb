@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 
-' Helpers of the export/copy of documents that Tree_Export_Doc.IniciaExportacao/ExportaDocumento/ExportaLinhas call, in the manner of the
-' other helpers of Tree_Export_Doc.Methods (one command on _modelContext, inside the export's
-' transaction; False, or -1, on error after logging it).
+' Helpers of the export/copy of documents that Tree_Export_Doc.IniciaExportacao, .ExportaDocumento,
+' .ExportaLinhas call, in the manner of the other helpers of Tree_Export_Doc.Methods (one command on
+' _modelContext, inside the export's transaction; False, or -1, on error after logging it).
 Partial Public Class Tree_Export_Doc
 
     Private Function Executa_Export(ByVal sql As String, ByVal parameters As Dictionary(Of SqlParameter, Object)) As Boolean
