@@ -25,8 +25,8 @@ Public Class FrmPelvaLix
 
     ' backup server variables
     Private updateServerBak As String = My.Settings.UpdateServerBak
-    Private updateUserNameBak As String = "<FTP_USERNAME>"
-    Private updatePasswordBak As String = "<FTP_PASSWORD>"
+    Private updateUserNameBak As String = My.Settings.UpdateUserNameBak
+    Private updatePasswordBak As String = My.Settings.UpdatePasswordBak
     Private updateFileNameBak As String = "ftp://" & My.Settings.UpdateServerBak & "/public_html/UPDATES/v2/INO/update.txt"
     Private changesFileNameBak As String = "ftp://" & My.Settings.UpdateServerBak & "/public_html/UPDATES/v2/INO/Changes.log"
     Private strFileSizeNameBak As String = "ftp://" & My.Settings.UpdateServerBak & "/public_html/UPDATES/v2/INO/updata.fsz"

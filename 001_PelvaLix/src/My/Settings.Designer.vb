@@ -73,6 +73,22 @@ Namespace My
                 Return CType(Me("UpdateServerBak"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property UpdateUserNameBak() As String
+            Get
+                Return CType(Me("UpdateUserNameBak"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property UpdatePasswordBak() As String
+            Get
+                Return CType(Me("UpdatePasswordBak"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
