@@ -393,6 +393,7 @@ Partial Public Class Controlo_Producao
 
 
         Catch
+            BrirobexComponents.MessageBox.Show("Erro ao actualizar totais do documento!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
             If Conn1 IsNot Nothing Then Conn1.Close()
         End Try
