@@ -163,6 +163,26 @@ Public Class DataSettingsTests
     End Sub
 
     <Fact>
+    Public Sub LotesOpsOnADatabaseThatCannotBeOpenedSaysSoAndCloses()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                ' The server in the settings does not answer.
+                TestDatabase.Settings()("BrirobexConnectionString") = "Data Source=127.0.0.1,1;Initial Catalog=Brirobex;User Id=sa;Password=sa;Connect Timeout=2;Encrypt=False"
+                Try
+                    Using dialogs As New Dialogs(), form As New Brirobex.Lotes_Ops()
+                        form.Show()
+                        Ui.Pump()
+                        Assert.Equal({"Erro ao aceder a base de dados!"}, dialogs.Messages)
+                        Assert.False(form.Visible)
+                    End Using
+                Finally
+                    TestDatabase.Settings()("BrirobexConnectionString") = TestDatabase.ConnectionString
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DeletingABatchOfTheThirdGlassGivesItsQuantityBackToThatGlassOnly()
         ProgramForms.RunSta(
             Sub()
