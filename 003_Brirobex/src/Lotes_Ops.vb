@@ -787,11 +787,12 @@ Public Class Lotes_Ops
             Exit Sub
         End If
         ' Código searches for an exact Cod_Lote. Descrição searches for a Cod_Produto prefix, so
-        ' "4F" matches "4F CLEAR".
+        ' "4F" matches "4F CLEAR". The text is matched as typed, quotes and wildcards included.
+        Dim texto As String = Me.ToolStripTextBox1.Text.Trim.Replace("'", "''")
         If Me.CódigoToolStripMenuItem.Checked = True Then
-            Me.LOTES_CBBindingSource.Filter = "Cod_Lote = " + Me.ToolStripTextBox1.Text
+            Me.LOTES_CBBindingSource.Filter = "CONVERT(Cod_Lote, 'System.String') = '" + texto + "'"
         Else
-            Me.LOTES_CBBindingSource.Filter = "Cod_Produto like '" + Me.ToolStripTextBox1.Text + "%'"
+            Me.LOTES_CBBindingSource.Filter = "Cod_Produto like '" + texto.Replace("[", "[[]").Replace("%", "[%]").Replace("*", "[*]") + "%'"
         End If
     End Sub
 

@@ -163,6 +163,32 @@ Public Class DataSettingsTests
     End Sub
 
     <Fact>
+    Public Sub LotesOpsSearchTakesWhateverIsTyped()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO LOTES_CB (Data, Optz, Cod_Produto) VALUES ('2026-01-05', 0, 'FL4'); INSERT INTO LOTES_CB (Data, Optz, Cod_Produto) VALUES ('2026-01-06', 0, 'FL6')")
+                Using dialogs As New Dialogs(), form As New Brirobex.Lotes_Ops()
+                    form.Show()
+                    Ui.Pump()
+                    Dim search = ProgramForms.Control(Of ToolStripTextBox)(form, "ToolStripTextBox1")
+                    Dim listed = Function() ProgramForms.Control(Of DataGridView)(form, "LOTES_CBDataGridView").Rows.Count
+                    ' By code (the default): a batch number, then a letter typed after it.
+                    search.Text = "2"
+                    Assert.Equal(1, listed())
+                    search.Text = "2a"
+                    Assert.Equal(0, listed())
+                    ' By glass: a prefix, then one with a quote.
+                    ProgramForms.Click(form, "DescriçãoToolStripMenuItem")
+                    search.Text = "FL"
+                    Assert.Equal(2, listed())
+                    search.Text = "FL'"
+                    Assert.Equal(0, listed())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LotesOpsOnADatabaseThatCannotBeOpenedSaysSoAndCloses()
         ProgramForms.RunSta(
             Sub()
