@@ -472,8 +472,8 @@ Partial Public Class DocumentosController
                 groupedExternalCodeHeader = New Model.GroupedExternalCodeHeaderTable(_modelContext, CInt(formGroupedExternalCodes.LblID.Text), Nothing)
 
                 If groupedExternalCodeId = 0 Then
-                    ' The list box ItemData values are group body ids. Each one is loaded as a
-                    ' GroupedExternalCodeBodyTable further down.
+                    ' The list box ItemData values are the bodies' external code ids. Each one's
+                    ' GroupedExternalCodeBodyTable is found among the group's lines further down.
                     For Each item As Microsoft.VisualBasic.Compatibility.VB6.ListBoxItem In formGroupedExternalCodes.LstExternalCodes.Items
                         externalCodeDictionary.Add(item.ItemData, item.ItemString)
                     Next
@@ -515,16 +515,16 @@ Partial Public Class DocumentosController
                 If groupedExternalCodeHeader.HasAmount Then
                     totalGroupedPriceBefore += (codigosExternosClienteCb.Preco_Manual * grpEcBody.Quantity)
                 End If
-                ' When changing quantity there is no picker, so the body ids are taken from the
-                ' header's own lines. The string value is only a display text of quantity, code
+                ' When changing quantity there is no picker, so the external code ids are taken from
+                ' the header's own lines. The string value is only a display text of quantity, code
                 ' and price, padded to columns. Only the keys are read later.
                 If groupedExternalCodeId > 0 Then
-                    externalCodeDictionary.Add(grpEcBody.EntityId, grpEcBody.Quantity.ToString().PadLeft(10, " ") & " | " & grpEcBody.ExternalCodeCode.PadRight(30, " ") & " | " & ((If(IsNothing(codigosExternosClienteCb.Preco_Manual), "---", codigosExternosClienteCb.Preco_Manual)).ToString().PadLeft(10, " ")))
+                    externalCodeDictionary.Add(grpEcBody.ExternalCodeID, grpEcBody.Quantity.ToString().PadLeft(10, " ") & " | " & grpEcBody.ExternalCodeCode.PadRight(30, " ") & " | " & ((If(IsNothing(codigosExternosClienteCb.Preco_Manual), "---", codigosExternosClienteCb.Preco_Manual)).ToString().PadLeft(10, " ")))
                 End If
             Next
 
             For Each externalCodeDictionaryItem As KeyValuePair(Of Integer, String) In externalCodeDictionary
-                Dim topGroupedExternalCodeBody = New Model.GroupedExternalCodeBodyTable(_modelContext, externalCodeDictionaryItem.Key, Nothing)
+                Dim topGroupedExternalCodeBody = groupedExternalCodeDictionary.Values.First(Function(b) b.ExternalCodeID = externalCodeDictionaryItem.Key)
                 If Not topGroupedExternalCodeBody.Refresh() Then
                     MessageBox.Show("Erro ao ler linha de código externo agrupado!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Return False
@@ -980,16 +980,16 @@ Partial Public Class DocumentosController
             documentoLn.Notas = codigoExternoCliente.Notas
             ' Example: a code quantity of 2 in a group taken 3 times gives a line quantity of 6.
             documentoLn.Quantidade = codigoExternoCliente.Quant * groupedExternalCodeQuantity
-            documentoLn.QuantProduzir = documentoLn.Quantidade * groupedExternalCodeQuantity
+            documentoLn.QuantProduzir = documentoLn.Quantidade
             ' Only VD and VT lines get a second production quantity, and only VT gets a third. All
             ' other types keep 0.
             If {"VD", "VT"}.Contains(documentoLn.TpProd) Then
-                documentoLn.QuantProduzir_2 = documentoLn.Quantidade * groupedExternalCodeQuantity
+                documentoLn.QuantProduzir_2 = documentoLn.Quantidade
             Else
                 documentoLn.QuantProduzir_2 = 0
             End If
             If documentoLn.TpProd = "VT" Then
-                documentoLn.QuantProduzir_3 = documentoLn.Quantidade * groupedExternalCodeQuantity
+                documentoLn.QuantProduzir_3 = documentoLn.Quantidade
             Else
                 documentoLn.QuantProduzir_3 = 0
             End If

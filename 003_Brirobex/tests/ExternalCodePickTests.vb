@@ -162,6 +162,45 @@ Public Class ExternalCodePickTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Customer 1 and its code J1 (CustomerWithCodeJ1) in two groups, KIT1 (J1 twice) and KIT2 (J1
+    ''' once); a new quote for it, whose grouped code picks KIT2 taken 3 times: the quote gets J1's line
+    ''' for 3 pieces, the 3 to be produced.
+    ''' </summary>
+    <Fact>
+    Public Sub AQuoteGetsAGroupedCodeTakenThreeTimes()
+        ProgramForms.RunSta(
+            Sub()
+                CustomerWithCodeJ1()
+                TestDatabase.Execute("INSERT INTO GroupedExternalCodeHeader (Code, ClientID, ClientCode, Description, IsActive, CreatedAt, CreatedBy) VALUES ('KIT1', 1, '1', 'Kit um', 1, '2025-03-01', 'admin'), ('KIT2', 1, '1', 'Kit dois', 1, '2025-03-01', 'admin'); " &
+                                     "INSERT INTO GroupedExternalCodeBody (HeaderID, HeaderCode, ExternalCodeID, ExternalCodeCode, Quantity) VALUES (1, 'KIT1', 1, 'J1', 2), (2, 'KIT2', 1, 'J1', 1)")
+                Using dialogs As New Dialogs(other:=Function(f)
+                                                        If f.GetType().Name <> "FrmGroupedExternalCodes" Then Return False
+                                                        Dim grid = ProgramForms.Control(Of DataGridView)(f, "DgvMain")
+                                                        grid.Focus()
+                                                        grid.CurrentCell = grid.Rows(1).Cells("DgcQuantity")
+                                                        grid.CurrentCell.Value = 3
+                                                        ProgramForms.Invoke(f, "DgvMain_CellDoubleClick", grid, New DataGridViewCellEventArgs(0, 1))
+                                                        Return True
+                                                    End Function),
+                      form = ProgramForms.Create("Documentos")
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Invoke(form, "Novo_Documento")
+                    Type(form, "Cod_ClienteTextBox", "1")
+                    ProgramForms.Control(Of TabControl)(form, "TabControl1").SelectedIndex = 1
+                    Ui.Pump()
+
+                    ' What btnGroupedExternalCode does behind its licence check.
+                    Dim header = ProgramForms.Control(Of BindingSource)(form, "DOCUMENTO_CBBindingSource")
+                    Dim controller As New Brirobex.DocumentosController(TestDatabase.ConnectionString, "admin")
+                    Dim added = controller.AdicionarCodigoExternoCliente(CLng(CType(header.Current, DataRowView)("Codigo_Auto")), True, Nothing, True)
+                    Assert.True(added, String.Join(" | ", dialogs.Messages))
+                    Assert.Equal({"J1", "KIT2", "3,000", "3"}, Row("SELECT CodigoExternoClienteCbCode, GroupedExternalCodeHeaderCode, Quantidade, QuantProduzir FROM DOCUMENTO_LN"))
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>The works of the quote's lines.</summary>
     Private Shared Function Works() As String()
         Dim rows As New List(Of String)
