@@ -593,10 +593,11 @@ Partial Public Class Documentos
         Dim Total_Peça_iliquido_S_iva As Double = 0
 
         'Conta para cálculo do m2 com transporte incluido. e obtenção do preço unitário com transporte
-        Dim M2 As Double = CDbl(LarguraTextBox.Text) / 1000 * 2 + (CDbl(AlturaTextBox.Text) / 1000) * 2
+        Dim M2 As Double = (CDbl(LarguraTextBox.Text) / 1000 * 2 + (CDbl(AlturaTextBox.Text) / 1000) * 2) * CDbl(QuantidadeTextBox.Text)
 
-        ' M2 above is twice the width plus twice the height, each divided by 1000: 1000 and 500
-        ' give 2 + 1 = 3. The quantity is not applied to the total, only to the unit price.
+        ' M2 above is twice the width plus twice the height, each divided by 1000, for every piece:
+        ' 1000 and 500 give 2 + 1 = 3 a piece, 9 for 3 pieces. The unit price divides it back by the
+        ' quantity.
         If Verifica_Descontos_Totais() = True Then
             ' The transport is inside the discount base only in this branch.
             Total_Peça_iliquido_S_iva = (PrecoProd * M2) + ValorTR

@@ -301,6 +301,25 @@ Public Class TypedQuoteTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Three of the glass above priced by length without surcharges: 60.00 a piece and 180.00 in total.
+    ''' </summary>
+    <Fact>
+    Public Sub ThreeGlassesPricedByLengthArePricedByTheirMetres()
+        ProgramForms.RunSta(
+            Sub()
+                Using dialogs As New Dialogs(), form = StartQuote()
+                    TypeLine(form, "VS", {"FL4"}, "1000", "500", 0, 0, quantidade:="3")
+                    TestDatabase.Execute("UPDATE PRODUTOS SET ModoCalculo = 4 WHERE Codigo = 'FL4'")
+                    ProgramForms.Control(Of CheckBox)(form, "ChMdCalcCheckBox").Checked = True
+                    ProgramForms.Control(Of CheckBox)(form, "AgravamentosCheckBox").Checked = False
+                    Type(form, "Preco_M2TextBox", "20")
+                    ProgramForms.Invoke(form, "CalcularPreco")
+                    Assert.Equal({"60", "180"}, {"Preco_UnitTextBox", "Preco_TotalTextBox"}.Select(Function(n) ProgramForms.Control(Of TextBox)(form, n).Text))
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>Each batch line as glass, line, width and height, for the glasses of the quote.</summary>
     Private Shared Function Batches() As String()
         Dim lines As New List(Of String)
