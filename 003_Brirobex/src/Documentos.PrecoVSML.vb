@@ -30,9 +30,10 @@ Partial Public Class Documentos
         ' is the only record of the unsurcharged price. The large-piece area step uses it when
         ' surcharges must not compound.
         Dim PrecoProd1 As Double = PrecoProd
-        ' MLineares arrives in millimetres (the callers pass 2 × width + 2 × height from the size
-        ' boxes), so it is turned into metres once here, as VS_Preco_ML_C_AGR_SERVIÇOS does.
-        MLineares = MLineares / 1000
+        ' MLineares arrives in millimetres for one piece (the callers pass 2 × width + 2 × height
+        ' from the size boxes), so it is turned into metres for every piece of the line once here,
+        ' as VS_Preco_ML_C_AGR_SERVIÇOS does.
+        MLineares = MLineares / 1000 * CDbl(QuantidadeTextBox.Text)
         ' This is the unit-price base for the small-piece branch, set before any surcharge is
         ' known. The surcharge paths reassign it once PrecoProd has changed.
         Preco_Quantidade_MQA = PrecoProd * MLineares + ValorTR
