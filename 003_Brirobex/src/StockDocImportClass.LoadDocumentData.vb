@@ -1039,10 +1039,11 @@ Partial Public Class StockDocImportClass
                         ' Height and Key(1) as Width. If two entries of one line have the same
                         ' size and quantity, both match the same row. The second one finds the
                         ' product the first one created through the lookup below, so no second
-                        ' product is inserted.
-                        If dr("DocLineID") = kpValue.Key And _
-                            dr("Height") = kpValue2.Key(0) And _
-                            dr("Width") = kpValue2.Key(1) And _
+                        ' product is inserted. A row with no Height, such as a part or a
+                        ' processing row, is not an offcut.
+                        If dr("DocLineID") = kpValue.Key And Not IsDBNull(dr("Height")) AndAlso _
+                            dr("Height") = kpValue2.Key(0) AndAlso _
+                            dr("Width") = kpValue2.Key(1) AndAlso _
                             dr("Quantity") = kpValue2.Value Then
 
                             Dim processProductID As Long = -1
