@@ -267,6 +267,8 @@ Partial Public Class StockDocImportClass
 
                         Me._modelContext.LogException(Me._modelContext.LastException)
 
+                        If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
+
                         ex = New Exception("Erro ao Criar Artigo para Reintrodução de Stock!")
                         Return False
 
@@ -277,6 +279,8 @@ Partial Public Class StockDocImportClass
                     Else
 
                         Me._modelContext.LogException(Me._modelContext.LastException)
+
+                        If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
 
                         ex = New Exception("Erro ao Criar Artigo para Reintrodução de Stock (ID inválido)!")
                         Return False
@@ -335,6 +339,8 @@ Partial Public Class StockDocImportClass
 
                         Me._modelContext.LogException(Me._modelContext.LastException)
 
+                        If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
+
                         ex = New Exception("Erro ao Actualizar Artigo para Reintrodução de Stock!")
                         Return False
 
@@ -345,12 +351,16 @@ Partial Public Class StockDocImportClass
 
                         Me._modelContext.LogException(Me._modelContext.LastException)
 
+                        If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
+
                         ex = New Exception("Erro ao obter retalho inserido em stock!")
                         Return False
 
                     End If
 
                     If IsNothing(newProduct.EntityId) Then
+
+                        If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
 
                         ex = New Exception("Erro ao obter retalho inserido em stock (ID)!")
                         Return False
@@ -359,6 +369,8 @@ Partial Public Class StockDocImportClass
 
                     Dim hasRemnantStockZero As Boolean? = newProduct.HasStockZero
                     If IsNothing(hasRemnantStockZero) Then
+
+                        If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
 
                         ex = New Exception("Erro ao obter estado de stock inicial de produto para atualização de stock (" & modelProduct.EntityId2 & If(Not IsNothing(modelProduct.Med_X) And Not IsNothing(modelProduct.Med_Y), If(((modelProduct.Med_X > 0) And (modelProduct.Med_Y > 0)), "(" & modelProduct.Med_X & "x" & modelProduct.Med_Y & ")", ""), "") & ")!")
                         Return False
@@ -389,6 +401,8 @@ Partial Public Class StockDocImportClass
 
                             Me._modelContext.LogException(Me._modelContext.LastException)
 
+                            If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
+
                             ex = New Exception("Erro ao Gravar Existências Iniciais de Retalho!")
                             Return False
 
@@ -397,12 +411,16 @@ Partial Public Class StockDocImportClass
                         hasRemnantStockZero = newProduct.HasStockZero
                         If IsNothing(hasRemnantStockZero) Then
 
+                            If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
+
                             ex = New Exception("Erro ao obter estado de stock inicial de retalho para atualização de stock (" & newProduct.EntityId2 & If(Not IsNothing(newProduct.Med_X) And Not IsNothing(newProduct.Med_Y), If(((newProduct.Med_X > 0) And (newProduct.Med_Y > 0)), "(" & newProduct.Med_X & "x" & newProduct.Med_Y & ")", ""), "") & ")!")
                             Return False
 
                         End If
 
                         If Not hasRemnantStockZero Then
+
+                            If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
 
                             ex = New Exception("Erro ao obter estado de stock inicial de produto para atualização de stock (" & newProduct.EntityId2 & If(Not IsNothing(newProduct.Med_X) And Not IsNothing(newProduct.Med_Y), If(((newProduct.Med_X > 0) And (newProduct.Med_Y > 0)), "(" & newProduct.Med_X & "x" & newProduct.Med_Y & ")", ""), "") & ")!")
                             Return False
