@@ -3,6 +3,7 @@ Public Class OptionPWD
     Dim _baseform As Documentos
     Dim CodigoOption As String
     Dim Texto As String
+    Dim PassCodigo As String
     Public Property BaseForm() As Documentos
         Get
             Return _baseform
@@ -28,9 +29,9 @@ Public Class OptionPWD
         Principal.Refresh()
         LabelTexto.Text = Texto
         If CodigoOption = "_ADMIN_" Then
-            PASSTextBox.Text = "<ADMIN_PASSWORD>"
+            PassCodigo = "<ADMIN_PASSWORD>"
         Else
-            PASSTextBox.Text = GetOptionPWD(CodigoOption)
+            PassCodigo = GetOptionPWD(CodigoOption)
         End If
         i = 0
     End Sub
@@ -43,12 +44,12 @@ Public Class OptionPWD
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If CodigoOption = "_ADMIN_" AndAlso TextBox1.Text = PASSTextBox.Text Then
+        If CodigoOption = "_ADMIN_" AndAlso TextBox1.Text = PassCodigo Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
             Exit Sub
         End If
-        If SimpleCrypt(TextBox1.Text) = PASSTextBox.Text Then
+        If SimpleCrypt(TextBox1.Text) = PassCodigo Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
             Exit Sub
