@@ -123,7 +123,7 @@ Partial Public Class Principal
         If Not SecurityAppAccess("FRM.VENDAS.DOCUMENTOS.NOTAS_CREDITO", "L") Then ButtonItem33.Enabled = False
         If Not SecurityAppAccess("FRM.VENDAS.DOCUMENTOS.FATURAS_SIMPLIFICADAS", "L") Then ButtonItem34.Enabled = False
         If Not SecurityAppAccess("FRM.VENDAS.FRMDOWNPAYMENTS", "L") Then BtnDownPayments.Enabled = False
-        If Not SecurityAppAccess("FRM.VENDAS.DOCUMENTOS.FATURAS_RECIBO", "L") Then ButtonItem34.Enabled = False
+        If Not SecurityAppAccess("FRM.VENDAS.DOCUMENTOS.FATURAS_RECIBO", "L") Then BtnFacturasRecibo.Enabled = False
         If Not SecurityAppAccess("FRM.VENDAS.PAGAMENTOS_AUTOMATICOS_CLIENTESNEW", "L") Then ButtonItem44.Enabled = False
         If Not SecurityAppAccess("FRM.VENDAS.TALAODEPOSITO", "L") Then ButtonItem47.Enabled = False
         If Not SecurityAppAccess("FRM.VENDAS.CONTROLO_LINHAS", "L") Then ButtonItem50.Enabled = False

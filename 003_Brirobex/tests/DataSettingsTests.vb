@@ -347,6 +347,23 @@ Public Class DataSettingsTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ADepartmentWithoutInvoiceReceiptsLosesThatButtonAndKeepsSimplifiedInvoices()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("UPDATE SecurityAppAccess SET L = 0 WHERE RoleID = 'ADM' AND SectionID = 'FRM.VENDAS.DOCUMENTOS.FATURAS_RECIBO'")
+                Dim principal = ProgramForms.Principal()
+                ' Both buttons as the invoicing module leaves them on the main form's start.
+                ProgramForms.Control(Of ToolStripItem)(principal, "ButtonItem34").Enabled = True
+                ProgramForms.Control(Of ToolStripItem)(principal, "BtnFacturasRecibo").Enabled = True
+                ProgramForms.Invoke(principal, "SecurityAppSection")
+
+                Assert.False(ProgramForms.Control(Of ToolStripItem)(principal, "BtnFacturasRecibo").Enabled)
+                Assert.True(ProgramForms.Control(Of ToolStripItem)(principal, "ButtonItem34").Enabled)
+            End Sub)
+    End Sub
+
     ''' <summary>The customer debt control reads the notification e-mail settings of a fresh database when it opens.</summary>
     <Fact>
     Public Sub ControloDebClientesOpensOnAFreshDatabaseWithoutErrors()
