@@ -26,7 +26,8 @@ Public Class Top10Clientes
 
         Fill_Vendedores()
         ' This must run after Fill_Vendedores, because the "--" entry may have been removed by
-        ' then. Index 0 is therefore either "--" or the first salesperson.
+        ' then. Index 0 is therefore either "--" or the first salesperson, and the print handlers
+        ' tell them apart by the text.
         CbVendedor.SelectedIndex = 0
     End Sub
 
@@ -123,7 +124,7 @@ Public Class Top10Clientes
         Dim EndDate As String = DataFinal.Value.ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         DataFinal.CustomFormat = "dd-MM-yyyy"
 
-        If CbVendedor.SelectedIndex = 0 Then
+        If CbVendedor.Text = "--" Then
             ' Documents of TIPO_DOC 11 are subtracted and the other listed types are added. For
             ' example, 1000 invoiced plus 200 of type 11 gives 800. Rows with INVOICESTATUS 'A'
             ' are left out.
@@ -165,7 +166,7 @@ Public Class Top10Clientes
         DirectCast(Rpt.GetDataSource("ADOQuery1"), FastReport.Data.TableDataSource).SelectCommand = strSQL
 
         CType(Rpt.FindObject("mmData"), FastReport.TextObject).Text = DataInicial.Text & " a " & DataFinal.Text
-        If CbVendedor.SelectedIndex() <> 0 Then
+        If CbVendedor.Text <> "--" Then
             CType(Rpt.FindObject("mmVendedor"), FastReport.TextObject).Text = CbVendedor.Text
         Else
             CType(Rpt.FindObject("mmVendedor"), FastReport.TextObject).Text = "Geral"
@@ -197,7 +198,7 @@ Public Class Top10Clientes
         Dim EndDate As String = DataFinal.Value.ToString("dd-MM-yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         DataFinal.CustomFormat = "dd-MM-yyyy"
 
-        If CbVendedor.SelectedIndex = 0 Then
+        If CbVendedor.Text = "--" Then
             strSQL = "SELECT TOP " & txtNClientes.Text & " Cod_Cliente, Nome_Cliente, SUM((CASE TIPO_DOC WHEN 11 THEN -1 ELSE 1 END) * ValorTotal) AS ValorTotal" & _
                      " FROM dbo.DOCUMENTO_CB" & _
                      " WHERE (dbo.DOCUMENTO_CB.DataEmissao BETWEEN CONVERT(DATETIME, '" & StartDate & "', 105) AND CONVERT(DATETIME, '" & EndDate & "', 105))" & _
@@ -232,7 +233,7 @@ Public Class Top10Clientes
         DirectCast(Rpt.GetDataSource("ADOQuery1"), FastReport.Data.TableDataSource).SelectCommand = strSQL
 
         CType(Rpt.FindObject("mmData"), FastReport.TextObject).Text = DataInicial.Text & " a " & DataFinal.Text
-        If CbVendedor.SelectedIndex() <> 0 Then
+        If CbVendedor.Text <> "--" Then
             CType(Rpt.FindObject("mmVendedor"), FastReport.TextObject).Text = CbVendedor.Text
         Else
             CType(Rpt.FindObject("mmVendedor"), FastReport.TextObject).Text = "Geral"
@@ -285,15 +286,14 @@ Public Class Top10Clientes
 
             sql = sql.Trim()
 
-        End If
-
-        ' Only non-administrators get here, so only they lose the "--" entry. For them, index 0
-        ' then holds the first salesperson rather than the "--" choice the print handlers test
-        ' for.
-        If CbVendedor.Items.Count > 0 Then
-            If CbVendedor.Items(0) = "--" Then
-                CbVendedor.Items.RemoveAt(0)
+            ' Only users limited to their own salespeople lose the "--" entry, so they cannot
+            ' choose the report of every salesperson.
+            If CbVendedor.Items.Count > 0 Then
+                If CbVendedor.Items(0) = "--" Then
+                    CbVendedor.Items.RemoveAt(0)
+                End If
             End If
+
         End If
 
         Return sql

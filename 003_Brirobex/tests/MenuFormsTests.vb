@@ -69,6 +69,38 @@ Public Class MenuFormsTests
     End Sub
 
     <Fact>
+    Public Sub Top10ClientesOfASellerWithoutFullRightsListsOnlyTheirOwnCustomers()
+        ProgramForms.RunSta(
+            Sub()
+                ' Two salespeople, each with today's invoice to a customer of their own; Ana has no
+                ' right to see the other salespeople.
+                TestDatabase.Execute("INSERT INTO DEPARTAMENTOS (Codigo, Descricao) VALUES ('VEN', 'Vendas'); " &
+                                     "INSERT INTO FUNCIONARIOS (Departamento, Nome, Apelido, Activo, User_Level, Vendedor, CodContabilistico) VALUES ('VEN', 'Ana', 'ana', 1, 2, 1, '11'), ('VEN', 'Rui', 'rui', 1, 2, 1, '12'); " &
+                                     "INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, ValorTotal, Vendedor, InvoiceStatus) VALUES " &
+                                     "('FT 1', 1, 'C1', 'Cliente Um', '" & Date.Today.ToString("yyyy-MM-dd") & " 10:00', 100, 11, 'N'), ('FT 2', 1, 'C2', 'Cliente Dois', '" & Date.Today.ToString("yyyy-MM-dd") & " 11:00', 200, 12, 'N')")
+                ProgramForms.LoggedIn("ana")
+                Using form As New Brirobex.Top10Clientes()
+                    form.Show()
+                    Ui.Pump()
+                    Dim printed As DataTable = Nothing
+                    Using replies As New Replies(Function(text) "OK",
+                                                 Function(f)
+                                                     If f.Text <> "top_ten_clientes_SG" Then Return False
+                                                     Dim tabs = f.Controls.OfType(Of TabControl)().Single()
+                                                     printed = CType(tabs.TabPages.Cast(Of TabPage)().Single(Function(t) t.Text = "ADOQuery1").Controls.OfType(Of DataGridView)().Single().DataSource, DataTable)
+                                                     f.Close()
+                                                     Return True
+                                                 End Function)
+                        ProgramForms.Click(form, "SemGráficoToolStripMenuItem")
+                        Assert.Empty(replies.Messages)
+                    End Using
+
+                    Assert.Equal({"C1"}, printed.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Cod_Cliente"))))
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FrmCapacityOpensWithNoCapacitySet()
         ProgramForms.RunSta(
             Sub()
