@@ -399,10 +399,10 @@ Partial Public Class Configuracoes
         email.Account.Address = Me.FROMEMAILTextBox.Text
         email.Account.UserName = Me.USERNAMETextBox.Text
         email.Account.Password = Me.USERPASSTextBox.Text
-        ' The port and SSL setting are fixed. The server must accept unencrypted submission on
-        ' port 25.
-        email.Account.Port = 25
-        email.Account.EnableSSL = False
+        ' The port and SSL setting are the stored ones that the notifications use; without them,
+        ' port 25 and no SSL.
+        email.Account.Port = Executa_Query_Retorna_Scalar_Integer("SELECT SmtpPort FROM CONFIGURACOES", "", "Erro ao verificar porta do servidor email de notificação!", 25)
+        email.Account.EnableSSL = Executa_Query_Retorna_Scalar_Boolean("SELECT SmtpSsl FROM CONFIGURACOES", "", "Erro ao verificar SSL do servidor email de notificação!", False)
 
         email.Address = Me.EMAILNOTIFICARTextBox.Text
         email.Subject = "Teste de notificações do Inovaglass"

@@ -153,8 +153,8 @@ Partial Public Class MenuPrincipal
         emailexport.Account.Address = Executa_Query_Retorna_Scalar_String("SELECT FROMEMAIL FROM CONFIGURACOES", "", "Erro ao verificar email de envio de email de notificação!", "")
         emailexport.Account.UserName = Executa_Query_Retorna_Scalar_String("SELECT USERNAME FROM CONFIGURACOES", "", "Erro ao verificar utilizador de email de notificação!", "")
         emailexport.Account.Password = Executa_Query_Retorna_Scalar_String("SELECT USERPASS FROM CONFIGURACOES", "", "Erro ao verificar password email de notificação!", "")
-        emailexport.Account.Port = 25
-        emailexport.Account.EnableSSL = False
+        emailexport.Account.Port = Executa_Query_Retorna_Scalar_Integer("SELECT SmtpPort FROM CONFIGURACOES", "", "Erro ao verificar porta do servidor email de notificação!", 25)
+        emailexport.Account.EnableSSL = Executa_Query_Retorna_Scalar_Boolean("SELECT SmtpSsl FROM CONFIGURACOES", "", "Erro ao verificar SSL do servidor email de notificação!", False)
         emailexport.Address = Executa_Query_Retorna_Scalar_String("SELECT EMAILNOTIFICAR FROM CONFIGURACOES", "", "Erro ao verificar email de notificação!", "")
         emailexport.Subject = "Notificação de cheques a descontar"
         emailexport.MessageBody = "  " + Chr(10) + Chr(13) + "Existem cheques a descontar..." + Chr(10) + Chr(13) + "Consultar relatório em anexo para mais informações."

@@ -312,6 +312,53 @@ Public Class DataSettingsTests
             End Sub)
     End Sub
 
+    ''' <summary>The mail account of the settings, on the port they store (here a listener of the test).</summary>
+    Private Shared Sub MailAccountOn(smtp As SmtpListener)
+        TestDatabase.Execute("UPDATE CONFIGURACOES SET SMTP = '127.0.0.1', SmtpPort = " & smtp.Port & ", SmtpSsl = 0, FROMEMAIL = 'vidros@example.test', " &
+                             "USERNAME = 'vidros', USERPASS = 'segredo', EMAILNOTIFICAR = 'gerencia@example.test'")
+    End Sub
+
+    <Fact>
+    Public Sub TheTestEMailOfTheSettingsGoesToTheStoredMailPort()
+        Using smtp As New SmtpListener()
+            MailAccountOn(smtp)
+            ProgramForms.RunSta(
+                Sub()
+                    ProgramForms.LoggedIn()
+                    ProgramForms.Control(Of Object)(ProgramForms.Principal(), "stsBDados").Text = "Brirobex - Servidor"
+                    DeletingSettingsFiles(
+                        Sub()
+                            Using dialogs As New Dialogs(), form As New Brirobex.Configuracoes()
+                                form.Show()
+                                Ui.Pump()
+                                ProgramForms.Control(Of TabControl)(form, "TabControl1").SelectedTab = ProgramForms.Control(Of TabPage)(form, "TabPage10")
+                                ProgramForms.Click(form, "ToolStripButton15")
+
+                                Assert.Equal({"Email de teste enviado com sucesso!"}, dialogs.Messages)
+                            End Using
+                        End Sub)
+                End Sub)
+            Assert.Contains("RCPT TO:<gerencia@example.test>", smtp.Messages.Single())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheChequesNotificationGoesToTheStoredMailPort()
+        Using smtp As New SmtpListener()
+            MailAccountOn(smtp)
+            ProgramForms.RunSta(
+                Sub()
+                    ProgramForms.LoggedIn()
+                    Using dialogs As New Dialogs(), form = ProgramForms.Create("MenuPrincipal")
+                        ProgramForms.Invoke(form, "Envia_Email_Cheques")
+
+                        Assert.Empty(dialogs.Messages)
+                    End Using
+                End Sub)
+            Assert.Contains("RCPT TO:<gerencia@example.test>", smtp.Messages.Single())
+        End Using
+    End Sub
+
     <Fact>
     Public Sub AFreshDatabaseGivesAdminItsMenusAndADepartmentCanLoseOneRight()
         ProgramForms.RunSta(
