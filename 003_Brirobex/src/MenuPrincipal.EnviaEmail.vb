@@ -151,7 +151,7 @@ Partial Public Class MenuPrincipal
     Private Sub Envia_Email_Letras_Reformar()
 
         Dim Dia_Actual = CStr(Date.Today.Date)
-        Dim Letras_Hoje As Integer = Verifica_Letras_Vencimento_DiaActual(Dia_Actual)
+        Dim Letras_Hoje As Integer = Verifica_Letras_Reformar_DiaActual(Dia_Actual)
 
         Dim D_Actual As Date = Dia_Actual
         Dim Dia_Seguinte As Date
@@ -183,7 +183,7 @@ Partial Public Class MenuPrincipal
         End If
         Amanha = Dia_Amanha + "-" + Mes_Amanha + "-" + Dia_Seguinte.Year.ToString
         ' This gives the same dd-mm-yyyy form that the style 105 comparison needs.
-        Letras_Amanha = Verifica_Letras_Vencimento_Amanha(Amanha)
+        Letras_Amanha = Verifica_Letras_Reformar_Amanha(Amanha)
 
         Relatorio = New FastReport.Report
 

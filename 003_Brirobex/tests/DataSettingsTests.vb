@@ -360,6 +360,27 @@ Public Class DataSettingsTests
     End Sub
 
     <Fact>
+    Public Sub TheNotificationOfSupplierBillsToRenewCountsTheSupplierBills()
+        Using smtp As New SmtpListener()
+            MailAccountOn(smtp)
+            ' One supplier bill due today, and no customer bill.
+            TestDatabase.Execute("INSERT INTO LETRAS_FOR_CB (Codigo, Fornecedor, DataVencimento, Valor) VALUES ('LF1', 'Fornecedor Um', '" & Date.Today.ToString("yyyy-MM-dd") & "', 300)")
+            ProgramForms.RunSta(
+                Sub()
+                    ProgramForms.LoggedIn()
+                    Using dialogs As New Dialogs(), form = ProgramForms.Create("MenuPrincipal")
+                        ProgramForms.Invoke(form, "Envia_Email_Letras_Reformar")
+                        Assert.Empty(dialogs.Messages)
+                    End Using
+                End Sub)
+            ' The text of the mail, after the headers of its first part and the blank line.
+            Dim lines = smtp.Messages.Single().Split(CChar(vbLf))
+            Dim body = Text.Encoding.UTF8.GetString(Convert.FromBase64String(lines(Array.IndexOf(lines, "content-transfer-encoding: base64") + 2)))
+            Assert.EndsWith("Tem 1 Letra(s) a reformar hoje.", body)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AFreshDatabaseGivesAdminItsMenusAndADepartmentCanLoseOneRight()
         ProgramForms.RunSta(
             Sub()
