@@ -132,10 +132,9 @@ Partial Public Class Principal
 
             Dim filename As String = strdirlocal & "I" & day & month & backupDate.Year.ToString & ".bak"
 
-            ' This parameter holds at most 20 characters, and SqlClient cuts a longer input string
-            ' to that size. The directory plus the 13-character file name must fit, or the server
-            ' writes the backup under a shortened name.
-            cmd.Parameters.Add("@Param1", SqlDbType.VarChar, 20).Value = filename
+            ' The parameter holds the whole path, the directory plus the 13-character file name,
+            ' as the procedure takes it.
+            cmd.Parameters.Add("@Param1", SqlDbType.VarChar, 255).Value = filename
 
             cmd.ExecuteNonQuery()
 
@@ -213,8 +212,9 @@ Partial Public Class Principal
             Catch es As Exception
                 Try
                     ' The second attempt looks for the same name ending in ".b". That is the form
-                    ' the name takes when the 20-character parameter cuts off the extension. Any
-                    ' failure here is shown in full and suppresses the success message.
+                    ' the name takes where the server's procedure still cuts the path to 20
+                    ' characters. Any failure here is shown in full and suppresses the success
+                    ' message.
                     My.Computer.FileSystem.CopyFile(vdir & "I" & day & month & backupDate.Year.ToString & ".b", tempbackup, True)
                     Application.DoEvents()
                     My.Computer.FileSystem.DeleteFile(vdir & "I" & day & month & backupDate.Year.ToString & ".b")

@@ -101,6 +101,30 @@ Public Class MenuFormsTests
     End Sub
 
     <Fact>
+    Public Sub TheBackupInABackupFolderOfTheSettingsReachesTheChosenFile()
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "copias" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Try
+            ProgramForms.RunSta(
+                Sub()
+                    ProgramForms.LoggedIn()
+                    ' The server and this workstation reach the folder by the same path.
+                    TestDatabase.Execute("UPDATE CONFIGURACOES SET PBackup = '" & folder & "/', PBackupLocal = '" & folder & "/'")
+                    Dim principal = ProgramForms.Principal()
+                    Using dialogs As New Dialogs()
+                        TaxFilesTests.SavingAs(ProgramForms.Control(Of SaveFileDialog)(principal, "SaveFileDialog1"), IO.Path.Combine(folder, "copia.bak"),
+                                               Sub() ProgramForms.Invoke(principal, "ButtonX36_Click", ProgramForms.Control(Of Object)(principal, "ButtonX36"), EventArgs.Empty))
+
+                        Assert.Equal({"Cópia de segurança efectuada com sucesso!"}, dialogs.Messages)
+                    End Using
+                    Assert.True(IO.File.Exists(IO.Path.Combine(folder, "copia.bak")))
+                End Sub)
+        Finally
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FrmCapacityOpensWithNoCapacitySet()
         ProgramForms.RunSta(
             Sub()

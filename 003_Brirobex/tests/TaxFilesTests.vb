@@ -26,7 +26,7 @@ Public Class TaxFilesTests
     ''' or in the desktop folder once that one is gone, and refuses every name while the folder it
     ''' shows does not exist.
     ''' </summary>
-    Private Shared Sub SavingAs(dialog As SaveFileDialog, fileName As String, action As Action)
+    Friend Shared Sub SavingAs(dialog As SaveFileDialog, fileName As String, action As Action)
         Const members As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
         dialog.InitialDirectory = Path.GetDirectoryName(fileName)
         Using timer As New Timer With {.Interval = 100}
