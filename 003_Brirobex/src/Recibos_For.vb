@@ -1034,8 +1034,9 @@ Public Class Recibos_For
     End Sub
 
     ''' <summary>
-    ''' Removes one payment line by its code. NREC is lowered only after the delete succeeds.
-    ''' Example: with lines -1 to -3 and NRec 4, deleting -3 brings NRec back to 3.
+    ''' Removes one payment line by its code. NREC is lowered only after the delete succeeds, and
+    ''' only for the last line, so no later line's code is given out again. Example: with lines
+    ''' -1 to -3 and NRec 4, deleting -3 brings NRec back to 3; deleting -2 leaves it at 4.
     ''' </summary>
     Private Function Apaga_Sub_Recibo(ByVal Codigo As String)
         Dim MyConn As SqlConnection = Nothing
@@ -1069,7 +1070,7 @@ Public Class Recibos_For
             MyConn.Close()
 
         End Try
-        If DelSR Then
+        If DelSR And Codigo = CodigoTextBox.Text & "-" & (Val(GetNR(CodigoTextBox.Text)) - 1) Then
             ActualizaNR(CodigoTextBox.Text)
         End If
 
