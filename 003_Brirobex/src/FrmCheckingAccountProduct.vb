@@ -1116,7 +1116,7 @@ Public Class FrmCheckingAccountProduct
         ' An entity of either kind forces the matching direction radio on. The resulting
         ' CheckedChanged reload is swallowed by the _loadingData guard. Each checkbox adds its own
         ' set of Tipo_Doc codes for that direction.
-        If (entityCode = "c" Or RadDocumentsCustomer.Checked) Then
+        If (entityCode = "c" Or (entityCode <> "s" And RadDocumentsCustomer.Checked)) Then
             RadDocumentsCustomer.Checked = True
             If (ChkInvoice.Checked) Then
                 listDocumentsTypes.Add(1)

@@ -551,6 +551,35 @@ Public Class ProductLedgerTests
                 End Using
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ASupplierPickedAfterACustomerListsTheSuppliersDocumentLines()
+        TestDatabase.Execute("INSERT INTO FORNECEDORES (Codigo_Manual, Nome, Activo) VALUES ('F1', 'Fornecedor Um', 1)")
+        ' A supplier's invoice with a line of the same glass.
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, Emitir, InvoiceStatus) " &
+                             "VALUES ('FTF " & Date.Today.Year & "/1', 14, 'F1', 'Fornecedor Um', '" & Date.Today.ToString("yyyy-MM-dd") & "', 1, 'N')")
+        TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Preco_Total, Tipo_Doc) VALUES (2, 1, 'FL4', 'Float 4mm comprado', 'VS', 1, 1000, 500, 8, 14)")
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Using form = ProgramForms.Create("FrmCheckingAccountProduct")
+                    form.Show()
+                    Ui.Pump()
+                    ' The product, then the customer, then the supplier, each typed and left with Enter.
+                    For Each box In {"TxtProduct1:FL4 .:[produto] Float 4mm", "TxtEntity:C1 .:[cliente] Cliente Um", "TxtEntity:F1 .:[fornecedor] Fornecedor Um"}
+                        Dim text = ProgramForms.Control(Of TextBox)(form, box.Split(":"c)(0))
+                        text.Focus()
+                        text.Text = box.Substring(box.IndexOf(":"c) + 1)
+                        ProgramForms.Invoke(form, text.Name & "_KeyDown", text, New KeyEventArgs(Keys.Enter))
+                        Ui.Pump()
+                    Next
+
+                    Assert.True(ProgramForms.Control(Of RadioButton)(form, "RadDocumentsSupplier").Checked)
+                    Dim lines = ProgramForms.Control(Of DataGridView)(form, "DgvData")
+                    Assert.Equal({"Float 4mm comprado"}, lines.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("Description"))))
+                End Using
+            End Sub)
+    End Sub
 End Class
 
 ' The recapitulative maps (Principal's "Recapitulativo" of customers and of suppliers): per entity,
