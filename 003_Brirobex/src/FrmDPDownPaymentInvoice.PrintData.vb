@@ -211,12 +211,15 @@ Partial Public Class FrmDPDownPaymentInvoice
             ' The copy count comes from document type 31. It falls back to 1 when the lookup
             ' fails.
             _fr.PrintSettings.Copies = _NumeroCopias
-            _fr.Print()
-
-            ' Only issued documents are marked printed. A printout of a document not yet issued
-            ' leaves later prints as originals.
-            If _downPaymentBody.IsIssued = True Then
-                Executa_Query_Sem_Retorno_Sem_OK("UPDATE DOCUMENTO_CB SET OPrinted = 1 WHERE (Codigo IN('" & _DocCode & "'))", "", "Erro ao marcar documento como impresso!")
+            Dim _printerSettings As Drawing.Printing.PrinterSettings = Nothing
+            ' Cancelling the print dialog prints nothing and leaves the document unmarked. Only
+            ' issued documents are marked printed. A printout of a document not yet issued leaves
+            ' later prints as originals.
+            If _fr.Prepare() AndAlso _fr.ShowPrintDialog(_printerSettings) Then
+                _fr.PrintPrepared(_printerSettings)
+                If _downPaymentBody.IsIssued = True Then
+                    Executa_Query_Sem_Retorno_Sem_OK("UPDATE DOCUMENTO_CB SET OPrinted = 1 WHERE (Codigo IN('" & _DocCode & "'))", "", "Erro ao marcar documento como impresso!")
+                End If
             End If
         End If
 

@@ -182,13 +182,28 @@ namespace FastReport
         /// <summary>Prints the prepared lines to the default printer (or the one chosen in the dialog).</summary>
         public void Print()
         {
+            PrinterSettings settings = null;
+            if (PrintSettings.ShowDialog && !ShowPrintDialog(out settings)) return;
+            PrintPrepared(settings);
+        }
+
+        /// <summary>Shows the print dialog with the copies preset; true only when it is closed with OK.</summary>
+        public bool ShowPrintDialog(out PrinterSettings printerSettings)
+        {
+            printerSettings = new PrinterSettings { Copies = (short)Math.Max(1, PrintSettings.Copies) };
+            using (var dlg = new PrintDialog { PrinterSettings = printerSettings })
+                if (dlg.ShowDialog() != DialogResult.OK) printerSettings = null;
+            return printerSettings != null;
+        }
+
+        /// <summary>Prints the prepared lines with the given printer settings, or the default printer when none.</summary>
+        public void PrintPrepared(PrinterSettings printerSettings)
+        {
             List<string> lines = Lines();
             using (var doc = new PrintDocument())
             {
-                doc.PrinterSettings.Copies = (short)Math.Max(1, PrintSettings.Copies);
-                if (PrintSettings.ShowDialog)
-                    using (var dlg = new PrintDialog { Document = doc })
-                        if (dlg.ShowDialog() != DialogResult.OK) return;
+                if (printerSettings != null) doc.PrinterSettings = printerSettings;
+                else doc.PrinterSettings.Copies = (short)Math.Max(1, PrintSettings.Copies);
                 int next = 0;
                 var font = new Font(FontFamily.GenericMonospace, 9f);
                 doc.PrintPage += (s, e) =>
