@@ -548,13 +548,15 @@ Public Class Recibos_For
         End If
     End Sub
     ''' <summary>
-    ''' NCopies arrives as text and is converted on assignment to Copies. The flag is set after
-    ''' Print returns.
+    ''' NCopies arrives as text and is converted on assignment to Copies. The flag is set only
+    ''' after the print dialog is confirmed; cancelling it prints and marks nothing.
     ''' </summary>
     Private Function Imprime_Recibos(ByVal TPRecibo As String, ByVal NCopies As String, ByVal Codigo As String)
         report.PrintSettings.ShowDialog = True
         report.PrintSettings.Copies = NCopies
-        report.Print()
+        Dim Impressora As Drawing.Printing.PrinterSettings = Nothing
+        If Not (report.Prepare() AndAlso report.ShowPrintDialog(Impressora)) Then Return 0
+        report.PrintPrepared(Impressora)
 
         If TPRecibo = "REC_A" Then
             MarcaImpresso_A(Codigo)
