@@ -607,12 +607,15 @@ Public Class FrmDPDownPaymentCreditNote
             ' filled in.
             report.PrintSettings.ShowDialog = True
             report.PrintSettings.Copies = copies
-            report.Print()
-
-            ' Only issued notes are marked as printed. Check-only prints of an unissued note
-            ' therefore never turn a later print into a "2ª VIA".
-            If _downPaymentBody.IsIssued Then
-                Executa_Query_Sem_Retorno_Sem_OK("UPDATE DOCUMENTO_CB SET OPrinted = 1 WHERE (Codigo IN('" & documentCode & "'))", "", "Erro ao marcar documento como impresso!")
+            Dim printerSettings As Drawing.Printing.PrinterSettings = Nothing
+            ' Cancelling the print dialog prints nothing and leaves the note unmarked. Only issued
+            ' notes are marked as printed. Check-only prints of an unissued note therefore never
+            ' turn a later print into a "2ª VIA".
+            If report.Prepare() AndAlso report.ShowPrintDialog(printerSettings) Then
+                report.PrintPrepared(printerSettings)
+                If _downPaymentBody.IsIssued Then
+                    Executa_Query_Sem_Retorno_Sem_OK("UPDATE DOCUMENTO_CB SET OPrinted = 1 WHERE (Codigo IN('" & documentCode & "'))", "", "Erro ao marcar documento como impresso!")
+                End If
             End If
         End If
 
