@@ -427,12 +427,16 @@ Partial Public Class Documentos
             ' them there.
             Report.PrintSettings.ShowDialog = True
             Report.PrintSettings.Copies = NCopias
-            Report.Print()
-            ' Only issued documents are recorded as printed, so a draft can be printed again
-            ' without becoming a "2ª VIA". The code is read from CurrentRow, while the report used
-            ' row Nrow, so both must point at the same document.
-            If isDocumentIssued(Codigo_AutoTextBox.Text) = True Then
-                MarcaImpresso(Me.DOCUMENTO_CBDataGridView.CurrentRow.Cells("CodDoc").Value.ToString)
+            Dim Impressora As Drawing.Printing.PrinterSettings = Nothing
+            ' Cancelling the print dialog prints nothing and records nothing. Only issued documents
+            ' are recorded as printed, so a draft can be printed again without becoming a "2ª VIA".
+            ' The code is read from CurrentRow, while the report used row Nrow, so both must point
+            ' at the same document.
+            If Report.Prepare() AndAlso Report.ShowPrintDialog(Impressora) Then
+                Report.PrintPrepared(Impressora)
+                If isDocumentIssued(Codigo_AutoTextBox.Text) = True Then
+                    MarcaImpresso(Me.DOCUMENTO_CBDataGridView.CurrentRow.Cells("CodDoc").Value.ToString)
+                End If
             End If
         End If
 
