@@ -185,7 +185,7 @@ Partial Public Class Documentos
         Dim total As Double = Doc_Double(Doc_Scalar("SELECT Quantidade FROM DOCUMENTO_LN WHERE Codigo_Auto = @p0", CodLinha))
         If Quantidade <= 0 OrElse Quantidade >= total Then Return False
         Dim proporcionais() As String = {"Quantidade", "Area", "Peso_TL", "Preco_Total", "Valor_Iva", "AreaOptz", "Area_Total_Optz", "Peso_Total_Optz", "QuantProduzir"}
-        Dim novo As Long = CLng(Doc_Double(Doc_Scalar("INSERT INTO DOCUMENTO_LN (" & ColunasLinhaCopia & ") SELECT " & ColunasLinhaCopia & " FROM DOCUMENTO_LN WHERE Codigo_Auto = @p0 SELECT IDENT_CURRENT('DOCUMENTO_LN')", CodLinha)))
+        Dim novo As Long = CLng(Doc_Double(Doc_Scalar("INSERT INTO DOCUMENTO_LN (" & ColunasLinhaCopia & ") SELECT " & ColunasLinhaCopia & " FROM DOCUMENTO_LN WHERE Codigo_Auto = @p0 SELECT SCOPE_IDENTITY()", CodLinha)))
         If novo = 0 Then Return False
         For Each coluna As String In proporcionais
             Doc_Execute("UPDATE DOCUMENTO_LN SET " & coluna & " = " & coluna & " * @p1 WHERE Codigo_Auto = @p0", novo, Quantidade / total)

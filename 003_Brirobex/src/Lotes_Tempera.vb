@@ -418,7 +418,7 @@ Public Class Lotes_Tempera
                 .CommandType = CommandType.Text
                 ' @DATA is parsed as day-month-year (style 105), so the caller's string must be
                 ' written day first.
-                .CommandText = "INSERT INTO LOTES_TEMPERA_CB (ORDENS,DATA,TIPO_VIDRO,ESPESSURA) VALUES (@ORDENS,CONVERT(SMALLDATETIME,@DATA,105),@TIPO_VIDRO,@ESPESSURA) SELECT IDENT_CURRENT ('LOTES_TEMPERA_CB')"
+                .CommandText = "INSERT INTO LOTES_TEMPERA_CB (ORDENS,DATA,TIPO_VIDRO,ESPESSURA) VALUES (@ORDENS,CONVERT(SMALLDATETIME,@DATA,105),@TIPO_VIDRO,@ESPESSURA) SELECT SCOPE_IDENTITY()"
                 .Parameters.AddWithValue("@ORDENS", ORDENS)
                 .Parameters.AddWithValue("@DATA", DATA_ACTUAL)
                 .Parameters.AddWithValue("@TIPO_VIDRO", Aux_vd)
