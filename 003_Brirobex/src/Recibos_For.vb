@@ -548,13 +548,15 @@ Public Class Recibos_For
         End If
     End Sub
     ''' <summary>
-    ''' NCopies arrives as text and is converted on assignment to Copies. The flag is set after
-    ''' Print returns.
+    ''' NCopies arrives as text and is converted on assignment to Copies. The flag is set only
+    ''' after the print dialog is confirmed; cancelling it prints and marks nothing.
     ''' </summary>
     Private Function Imprime_Recibos(ByVal TPRecibo As String, ByVal NCopies As String, ByVal Codigo As String)
         report.PrintSettings.ShowDialog = True
         report.PrintSettings.Copies = NCopies
-        report.Print()
+        Dim Impressora As Drawing.Printing.PrinterSettings = Nothing
+        If Not (report.Prepare() AndAlso report.ShowPrintDialog(Impressora)) Then Return 0
+        report.PrintPrepared(Impressora)
 
         If TPRecibo = "REC_A" Then
             MarcaImpresso_A(Codigo)
@@ -1034,8 +1036,9 @@ Public Class Recibos_For
     End Sub
 
     ''' <summary>
-    ''' Removes one payment line by its code. NREC is lowered only after the delete succeeds.
-    ''' Example: with lines -1 to -3 and NRec 4, deleting -3 brings NRec back to 3.
+    ''' Removes one payment line by its code. NREC is lowered only after the delete succeeds, and
+    ''' only for the last line, so no later line's code is given out again. Example: with lines
+    ''' -1 to -3 and NRec 4, deleting -3 brings NRec back to 3; deleting -2 leaves it at 4.
     ''' </summary>
     Private Function Apaga_Sub_Recibo(ByVal Codigo As String)
         Dim MyConn As SqlConnection = Nothing
@@ -1069,7 +1072,7 @@ Public Class Recibos_For
             MyConn.Close()
 
         End Try
-        If DelSR Then
+        If DelSR And Codigo = CodigoTextBox.Text & "-" & (Val(GetNR(CodigoTextBox.Text)) - 1) Then
             ActualizaNR(CodigoTextBox.Text)
         End If
 

@@ -1039,10 +1039,11 @@ Partial Public Class StockDocImportClass
                         ' Height and Key(1) as Width. If two entries of one line have the same
                         ' size and quantity, both match the same row. The second one finds the
                         ' product the first one created through the lookup below, so no second
-                        ' product is inserted.
-                        If dr("DocLineID") = kpValue.Key And _
-                            dr("Height") = kpValue2.Key(0) And _
-                            dr("Width") = kpValue2.Key(1) And _
+                        ' product is inserted. A row with no Height, such as a part or a
+                        ' processing row, is not an offcut.
+                        If dr("DocLineID") = kpValue.Key And Not IsDBNull(dr("Height")) AndAlso _
+                            dr("Height") = kpValue2.Key(0) AndAlso _
+                            dr("Width") = kpValue2.Key(1) AndAlso _
                             dr("Quantity") = kpValue2.Value Then
 
                             Dim processProductID As Long = -1
@@ -1097,9 +1098,9 @@ Partial Public Class StockDocImportClass
                                 ' own product (Cod_Auto = @ProductID). Only the sizes change,
                                 ' with Med_X set from @Width and Med_Y from @Height, and the
                                 ' three stock counters start at zero. The trailing SELECT
-                                ' IDENT_CURRENT('PRODUTOS') gives the scalar that is read back
+                                ' SCOPE_IDENTITY() gives the scalar that is read back
                                 ' as the new product ID.
-                                sqlQuery = "INSERT INTO PRODUTOS (Codigo,Descricao,Categoria,Tipo_Prod_1,Tipo_Prod_2,Tipo_Prod_3,Tipo_Prod_4,Tipo_Prod_5,Tipo_Prod_6,Peso,Cor,Espessura,Recorte_X1,Recorte_Y1,Recorte_X2,Recorte_Y2,Distancia_Min,Molatura,Transv_X,Transv_Y,Desperdicio_X,Desperdicio_Y,Rec_Aut_Form,Ang_Rec_Aut,Armazem,Cavalete,Med_X,Med_Y,Transv_XY,Desperdicio,Notas,UM_Compra,UM_Venda,ModoCalculo,IVA,Fornecedor,Ref_Forn,Pelicula,Espessura2,Camara,Pelicula2,Espessura3,Existencias,Existen_Dispon,Existen_Encom,Existen_Min,CBarras,Modificado,TpPeca,GrupoContab,Move_Stock,Prioritario,Tipo,Quant_Etiq_Print,TpTemperado,TipoProd,Cons_Silica,Activo, Lixo, CxButylKgM,CxMontagemKgM,CxSilicaKgM,DesperdicioRetCh_X,DesperdicioRetCh_Y) SELECT Codigo,Descricao,Categoria,Tipo_Prod_1,Tipo_Prod_2,Tipo_Prod_3,Tipo_Prod_4,Tipo_Prod_5,Tipo_Prod_6,Peso,Cor,Espessura,Recorte_X1,Recorte_Y1,Recorte_X2,Recorte_Y2,Distancia_Min,Molatura,Transv_X,Transv_Y,Desperdicio_X,Desperdicio_Y,Rec_Aut_Form,Ang_Rec_Aut,Armazem,Cavalete,@Width,@Height,Transv_XY,Desperdicio,Notas,UM_Compra,UM_Venda,ModoCalculo,IVA,Fornecedor,Ref_Forn,Pelicula,Espessura2,Camara,Pelicula2,Espessura3,0 AS Existencias,0 AS Existen_Dispon,0 AS Existen_Encom,Existen_Min,CBarras,Modificado,TpPeca,GrupoContab,Move_Stock,Prioritario,Tipo,Quant_Etiq_Print,TpTemperado,TipoProd,Cons_Silica,Activo, Lixo, CxButylKgM,CxMontagemKgM,CxSilicaKgM,DesperdicioRetCh_X,DesperdicioRetCh_Y FROM PRODUTOS WHERE Cod_Auto = @ProductID SELECT IDENT_CURRENT('PRODUTOS')"
+                                sqlQuery = "INSERT INTO PRODUTOS (Codigo,Descricao,Categoria,Tipo_Prod_1,Tipo_Prod_2,Tipo_Prod_3,Tipo_Prod_4,Tipo_Prod_5,Tipo_Prod_6,Peso,Cor,Espessura,Recorte_X1,Recorte_Y1,Recorte_X2,Recorte_Y2,Distancia_Min,Molatura,Transv_X,Transv_Y,Desperdicio_X,Desperdicio_Y,Rec_Aut_Form,Ang_Rec_Aut,Armazem,Cavalete,Med_X,Med_Y,Transv_XY,Desperdicio,Notas,UM_Compra,UM_Venda,ModoCalculo,IVA,Fornecedor,Ref_Forn,Pelicula,Espessura2,Camara,Pelicula2,Espessura3,Existencias,Existen_Dispon,Existen_Encom,Existen_Min,CBarras,Modificado,TpPeca,GrupoContab,Move_Stock,Prioritario,Tipo,Quant_Etiq_Print,TpTemperado,TipoProd,Cons_Silica,Activo, Lixo, CxButylKgM,CxMontagemKgM,CxSilicaKgM,DesperdicioRetCh_X,DesperdicioRetCh_Y) SELECT Codigo,Descricao,Categoria,Tipo_Prod_1,Tipo_Prod_2,Tipo_Prod_3,Tipo_Prod_4,Tipo_Prod_5,Tipo_Prod_6,Peso,Cor,Espessura,Recorte_X1,Recorte_Y1,Recorte_X2,Recorte_Y2,Distancia_Min,Molatura,Transv_X,Transv_Y,Desperdicio_X,Desperdicio_Y,Rec_Aut_Form,Ang_Rec_Aut,Armazem,Cavalete,@Width,@Height,Transv_XY,Desperdicio,Notas,UM_Compra,UM_Venda,ModoCalculo,IVA,Fornecedor,Ref_Forn,Pelicula,Espessura2,Camara,Pelicula2,Espessura3,0 AS Existencias,0 AS Existen_Dispon,0 AS Existen_Encom,Existen_Min,CBarras,Modificado,TpPeca,GrupoContab,Move_Stock,Prioritario,Tipo,Quant_Etiq_Print,TpTemperado,TipoProd,Cons_Silica,Activo, Lixo, CxButylKgM,CxMontagemKgM,CxSilicaKgM,DesperdicioRetCh_X,DesperdicioRetCh_Y FROM PRODUTOS WHERE Cod_Auto = @ProductID SELECT SCOPE_IDENTITY()"
 
                                 hasContent = False
 

@@ -252,9 +252,9 @@ Partial Public Class StockDocImportClass
 
                     ' INSERT ... SELECT copies every listed column from the model. Stock columns
                     ' are forced to 0, and Med_X/Med_Y are taken from the row's Width/Height. The
-                    ' trailing IDENT_CURRENT in the same batch returns the new Cod_Auto as the
+                    ' trailing SCOPE_IDENTITY() in the same batch returns the new Cod_Auto as the
                     ' scalar result.
-                    sqlQuery = "INSERT INTO PRODUTOS (Codigo,Descricao,Categoria,Tipo_Prod_1,Tipo_Prod_2,Tipo_Prod_3,Tipo_Prod_4,Tipo_Prod_5,Tipo_Prod_6,Peso,Cor,Espessura,Recorte_X1,Recorte_Y1,Recorte_X2,Recorte_Y2,Distancia_Min,Molatura,Transv_X,Transv_Y,Desperdicio_X,Desperdicio_Y,Rec_Aut_Form,Ang_Rec_Aut,Armazem,Cavalete,Med_X,Med_Y,Transv_XY,Desperdicio,Notas,UM_Compra,UM_Venda,ModoCalculo,IVA,Fornecedor,Ref_Forn,Pelicula,Espessura2,Camara,Pelicula2,Espessura3,Existencias,Existen_Dispon,Existen_Encom,Existen_Min,CBarras,Modificado,TpPeca,GrupoContab,Move_Stock,Prioritario,Tipo,Quant_Etiq_Print,TpTemperado,TipoProd,Cons_Silica,Activo, Lixo, CxButylKgM,CxMontagemKgM,CxSilicaKgM,DesperdicioRetCh_X,DesperdicioRetCh_Y) SELECT Codigo,Descricao,Categoria,Tipo_Prod_1,Tipo_Prod_2,Tipo_Prod_3,Tipo_Prod_4,Tipo_Prod_5,Tipo_Prod_6,Peso,Cor,Espessura,Recorte_X1,Recorte_Y1,Recorte_X2,Recorte_Y2,Distancia_Min,Molatura,Transv_X,Transv_Y,Desperdicio_X,Desperdicio_Y,Rec_Aut_Form,Ang_Rec_Aut,Armazem,Cavalete,@Width,@Height,Transv_XY,Desperdicio,Notas,UM_Compra,UM_Venda,ModoCalculo,IVA,Fornecedor,Ref_Forn,Pelicula,Espessura2,Camara,Pelicula2,Espessura3,0 AS Existencias,0 AS Existen_Dispon,0 AS Existen_Encom,Existen_Min,CBarras,Modificado,TpPeca,GrupoContab,Move_Stock,Prioritario,Tipo,Quant_Etiq_Print,TpTemperado,TipoProd,Cons_Silica,Activo, Lixo, CxButylKgM,CxMontagemKgM,CxSilicaKgM,DesperdicioRetCh_X,DesperdicioRetCh_Y FROM PRODUTOS WHERE Cod_Auto = @ProductID SELECT IDENT_CURRENT('PRODUTOS')"
+                    sqlQuery = "INSERT INTO PRODUTOS (Codigo,Descricao,Categoria,Tipo_Prod_1,Tipo_Prod_2,Tipo_Prod_3,Tipo_Prod_4,Tipo_Prod_5,Tipo_Prod_6,Peso,Cor,Espessura,Recorte_X1,Recorte_Y1,Recorte_X2,Recorte_Y2,Distancia_Min,Molatura,Transv_X,Transv_Y,Desperdicio_X,Desperdicio_Y,Rec_Aut_Form,Ang_Rec_Aut,Armazem,Cavalete,Med_X,Med_Y,Transv_XY,Desperdicio,Notas,UM_Compra,UM_Venda,ModoCalculo,IVA,Fornecedor,Ref_Forn,Pelicula,Espessura2,Camara,Pelicula2,Espessura3,Existencias,Existen_Dispon,Existen_Encom,Existen_Min,CBarras,Modificado,TpPeca,GrupoContab,Move_Stock,Prioritario,Tipo,Quant_Etiq_Print,TpTemperado,TipoProd,Cons_Silica,Activo, Lixo, CxButylKgM,CxMontagemKgM,CxSilicaKgM,DesperdicioRetCh_X,DesperdicioRetCh_Y) SELECT Codigo,Descricao,Categoria,Tipo_Prod_1,Tipo_Prod_2,Tipo_Prod_3,Tipo_Prod_4,Tipo_Prod_5,Tipo_Prod_6,Peso,Cor,Espessura,Recorte_X1,Recorte_Y1,Recorte_X2,Recorte_Y2,Distancia_Min,Molatura,Transv_X,Transv_Y,Desperdicio_X,Desperdicio_Y,Rec_Aut_Form,Ang_Rec_Aut,Armazem,Cavalete,@Width,@Height,Transv_XY,Desperdicio,Notas,UM_Compra,UM_Venda,ModoCalculo,IVA,Fornecedor,Ref_Forn,Pelicula,Espessura2,Camara,Pelicula2,Espessura3,0 AS Existencias,0 AS Existen_Dispon,0 AS Existen_Encom,Existen_Min,CBarras,Modificado,TpPeca,GrupoContab,Move_Stock,Prioritario,Tipo,Quant_Etiq_Print,TpTemperado,TipoProd,Cons_Silica,Activo, Lixo, CxButylKgM,CxMontagemKgM,CxSilicaKgM,DesperdicioRetCh_X,DesperdicioRetCh_Y FROM PRODUTOS WHERE Cod_Auto = @ProductID SELECT SCOPE_IDENTITY()"
                     Rs = False
 
                     dbParameters = New Dictionary(Of SqlParameter, Object)
@@ -267,6 +267,8 @@ Partial Public Class StockDocImportClass
 
                         Me._modelContext.LogException(Me._modelContext.LastException)
 
+                        If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
+
                         ex = New Exception("Erro ao Criar Artigo para Reintrodução de Stock!")
                         Return False
 
@@ -277,6 +279,8 @@ Partial Public Class StockDocImportClass
                     Else
 
                         Me._modelContext.LogException(Me._modelContext.LastException)
+
+                        If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
 
                         ex = New Exception("Erro ao Criar Artigo para Reintrodução de Stock (ID inválido)!")
                         Return False
@@ -335,6 +339,8 @@ Partial Public Class StockDocImportClass
 
                         Me._modelContext.LogException(Me._modelContext.LastException)
 
+                        If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
+
                         ex = New Exception("Erro ao Actualizar Artigo para Reintrodução de Stock!")
                         Return False
 
@@ -345,12 +351,16 @@ Partial Public Class StockDocImportClass
 
                         Me._modelContext.LogException(Me._modelContext.LastException)
 
+                        If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
+
                         ex = New Exception("Erro ao obter retalho inserido em stock!")
                         Return False
 
                     End If
 
                     If IsNothing(newProduct.EntityId) Then
+
+                        If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
 
                         ex = New Exception("Erro ao obter retalho inserido em stock (ID)!")
                         Return False
@@ -359,6 +369,8 @@ Partial Public Class StockDocImportClass
 
                     Dim hasRemnantStockZero As Boolean? = newProduct.HasStockZero
                     If IsNothing(hasRemnantStockZero) Then
+
+                        If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
 
                         ex = New Exception("Erro ao obter estado de stock inicial de produto para atualização de stock (" & modelProduct.EntityId2 & If(Not IsNothing(modelProduct.Med_X) And Not IsNothing(modelProduct.Med_Y), If(((modelProduct.Med_X > 0) And (modelProduct.Med_Y > 0)), "(" & modelProduct.Med_X & "x" & modelProduct.Med_Y & ")", ""), "") & ")!")
                         Return False
@@ -389,6 +401,8 @@ Partial Public Class StockDocImportClass
 
                             Me._modelContext.LogException(Me._modelContext.LastException)
 
+                            If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
+
                             ex = New Exception("Erro ao Gravar Existências Iniciais de Retalho!")
                             Return False
 
@@ -397,12 +411,16 @@ Partial Public Class StockDocImportClass
                         hasRemnantStockZero = newProduct.HasStockZero
                         If IsNothing(hasRemnantStockZero) Then
 
+                            If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
+
                             ex = New Exception("Erro ao obter estado de stock inicial de retalho para atualização de stock (" & newProduct.EntityId2 & If(Not IsNothing(newProduct.Med_X) And Not IsNothing(newProduct.Med_Y), If(((newProduct.Med_X > 0) And (newProduct.Med_Y > 0)), "(" & newProduct.Med_X & "x" & newProduct.Med_Y & ")", ""), "") & ")!")
                             Return False
 
                         End If
 
                         If Not hasRemnantStockZero Then
+
+                            If Not leaveTransOpen Then Me._modelContext.RollbackTransaction()
 
                             ex = New Exception("Erro ao obter estado de stock inicial de produto para atualização de stock (" & newProduct.EntityId2 & If(Not IsNothing(newProduct.Med_X) And Not IsNothing(newProduct.Med_Y), If(((newProduct.Med_X > 0) And (newProduct.Med_Y > 0)), "(" & newProduct.Med_X & "x" & newProduct.Med_Y & ")", ""), "") & ")!")
                             Return False

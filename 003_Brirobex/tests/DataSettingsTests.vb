@@ -163,6 +163,52 @@ Public Class DataSettingsTests
     End Sub
 
     <Fact>
+    Public Sub LotesOpsSearchTakesWhateverIsTyped()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO LOTES_CB (Data, Optz, Cod_Produto) VALUES ('2026-01-05', 0, 'FL4'); INSERT INTO LOTES_CB (Data, Optz, Cod_Produto) VALUES ('2026-01-06', 0, 'FL6')")
+                Using dialogs As New Dialogs(), form As New Brirobex.Lotes_Ops()
+                    form.Show()
+                    Ui.Pump()
+                    Dim search = ProgramForms.Control(Of ToolStripTextBox)(form, "ToolStripTextBox1")
+                    Dim listed = Function() ProgramForms.Control(Of DataGridView)(form, "LOTES_CBDataGridView").Rows.Count
+                    ' By code (the default): a batch number, then a letter typed after it.
+                    search.Text = "2"
+                    Assert.Equal(1, listed())
+                    search.Text = "2a"
+                    Assert.Equal(0, listed())
+                    ' By glass: a prefix, then one with a quote.
+                    ProgramForms.Click(form, "DescriçãoToolStripMenuItem")
+                    search.Text = "FL"
+                    Assert.Equal(2, listed())
+                    search.Text = "FL'"
+                    Assert.Equal(0, listed())
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LotesOpsOnADatabaseThatCannotBeOpenedSaysSoAndCloses()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                ' The server in the settings does not answer.
+                TestDatabase.Settings()("BrirobexConnectionString") = "Data Source=127.0.0.1,1;Initial Catalog=Brirobex;User Id=sa;Password=sa;Connect Timeout=2;Encrypt=False"
+                Try
+                    Using dialogs As New Dialogs(), form As New Brirobex.Lotes_Ops()
+                        form.Show()
+                        Ui.Pump()
+                        Assert.Equal({"Erro ao aceder a base de dados!"}, dialogs.Messages)
+                        Assert.False(form.Visible)
+                    End Using
+                Finally
+                    TestDatabase.Settings()("BrirobexConnectionString") = TestDatabase.ConnectionString
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DeletingABatchOfTheThirdGlassGivesItsQuantityBackToThatGlassOnly()
         ProgramForms.RunSta(
             Sub()
@@ -266,6 +312,74 @@ Public Class DataSettingsTests
             End Sub)
     End Sub
 
+    ''' <summary>The mail account of the settings, on the port they store (here a listener of the test).</summary>
+    Private Shared Sub MailAccountOn(smtp As SmtpListener)
+        TestDatabase.Execute("UPDATE CONFIGURACOES SET SMTP = '127.0.0.1', SmtpPort = " & smtp.Port & ", SmtpSsl = 0, FROMEMAIL = 'vidros@example.test', " &
+                             "USERNAME = 'vidros', USERPASS = 'segredo', EMAILNOTIFICAR = 'gerencia@example.test'")
+    End Sub
+
+    <Fact>
+    Public Sub TheTestEMailOfTheSettingsGoesToTheStoredMailPort()
+        Using smtp As New SmtpListener()
+            MailAccountOn(smtp)
+            ProgramForms.RunSta(
+                Sub()
+                    ProgramForms.LoggedIn()
+                    ProgramForms.Control(Of Object)(ProgramForms.Principal(), "stsBDados").Text = "Brirobex - Servidor"
+                    DeletingSettingsFiles(
+                        Sub()
+                            Using dialogs As New Dialogs(), form As New Brirobex.Configuracoes()
+                                form.Show()
+                                Ui.Pump()
+                                ProgramForms.Control(Of TabControl)(form, "TabControl1").SelectedTab = ProgramForms.Control(Of TabPage)(form, "TabPage10")
+                                ProgramForms.Click(form, "ToolStripButton15")
+
+                                Assert.Equal({"Email de teste enviado com sucesso!"}, dialogs.Messages)
+                            End Using
+                        End Sub)
+                End Sub)
+            Assert.Contains("RCPT TO:<gerencia@example.test>", smtp.Messages.Single())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheChequesNotificationGoesToTheStoredMailPort()
+        Using smtp As New SmtpListener()
+            MailAccountOn(smtp)
+            ProgramForms.RunSta(
+                Sub()
+                    ProgramForms.LoggedIn()
+                    Using dialogs As New Dialogs(), form = ProgramForms.Create("MenuPrincipal")
+                        ProgramForms.Invoke(form, "Envia_Email_Cheques")
+
+                        Assert.Empty(dialogs.Messages)
+                    End Using
+                End Sub)
+            Assert.Contains("RCPT TO:<gerencia@example.test>", smtp.Messages.Single())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheNotificationOfSupplierBillsToRenewCountsTheSupplierBills()
+        Using smtp As New SmtpListener()
+            MailAccountOn(smtp)
+            ' One supplier bill due today, and no customer bill.
+            TestDatabase.Execute("INSERT INTO LETRAS_FOR_CB (Codigo, Fornecedor, DataVencimento, Valor) VALUES ('LF1', 'Fornecedor Um', '" & Date.Today.ToString("yyyy-MM-dd") & "', 300)")
+            ProgramForms.RunSta(
+                Sub()
+                    ProgramForms.LoggedIn()
+                    Using dialogs As New Dialogs(), form = ProgramForms.Create("MenuPrincipal")
+                        ProgramForms.Invoke(form, "Envia_Email_Letras_Reformar")
+                        Assert.Empty(dialogs.Messages)
+                    End Using
+                End Sub)
+            ' The text of the mail, after the headers of its first part and the blank line.
+            Dim lines = smtp.Messages.Single().Split(CChar(vbLf))
+            Dim body = Text.Encoding.UTF8.GetString(Convert.FromBase64String(lines(Array.IndexOf(lines, "content-transfer-encoding: base64") + 2)))
+            Assert.EndsWith("Tem 1 Letra(s) a reformar hoje.", body)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub AFreshDatabaseGivesAdminItsMenusAndADepartmentCanLoseOneRight()
         ProgramForms.RunSta(
@@ -298,6 +412,23 @@ Public Class DataSettingsTests
                 End Using
                 Assert.False(Brirobex.Funcoes_Partilhadas.SecurityAppAccess("FRM.MAPAS.TOP10CLIENTES", "L"))
                 Assert.True(Brirobex.Funcoes_Partilhadas.SecurityAppAccess("FRM.MAPAS.INTRASTAT", "L"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ADepartmentWithoutInvoiceReceiptsLosesThatButtonAndKeepsSimplifiedInvoices()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("UPDATE SecurityAppAccess SET L = 0 WHERE RoleID = 'ADM' AND SectionID = 'FRM.VENDAS.DOCUMENTOS.FATURAS_RECIBO'")
+                Dim principal = ProgramForms.Principal()
+                ' Both buttons as the invoicing module leaves them on the main form's start.
+                ProgramForms.Control(Of ToolStripItem)(principal, "ButtonItem34").Enabled = True
+                ProgramForms.Control(Of ToolStripItem)(principal, "BtnFacturasRecibo").Enabled = True
+                ProgramForms.Invoke(principal, "SecurityAppSection")
+
+                Assert.False(ProgramForms.Control(Of ToolStripItem)(principal, "BtnFacturasRecibo").Enabled)
+                Assert.True(ProgramForms.Control(Of ToolStripItem)(principal, "ButtonItem34").Enabled)
             End Sub)
     End Sub
 
