@@ -505,11 +505,11 @@ Partial Public Class StockDocImportClass
                     firstDocSequence &= "    , @ProductDescription AS ProductDescription" & vbCrLf
                     firstDocSequence &= "    , " & kpValue2.Key(0) & " AS Height" & vbCrLf
                     firstDocSequence &= "    , " & kpValue2.Key(1) & " AS Width" & vbCrLf
-                    firstDocSequence &= "    , CAST(ROUND((" & kpValue2.Key(0) & " / 1000 * " & kpValue2.Key(1) & "/ 1000), 3) AS DECIMAL(18,3)) AS Measure" & vbCrLf
+                    firstDocSequence &= "    , CAST(ROUND((" & kpValue2.Key(0) & " / 1000.0 * " & kpValue2.Key(1) & "/ 1000.0), 3) AS DECIMAL(18,3)) AS Measure" & vbCrLf
                     firstDocSequence &= "    , (SELECT Cod_Modo FROM Modo_Calculo WHERE Unid = 'UN') AS MeasurementUnitID" & vbCrLf
                     firstDocSequence &= "    , 'UN' AS MeasurementUnitCode" & vbCrLf
                     firstDocSequence &= "    , " & kpValue2.Value & " AS Quantity" & vbCrLf
-                    firstDocSequence &= "    , CAST(ROUND(" & kpValue2.Value & " * (" & kpValue2.Key(0) & " / 1000 * " & kpValue2.Key(1) & " / 1000), 3) AS DECIMAL(18,3)) AS QuantityMeasure" & vbCrLf
+                    firstDocSequence &= "    , CAST(ROUND(" & kpValue2.Value & " * (" & kpValue2.Key(0) & " / 1000.0 * " & kpValue2.Key(1) & " / 1000.0), 3) AS DECIMAL(18,3)) AS QuantityMeasure" & vbCrLf
                     firstDocSequence &= "    , " & kpValue2.Value & " AS StockIn" & vbCrLf
                     firstDocSequence &= "    , NULL AS StockOut" & vbCrLf
                     firstDocSequence &= "    , NULL AS Produced" & vbCrLf
@@ -562,11 +562,11 @@ Partial Public Class StockDocImportClass
                     firstDocSequence &= "    , @ProductDescription AS ProductDescription" & vbCrLf
                     firstDocSequence &= "    , " & kpValue2.Key(0) & " AS Height" & vbCrLf
                     firstDocSequence &= "    , " & kpValue2.Key(1) & " AS Width" & vbCrLf
-                    firstDocSequence &= "    , CAST(ROUND((" & kpValue2.Key(0) & " / 1000 * " & kpValue2.Key(1) & "/ 1000), 3) AS DECIMAL(18,3)) AS Measure" & vbCrLf
+                    firstDocSequence &= "    , CAST(ROUND((" & kpValue2.Key(0) & " / 1000.0 * " & kpValue2.Key(1) & "/ 1000.0), 3) AS DECIMAL(18,3)) AS Measure" & vbCrLf
                     firstDocSequence &= "    , (SELECT Cod_Modo FROM Modo_Calculo WHERE Unid = 'UN') AS MeasurementUnitID" & vbCrLf
                     firstDocSequence &= "    , 'UN' AS MeasurementUnitCode" & vbCrLf
                     firstDocSequence &= "    , " & kpValue2.Value & " AS Quantity" & vbCrLf
-                    firstDocSequence &= "    , CAST(ROUND(" & kpValue2.Value & " * (" & kpValue2.Key(0) & " / 1000 * " & kpValue2.Key(1) & " / 1000), 3) AS DECIMAL(18,3)) AS QuantityMeasure" & vbCrLf
+                    firstDocSequence &= "    , CAST(ROUND(" & kpValue2.Value & " * (" & kpValue2.Key(0) & " / 1000.0 * " & kpValue2.Key(1) & " / 1000.0), 3) AS DECIMAL(18,3)) AS QuantityMeasure" & vbCrLf
                     firstDocSequence &= "    , NULL AS StockIn" & vbCrLf
                     firstDocSequence &= "    , NULL AS StockOut" & vbCrLf
                     firstDocSequence &= "    , NULL AS Produced" & vbCrLf

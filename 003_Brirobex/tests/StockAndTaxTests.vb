@@ -99,8 +99,9 @@ Public Class StockAndTaxTests
         Assert.Equal(5D, Convert.ToDecimal(TestDatabase.Scalar("SELECT Lixo FROM PRODUTOS WHERE Codigo = 'VIDRO'")))
     End Sub
 
-    ' An invoice whose line 1 is cut from a sheet leaving a 1200 x 800 offcut, and whose line 2 is
-    ' a part with no size: the part is loaded with the rest, and the offcut becomes a product.
+    ' An invoice whose line 1 is cut from a sheet leaving a 1200 x 800 offcut and two 600 x 400 waste
+    ' pieces, and whose line 2 is a part with no size: the part is loaded with the rest, the offcut
+    ' becomes a product, and the offcut and waste are measured in m² (0.96 and 2 x 0.24).
     <Fact>
     Public Sub ADocumentWithAnOffcutAndAPartWithNoSizeLoadsItsStock()
         ProgramForms.RunSta(
@@ -110,11 +111,15 @@ Public Class StockAndTaxTests
                                      "INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Move_Stock, ModoCalculo, Med_Y, Med_X, Espessura, Espessura2, Pelicula, Existencias) VALUES ('FL4', 'Float 4mm', 1, 1, 1, 3210, 2250, 4, 0, 0, 5); " &
                                      "INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Move_Stock, ModoCalculo, Existencias) VALUES ('PARAF', 'Parafuso', 1, 1, 1, 50); " &
                                      "INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, InvoiceStatus) VALUES ('FT A/1', 1, 'C1', 'Cliente Um', '2025-03-14', 'N'); " &
-                                     "INSERT INTO DOCUMENTO_LN (Codigo, Linha, TpProd, VChapa, Cod_Prod, Altura, Largura, Area, Quantidade, OFM_StockOut_IDs, OFM_StockIn) VALUES (1, 1, 'VS', 0, 'FL4', 1000, 500, 0.5, 1, '1x1', '1200x800x1'); " &
+                                     "INSERT INTO DOCUMENTO_LN (Codigo, Linha, TpProd, VChapa, Cod_Prod, Altura, Largura, Area, Quantidade, OFM_StockOut_IDs, OFM_StockIn, OFM_Garbage) VALUES (1, 1, 'VS', 0, 'FL4', 1000, 500, 0.5, 1, '1x1', '1200x800x1', '600x400x2'); " &
                                      "INSERT INTO DOCUMENTO_LN (Codigo, Linha, TpProd, Cod_Prod, Quantidade) VALUES (1, 2, 'PC', 'PARAF', 2)")
                 Using context As New Brirobex.Model.ModelContext(TestDatabase.ConnectionString)
                     Dim ex As Exception = Nothing
-                    Assert.True(New Brirobex.StockDocImportClass(context, -1, 1).Start(ex), If(ex Is Nothing, "", ex.Message))
+                    Dim stock As New Brirobex.StockDocImportClass(context, -1, 1)
+                    Assert.True(stock.Start(ex), If(ex Is Nothing, "", ex.Message))
+                    Dim offcut = stock.Data.Select("Type = 1 AND Height = 1200")(0)
+                    Dim waste = stock.Data.Select("Type = 0 AND Height = 600")(0)
+                    Assert.Equal({0.96D, 0.96D, 0.24D, 0.48D}, {CDec(offcut("Measure")), CDec(offcut("QuantityMeasure")), CDec(waste("Measure")), CDec(waste("QuantityMeasure"))})
                 End Using
                 Assert.Equal(1, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM PRODUTOS WHERE Codigo = 'FL4' AND Med_Y = 1200 AND Med_X = 800")))
             End Sub)
