@@ -72,12 +72,12 @@ Partial Public Class StockDocImportClass
     End Property
 
     ''' <summary>
-    ''' CLng rounds the Decimal to the nearest Long and sends halves to the even value: 2.5 gives 2,
-    ''' 3.5 gives 4, 2.6 gives 3. Before Start succeeds this returns -1.
+    ''' The configured multiplier as it is, fractions included (2.5 gives 2.5). Before Start
+    ''' succeeds this returns -1.
     ''' </summary>
-    Public ReadOnly Property GlassWeightMultiplier As Long
+    Public ReadOnly Property GlassWeightMultiplier As Decimal
         Get
-            Return If(Me._isStateSuccess, CLng(Me._glassWeightMultiplier), -1)
+            Return If(Me._isStateSuccess, Me._glassWeightMultiplier, -1)
         End Get
     End Property
 

@@ -101,7 +101,8 @@ Public Class StockAndTaxTests
 
     ' An invoice whose line 1 is cut from a sheet leaving a 1200 x 800 offcut and two 600 x 400 waste
     ' pieces, and whose line 2 is a part with no size: the part is loaded with the rest, the offcut
-    ' becomes a product, and the offcut and waste are measured in m² (0.96 and 2 x 0.24).
+    ' becomes a product, the offcut and waste are measured in m² (0.96 and 2 x 0.24), and the
+    ' configured glass weight multiplier of 2.5 is reported as it is.
     <Fact>
     Public Sub ADocumentWithAnOffcutAndAPartWithNoSizeLoadsItsStock()
         ProgramForms.RunSta(
@@ -112,7 +113,8 @@ Public Class StockAndTaxTests
                                      "INSERT INTO PRODUTOS (Codigo, Descricao, Activo, Move_Stock, ModoCalculo, Existencias) VALUES ('PARAF', 'Parafuso', 1, 1, 1, 50); " &
                                      "INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, InvoiceStatus) VALUES ('FT A/1', 1, 'C1', 'Cliente Um', '2025-03-14', 'N'); " &
                                      "INSERT INTO DOCUMENTO_LN (Codigo, Linha, TpProd, VChapa, Cod_Prod, Altura, Largura, Area, Quantidade, OFM_StockOut_IDs, OFM_StockIn, OFM_Garbage) VALUES (1, 1, 'VS', 0, 'FL4', 1000, 500, 0.5, 1, '1x1', '1200x800x1', '600x400x2'); " &
-                                     "INSERT INTO DOCUMENTO_LN (Codigo, Linha, TpProd, Cod_Prod, Quantidade) VALUES (1, 2, 'PC', 'PARAF', 2)")
+                                     "INSERT INTO DOCUMENTO_LN (Codigo, Linha, TpProd, Cod_Prod, Quantidade) VALUES (1, 2, 'PC', 'PARAF', 2); " &
+                                     "UPDATE CONFIGURACOES SET Var_Peso_Vidro = 2.5")
                 Using context As New Brirobex.Model.ModelContext(TestDatabase.ConnectionString)
                     Dim ex As Exception = Nothing
                     Dim stock As New Brirobex.StockDocImportClass(context, -1, 1)
@@ -120,6 +122,7 @@ Public Class StockAndTaxTests
                     Dim offcut = stock.Data.Select("Type = 1 AND Height = 1200")(0)
                     Dim waste = stock.Data.Select("Type = 0 AND Height = 600")(0)
                     Assert.Equal({0.96D, 0.96D, 0.24D, 0.48D}, {CDec(offcut("Measure")), CDec(offcut("QuantityMeasure")), CDec(waste("Measure")), CDec(waste("QuantityMeasure"))})
+                    Assert.Equal(2.5D, stock.GlassWeightMultiplier)
                 End Using
                 Assert.Equal(1, Convert.ToInt32(TestDatabase.Scalar("SELECT COUNT(*) FROM PRODUTOS WHERE Codigo = 'FL4' AND Med_Y = 1200 AND Med_X = 800")))
             End Sub)
