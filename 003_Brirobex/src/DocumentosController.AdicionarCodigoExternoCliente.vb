@@ -918,6 +918,7 @@ Partial Public Class DocumentosController
                     documentoLn.Taxa_Iva = tipoIva.Taxa
                 End If
             Else
+                documentoLn = Nothing
                 For Each dlItem As Model.DocumentoLnTable In documentoLinesDictionary.Values
                     If dlItem.GroupedExternalCodeHeaderId = groupedExternalCodeId And dlItem.CodigoExternoClienteCbId = codigoExternoCliente.Cod_Auto Then
                         documentoLn = dlItem

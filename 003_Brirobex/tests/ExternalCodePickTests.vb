@@ -201,6 +201,49 @@ Public Class ExternalCodePickTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Customer 1 with the codes J1 (CustomerWithCodeJ1) and J2 (a copy of J1, 600 x 400) in the group
+    ''' KIT (J1 and J2 once each); a new quote for it gets KIT, and J2's line is then deleted. Changing
+    ''' KIT's quantity to 2 is refused (J2 has no line) and leaves J1's line as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub AGroupQuantityChangeWithALineMissingIsRefused()
+        ProgramForms.RunSta(
+            Sub()
+                CustomerWithCodeJ1()
+                TestDatabase.Execute("INSERT INTO CODIGOS_EXTERNOS_CLIENTE_CB (Cod_Cliente, Tipo, Cod_Externo, Quant, Cod_Prod, Med_X, Med_Y, VMed_X, VMed_Y, Preco_Manual, MdCalc, Desconto_1, Desconto_2, Desconto_3, Agravamentos, Notas) " &
+                                     "SELECT Cod_Cliente, Tipo, 'J2', Quant, Cod_Prod, 600, 400, VMed_X, VMed_Y, Preco_Manual, MdCalc, Desconto_1, Desconto_2, Desconto_3, Agravamentos, Notas FROM CODIGOS_EXTERNOS_CLIENTE_CB WHERE Cod_Externo = 'J1'; " &
+                                     "INSERT INTO GroupedExternalCodeHeader (Code, ClientID, ClientCode, Description, IsActive, CreatedAt, CreatedBy) VALUES ('KIT', 1, '1', 'Kit', 1, '2025-03-01', 'admin'); " &
+                                     "INSERT INTO GroupedExternalCodeBody (HeaderID, HeaderCode, ExternalCodeID, ExternalCodeCode, Quantity) VALUES (1, 'KIT', 1, 'J1', 1), (1, 'KIT', 2, 'J2', 1)")
+                Using dialogs As New Dialogs(other:=Function(f)
+                                                        If f.GetType().Name <> "FrmGroupedExternalCodes" Then Return False
+                                                        Dim grid = ProgramForms.Control(Of DataGridView)(f, "DgvMain")
+                                                        grid.Focus()
+                                                        grid.CurrentCell = grid.Rows(0).Cells("DgcQuantity")
+                                                        ProgramForms.Invoke(f, "DgvMain_CellDoubleClick", grid, New DataGridViewCellEventArgs(0, 0))
+                                                        Return True
+                                                    End Function),
+                      form = ProgramForms.Create("Documentos")
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Invoke(form, "Novo_Documento")
+                    Type(form, "Cod_ClienteTextBox", "1")
+                    ProgramForms.Control(Of TabControl)(form, "TabControl1").SelectedIndex = 1
+                    Ui.Pump()
+                    Dim header = ProgramForms.Control(Of BindingSource)(form, "DOCUMENTO_CBBindingSource")
+                    Dim documentId = CLng(CType(header.Current, DataRowView)("Codigo_Auto"))
+                    Dim controller As New Brirobex.DocumentosController(TestDatabase.ConnectionString, "admin")
+                    Assert.True(controller.AdicionarCodigoExternoCliente(documentId, True, Nothing, True), String.Join(" | ", dialogs.Messages))
+                    TestDatabase.Execute("DELETE FROM DOCUMENTO_LN WHERE CodigoExternoClienteCbCode = 'J2'")
+
+                    controller = New Brirobex.DocumentosController(TestDatabase.ConnectionString, "admin")
+                    Assert.False(controller.AdicionarCodigoExternoCliente(documentId, True, New Dictionary(Of Integer, Decimal) From {{1, 2D}}))
+                    Assert.Contains("Erro ao obter linha de documento com código externo agrupado!", dialogs.Messages)
+                    Assert.Equal({"J1", "1000", "1,000"}, Row("SELECT CodigoExternoClienteCbCode, Largura, Quantidade FROM DOCUMENTO_LN"))
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>The works of the quote's lines.</summary>
     Private Shared Function Works() As String()
         Dim rows As New List(Of String)
