@@ -315,10 +315,10 @@ Partial Public Class Documentos
         For j = 0 To f
 
             ' Grid columns 0, 1 and 2 map to DESCRICAO, VALOR and METODO, and every row counted by
-            ' RowCount is inserted. VALOR gets its comma turned into a dot. Errors are silent
-            ' because the message argument is empty.
+            ' RowCount is inserted. VALOR gets its comma turned into a dot. A failed insert shows
+            ' the message argument.
             Executa_Comando_Parametros("INSERT INTO AGRAVAMENTOS_LINHA (CODIGO, DESCRICAO, VALOR, METODO) " & _
-                                       "VALUES (@p0,@p1,@p2,@p3)", "", _
+                                       "VALUES (@p0,@p1,@p2,@p3)", "Erro ao gravar agravamento da linha!", _
                                        Linha, _
                                        DGridAgravamentos.Rows.Item(j).Cells(0).Value.ToString(), _
                                        DGridAgravamentos.Rows.Item(j).Cells(1).Value.ToString().Replace(",", "."), _
@@ -332,8 +332,8 @@ Partial Public Class Documentos
 
     ''' <summary>
     ''' Replaces the line's surcharges: deletes every row for the line, then inserts one row per
-    ''' grid row. A failed delete does not stop the inserts, and a failed insert only skips its own
-    ''' row. No error is shown either way.
+    ''' grid row. A failed delete does not stop the inserts and shows no error. A failed insert
+    ''' skips its own row and shows an error.
     ''' </summary>
     Private Function UPDATE_Agravamentos_Linha(ByVal Linha As String)
 
@@ -388,6 +388,8 @@ Partial Public Class Documentos
                 command.ExecuteNonQuery()
 
             Catch ex As Exception
+
+                BrirobexComponents.MessageBox.Show("Erro ao gravar agravamento da linha!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
             Finally
 

@@ -45,6 +45,45 @@ Public Class DocumentTests
                 Assert.Equal(29.6D, Convert.ToDecimal(TestDatabase.Scalar("SELECT SUM(Preco_Total) FROM DOCUMENTO_LN WHERE Codigo = " & invoiceId.ToString())))
             End Sub)
     End Sub
+
+    ''' <summary>
+    ''' The saved quote (SavedQuote), not yet issued, opened in Documentos with its first line picked,
+    ''' whose price listed two surcharges; the user clears the first one's amount and removes the
+    ''' second: the first cannot be saved again, and that is said.
+    ''' </summary>
+    <Fact>
+    Public Sub ASurchargeThatCannotBeSavedAgainIsReported()
+        ProgramForms.RunSta(
+            Sub()
+                SavedQuote()
+                TestDatabase.Execute("UPDATE DOCUMENTO_CB SET Emitir = 0; UPDATE DOCUMENTO_LN SET MdCalc = 3; " &
+                                     "INSERT INTO MODO_CALCULO (Descricao, Unid) VALUES ('Peso', 'kg'), ('Unidade', 'un'), ('Área', 'm2')")
+                ProgramForms.LoggedIn()
+                ProgramForms.Principal().TipoDocumento = "12"
+                Using dialogs As New Dialogs(), form = ProgramForms.Create("Documentos")
+                    form.Show()
+                    Ui.Pump()
+                    ProgramForms.Control(Of TabControl)(form, "TabControl1").SelectedIndex = 1
+                    Ui.Pump()
+                    ProgramForms.Invoke(form, "Actualiza_Linhas")
+                    Dim lines = ProgramForms.Control(Of DevComponents.AdvTree.AdvTree)(form, "AdvTree1")
+                    lines.SelectedNode = lines.Nodes(0)
+                    Ui.Pump()
+                    ' The two rows as the price calculation lists them.
+                    Dim surcharges = ProgramForms.Control(Of DataGridView)(form, "DGridAgravamentos")
+                    surcharges.Rows.Add("Área minima", 2.5, "10%")
+                    surcharges.Rows.Add("Lado superior", 1, "+$")
+
+                    surcharges.Focus()
+                    surcharges.CurrentCell = surcharges.Rows(0).Cells(1)
+                    surcharges.CurrentCell.Value = Nothing
+                    surcharges.CurrentCell = surcharges.Rows(1).Cells(0)
+                    ProgramForms.Invoke(form, "RemoverAgravamentoToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+
+                    Assert.Contains("Erro ao gravar agravamento da linha!", dialogs.Messages)
+                End Using
+            End Sub)
+    End Sub
 End Class
 
 ' Saving a line of a quote (Documentos) sits behind the licence-validity check, which a test
