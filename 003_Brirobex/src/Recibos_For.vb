@@ -473,12 +473,16 @@ Public Class Recibos_For
         ' The slip layout follows the payment method bound to the current line. If no method is
         ' checked, NomeRelatorio stays "", Load fails, and the user sees the not-found message.
         If TPRecibo = "REC_A" Then
+            ' An empty receipt list has no current row, and so nothing to print.
+            If RECIBOS_FOR_CBDataGridView.CurrentRow Is Nothing Then Exit Sub
             NomeRelatorio = My.Settings.Reports.ToString & "\Recibo_For_A.frx"
             NotPrinted = VerificaImpresso_A(RECIBOS_FOR_CBDataGridView.CurrentRow.Cells("CodRec").Value.ToString)
 
             strSQL = "SELECT d.* FROM dbo.RECIBOS_FOR_CB d WHERE d.Codigo = '" & RECIBOS_FOR_CBDataGridView.CurrentRow.Cells("CodRec").Value.ToString & "'"
 
         ElseIf TPRecibo = "REC_B" Then
+            ' A receipt without payment lines has no slip to print.
+            If RECIBOS_FOR_LNDataGridView.CurrentRow Is Nothing Then Exit Sub
             If ChequeRadioButton.Checked Then
                 NomeRelatorio = My.Settings.Reports.ToString & "\Recibo_For_B_Cheque.frx"
             ElseIf NumerarioRadioButton.Checked Then
