@@ -27,8 +27,9 @@ Public Class Top10Clientes
         Fill_Vendedores()
         ' This must run after Fill_Vendedores, because the "--" entry may have been removed by
         ' then. Index 0 is therefore either "--" or the first salesperson, and the print handlers
-        ' tell them apart by the text.
-        CbVendedor.SelectedIndex = 0
+        ' tell them apart by the text. A user limited to salespeople of whom none matches has an
+        ' empty list, and nothing is selected.
+        If CbVendedor.Items.Count > 0 Then CbVendedor.SelectedIndex = 0
     End Sub
 
 #End Region

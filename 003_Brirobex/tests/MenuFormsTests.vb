@@ -101,6 +101,24 @@ Public Class MenuFormsTests
     End Sub
 
     <Fact>
+    Public Sub Top10ClientesOpensForASellerWithoutAnAccountingCode()
+        ProgramForms.RunSta(
+            Sub()
+                ' Ana sells but has no accounting code, so no salesperson is hers and the list is empty.
+                TestDatabase.Execute("INSERT INTO DEPARTAMENTOS (Codigo, Descricao) VALUES ('VEN', 'Vendas'); " &
+                                     "INSERT INTO FUNCIONARIOS (Departamento, Nome, Apelido, Activo, User_Level, Vendedor, CodContabilistico) VALUES ('VEN', 'Ana', 'ana', 1, 2, 1, NULL), ('VEN', 'Rui', 'rui', 1, 2, 1, '12')")
+                ProgramForms.LoggedIn("ana")
+                Using dialogs As New Dialogs(), form As New Brirobex.Top10Clientes()
+                    form.Show()
+                    Ui.Pump()
+
+                    Assert.Empty(dialogs.Messages)
+                    Assert.Empty(ProgramForms.Control(Of ComboBox)(form, "CbVendedor").Items)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheBackupInABackupFolderOfTheSettingsReachesTheChosenFile()
         Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "copias" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
