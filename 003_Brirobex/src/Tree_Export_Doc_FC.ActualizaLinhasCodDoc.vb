@@ -53,8 +53,8 @@ Partial Public Class Tree_Export_Doc_FC
             Dim myDataSet As New DataSet
 
             ' DocDestino is a String compared with numeric cases, so "7" matches Case 7. For any
-            ' value not listed, neither table is filled. The relation setup below then throws, and
-            ' the tree is left as it was.
+            ' value not listed, neither table is filled. The relation setup below then throws; a
+            ' failure empties the tree and is reported.
             Select Case DocDestino
                 Case 1
                     ' FAC---------------
@@ -207,7 +207,10 @@ Partial Public Class Tree_Export_Doc_FC
             End If
             TreeListView.EndUpdate()
 
-        Catch : End Try
+        Catch
+            TreeListView.Nodes.Clear()
+            BrirobexComponents.MessageBox.Show("Erro ao pesquisar os documentos!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
         ' This is set whether the search succeeded or not, and the function always returns 0.
         Tipo_Pesquisa = 3
         Return 0

@@ -123,6 +123,36 @@ Public Class DocumentJobsTests
             End Sub)
     End Sub
 
+    ' The same list; then the server stops answering and the user searches by document code.
+    <Fact>
+    Public Sub ASearchByDocumentCodeTheServerFailsEmptiesTheListAndSaysSo()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                TestDatabase.Execute("INSERT INTO DOCUMENTO_CB (Codigo, Tipo_Doc, Cod_Cliente, Nome_Cliente, DataEmissao, Emitir, InvoiceStatus) VALUES ('GR " & _year & "/1', 7, 'C1', 'Cliente Um', '" & Date.Today.ToString("yyyy-MM-dd") & "', 1, 'N')")
+                TestDatabase.Execute("INSERT INTO DOCUMENTO_LN (Codigo, Linha, Cod_Prod, Descricao, TpProd, Quantidade, Largura, Altura, Tipo_Doc) VALUES (2, 1, 'FL4', 'Float 4mm', 'VS', 1, 1000, 500, 7)")
+                ProgramForms.Principal().TpDocOrigem_FC = 7
+                ProgramForms.Principal().TpDocDestino_FC = 13
+                Using replies As New Replies(Function(text) "OK"), form = ProgramForms.Create("Tree_Export_Doc_FC")
+                    form.Show()
+                    Application.DoEvents()
+                    Dim nodes = CType(ProgramForms.Member(ProgramForms.Member(form, "TreeListView"), "Nodes"), IEnumerable)
+                    Assert.Single(nodes.Cast(Of Object)())
+                    TestDatabase.Settings()("BrirobexConnectionString") = "Data Source=127.0.0.1,1;Initial Catalog=Brirobex;User Id=sa;Password=sa;Connect Timeout=2;Encrypt=False"
+                    Try
+                        ProgramForms.Click(form, "DocumentoToolStripMenuItem")
+                        ' Typed into the box: setting Text under Mono first empties it, which lists every document.
+                        ProgramForms.Control(Of ToolStripTextBox)(form, "ToolStripTextBox1").TextBox.AppendText("GR")
+                    Finally
+                        TestDatabase.Settings()("BrirobexConnectionString") = TestDatabase.ConnectionString
+                    End Try
+
+                    Assert.Empty(nodes.Cast(Of Object)())
+                    Assert.Equal({"Erro ao pesquisar os documentos!"}, replies.Messages)
+                End Using
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub AnInvoicePrintedWithoutLogoShowsItsLines()
         ProgramForms.RunSta(
