@@ -77,11 +77,11 @@ Partial Public Class Tabela_Formas
                         Draw(LblAltura.Text, LblLargura.Text)
                     Case Is = 20
                         Dim Altura As Double = CType(AltDirTextBox.Text, Double)
-                        ' Math.Tan takes radians, so the box's value is read as an angle in
-                        ' radians.
-                        Dim RetoAlt As Double = CType(AlturaTextBox.Text, Double) / Math.Tan(Altura)
-                        Dim Base As Double = CType(AltDirTextBox.Text, Double)
-                        Dim RetoBase As Double = CType(BaseTextBox.Text, Double) / Math.Tan(Base)
+                        ' The boxes hold the exit (Ang. Saida) and entry (Ang. Entrada) angles in
+                        ' degrees; Math.Tan takes radians, so each is converted first.
+                        Dim RetoAlt As Double = CType(AlturaTextBox.Text, Double) / Math.Tan(Altura * Math.PI / 180)
+                        Dim Base As Double = CType(AltEsqTextBox.Text, Double)
+                        Dim RetoBase As Double = CType(BaseTextBox.Text, Double) / Math.Tan(Base * Math.PI / 180)
                         Draw(CType(LblAltura.Text, Integer), CType(LblLargura.Text, Integer) + RetoBase + RetoAlt + CType(MrgDirTextBox.Text, Integer) + CType(MrgEsqTextBox.Text, Integer))
 
 

@@ -181,6 +181,43 @@ Public Class ShapeTableTests
                 End Using
             End Sub)
     End Sub
+
+    ' Shape 20 (a prism) on a 1000 high, 200 wide pane: each slanted side adds its height (or base)
+    ' over the tangent of its angle, typed in degrees, to the drawn width.
+    <Fact>
+    Public Sub ThePrismIsDrawnAsWideAsItsTwoAnglesMakeIt()
+        ProgramForms.RunSta(
+            Sub()
+                TestDatabase.Execute("SET IDENTITY_INSERT MOLDES_LN ON; INSERT INTO MOLDES_LN (Codigo_Auto, CodigoCB, Descricao, Desactivado) VALUES (20, 1, 'Prisma', 0)")
+                ProgramForms.LoggedIn()
+                ProgramForms.Principal().Vidro_Altura = "1000"
+                ProgramForms.Principal().Vidro_Largura = "200"
+
+                Using form = ProgramForms.Create("Tabela_Formas", "C")
+                    form.Show()
+                    Application.DoEvents()
+                    ProgramForms.Control(Of Microsoft.VisualBasic.PowerPacks.DataRepeater)(form, "DataRepeater2").CurrentItemIndex = 2
+                    ' Both angles start at 45: 200 + 200 / tan 45 + 1000 / tan 45, and the side margins
+                    ' of 100 the shape is given.
+                    Assert.InRange(DrawnWidth(form, 1000), 1590, 1610)
+
+                    ' An entry angle of 60 narrows the base side only: 200 + 200 / tan 60 + 1000 + 200.
+                    Dim entry = ProgramForms.Control(Of TextBox)(form, "AltEsqTextBox")
+                    entry.Text = "60"
+                    ProgramForms.Invoke(form, "AltEsqTextBox_KeyUp", entry, New KeyEventArgs(Keys.D0))
+                    Assert.InRange(DrawnWidth(form, 1000), 1505, 1525)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>The pane's width as drawn in Picture1: its black outline's width over its height, times the pane's height.</summary>
+    Private Shared Function DrawnWidth(form As Form, height As Integer) As Integer
+        Dim image = CType(ProgramForms.Control(Of PictureBox)(form, "Picture1").Image, Drawing.Bitmap)
+        Dim black = Drawing.Color.Black.ToArgb()
+        Dim right = Enumerable.Range(0, image.Width).Last(Function(x) image.GetPixel(x, 0).ToArgb() = black)
+        Dim bottom = Enumerable.Range(0, image.Height).Last(Function(y) image.GetPixel(0, y).ToArgb() = black)
+        Return CInt(right / bottom * height)
+    End Function
 End Class
 
 ' The mould table (Tabelaformas3, "Formas"), opened for a shape type from TabelaFormas_TipoMolde.
