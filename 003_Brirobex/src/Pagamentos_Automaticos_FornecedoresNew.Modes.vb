@@ -399,8 +399,8 @@ Partial Public Class Pagamentos_Automaticos_FornecedoresNew
 
             ' Atribui o valor do documento numa variavel global _pagamentoValor
             _pagamentoValor = 0
-            ' When TxtPagamentoCodigo has text, _pagamentoValor stays 0.
-            If TxtPagamentoCodigo.Text.Trim = "" And pagamentoText <> "" Then
+            ' When TxtPagamentoCodigo has text, or the text (pasted, say) is not a number, _pagamentoValor stays 0.
+            If TxtPagamentoCodigo.Text.Trim = "" And pagamentoText <> "" And IsNumeric(TxtPagamentoValor.Text) Then
                 If pagamentoText.Substring(pagamentoText.Length - 1, 1) = "," Then
 
                     ' A trailing separator is dropped before conversion. Example: "12," gives 12,
