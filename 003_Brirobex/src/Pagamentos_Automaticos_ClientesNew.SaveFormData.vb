@@ -572,15 +572,15 @@ Partial Public Class Pagamentos_Automaticos_ClientesNew
 
                             'Calcular e actualizar estatísticas
                             With dpHead
-                                ' The counts are taken again after the new body row has been
+                                ' The counts and sums are taken again after the new body row has been
                                 ' saved, so they include it. A value of -1 from any of them
                                 ' aborts and rolls back the whole payment.
                                 .PaymentCount = .GetPaymentCount()
                                 .PaymentNCount = .GetPaymentNCount()
                                 .PaymentACount = .GetPaymentACount()
-                                .PaymentAmount = .PaymentAmount
-                                .PaymentTaxAmount = .PaymentTaxAmount
-                                .PaymentTotal = .PaymentTotal
+                                .PaymentAmount = .GetPaymentAmount()
+                                .PaymentTaxAmount = .GetPaymentTaxAmount()
+                                .PaymentTotal = .GetPaymentTotal()
                                 If .PaymentCount = -1 Or .PaymentNCount = -1 Or .PaymentACount = -1 Or .PaymentAmount = -1 Or .PaymentTaxAmount = -1 Or .PaymentTotal = -1 Then
                                     RollbackTransaction()
                                     Funcoes_Partilhadas.Escreve_Log(My.Forms.Principal.lblUser.Text & " : " & DateTime.Now.ToShortDateString() & " - " & DateTime.Now.ToLongTimeString() & " @ " & Me.Text & " - ERRO - Não é possível calcular estatística de processo de adiantamento!")
