@@ -1439,7 +1439,7 @@ Public Class FrmCheckingAccountProduct
             ' Selects the first row's document cell so the selection matches the description shown
             ' for that row.
             DgvData.Rows(0).Cells("DgcDocumentCode").Selected = True
-            LblDescription.Text = DgvData.Rows(0).Cells("DgcDescription").Value
+            LblDescription.Text = Convert.ToString(DgvData.Rows(0).Cells("DgcDescription").Value)
 
         End If
 

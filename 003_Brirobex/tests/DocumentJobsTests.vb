@@ -583,6 +583,27 @@ Public Class ProductLedgerTests
     End Sub
 
     <Fact>
+    Public Sub AFirstLineWithoutADescriptionIsListedWithAnEmptyDescription()
+        TestDatabase.Execute("UPDATE DOCUMENTO_LN SET Descricao = NULL WHERE Cod_Prod = 'FL4'")
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                Using form = ProgramForms.Create("FrmCheckingAccountProduct")
+                    form.Show()
+                    Ui.Pump()
+                    Dim product = ProgramForms.Control(Of TextBox)(form, "TxtProduct1")
+                    product.Focus()
+                    product.Text = "FL4 .:[produto] Float 4mm"
+                    ProgramForms.Invoke(form, "TxtProduct1_KeyDown", product, New KeyEventArgs(Keys.Enter))
+                    Ui.Pump()
+
+                    Assert.Equal(1, ProgramForms.Control(Of DataGridView)(form, "DgvData").Rows.Count)
+                    Assert.Equal("", ProgramForms.Control(Of Label)(form, "LblDescription").Text)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ASupplierPickedAfterACustomerListsTheSuppliersDocumentLines()
         TestDatabase.Execute("INSERT INTO FORNECEDORES (Codigo_Manual, Nome, Activo) VALUES ('F1', 'Fornecedor Um', 1)")
         ' A supplier's invoice with a line of the same glass.
