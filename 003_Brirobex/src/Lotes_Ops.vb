@@ -147,8 +147,9 @@ Public Class Lotes_Ops
         Principal.QuantVD = 0
         LOTES_LNDataGridView.EndEdit()
 
-        ' Already optimized: answering No opens the viewer instead of optimizing again.
-        If CBool(LOTES_CBDataGridView.CurrentRow.Cells("Optz").Value.ToString) = True Then
+        ' Already optimized: answering No opens the viewer instead of optimizing again. A null Optz
+        ' counts as not optimized, as in the merge.
+        If Not IsDBNull(LOTES_CBDataGridView.CurrentRow.Cells("Optz").Value) AndAlso CBool(LOTES_CBDataGridView.CurrentRow.Cells("Optz").Value) = True Then
             Select Case My.Settings.idioma
                 Case "it-IT"
                     msg = "Questo lotto è stato ottimizzato!" & Chr(13) & Chr(10) & "Vuoi ottimizzare nuovamente ?"
@@ -264,8 +265,9 @@ Public Class Lotes_Ops
             Exit Sub
         End If
 
-        ' Optimized batches only get an extra confirmation. The export check below still applies.
-        If CBool(LOTES_CBDataGridView.CurrentRow.Cells("Optz").Value.ToString) = True Then
+        ' Optimized batches only get an extra confirmation (a null Optz counts as not optimized). The
+        ' export check below still applies.
+        If Not IsDBNull(LOTES_CBDataGridView.CurrentRow.Cells("Optz").Value) AndAlso CBool(LOTES_CBDataGridView.CurrentRow.Cells("Optz").Value) = True Then
             If BrirobexComponents.MessageBox.Show("Este lote já foi optimizado!" & Chr(13) & Chr(10) & "Deseja continuar ?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
                 Exit Sub
             End If

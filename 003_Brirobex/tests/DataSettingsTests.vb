@@ -163,6 +163,34 @@ Public Class DataSettingsTests
     End Sub
 
     <Fact>
+    Public Sub LotesOpsOptimizesAndDeletesABatchWithoutAnOptimizedFlag()
+        ProgramForms.RunSta(
+            Sub()
+                ProgramForms.LoggedIn()
+                ' Optz left NULL, which the merge takes as not optimized.
+                TestDatabase.Execute("INSERT INTO LOTES_CB (Data, Optz, Cod_Produto) VALUES ('2026-01-05', NULL, 'FL4'); " &
+                                     "INSERT INTO LOTES_LN (Cod_Lote, Cod_OP, Cod_Linha, Med_X, Med_Y, Quantidade, Quant_Seguranca, CodForma) VALUES (1, 'OP A/25', '1', 1000, 800, 2, 0, '0')")
+                Using dialogs As New Dialogs(replies:={"Yes"}), form As New Brirobex.Lotes_Ops()
+                    form.Show()
+                    Ui.Pump()
+                    Dim grid = ProgramForms.Control(Of DataGridView)(form, "LOTES_CBDataGridView")
+                    ClickRow(grid, "Cod_Lote", "1")
+                    ProgramForms.Principal().CodLoteOptz = Nothing
+                    ProgramForms.Click(form, "ToolStripButton1")
+                    Ui.Pump()
+                    ' The optimizer opens on the batch.
+                    Assert.Equal("1", ProgramForms.Principal().CodLoteOptz)
+                    ProgramForms.Principal().MdiChildren.Single(Function(f) f.GetType().Name = "Optimizacao").Dispose()
+
+                    ClickRow(grid, "Cod_Lote", "1")
+                    ProgramForms.Click(form, "ToolStripButton3")
+                    Assert.Empty(Column("SELECT Cod_Lote FROM LOTES_CB"))
+                    Assert.Equal({"Deseja apagar o lote seleccionado?"}, dialogs.Messages)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LotesOpsSearchTakesWhateverIsTyped()
         ProgramForms.RunSta(
             Sub()
